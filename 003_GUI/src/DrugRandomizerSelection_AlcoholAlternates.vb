@@ -1,0 +1,2 @@
+Public Class DrugRandomizerSelection_AlcoholAlternates
+End Class

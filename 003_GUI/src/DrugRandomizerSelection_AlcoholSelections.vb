@@ -1,0 +1,3 @@
+Public Class DrugRandomizerSelection_AlcoholSelections
+
+End Class

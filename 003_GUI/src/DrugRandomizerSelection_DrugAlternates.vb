@@ -1,0 +1,3 @@
+Public Class DrugRandomizerSelection_DrugAlternates
+
+End Class

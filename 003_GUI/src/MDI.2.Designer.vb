@@ -1,0 +1,51 @@
+Partial Class MDI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mainMenu As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ServiceContractsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optDocumentManager As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalendarToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DrugAlcoholRandomizerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optVendorNetwork As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optProspects As ToolStripMenuItem
+    Friend WithEvents EmployeeTimeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FinancialToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AdministrativeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mainStatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblUsername As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblTime As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblDate As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents optFile_CompanySettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optFile_AutomationServerSettings As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optFile_Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optServiceContracts_Entry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optServiceContracts_Navigator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optServiceContracts_HoursOfService As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optServiceContracts_HOSMassUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optServiceContracts_TrainingMassEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optCalendar_Navigator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optCalendar_EventEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optDrugRandomizer_ProfileEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optDrugRandomizer_Selection As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optDrugRandomizer_MultipleSelection As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optDrugRandomizer_Navigator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optVendorNetwork_VendorEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optVendorNetwork_ProcessVendorBill As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optProspects_Entry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optEmployeeTime_Navigator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optEmployeeTime_Entry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optFinancial_BillingNavigator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optFinancial_QBSync As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optFinancial_CreateEarlyPayCredits As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_ClientCarrierTypeEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_ClientContactTypeEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_ClientContactTaskTypeEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_ClientEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_ClientServiceTypeEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_ClientTypeEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_CommodityHauledEntry As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,49 @@
+Partial Class MDI
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents optFMCSAImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblAutoFMCSAStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents GmailAPITestToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optDev As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TestsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DrugSelectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TempToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optDev_PathGetTempPath As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ChangeLogEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ObviVioBackgroundReportUpdateEntryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DocMigrationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AppEmploymentHistoryImportToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optClientStaffImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MapTestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EmailTestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoogleAPISetupToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GoogleAPISyncToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MapBuilderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optSCMapBuilder As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_VehicleFuelTypeEntry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdministrative_OperationClassification As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optReports_ClientValuation As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FollowUpTestingNavigatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optReports_ManagementReports_ClientManagementNewReport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdmin_TaskAssignment As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optSC_DACHQueryFileImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optReports_DrugAlcoholRandomizer_ParticipationSummaryByProfile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optVendorNetwork_CollectionSiteSearchNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optFinancial_BillingNavigatorLiveMVR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdmin_Import As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdmin_ImportDrivers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdmin_ImportVehicles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ErrorCodeLookupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents I3APITestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdminServiceContractParentChildSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optAdmin_EmailsSent As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optVendorDA_UpdateLatLong As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optReport_LiveMVR As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblAutoServGoogleStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DriverSaveTestToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optFMCSAImportManual As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optVendorNetwork_ProcessSuperVision As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optReports_PartnerAgreementReport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents optSalesNavigator As System.Windows.Forms.ToolStripMenuItem
+End Class

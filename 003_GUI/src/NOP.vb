@@ -1,0 +1,3 @@
+Public Class Nop
+
+End Class

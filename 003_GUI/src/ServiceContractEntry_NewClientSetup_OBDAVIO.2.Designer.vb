@@ -1,0 +1,54 @@
+Partial Class ServiceContractEntry_NewClientSetup_OBDAVIO
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents chkDachSetup As System.Windows.Forms.CheckBox
+    Friend WithEvents btnSave As GUI.PermissionButton
+    Friend WithEvents txtFMCSAIntegration As System.Windows.Forms.TextBox
+    Friend WithEvents dtFMCSAIntegration As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblNewClientPercentComplete As System.Windows.Forms.Label
+    Friend WithEvents chkFMCSAIntegration As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlServiceItemsStaff As HintedComboBox
+    Friend WithEvents chkHazmatTrainingNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlHazmatTrainingStaff As HintedComboBox
+    Friend WithEvents chkHazmatRegistrationNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlHazmatRegistrationStaff As HintedComboBox
+    Friend WithEvents chkDAReasonableSuspicionTrainingNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlDAReasonableSuspicionTrainingStaff As HintedComboBox
+    Friend WithEvents chkDAConsortiumNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlDAConsortiumStaff As HintedComboBox
+    Friend WithEvents chkDachSetupNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlDachSetupStaff As HintedComboBox
+    Friend WithEvents chkAccidentRegisterNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlAccidentRegisterStaff As HintedComboBox
+    Friend WithEvents chkCompanyPoliciesNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlCompanyPoliciesStaff As HintedComboBox
+    Friend WithEvents chkVehicleFoldersNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlVehicleFoldersStaff As HintedComboBox
+    Friend WithEvents chkVehiclesNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlVehiclesStaff As HintedComboBox
+    Friend WithEvents chkDriverFoldersNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlDriverFoldersStaff As HintedComboBox
+    Friend WithEvents chkDriversEnteredNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlDriversEnteredStaff As HintedComboBox
+    Friend WithEvents chkFMCSAIntegrationNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlFMCSAIntegrationStaff As HintedComboBox
+    Friend WithEvents chkFmcsaNA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlFmcsaStaff As HintedComboBox
+    Friend WithEvents chkMcs90NA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlMcs90Staff As HintedComboBox
+    Friend WithEvents chkMcs150NA As System.Windows.Forms.CheckBox
+    Friend WithEvents ddlMcs150Staff As HintedComboBox
+    Friend WithEvents chkServiceItemsNA As System.Windows.Forms.CheckBox
+    Friend WithEvents pbComplete As System.Windows.Forms.ProgressBar
+    Friend WithEvents chkServiceItemsUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHazmatTrainingUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkHazmatRegistrationUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDAReasonableSuspicionTrainingUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDAConsortiumUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDachSetupUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkAccidentRegisterUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkCompanyPoliciesUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkVehicleFoldersUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkVehiclesUR As System.Windows.Forms.CheckBox
+    Friend WithEvents chkDriversEnteredUR As System.Windows.Forms.CheckBox
+End Class

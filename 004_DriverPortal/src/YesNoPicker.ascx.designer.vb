@@ -1,0 +1,25 @@
+Option Strict On
+Option Explicit On
+
+
+Partial Public Class YesNoPicker
+
+    '''<summary>
+    '''rbAnswer control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents rbAnswer As Global.System.Web.UI.WebControls.RadioButtonList
+
+    '''<summary>
+    '''ynErrorMessage control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents ynErrorMessage As Global.System.Web.UI.WebControls.Label
+
+End Class

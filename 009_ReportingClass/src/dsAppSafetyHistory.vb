@@ -1,0 +1,2 @@
+Partial Class dsAppSafetyHistory
+End Class

@@ -1,0 +1,5 @@
+Partial Class dsAppViolationsCertificate
+    Partial Public Class AppNoViolationsCertificateDataTableDataTable
+    End Class
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class dsClientContactExportReport
+End Class

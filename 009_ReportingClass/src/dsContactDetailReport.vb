@@ -1,0 +1,7 @@
+Partial Class dsContactDetailReport
+
+Partial Public Class ContactDetailDataTableDataTable
+
+End Class
+
+End Class

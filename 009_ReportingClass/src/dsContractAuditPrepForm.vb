@@ -1,0 +1,2 @@
+Partial Class dsContractAuditPrepForm
+End Class

@@ -1,0 +1,5 @@
+Partial Class dsContractContactsReport
+    Partial Class ContactsDataTableDataTable
+    End Class
+
+End Class

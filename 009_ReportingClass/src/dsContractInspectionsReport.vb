@@ -1,0 +1,3 @@
+Partial Class dsContractInspectionsReport
+
+End Class

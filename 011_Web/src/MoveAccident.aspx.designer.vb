@@ -1,0 +1,42 @@
+Option Strict On
+Option Explicit On
+
+
+Partial Public Class MoveAccident
+    
+    '''<summary>
+    '''txtAccidentName control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtAccidentName As Global.System.Web.UI.WebControls.TextBox
+    
+    '''<summary>
+    '''txtFromContract control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents txtFromContract As Global.System.Web.UI.WebControls.TextBox
+    
+    '''<summary>
+    '''ddlToContract control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents ddlToContract As Global.System.Web.UI.WebControls.DropDownList
+    
+    '''<summary>
+    '''btnMove control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents btnMove As Global.System.Web.UI.WebControls.Button
+End Class

@@ -1,0 +1,63 @@
+Option Strict On
+Option Explicit On
+
+
+Partial Public Class RejectPreEmploymentMVR
+    
+    '''<summary>
+    '''litId control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents litId As Global.System.Web.UI.WebControls.Literal
+    
+    '''<summary>
+    '''litName control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents litName As Global.System.Web.UI.WebControls.Literal
+    
+    '''<summary>
+    '''litSubmitted control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents litSubmitted As Global.System.Web.UI.WebControls.Literal
+    
+    '''<summary>
+    '''btnCancel control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents btnCancel As Global.System.Web.UI.WebControls.Button
+    
+    '''<summary>
+    '''btnOkay control.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated field.
+    '''To modify move field declaration from designer file to code-behind file.
+    '''</remarks>
+    Protected WithEvents btnOkay As Global.System.Web.UI.WebControls.Button
+    
+    '''<summary>
+    '''Master property.
+    '''</summary>
+    '''<remarks>
+    '''Auto-generated property.
+    '''</remarks>
+    Public Shadows ReadOnly Property Master() As Web.ClientMaster
+        Get
+            Return CType(MyBase.Master,Web.ClientMaster)
+        End Get
+    End Property
+End Class
