@@ -9,7 +9,7 @@ Public Class ProductRequest
 	Public Property password As String
 
 	Public Function Send() As ProductResponse
-		Dim oRequest As HttpWebRequest = DirectCast(WebRequest.Create("https://services.esupervision.com/Request/sver/Orders/CreateOrder"), HttpWebRequest)
+		Dim oRequest As HttpWebRequest = DirectCast(WebRequest.Create(My.Settings.CreateOrderUrl), HttpWebRequest)
 		oRequest.Accept = "application/json"
 		oRequest.ContentType = "application/json"
 		oRequest.Method = "POST"

@@ -20,7 +20,7 @@ Public Class SyncFrom
     End Sub
 
     Sub GetUpdates(StartDate As Date)
-        Using sftp As New SftpClient(_host, _username, _password)
+        Using sftp As New SftpClient(_host, My.Settings.SftpPort, _username, _password)
             sftp.Connect()
             _GetFiles(sftp, StartDate)
             _ProcessFiles(sftp)

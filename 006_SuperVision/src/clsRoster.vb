@@ -17,7 +17,7 @@ Public Class RosterSyncTo
 	Public Sub PushUpdates()
 		Dim sRoster As String = _GenerateRoster()
 
-		Using oClient As New SftpClient(_host, _username, _password)
+		Using oClient As New SftpClient(_host, My.Settings.SftpPort, _username, _password)
 			oClient.Connect()
 			_PushRoster(oClient, sRoster)
 			_SaveToDB(sRoster)

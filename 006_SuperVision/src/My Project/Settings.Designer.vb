@@ -31,6 +31,22 @@ Namespace My
                 Return CType(Me("ConnectionString"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("2222")>
+        Public ReadOnly Property SftpPort() As Integer
+            Get
+                Return CType(Me("SftpPort"), Integer)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8090/Request/sver/Orders/CreateOrder")>
+        Public ReadOnly Property CreateOrderUrl() As String
+            Get
+                Return CType(Me("CreateOrderUrl"), String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
