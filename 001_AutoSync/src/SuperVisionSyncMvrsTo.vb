@@ -178,10 +178,10 @@ Public Class SuperVisionSyncMvrsTo : Inherits ServiceBase
             Dim insEmailCmd = New SqlCommand("INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, AttachmentName, AttachmentData, AttachmentLength)
                 SELECT AutomationServerEmailUser, AutomationServerEmailUser, @emailTo, @emailSubject, @emailBody, 0, NULL, NULL, NULL
                 FROM Company", conn)
-            insEmailCmd.Parameters.AddRange(
+            insEmailCmd.Parameters.AddRange({
                 New SqlParameter("emailTo", $"{My.Settings.ClientEmail}"),
                 New SqlParameter("emailSubject", "SuperVision AutoServ Fatal Error"), 'subject
-                New SqlParameter("emailBody", ""))
+                New SqlParameter("emailBody", "")})
             insEmailCmd.Parameters("emailBody").Value = body
 
             insEmailCmd.ExecuteNonQuery()
@@ -199,8 +199,8 @@ Public Class SuperVisionSyncMvrsTo : Inherits ServiceBase
         If Not response.responseErrors Is Nothing AndAlso response.responseErrors.Count > 0 Then
             status = "Error"
             ' save each error based on entries on the response errors list
-            For Each err In response.responseErrors
-                sb.AppendLine(err.errorCode + ": " + err.errorDescription)
+            For Each respErr In response.responseErrors
+                sb.AppendLine(respErr.errorCode + ": " + respErr.errorDescription)
             Next
         End If
 
@@ -214,14 +214,14 @@ Public Class SuperVisionSyncMvrsTo : Inherits ServiceBase
                     QuoteBack=@quoteback, TimeStamp=@timestamp, 
                     ResponseErrors=@responseErrors,ReportType=@ReportType
                 WHERE id=@requestId", conn)
-            cmd.Parameters.AddRange(
+            cmd.Parameters.AddRange({
                     New SqlParameter("requestId", requestId),
                     New SqlParameter("status", If(status = "Success", "Sent", If(status, ""))),
                     New SqlParameter("externalReference", If(response.externalReference, DBNull.Value)),
                     New SqlParameter("quoteback", If(response.quoteback, DBNull.Value)),
                     New SqlParameter("timestamp", If(response.timeStamp, DBNull.Value)),
                     New SqlParameter("responseErrors", If(strError, DBNull.Value)),
-                    New SqlParameter("ReportType", If(request.requestDetails.requestDriverData(0).reportType, DBNull.Value)))
+                    New SqlParameter("ReportType", If(request.requestDetails.requestDriverData(0).reportType, DBNull.Value))})
             cmd.ExecuteNonQuery()
         End Using
     End Sub

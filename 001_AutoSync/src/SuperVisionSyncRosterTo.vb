@@ -137,10 +137,10 @@ Public Class SuperVisionSyncRosterTo : Inherits ServiceBase
                 Dim insEmailCmd = New SqlCommand("INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, AttachmentName, AttachmentData, AttachmentLength)
                     SELECT AutomationServerEmailUser, AutomationServerEmailUser, @emailTo, @emailSubject, @emailBody, 0, NULL, NULL, NULL
                     FROM Company", conn)
-                insEmailCmd.Parameters.AddRange(
+                insEmailCmd.Parameters.AddRange({
                     New SqlParameter("emailTo", $"{My.Settings.ClientEmail}"),
                     New SqlParameter("emailSubject", "SuperVision AutoServ Roster Errors"), 'subject
-                    New SqlParameter("emailBody", body.ToString()))
+                    New SqlParameter("emailBody", body.ToString())})
 
                 insEmailCmd.ExecuteNonQuery()
 
