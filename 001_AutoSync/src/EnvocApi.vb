@@ -61,7 +61,7 @@ Public Class EnvocApi
     End Function
 
     Private Function Send(method As String, endpointAndQuery As String, Optional payload As String = "") As String
-        Dim baseUrl = "https://louisiana.operator-notification.live/api/v1/"
+        Dim baseUrl = My.Settings.EnvocApiUrl
         Dim uri = baseUrl + endpointAndQuery
         Dim req = CType(WebRequest.Create(uri), HttpWebRequest)
 
