@@ -67,7 +67,7 @@ Public Module Conversion
             Return Convert.ToDouble(value)
         End If
         Dim parsed As Double
-        If Double.TryParse(value.ToString().Trim().TrimStart("$"c).Replace(",", ""), parsed) Then Return parsed
+        If Double.TryParse(value.ToString().Trim(), parsed) Then Return parsed
         Return Nothing
     End Function
 End Module

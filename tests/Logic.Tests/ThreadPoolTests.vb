@@ -1,0 +1,42 @@
+Imports System.Threading
+Imports Xunit
+
+Public Class ThreadPoolTests
+
+    <Fact>
+    Public Sub QueuedTasksRunOnStartAllAndNotBusyFollowsTheLast()
+        Dim pool As New Logic.ThreadPool(New Windows.Forms.Control())
+        Dim ran As Integer
+        Dim done As New ManualResetEventSlim(False)
+        Dim notBusyCalls As Integer
+        pool.onNotBusy = Sub()
+                             Interlocked.Increment(notBusyCalls)
+                             done.Set()
+                         End Sub
+        pool.Enqueue(Sub() Interlocked.Increment(ran))
+        pool.Enqueue(Sub()
+                         pool.WaitOnOtherThreads()
+                         Assert.Equal(1, ran)
+                         Interlocked.Increment(ran)
+                     End Sub)
+        Thread.Sleep(50)
+        Assert.Equal(0, ran)
+        pool.StartAll()
+        Assert.True(done.Wait(5000))
+        Assert.Equal(2, ran)
+        Assert.Equal(1, notBusyCalls)
+        Assert.False(pool.IsBusy())
+    End Sub
+
+    <Fact>
+    Public Sub TaskFailureGoesToOnError()
+        Dim pool As New Logic.ThreadPool(New Windows.Forms.Control())
+        Dim caught As Exception = Nothing
+        Dim done As New ManualResetEventSlim(False)
+        pool.onError = Sub(ex) caught = ex
+        pool.onNotBusy = Sub() done.Set()
+        pool.Start(Sub() Throw New InvalidOperationException("boom"))
+        Assert.True(done.Wait(5000))
+        Assert.IsType(Of InvalidOperationException)(caught)
+    End Sub
+End Class
