@@ -17,4 +17,27 @@ Public Class RosterTests
         Assert.Equal(expected, sb.ToString().TrimEnd())
     End Sub
 
+    <Fact>
+    Public Sub PushUpdatesUploadsTheRosterAndSkipsBadDates()
+        Dim account = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim sync As New SuperVision.RosterSyncTo(account, SftpTests.Host, SftpTests.User, SftpTests.Password)
+        Dim ok As New SuperVision.RosterEntry With {.ClientId = "77", .State = "TX", .LicenseNumber = "OK1", .DOB = #3/4/1980#, .LastMVRDate = Today.AddDays(-10)}
+        Dim noDob As New SuperVision.RosterEntry With {.ClientId = "77", .State = "TX", .LicenseNumber = "BAD1", .DOB = #9/9/9998#}
+        Dim futureMvr As New SuperVision.RosterEntry With {.ClientId = "77", .State = "TX", .LicenseNumber = "BAD2", .DOB = #3/4/1980#, .LastMVRDate = Today.AddDays(5)}
+        sync.RosterEntries.AddRange({ok, noDob, futureMvr})
+
+        sync.PushUpdates()
+
+        Assert.Equal({"DOB is invalid", "Last MVR date is in the future"}, sync.SkippedEntries.Select(Function(e) e.ErrorMessage))
+        Using sftp As New Renci.SshNet.SftpClient(SftpTests.Host, 2222, SftpTests.User, SftpTests.Password)
+            sftp.Connect()
+            Dim file = sftp.ListDirectory("/incoming").Single(Function(f) f.Name.StartsWith(account & "."))
+            Dim lines = sftp.ReadAllLines(file.FullName)
+            Assert.StartsWith("Clientid ,State,Lic#", lines(0))
+            Assert.Equal(2, lines.Length)
+            Assert.Contains("""OK1""", lines(1))
+            sftp.DeleteFile(file.FullName)
+        End Using
+    End Sub
+
 End Class
