@@ -111,7 +111,7 @@ Public Class GoogleAPISync
             Using stream = New FileStream("credentials.json",
                 FileMode.Open, FileAccess.Read)
                 credential = GoogleWebAuthorizationBroker.AuthorizeAsync(
-                    GoogleClientSecrets.FromStream(stream).Secrets,
+                    New GoogleFlowInitializer With {.ClientSecrets = GoogleClientSecrets.FromStream(stream).Secrets},
                     Scopes,
                     "user",
                     CancellationToken.None,
@@ -122,6 +122,7 @@ Public Class GoogleAPISync
             Dim XLI As New BaseClientService.Initializer
             XLI.HttpClientInitializer = credential
             XLI.ApplicationName = ApplicationName
+            XLI.BaseUri = My.Settings.GoogleApiBaseUrl
             serviceEmail = New GmailService(XLI)
             serviceCalendar = New CalendarService(XLI)
             Connect = True

@@ -80,6 +80,38 @@ Namespace My
                 Return CType(Me("GoogleAPISync"), String)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8093/")>
+        Public ReadOnly Property GoogleApiBaseUrl() As String
+            Get
+                Return CType(Me("GoogleApiBaseUrl"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8093/o/oauth2/v2/auth")>
+        Public ReadOnly Property GoogleAuthUrl() As String
+            Get
+                Return CType(Me("GoogleAuthUrl"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8093/token")>
+        Public ReadOnly Property GoogleTokenUrl() As String
+            Get
+                Return CType(Me("GoogleTokenUrl"), String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8093/revoke")>
+        Public ReadOnly Property GoogleRevokeUrl() As String
+            Get
+                Return CType(Me("GoogleRevokeUrl"), String)
+            End Get
+        End Property
     End Class
 
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
