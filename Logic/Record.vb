@@ -67,6 +67,15 @@ Public MustInherit Class Record
         For Each pair In _Mapped(names)
             pair.Value.SetValue(Me, FromDb(reader(pair.Key), pair.Value.PropertyType))
         Next
+        FillExtra(reader)
+    End Sub
+
+    ''' <summary>Reads what the column mapping can't (a class overrides it for its special columns).</summary>
+    Protected Overridable Sub FillExtra(reader As IDataRecord)
+    End Sub
+
+    ''' <summary>Adds column values the mapping can't give (column -> value; only columns the table has are written).</summary>
+    Protected Overridable Sub SaveExtra(values As Dictionary(Of String, Object))
     End Sub
 
     Friend Shared Function FromDb(value As Object, type As Type) As Object
@@ -123,6 +132,11 @@ Public MustInherit Class Record
         Dim values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         For Each pair In _Mapped(columns)
             values(pair.Key) = ToDb(pair.Value.GetValue(Me))
+        Next
+        Dim extra As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
+        SaveExtra(extra)
+        For Each pair In extra
+            If columns.Contains(pair.Key) Then values(pair.Key) = ToDb(pair.Value)
         Next
         For Each stamp In If(isNew, {"enteredBy", "editedBy"}, {"editedBy"})
             If columns.Contains(stamp) Then values(stamp) = If(CObj(by), DBNull.Value)
