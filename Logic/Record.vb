@@ -206,4 +206,50 @@ Public MustInherit Class Record
             End Using
         End Using
     End Sub
+
+    ''' <summary>The values of the first column of a query that takes @id.</summary>
+    Friend Shared Function LoadIds(sql As String, key As Long) As List(Of Integer)
+        Dim result As New List(Of Integer)
+        Using connection As New SqlConnection(Database.ConnectionString)
+            connection.Open()
+            Using command As New SqlCommand(sql, connection)
+                command.Parameters.AddWithValue("id", key)
+                Using reader = command.ExecuteReader()
+                    While reader.Read()
+                        result.Add(Conversion.ToInteger(reader(0)))
+                    End While
+                End Using
+            End Using
+        End Using
+        Return result
+    End Function
+
+    ''' <summary>Replaces the (keyColumn, valueColumn) pairs of a map table for one key.</summary>
+    Friend Shared Sub SaveIds(table As String, keyColumn As String, valueColumn As String, key As Long, ids As IEnumerable(Of Integer), connection As SqlConnection, transaction As SqlTransaction)
+        Using command As New SqlCommand("DELETE FROM " & table & " WHERE " & keyColumn & "=@key", connection, transaction)
+            command.Parameters.AddWithValue("key", key)
+            command.ExecuteNonQuery()
+        End Using
+        For Each value In If(ids, Enumerable.Empty(Of Integer)()).Distinct()
+            Using command As New SqlCommand("INSERT INTO " & table & " (" & keyColumn & ", " & valueColumn & ") VALUES (@key, @value)", connection, transaction)
+                command.Parameters.AddWithValue("key", key)
+                command.Parameters.AddWithValue("value", value)
+                command.ExecuteNonQuery()
+            End Using
+        Next
+    End Sub
+
+    ''' <summary>Updates the given columns of one row of a table (columns the table lacks are skipped).</summary>
+    Friend Shared Sub UpdateColumns(table As String, key As Long, values As Dictionary(Of String, Object), connection As SqlConnection, transaction As SqlTransaction)
+        Dim columns = Record.Columns(connection, table, transaction)
+        Dim names = values.Keys.Where(Function(n) columns.Contains(n)).ToList()
+        If names.Count = 0 Then Return
+        Using command As New SqlCommand("UPDATE " & table & " SET " & String.Join(", ", names.Select(Function(n, i) "[" & n & "]=@p" & i)) & " WHERE ID=@key", connection, transaction)
+            For i = 0 To names.Count - 1
+                command.Parameters.AddWithValue("p" & i, ToDb(values(names(i))))
+            Next
+            command.Parameters.AddWithValue("key", key)
+            command.ExecuteNonQuery()
+        End Using
+    End Sub
 End Class
