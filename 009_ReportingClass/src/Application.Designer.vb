@@ -2,7 +2,6 @@ Option Strict On
 Option Explicit On
 
 Friend Class Application
-    Inherits Global.System.Windows.Application
 
     Public Sub New()
         MyBase.New

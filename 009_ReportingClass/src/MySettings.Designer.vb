@@ -2,6 +2,8 @@ Option Strict On
 Option Explicit On
 
 
+Namespace My
+
 <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "14.0.0.0"),  _
  Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
 Partial Friend NotInheritable Class MySettings
@@ -18,11 +20,20 @@ Partial Friend NotInheritable Class MySettings
     <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
      Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
-     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.example,2433;Initial Catalog=ComplianceDb;User ID=<user>;Passwo"& _ 
-        "rd=<password>;Persist Security Info=True")>  _
+     Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet")>  _
     Public ReadOnly Property CS() As String
         Get
             Return CType(Me("CS"),String)
         End Get
     End Property
 End Class
+
+<Global.Microsoft.VisualBasic.HideModuleNameAttribute()>
+Friend Module MySettingsProperty
+    Friend ReadOnly Property Settings() As Global.ReportingClass.My.MySettings
+        Get
+            Return Global.ReportingClass.My.MySettings.Default
+        End Get
+    End Property
+End Module
+End Namespace
