@@ -57,9 +57,10 @@ namespace CrystalDecisions.Shared
         public ReportLayout(ReportDocument report)
         {
             FontFiles.Install();
-            title = new XFont("DejaVu Sans", 14, XFontStyle.Bold);
-            head = new XFont("DejaVu Sans", 9, XFontStyle.Bold);
-            body = new XFont("DejaVu Sans", 8, XFontStyle.Regular);
+            var ansi = new XPdfFontOptions(PdfFontEncoding.WinAnsi); // text stays readable in the PDF
+            title = new XFont("DejaVu Sans", 14, XFontStyle.Bold, ansi);
+            head = new XFont("DejaVu Sans", 9, XFontStyle.Bold, ansi);
+            body = new XFont("DejaVu Sans", 8, XFontStyle.Regular, ansi);
             using (measure = XGraphics.CreateMeasureContext(new XSize(PageW, PageH), XGraphicsUnit.Point, XPageDirection.Downwards))
             {
                 NewPage();
