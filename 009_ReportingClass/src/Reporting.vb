@@ -172,7 +172,7 @@ Partial Public Class Reporting
         Try
             If metaType = "image/svg+xml" Then
                 Dim svgDoc As SvgDocument = SvgDocument.Open(Of SvgDocument)(ms)
-                If svgDoc.Width = 0.0F Then
+                If svgDoc.Width.Value = 0.0F Then
                     img = New Bitmap(0, 0)
                 Else
                     img = svgDoc.Draw()

@@ -376,6 +376,111 @@ Namespace dsMaintenanceSchedulesReportTableAdapters
     End Class
 End Namespace
 
+Namespace dsMvrReportTableAdapters
+    Partial Public Class IncidentPointsTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT ISNULL(SUM(ISNULL(StatePoints, 0)), 0) AS StatePoints, ISNULL(SUM(ISNULL(RiskPoints, 0)), 0) AS RiskPoints, COUNT(*) AS Incidents" & vbCrLf &
+                "FROM SuperVision_Incident WHERE reportId = @reportId", "reportId")
+        End Sub
+        Public Function Fill(dataTable As dsMvrReport.IncidentPointsDataTableDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class MvrReportTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT r.*, ISNULL(c.Name, r.ClientName) AS CustomerName" & vbCrLf &
+                "FROM SuperVision_MVRReport r LEFT JOIN ServiceContract sc ON sc.ID = r.contractId LEFT JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
+                "WHERE r.id = @id", "id")
+        End Sub
+        Public Function FillById(dataTable As dsMvrReport.MvrReportDataTable, id As Object) As Integer
+            Return FillTable(dataTable, id)
+        End Function
+    End Class
+    Partial Public Class SuperVision_AdditionalAlertAttributeTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT aa.* FROM SuperVision_AdditionalAlertAttribute aa INNER JOIN SuperVision_AdditionalAlert a ON a.AlertId = aa.alertId WHERE a.reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_AdditionalAlertAttributeDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class SuperVision_AdditionalAlertTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT * FROM SuperVision_AdditionalAlert WHERE reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_AdditionalAlertDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class SuperVision_ClassTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT * FROM SuperVision_Class WHERE reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_ClassDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class SuperVision_EndorsementTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT e.* FROM SuperVision_Endorsement e INNER JOIN SuperVision_Class c ON c.id = e.classId WHERE c.reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_EndorsementDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class SuperVision_IncidentAttributeTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT ia.* FROM SuperVision_IncidentAttribute ia INNER JOIN SuperVision_Incident i ON i.ID = ia.incidentId WHERE i.reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_IncidentAttributeDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class SuperVision_IncidentTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT * FROM SuperVision_Incident WHERE reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_IncidentDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class SuperVision_LicenseCommentTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT * FROM SuperVision_LicenseComment WHERE reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_LicenseCommentDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class SuperVision_MedicalCertificateTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT * FROM SuperVision_MedicalCertificate WHERE reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_MedicalCertificateDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+    Partial Public Class SuperVision_RestrictionTableAdapter
+        Inherits ReportTableAdapter
+        Public Sub New()
+            MyBase.New("SELECT r.* FROM SuperVision_Restriction r INNER JOIN SuperVision_Class c ON c.id = r.classId WHERE c.reportId = @reportId", "reportId")
+        End Sub
+        Public Function FillByReportId(dataTable As dsMvrReport.SuperVision_RestrictionDataTable, reportId As Object) As Integer
+            Return FillTable(dataTable, reportId)
+        End Function
+    End Class
+End Namespace
+
 Namespace dsNewClientChecklistReportTableAdapters
     Partial Public Class NewClientChecklistTableAdapter
         Inherits ReportTableAdapter
