@@ -87,6 +87,9 @@ Public Class EmailMvrNotification
             cmd.Parameters.AddWithValue("recipient", addr)
             cmd.Parameters.AddWithValue("subject", subj)
             cmd.Parameters.AddWithValue("body", body)
+            cmd.Parameters.Add("attachmentData", SqlDbType.VarBinary).Value = DBNull.Value
+            cmd.Parameters.Add("attachmentLength", SqlDbType.Int).Value = DBNull.Value
+            cmd.Parameters.Add("attachmentName", SqlDbType.NVarChar).Value = DBNull.Value
             cmd.ExecuteNonQuery()
         End Using
     End Sub

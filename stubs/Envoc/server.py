@@ -14,6 +14,25 @@ KEY = os.environ.get("ENVOC_API_KEY", "local-envoc-key")
 STATE = os.environ.get("ENVOC_STATE", "/tmp/envoc-state.json")
 RECORDS = os.environ.get("ENVOC_RECORDS", "/tmp/envoc-records.json")
 lock = threading.Lock()
+# the record's text fields, as the state's system hands them out: empty strings where it has nothing
+ODR_TEXT = ("sex licenseClassIndicator restrictions tollViolationIndicator driverName minorIndicator realIdIndicator endorsements "
+            "driverAddress driverCity driverZipCode privacyDisclosureLiteral nonSufficientFunds militaryStatus interlockStatus delicate "
+            "receiptMessage veteranIndicator commercialLearnersPermitClass commercialLearnersPermitRestrictions "
+            "commercialLearnersPermitEndorsements commercialLearnersPermitStatus medicalExaminerLastName medicalExaminerFirstName "
+            "medicalExaminerMiddleName medicalExaminerSuffix driverSelfCertification medicalCertificateStatus medicalCertificateRestrictions "
+            "medicalExaminerJurisdiction medicalExaminerLicenseNumber medicalExaminerAreaCode medicalExaminerPhonePrefix "
+            "medicalExaminerPhoneNumber medicalExaminerNationalRegNumber medicalExaminerSpecialty nrLabel sequentialNumberOfForm "
+            "remainingUnparsedProperties").split()
+CONVICTION_TEXT = ("violation courtLiteral vehicleType hazardousMaterialIndicator sr22Compliance disposition pendingFeeLiteral "
+                   "feeAmount issuingAgency arrestCity arrestParish").split()
+SUSPENSION_TEXT = ["suspendOrDisqualDays"]
+ACCIDENT_TEXT = ("caseNumberAlphaPrefix caseNumberNumericSuffix accidentParish severity driverOrOwnerOrBoth installmentAgreementIndicator "
+                 "licensePlate vin safetyCompliance judgement daysSuspended insuranceCaseNUmberAlphaPrefix insuranceCaseNUmberNumericSuffix "
+                 "sr22Literal sr22Compliance insuranceJudgement").split()
+
+
+def filled(obj, keys):
+    return dict({k: "" for k in keys}, **{k: v for k, v in obj.items() if v is not None})
 
 
 def load(path, empty):
@@ -58,6 +77,10 @@ def purchase(q, state):
     if driver:
         odr["dateOfBirth"] = driver["dateOfBirth"]
     odr.update(record or {})
+    odr = filled(odr, ODR_TEXT)
+    odr["convictions"] = [dict(filled(c, CONVICTION_TEXT), suspensions=[filled(x, SUSPENSION_TEXT) for x in c.get("suspensions") or []])
+                          for c in odr["convictions"]]
+    odr["accidents"] = [filled(a, ACCIDENT_TEXT) for a in odr["accidents"]]
     odr["convictionTotal"] = str(len(odr["convictions"]))
     odr["accidentTotal"] = str(len(odr["accidents"]))
     odr["recordTotal"] = str(len(odr["convictions"]) + len(odr["accidents"]))

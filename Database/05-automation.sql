@@ -1,0 +1,5 @@
+-- The automation servers' SuperVision settings on the company row (T-SQL): sync clocks start in 2000, so the first
+-- sync from the SFTP server reads every file there; the order service's web login (the stand-in takes any non-empty one).
+UPDATE dbo.Company SET SuperVisionSyncFromTime = '2000-01-01', SuperVisionSyncToTime = '2000-01-01',
+    SuperVisionWebLogin = 'obdavio', SuperVisionWebPassword = 'obdavio', SuperVisionWebDestination = 'http://127.0.0.1:8081/'
+WHERE SuperVisionSyncToTime IS NULL;

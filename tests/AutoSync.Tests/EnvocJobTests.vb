@@ -1,0 +1,34 @@
+Imports System.IO
+Imports Xunit
+
+' AutoSync's Louisiana jobs against the database and the Envoc stand-in on this machine.
+<Collection("database")>
+Public Class EnvocJobTests
+
+    <Fact>
+    Public Sub UpdateDriversEnrollsLouisianaDrivers()
+        Dim contractId As Long
+        Dim driverId = LiveMvrDriver(Unique(), "LA", contractId)
+
+        Run("TorvevikUpdateDrivers")
+
+        Assert.True(CLng(Scalar("SELECT envocDriverId FROM EnvocRoster WHERE ourDriverId = @p0", driverId)) > 0)
+    End Sub
+
+    <Fact>
+    Public Sub GetMvrsStoresTheRecordAndMarksTheRequestReceived()
+        Dim clientId = Unique(), contractId As Long
+        Dim driverId = LiveMvrDriver(clientId, "LA", contractId)
+        Dim requestId = Insert("INSERT INTO SuperVision_MVRRequest (driverId, dateSent, sentBy) VALUES (@p0, GETDATE(), 'tester')", driverId)
+        ' the state's record of this licence, as the stand-in hands it out
+        File.WriteAllText("/tmp/envoc-records.json", "{""DL" & clientId & """: {""driverName"": ""LEE, ANN"", ""licenseStatus"": ""SUSPENDED"", " &
+            """convictions"": [{""dateOfConviction"": ""2023-01-05"", ""violation"": ""SPEEDING 15 OVER"", ""dateOfViolation"": ""2022-12-01"", ""suspensions"": []}], ""accidents"": []}}")
+
+        Run("TorvevikGetMvrs")
+
+        Assert.Equal("Received", Scalar("SELECT RequestStatus FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
+        Dim reportId = Scalar("SELECT ID FROM SuperVision_MVRReport WHERE driverId = @p0 AND ReportSource = '[Envoc]'", driverId)
+        Assert.StartsWith("SPEEDING 15 OVER", CStr(Scalar("SELECT StateDescription FROM SuperVision_Incident WHERE reportId = @p0", reportId)))
+    End Sub
+
+End Class

@@ -1,0 +1,50 @@
+Imports System.IO
+Imports System.Net
+Imports Xunit
+
+' AutoSync's mail jobs: the queue table, the SMTP sink on this machine (/tmp/smtp-sink) and the Google sign-in stand-in.
+<Collection("database")>
+Public Class MailJobTests
+
+    ' The sender's Google sign-in, done once through the sign-in stand-in, cached as the program keeps it
+    Private Shared Sub SignIn(address As String)
+        Dim wrapper As New Logic.OauthDesktopWrapper(Logic.OauthProvider.CreateGoogleSmtpProvider())
+        wrapper.Provider.UserEmail = address
+        Dim request = CType(WebRequest.Create(wrapper.GetFullAuthUri()), HttpWebRequest)
+        request.AllowAutoRedirect = False
+        Using response = request.GetResponse()
+            wrapper.Provider.AuthorizationCode = Web.HttpUtility.ParseQueryString(New Uri(response.Headers("Location")).Query)("code")
+        End Using
+        wrapper.LoadTokenCache(address)
+        wrapper.RequestAccessTokenAndUserEmail()
+    End Sub
+
+    <Fact>
+    Public Sub SendAllEmailsDeliversQueuedMail()
+        Dim recipient = $"driver{Unique()}@example.test"
+        SignIn("noreply@obdavio.test")
+        Dim id = Insert("INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, KeepSubject)
+            VALUES ('noreply@obdavio.test', 'OBDAVIO', @p0, 'Your MVR', 'Body text', 0, 1)", recipient)
+
+        Run("SendAllEmails")
+
+        Assert.True(CBool(Scalar("SELECT EmailSent FROM AutomationServer_EmailsSent WHERE ID = @p0", id)))
+        Dim delivered = Directory.GetFiles("/tmp/smtp-sink").Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(recipient)).ToList()
+        Assert.Single(delivered)
+        Assert.Contains("Subject: Your MVR", delivered(0))
+    End Sub
+
+    <Fact>
+    Public Sub MvrNotificationMailsReportErrorsOnce()
+        Dim contractId As Long
+        Dim driverId = LiveMvrDriver(Unique(), "TX", contractId)
+        Dim reportId = Insert("INSERT INTO SuperVision_MVRReport (driverId, contractId, receivedDate, ReportId, DivisionName, FirstName, MiddleName, LastName, BirthDate, LicenseNumber, LicenseState, ErrorCode, ErrorDescription, NeedsNotificationEmail)
+            VALUES (@p0, @p1, GETDATE(), 9001, 'North', 'Ann', '', 'Lee', '1980-03-04', 'X', 'TX', 'E1', @p2, 1)", driverId, contractId, $"No record {driverId}")
+
+        Run("EmailMvrNotification")
+
+        Assert.False(CBool(Scalar("SELECT NeedsNotificationEmail FROM SuperVision_MVRReport WHERE ID = @p0", reportId)))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailBody LIKE @p0", $"%No record {driverId}%")))
+    End Sub
+
+End Class

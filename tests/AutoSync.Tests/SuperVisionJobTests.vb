@@ -1,0 +1,69 @@
+Imports System.IO
+Imports System.Text
+Imports Renci.SshNet
+Imports Xunit
+
+' AutoSync's SuperVision jobs, run by the engine against the database, SFTP and order stand-ins on this machine.
+<Collection("database")>
+Public Class SuperVisionJobTests
+
+    Private Shared Sub Put(name As String, content As String)
+        Using sftp As New SftpClient("127.0.0.1", 2222, "supervision", "supervision")
+            sftp.Connect()
+            sftp.UploadFile(New MemoryStream(Encoding.UTF8.GetBytes(content)), "/outgoing/" & name)
+        End Using
+    End Sub
+
+    Private Shared Function Incident(code As String) As String
+        Return $"<Incident><Type>CONV</Type><CommercialIncident>N</CommercialIncident><Attributes><Attribute><Type>ACD Code</Type><Text>{code}</Text></Attribute></Attributes></Incident>"
+    End Function
+
+    <Fact>
+    Public Sub SyncFromStoresMvrReportsWithRiskAndMailsRejectsAndBrokenFiles()
+        Dim clientId = Unique(), contractId As Long
+        Dim driverId = LiveMvrDriver(clientId, "TX", contractId)
+        Dim requestId = Insert("INSERT INTO SuperVision_MVRRequest (driverId, dateSent) VALUES (@p0, GETDATE())", driverId)
+        ' contract's own points for one code (7), the default for the other (4): 11 is High
+        Dim own = Insert("INSERT INTO IncidentCodePoint (CodeName, DefaultPoints) VALUES (@p0, 1)", "A" & clientId)
+        Insert("INSERT INTO IncidentCodePointByContract (ContractID, IncidentID, AssignedPoints) VALUES (@p0, @p1, 7)", contractId, own)
+        Insert("INSERT INTO IncidentCodePoint (CodeName, DefaultPoints) VALUES (@p0, 4)", "B" & clientId)
+        Scalar("UPDATE Company SET SuperVisionSyncFromTime = @p0", Now.AddSeconds(-1))
+        Put($"1000.mvr.{clientId}.1.xml", $"<MVRReports><ExternalReference>SV{clientId}</ExternalReference><MVRReport Quoteback=""{requestId}"">" &
+            $"<Client><ClientID>{clientId}</ClientID></Client><Driver><FirstName>Ann</FirstName><LastName>Lee</LastName><BirthDate>1980-03-04</BirthDate></Driver>" &
+            $"<License><LicenseNumber>DL{clientId}</LicenseNumber><LicenseState>TX</LicenseState></License>" &
+            $"<Incidents>{Incident("A" & clientId)}{Incident("B" & clientId)}</Incidents></MVRReport></MVRReports>")
+        Put($"1000.importrejects.{clientId}.1.xml", $"<ImportRejects FileDate=""2024-05-02"" FileID=""F{clientId}""><ImportReject><Driver><FirstName>Bo</FirstName>" &
+            "<LastName>Ray</LastName><BirthDate>1975-01-02</BirthDate></Driver><License><LicenseNumber>X2</LicenseNumber><LicenseState>OK</LicenseState></License>" &
+            "<Error><Code>E7</Code><Description>Bad licence</Description></Error></ImportReject></ImportRejects>")
+        Put($"1000.mvr.{clientId}.2.xml", "<MVRReports><MVRReport>")
+
+        Dim log = Run("SuperVisionSyncFtpFrom")
+
+        Using sftp As New SftpClient("127.0.0.1", 2222, "supervision", "supervision")
+            sftp.Connect()
+            For Each f In sftp.ListDirectory("/outgoing").Where(Function(x) x.Name.Contains($".{clientId}."))
+                sftp.DeleteFile(f.FullName)
+            Next
+        End Using
+        Assert.Contains(log, Function(l) l.Contains("Sync from SuperVision complete.") AndAlso Not l.Contains(" 0 mvr reports"))
+        Dim reportId = Scalar("SELECT reportId FROM SuperVision_MVRRequest WHERE id = @p0", requestId)
+        Assert.Equal("High", Scalar("SELECT ClientRiskCategory FROM SuperVision_MVRReport WHERE ID = @p0 AND driverId = @p1 AND NeedsReportEmail = 1 AND ReportSource = '[SuperVision]'", reportId, driverId))
+        Assert.Equal(11.0, CDbl(Scalar("SELECT ClientRiskPoints FROM SuperVision_MVRReport WHERE ID = @p0", reportId)))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject = 'Rejected Import Rejects from LiveMVR' AND EmailBody LIKE @p0", $"%F{clientId}%Bad licence%")))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject = 'Error processing file from LiveMVR' AND EmailBody LIKE @p0", $"%1000.mvr.{clientId}.2.xml%")))
+    End Sub
+
+    <Fact>
+    Public Sub MvrsToOrdersPendingRequestsAndStoresTheAnswer()
+        Dim clientId = Unique(), contractId As Long
+        Dim requestId = Insert("INSERT INTO SuperVision_MVRRequest (driverId) VALUES (@p0)", LiveMvrDriver(clientId, "TX", contractId))
+        Scalar("INSERT INTO SuperVision_StateMvrTypes (state, mvrType, priority) SELECT 'TX', '3', 1 WHERE NOT EXISTS (SELECT 1 FROM SuperVision_StateMvrTypes WHERE state = 'TX')")
+
+        Run("SuperVisionSyncMvrsTo")
+
+        Assert.Equal("Sent", Scalar("SELECT RequestStatus FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
+        Assert.Equal(CStr(requestId), Scalar("SELECT QuoteBack FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
+        Assert.StartsWith("SV", CStr(Scalar("SELECT ExternalReference FROM SuperVision_MVRRequest WHERE id = @p0", requestId)))
+    End Sub
+
+End Class
