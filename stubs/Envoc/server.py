@@ -2,9 +2,9 @@
 # Stands in for the Envoc (Louisiana operator-notification) REST API v1 on 127.0.0.1:8091/api/v1/, the calls EnvocApi
 # makes: odrs/request, drivers (add/update/delete), webhooks (list/add/delete) and webhook-requests.
 # Every call needs the Authorization header to equal the API key (ENVOC_API_KEY). Drivers and webhooks are kept in a
-# state file. A purchased ODR is the record of a driver enrolled through POST drivers, joined with the convictions,
-# accidents and medical-certificate data held for that licence number in the records file (ENVOC_RECORDS, JSON
-# {licence number: {odr fields}}); a licence that is neither enrolled nor on record is refused.
+# state file. A purchased ODR is the state's record for that licence number, held in the records file (ENVOC_RECORDS,
+# JSON {licence number: {odr fields: driverName, convictions, accidents, medical certificate...}}), with the date of
+# birth of the driver enrolled through POST drivers where the record has none; a licence not on record is refused.
 import json, os, sys, datetime, threading
 from urllib.parse import urlparse, parse_qs
 from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
@@ -70,7 +70,7 @@ def purchase(q, state):
     number = get("driversLicenseNumber")
     driver = next((d for d in state["drivers"].values() if d["driversLicenseNumber"] == number), None)
     record = load(RECORDS, {}).get(number)
-    if driver is None and record is None:
+    if record is None:
         return {"success": False, "errors": ["No driving record found for licence " + number + "."], "data": None}
     odr = {"currentDate": now(), "driversLicenseNumber": number, "licenseClass": get("driversLicenseClass"),
            "licenseStatus": "VALID", "driverStatus": "ACTIVE", "cdlStatus": "N", "convictions": [], "accidents": []}

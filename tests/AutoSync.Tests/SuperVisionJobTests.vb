@@ -28,8 +28,8 @@ Public Class SuperVisionJobTests
         Insert("INSERT INTO IncidentCodePointByContract (ContractID, IncidentID, AssignedPoints) VALUES (@p0, @p1, 7)", contractId, own)
         Insert("INSERT INTO IncidentCodePoint (CodeName, DefaultPoints) VALUES (@p0, 4)", "B" & clientId)
         Scalar("UPDATE Company SET SuperVisionSyncFromTime = @p0", Now.AddSeconds(-1))
-        Put($"1000.mvr.{clientId}.1.xml", $"<MVRReports><ExternalReference>SV{clientId}</ExternalReference><MVRReport Quoteback=""{requestId}"">" &
-            $"<Client><ClientID>{clientId}</ClientID></Client><Driver><FirstName>Ann</FirstName><LastName>Lee</LastName><BirthDate>1980-03-04</BirthDate></Driver>" &
+        Put($"1000.mvr.{clientId}.1.xml", $"<MVRReports><ExternalReference>SV{clientId}</ExternalReference><MVRReport ReportID=""{clientId}"" Quoteback=""{requestId}"">" &
+            $"<Client><ClientID>{clientId}</ClientID><ClientName>Bayou Freight</ClientName></Client><Driver><FirstName>Ann</FirstName><LastName>Lee</LastName><BirthDate>1980-03-04</BirthDate></Driver>" &
             $"<License><LicenseNumber>DL{clientId}</LicenseNumber><LicenseState>TX</LicenseState></License>" &
             $"<Incidents>{Incident("A" & clientId)}{Incident("B" & clientId)}</Incidents></MVRReport></MVRReports>")
         Put($"1000.importrejects.{clientId}.1.xml", $"<ImportRejects FileDate=""2024-05-02"" FileID=""F{clientId}""><ImportReject><Driver><FirstName>Bo</FirstName>" &
@@ -64,6 +64,22 @@ Public Class SuperVisionJobTests
         Assert.Equal("Sent", Scalar("SELECT RequestStatus FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
         Assert.Equal(CStr(requestId), Scalar("SELECT QuoteBack FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
         Assert.StartsWith("SV", CStr(Scalar("SELECT ExternalReference FROM SuperVision_MVRRequest WHERE id = @p0", requestId)))
+    End Sub
+
+    <Fact>
+    Public Sub CleanFtpDeletesFilesPastTheCompanysCleanDays()
+        Dim name = $"1000.mvr.{Unique()}.old.xml"
+        Using sftp As New SftpClient("127.0.0.1", 2222, "supervision", "supervision")
+            sftp.Connect()
+            sftp.UploadFile(New MemoryStream(Encoding.UTF8.GetBytes("<x/>")), "/outgoing/" & name)
+            Dim attributes = sftp.GetAttributes("/outgoing/" & name)
+            attributes.LastWriteTime = Now.AddDays(-31)
+            sftp.SetAttributes("/outgoing/" & name, attributes)
+
+            Run("SuperVisionCleanFtp")
+
+            Assert.False(sftp.Exists("/outgoing/" & name))
+        End Using
     End Sub
 
 End Class
