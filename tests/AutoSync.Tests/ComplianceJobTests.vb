@@ -26,4 +26,18 @@ Public Class ComplianceJobTests
         Assert.True(CInt(Scalar("SELECT COUNT(*) FROM ReportBuilder WHERE ReportDate > @p0", Now.AddDays(-1))) > 0)
     End Sub
 
+    <Fact>
+    Public Sub VehicleMaintenanceEmailsTellTheClientOfServiceDue()
+        Dim u = Unique(), contractId As Long
+        LiveMvrDriver(u, "TX", contractId)
+        Dim vehicleId = Insert("INSERT INTO Vehicle (ContractID, Unit, Make, Model) VALUES (@p0, @p1, 'Kenworth', 'T680')", contractId, "U" & u)
+        Dim itemId = Insert("INSERT INTO VehicleServiceItems (vehicleId, contractId, description, nextServiceDate) VALUES (@p0, @p1, 'Oil change', @p2)", vehicleId, contractId, Today.AddDays(10))
+        Insert("INSERT INTO ClientStaff (ContractID, CategoryID, Email, ENIssueVehicle) VALUES (@p0, 1, @p1, 1)", contractId, $"fleet{u}@example.test")
+
+        Run("VehicleMaintenanceEmails")
+
+        Dim emailId = Scalar("SELECT EmailID FROM VehicleMaintenanceEmailLog WHERE VehicleServiceItemsID = @p0", itemId)
+        Assert.Equal($"fleet{u}@example.test;", Scalar("SELECT EmailTo FROM AutomationServer_EmailsSent WHERE ID = @p0", emailId))
+    End Sub
+
 End Class

@@ -1,0 +1,31 @@
+Imports System.Data.SqlClient
+Imports Xunit
+
+' AutoSync's safety-performance-history follow-ups, against the database stand-in.
+<Collection("database")>
+Public Class SphJobTests
+
+    <Fact>
+    Public Sub SecondAttemptMailsThePreviousEmployerWithTheStoredRelease()
+        Dim u = Unique(), contractId As Long
+        Dim driverId = LiveMvrDriver(u, "TX", contractId)
+        Scalar("UPDATE Driver SET MiddleName = '', Suffix = '', SSN = '123456789' WHERE ID = @p0", driverId)
+        Dim employerId = Insert("INSERT INTO Employer (LegalName, Email) VALUES ('Gulf Haulers', @p0)", $"safety{u}@example.test")
+        Dim releaseId As Long = u
+        Using conn As New SqlConnection(Logic.Database.DocumentMannagerConnectionString("Driver"))
+            conn.Open()
+            Dim cmd As New SqlCommand("INSERT INTO Documents (DocumentID, DocBlob, DocSize, FileType) VALUES (@id, @blob, 4, 'pdf')", conn)
+            cmd.Parameters.AddWithValue("id", releaseId)
+            cmd.Parameters.Add("blob", SqlDbType.VarBinary).Value = New Byte() {37, 80, 68, 70}
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim historyId = Insert("INSERT INTO DriverEmploymentHistory (DriverID, EmployerID, FirstAttemptMade, FirstAttemptMethod, FirstAttemptDate, docSafetyHistoryReleaseID)
+            VALUES (@p0, @p1, 1, 'Email Web Link', @p2, @p3)", driverId, employerId, Now.AddDays(-3), releaseId)
+
+        Run("SPH_Send")
+
+        Assert.True(CBool(Scalar("SELECT SecondAttemptMade FROM DriverEmploymentHistory WHERE ID = @p0", historyId)))
+        Assert.Equal("SPHRelease.pdf", Scalar("SELECT AttachmentName FROM AutomationServer_EmailsSent WHERE EmailTo = @p0 AND EmailSubject LIKE '%Lee, Ann%'", $"safety{u}@example.test"))
+    End Sub
+
+End Class
