@@ -356,6 +356,7 @@ public sealed class Session
                 }
         }
         var results = Query(s, ps, out long affected);
+        if (s.Kind == "sqlquiet") return;
         if (results.Count == 0)
         {
             lastRowCount = affected;

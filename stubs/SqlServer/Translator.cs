@@ -85,6 +85,17 @@ public static class Translator
                 }
             case PredicateSetStatement or SetTransactionIsolationLevelStatement or UseStatement or SetRowCountStatement or SetTextSizeStatement:
                 return new Stmt { Kind = "noop" };
+            case SetIdentityInsertStatement si:
+                {
+                    if (si.IsOn) return new Stmt { Kind = "noop" };
+                    // after explicit keys, move the identity past them
+                    var tb = FromTokens(toks, si.Table.FirstTokenIndex, si.Table.LastTokenIndex, null);
+                    return new Stmt
+                    {
+                        Sql = $"SELECT setval(pg_get_serial_sequence({Lit(tb.Sql.Replace("\"", ""))}, 'id'), GREATEST((SELECT MAX(id) FROM {tb.Sql}), 1))",
+                        Stores = tb.Stores, Names = tb.Names, Kind = "sqlquiet"
+                    };
+                }
             case CreateProcedureStatement cp: return Procedure(cp);
             case CreateFunctionStatement cf: return Function(cf);
             case UpdateStatement u: return Update(u);
