@@ -638,7 +638,8 @@ CREATE TABLE dbo.[DocumentsNew] (
     [FileType] varchar(255) NULL,
     [ItemID] bigint NULL,
     [SubCategoryID] bigint NULL,
-    [UploadNotes] varchar(max) NULL
+    [UploadNotes] varchar(max) NULL,
+    [Deleted] bit NULL DEFAULT 0
 );
 GO
 
@@ -1689,7 +1690,8 @@ GO
 
 CREATE TABLE dbo.[RegistrationDocType] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [Description] varchar(255) NULL
 );
 GO
 

@@ -21,7 +21,7 @@ public static class Program
 
     public static async Task Main(string[] args)
     {
-        int port = args.Length > 0 ? int.Parse(args[0]) : 1433;
+        int port = args.Length > 0 && int.TryParse(args[0], out var p) ? p : 1433;
         await EnsureDatabase();
         Source = NpgsqlDataSource.Create(PgBase + ";Database=" + PgDatabase + ";Pooling=true;Maximum Pool Size=200;Timeout=30;Command Timeout=0;No Reset On Close=true");
         await using (var c = await Source.OpenConnectionAsync())
@@ -33,6 +33,7 @@ public static class Program
             while (await r.ReadAsync()) SchemaNames[r.GetString(0)] = r.GetString(1);
         }
         await Source.ReloadTypesAsync();
+        if (args.Length > 1 && args[0] == "--check") { Check.Run(args[1]); return; }
         var l = new TcpListener(IPAddress.Loopback, port);
         l.Start();
         Console.WriteLine($"SQL Server stand-in listening on 127.0.0.1:{port} (PostgreSQL database {PgDatabase})");

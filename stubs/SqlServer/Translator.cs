@@ -195,9 +195,16 @@ public static class Translator
             {
                 var real = FromTokens(toks, match.SchemaObject.FirstTokenIndex, match.SchemaObject.LastTokenIndex, null).Sql;
                 var refName = Ident(match.Alias?.Value ?? match.SchemaObject.BaseIdentifier.Value);
-                sb.Append(real).Append(" AS ts_target SET ").Append(string.Join(", ", sets)).Append(' ').Append(Part(us.FromClause));
-                sb.Append(" WHERE ts_target.ctid = ").Append(refName).Append(".ctid");
-                if (us.WhereClause != null) sb.Append(" AND (").Append(Part(us.WhereClause.SearchCondition)).Append(')');
+                // names inside the sub-selects resolve to the FROM copy of the target, as in SQL Server
+                var from = Part(us.FromClause);
+                var where = us.WhereClause != null ? " AND (" + Part(us.WhereClause.SearchCondition) + ")" : "";
+                var cols = sets.Select(x => x.Substring(0, x.IndexOf(" = "))).ToList();
+                var vals = sets.Select(x => x.Substring(x.IndexOf(" = ") + 3)).ToList();
+                sb.Append(real).Append(" AS ts_target SET ");
+                var sub = $" {from} WHERE ts_target.ctid = {refName}.ctid{where} LIMIT 1)";
+                if (cols.Count == 1) sb.Append(cols[0]).Append(" = (SELECT ").Append(vals[0]).Append(sub);
+                else sb.Append('(').Append(string.Join(", ", cols)).Append(") = (SELECT ").Append(string.Join(", ", vals)).Append(sub);
+                sb.Append($" WHERE ts_target.ctid IN (SELECT {refName}.ctid {from} WHERE 1=1{where})");
             }
         }
         return new Stmt { Sql = sb.ToString(), Names = names, Stores = stores };
@@ -297,7 +304,7 @@ public static class Translator
         var sb = new StringBuilder();
         foreach (var x in t)
         {
-            if (sb.Length > 0 && x.Sp) sb.Append(' ');
+            if (sb.Length > 0 && (x.Sp || (x.Kind != K.Sym && x.Kind != K.Var && (char.IsLetterOrDigit(sb[^1]) || sb[^1] == '"' || sb[^1] == '_')))) sb.Append(' ');
             sb.Append(x.Text);
         }
         return sb.ToString();
@@ -340,13 +347,18 @@ public static class Translator
                     else o.Add(x);
                     continue;
                 }
-                if (parts.Count >= 3 && (parts[^2] == "" || parts[^2].Equals("dbo", StringComparison.OrdinalIgnoreCase)) && parts[^1] != "*")
+                int dbo = parts.FindIndex(1, p => p == "" || p.Equals("dbo", StringComparison.OrdinalIgnoreCase));
+                if (dbo >= 1 && dbo < parts.Count - 1 && parts.Count - dbo <= 3)
                 {
-                    var db = parts[^3];
-                    if (IsStore(db)) { var sch = StoreSchema(db); stores.Add(sch); parts = new List<string> { sch, parts[^1] }; }
-                    else parts = new List<string> { parts[^1] };
+                    var db = parts[dbo - 1];
+                    var rest = parts.Skip(dbo + 1).ToList();
+                    if (dbo >= 2 || (dbo == 1 && parts.Count >= 3 && !(parts.Count == 3 && parts[0].Equals("dbo", StringComparison.OrdinalIgnoreCase))))
+                    {
+                        if (IsStore(db)) { var sch = StoreSchema(db); stores.Add(sch); rest.Insert(0, sch); }
+                        parts = rest;
+                    }
                 }
-                else if (parts.Count >= 2 && parts[0].Equals("dbo", StringComparison.OrdinalIgnoreCase) && parts[^1] != "*")
+                if (parts.Count >= 2 && parts[0].Equals("dbo", StringComparison.OrdinalIgnoreCase) && parts[^1] != "*")
                     parts.RemoveAt(0);
                 var text = string.Join(".", parts.Select(p => p == "*" ? "*" : Ident(p)));
                 o.Add(new Tok(K.QIdent, text, x.Sp) { Keyword = false });
@@ -591,7 +603,7 @@ public static class Translator
                         var expr = inner.GetRange(1, (asAt > 0 ? asAt : forAt) - 1);
                         o.Add(new Tok(K.Word, (x.Is("CROSS") ? "CROSS" : "LEFT") + " JOIN LATERAL (SELECT translate(encode(", x.Sp));
                         o.AddRange(Misc(expr, vars, false));
-                        o.Add(new Tok(K.Word, ", 'base64'), E'\\n\\r', '')) AS b64)", false));
+                        o.Add(new Tok(K.Word, ", 'base64'), E'\\n\\r', ''))", false));
                         i = close;
                         // the alias T(b64) follows
                         if (i + 1 < t.Count && IsAliasTok(t[i + 1]))
@@ -647,6 +659,13 @@ public static class Translator
             if (!(t[i].Is("ORDER") && i + 1 < t.Count && t[i + 1].Is("BY"))) continue;
             o.Add(t[++i]);
             int d = 0;
+            bool union = false; int dd = 0;
+            for (int k = i - 2; k >= 0; k--)
+            {
+                if (t[k].Is(")")) dd++;
+                else if (t[k].Is("(")) { if (dd == 0) break; dd--; }
+                else if (dd == 0 && t[k].Is("UNION")) { union = true; break; }
+            }
             bool hasNulls = false; string dir = null;
             void EndItem()
             {
@@ -662,6 +681,7 @@ public static class Translator
                 else if (d == 0 && x.Kind == K.Word && orderStop.Contains(x.Text)) { EndItem(); i--; break; }
                 else if (d == 0 && x.Is("DESC")) dir = "desc";
                 else if (d == 0 && x.Is("NULLS")) hasNulls = true;
+                if (union && d == 0 && x.Kind == K.QIdent && x.Text.Contains('.')) x = new Tok(K.QIdent, x.Text.Substring(x.Text.LastIndexOf('.') + 1), x.Sp);
                 o.Add(x);
                 if (i == t.Count - 1) EndItem();
             }

@@ -95,3 +95,14 @@ CREATE OR REPLACE FUNCTION public.ts_isnull_empty(numeric) RETURNS numeric LANGU
 CREATE OR REPLACE FUNCTION public.ts_isnull_empty(float8) RETURNS float8 LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce($1, 0) $$;
 CREATE OR REPLACE FUNCTION public.ts_isnull_empty(timestamp) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce($1, '1900-01-01') $$;
 CREATE OR REPLACE FUNCTION public.ts_isnull_empty(date) RETURNS date LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce($1, '1900-01-01') $$;
+
+-- SQL Server converts text to numbers and dates on assignment (INSERT ... SELECT, UPDATE SET)
+DO $$ DECLARE src text; dst text; BEGIN
+  FOREACH src IN ARRAY ARRAY['text', 'citext'] LOOP
+    FOREACH dst IN ARRAY ARRAY['bigint', 'integer', 'smallint', 'float8', 'numeric', 'timestamp', 'date'] LOOP
+      BEGIN
+        EXECUTE format('CREATE CAST (%s AS %s) WITH INOUT AS ASSIGNMENT', src, dst);
+      EXCEPTION WHEN duplicate_object THEN NULL; END;
+    END LOOP;
+  END LOOP;
+END $$;
