@@ -120,16 +120,16 @@ GO
 
 CREATE TABLE dbo.[AutomationServer_EmailsSent_delete] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [AttachmentData] varchar(max) NULL,
-    [AttachmentLength] varchar(255) NULL,
+    [AttachmentData] varbinary(max) NULL,
+    [AttachmentLength] bigint NULL,
     [AttachmentName] varchar(255) NULL,
-    [DateSent] bit NULL DEFAULT 0,
-    [EmailBody] bit NULL DEFAULT 0,
-    [EmailFrom] bit NULL DEFAULT 0,
+    [DateSent] datetime NULL,
+    [EmailBody] varchar(max) NULL,
+    [EmailFrom] varchar(255) NULL,
     [EmailFromName] varchar(255) NULL,
     [EmailSent] bit NULL DEFAULT 0,
-    [EmailSubject] bit NULL DEFAULT 0,
-    [EmailTo] bit NULL DEFAULT 0,
+    [EmailSubject] varchar(255) NULL,
+    [EmailTo] varchar(255) NULL,
     [ErrorMessage] varchar(max) NULL,
     [KeepSubject] int NULL
 );
@@ -1588,7 +1588,8 @@ CREATE TABLE dbo.[Prospect] (
     [Trailers] int NULL,
     [Trucks] int NULL,
     [TrucksNonCDL] bit NULL DEFAULT 0,
-    [Zip] varchar(255) NULL
+    [Zip] varchar(255) NULL,
+    [TypeID] bigint NULL
 );
 GO
 
@@ -2100,7 +2101,7 @@ CREATE TABLE dbo.[SuperVision_MVRReport] (
     [AbstractDate] date NULL,
     [BirthDate] date NULL,
     [City] varchar(255) NULL,
-    [ClientId] bigint NULL,
+    [ClientId] varchar(255) NULL,
     [ClientName] varchar(255) NULL,
     [ClientRiskCategory] varchar(255) NULL,
     [ClientRiskPoints] float NULL,
@@ -2701,8 +2702,8 @@ CREATE TABLE dbo.[web_DriverApplicationEmploymentHistory] (
     [City] varchar(50) NULL,
     [CompanyName] varchar(255) NULL,
     [ContactName] varchar(255) NULL,
-    [EmployedFrom] varchar(255) NULL,
-    [EmployedTo] varchar(255) NULL,
+    [EmployedFrom] datetime NULL,
+    [EmployedTo] datetime NULL,
     [Fax] varchar(255) NULL,
     [LeavingExplanation] varchar(max) NULL,
     [Phone] varchar(255) NULL,

@@ -463,7 +463,7 @@ public static class Translator
                         bool over = close + 1 < t.Count && t[close + 1].Is("OVER");
                         if (over || name == "count_big") { o.Add(new Tok(K.Word, "count", x.Sp)); continue; }
                         o.Add(new Tok(K.Sym, "(", x.Sp));
-                        Emit("count", A()); o.Add(new Tok(K.Sym, ")::int", false));
+                        Emit("count", A()); o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, "::int", false));
                         i = close; continue;
                     }
                 case "format":
@@ -493,13 +493,13 @@ public static class Translator
                                 "108" => "HH24:MI:SS", "110" => "MM-DD-YYYY", "112" => "YYYYMMDD", "102" => "YYYY.MM.DD", "126" => "YYYY-MM-DD\"T\"HH24:MI:SS.MS",
                                 _ => "Mon DD YYYY FMHH12:MIAM"
                             };
-                            o.Add(new Tok(K.Word, "to_char((", x.Sp)); o.AddRange(val);
-                            o.Add(new Tok(K.Sym, ")::timestamp, " + Lit(fmt) + ")", false));
+                            o.Add(new Tok(K.Word, "to_char", x.Sp)); o.Add(new Tok(K.Sym, "(", false)); o.Add(new Tok(K.Sym, "(", false)); o.AddRange(val);
+                            o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, "::timestamp,", false)); o.Add(new Tok(K.Str, Lit(fmt))); o.Add(new Tok(K.Sym, ")", false));
                         }
                         else
                         {
-                            o.Add(new Tok(K.Word, "CAST(", x.Sp)); o.AddRange(val);
-                            o.Add(new Tok(K.Word, "AS " + tt + ")"));
+                            o.Add(new Tok(K.Word, "CAST", x.Sp)); o.Add(new Tok(K.Sym, "(", false)); o.AddRange(val);
+                            o.Add(new Tok(K.Word, "AS " + tt)); o.Add(new Tok(K.Sym, ")", false));
                         }
                         i = close; continue;
                     }
@@ -601,9 +601,12 @@ public static class Translator
                     {
                         int asAt = inner.FindLastIndex(forAt, z => z.Is("AS"));
                         var expr = inner.GetRange(1, (asAt > 0 ? asAt : forAt) - 1);
-                        o.Add(new Tok(K.Word, (x.Is("CROSS") ? "CROSS" : "LEFT") + " JOIN LATERAL (SELECT translate(encode(", x.Sp));
+                        o.Add(new Tok(K.Word, (x.Is("CROSS") ? "CROSS" : "LEFT") + " JOIN LATERAL", x.Sp)); o.Add(new Tok(K.Sym, "("));
+                        o.Add(new Tok(K.Word, "SELECT translate", false)); o.Add(new Tok(K.Sym, "(", false)); o.Add(new Tok(K.Word, "encode", false)); o.Add(new Tok(K.Sym, "(", false));
                         o.AddRange(Misc(expr, vars, false));
-                        o.Add(new Tok(K.Word, ", 'base64'), E'\\n\\r', ''))", false));
+                        o.Add(new Tok(K.Sym, ",", false)); o.Add(new Tok(K.Str, "'base64'")); o.Add(new Tok(K.Sym, ")", false));
+                        o.Add(new Tok(K.Sym, ",", false)); o.Add(new Tok(K.Str, "E'\\n\\r'")); o.Add(new Tok(K.Sym, ",", false)); o.Add(new Tok(K.Str, "''"));
+                        o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, ")", false));
                         i = close;
                         // the alias T(b64) follows
                         if (i + 1 < t.Count && IsAliasTok(t[i + 1]))
@@ -625,7 +628,7 @@ public static class Translator
                 while (j + 1 < t.Count && t[j + 1].Is(".")) j += 2;
                 int end = j;
                 if (j + 1 < t.Count && t[j + 1].Is("(")) end = Close(t, j + 1);
-                o.Add(new Tok(K.Word, "ts_bitnot(", x.Sp));
+                o.Add(new Tok(K.Word, "ts_bitnot", x.Sp)); o.Add(new Tok(K.Sym, "(", false));
                 o.AddRange(Misc(t.GetRange(i + 1, end - i), vars, false));
                 o.Add(new Tok(K.Sym, ")", false));
                 i = end; continue;

@@ -66,4 +66,135 @@ Public Class StandInTests
         ' the main connection reaches the same store by its three-part name
         Assert.Equal(20000L, CLng(Scalar("SELECT DocSize FROM OBDAVIODocumentsDriver.dbo.documents WHERE DocumentID=@id", "id", DocumentID)))
     End Sub
+
+    ' AgreementCBC: UPDATE ...; IF @@ROWCOUNT = 0 BEGIN INSERT ... END. The first run inserts, the second updates.
+    <Fact>
+    Public Sub UpsertInsertsThenUpdates()
+        Dim appId = New Random().Next(100000, 900000)
+        For Each title In {"first", "second"}
+            Using cn As New SqlConnection(Main)
+                cn.Open()
+                Dim cm As New SqlCommand("UPDATE web_DriverApplicationPdf SET pageTitle=@pageTitle,pdfData=@pdfData,pdfDataSize=@pdfDataSize
+                WHERE appId=@appId AND pageFileName=@pageFileName;
+                IF @@ROWCOUNT = 0 BEGIN
+                    INSERT INTO web_DriverApplicationPdf (appId,pageTitle,pageFileName,pdfData,pdfDataSize)
+                    VALUES (@appId,@pageTitle,@pageFileName,@pdfData,@pdfDataSize);
+                END", cn)
+                cm.Parameters.AddRange({New SqlParameter("appId", appId), New SqlParameter("pageTitle", title),
+                                        New SqlParameter("pageFileName", "AgreementCBC.aspx"), New SqlParameter("pdfData", New Byte() {1, 2, 3}),
+                                        New SqlParameter("pdfDataSize", 3)})
+                Assert.Equal(1, cm.ExecuteNonQuery())
+            End Using
+        Next
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM web_DriverApplicationPdf WHERE appId=@a", "a", appId)))
+        Assert.Equal("second", Scalar("SELECT pageTitle FROM OBDAVIO_DriverPortal.dbo.web_DriverApplicationPdf WHERE appId=@a", "a", appId))
+    End Sub
+
+    ' Submit1: UPDATE app ... FROM web_DriverMoveApplication xfer LEFT JOIN web_DriverApplication app, inside a transaction
+    ' that is then rolled back.
+    <Fact>
+    Public Sub JoinUpdateInRolledBackTransaction()
+        Dim appId = CLng(Scalar("INSERT INTO web_DriverApplication (status) VALUES ('transfer pending'); SELECT SCOPE_IDENTITY()"))
+        Dim otherId = CLng(Scalar("INSERT INTO web_DriverApplication (status) VALUES ('transfer pending'); SELECT @@IDENTITY"))
+        Dim xferId = CLng(Scalar("INSERT INTO web_DriverMoveApplication (appId) VALUES (@a); SELECT SCOPE_IDENTITY()", "a", appId))
+        Using connection As New SqlConnection(Main)
+            connection.Open()
+            Dim transaction = connection.BeginTransaction()
+            Dim command As New SqlCommand(
+                "UPDATE app SET app.status='in review'
+                FROM web_DriverMoveApplication xfer
+                LEFT JOIN web_DriverApplication app ON app.id=xfer.appId
+                WHERE xfer.id=@xferId", connection, transaction)
+            command.Parameters.AddWithValue("xferId", xferId)
+            Assert.Equal(1, command.ExecuteNonQuery())
+            Dim check As New SqlCommand("SELECT status FROM web_DriverApplication WHERE id=@id", connection, transaction)
+            check.Parameters.AddWithValue("id", appId)
+            Assert.Equal("in review", check.ExecuteScalar())
+            check.Parameters("id").Value = otherId
+            Assert.Equal("transfer pending", check.ExecuteScalar())
+            transaction.Rollback()
+        End Using
+        Assert.Equal("transfer pending", Scalar("SELECT status FROM web_DriverApplication WHERE id=@id", "id", appId))
+    End Sub
+
+    ' The report adapter's insert (bits, date, SCOPE_IDENTITY refresh), then its select filled into a typed table.
+    <Fact>
+    Public Sub TypedTableFilledByAdapter()
+        Dim table As New DataTable("DriverAnnualReview")
+        table.Columns.Add("ID", GetType(Long))
+        table.Columns.Add("ReportID", GetType(Long))
+        table.Columns.Add("DriverName", GetType(String))
+        table.Columns.Add("chkMeet", GetType(Boolean))
+        table.Columns.Add("chkDQ", GetType(Boolean))
+        table.Columns.Add("ReviewDate", GetType(Date))
+        Using cn As New SqlConnection(Main)
+            cn.Open()
+            Dim ins As New SqlCommand("INSERT INTO [DriverAnnualReview] ([ReportID], [ContractID], [DriverID], [DriverName], [chkMeet], [chkDQ], [chkNotSafe], [ReviewBy], [ReviewDate], [ReviewByName], [ReviewByTitle]) VALUES (@ReportID, @ContractID, @DriverID, @DriverName, @chkMeet, @chkDQ, @chkNotSafe, @ReviewBy, @ReviewDate, @ReviewByName, @ReviewByTitle);" & vbCrLf &
+                "SELECT ID, ReportID, ContractID, DriverID, DriverName, chkMeet, chkDQ, chkNotSafe, ReviewBy, ReviewDate, ReviewByName, ReviewByTitle FROM DriverAnnualReview WHERE (ID = SCOPE_IDENTITY())", cn)
+            ins.Parameters.Add("@ReportID", SqlDbType.BigInt).Value = 7
+            ins.Parameters.Add("@ContractID", SqlDbType.BigInt).Value = 1
+            ins.Parameters.Add("@DriverID", SqlDbType.BigInt).Value = 1
+            ins.Parameters.Add("@DriverName", SqlDbType.VarChar).Value = "Driver, Dale"
+            ins.Parameters.Add("@chkMeet", SqlDbType.Bit).Value = True
+            ins.Parameters.Add("@chkDQ", SqlDbType.Bit).Value = False
+            ins.Parameters.Add("@chkNotSafe", SqlDbType.Bit).Value = DBNull.Value
+            ins.Parameters.Add("@ReviewBy", SqlDbType.VarChar).Value = "admin"
+            ins.Parameters.Add("@ReviewDate", SqlDbType.DateTime).Value = New Date(2024, 3, 5, 14, 30, 0)
+            ins.Parameters.Add("@ReviewByName", SqlDbType.VarChar).Value = "Ada Admin"
+            ins.Parameters.Add("@ReviewByTitle", SqlDbType.VarChar).Value = "Manager"
+            Dim newId As Long
+            Using r = ins.ExecuteReader()
+                Assert.True(r.Read())
+                newId = r.GetInt64(0)
+            End Using
+            Dim adapter As New SqlDataAdapter("SELECT        ID, ReportID, ContractID, DriverID, DriverName, chkMeet, chkDQ, chkNotSafe, ReviewBy, ReviewDate,ReviewByName,ReviewByTitle" & vbCrLf &
+                "FROM            DriverAnnualReview" & vbCrLf & "WHERE ID=@ID", cn)
+            adapter.SelectCommand.Parameters.Add("@ID", SqlDbType.BigInt).Value = newId
+            Assert.Equal(1, adapter.Fill(table))
+        End Using
+        Dim row = table.Rows(0)
+        Assert.Equal(7L, row("ReportID"))
+        Assert.True(CBool(row("chkMeet")))
+        Assert.False(CBool(row("chkDQ")))
+        Assert.Equal(New Date(2024, 3, 5, 14, 30, 0), row("ReviewDate"))
+        Assert.Equal("Driver, Dale", row("DriverName"))
+    End Sub
+
+    ' The quiz result report: procedure dbo.TrainingQuizResults through an adapter with CommandType.StoredProcedure.
+    <Fact>
+    Public Sub StoredProcedureFillsReportTable()
+        Dim trainingId = CLng(Scalar("INSERT INTO Training (ContractID, DriverID, TopicID, TrainingStatus, TrainingQuizResult) VALUES (1, 1, 3, 'Complete', 'Pass'); SELECT SCOPE_IDENTITY()"))
+        Dim table As New DataTable()
+        Using cn As New SqlConnection(Main)
+            Dim cmd As New SqlCommand("dbo.TrainingQuizResults", cn) With {.CommandType = CommandType.StoredProcedure}
+            cmd.Parameters.Add(New SqlParameter("@RETURN_VALUE", SqlDbType.Int, 4, ParameterDirection.ReturnValue, 10, 0, Nothing, DataRowVersion.Current, False, Nothing, "", "", ""))
+            cmd.Parameters.Add(New SqlParameter("@TrainingID", SqlDbType.BigInt)).Value = trainingId
+            Assert.Equal(1, New SqlDataAdapter(cmd).Fill(table))
+        End Using
+        Assert.Equal("Bayou Freight LLC", table.Rows(0)("CustomerName"))
+        Assert.Equal("Drug & Alcohol Awareness", table.Rows(0)("CourseName"))
+        Assert.Equal(trainingId, table.Rows(0)("TrainingID"))
+    End Sub
+
+    ' DriverEntry_Training: the client logo as base64 through CROSS APPLY ... FOR XML PATH('').
+    <Fact>
+    Public Sub LogoComesBackAsBase64()
+        Dim contractId = New Random().Next(100000, 900000)
+        Dim logo(299) As Byte
+        For i = 0 To logo.Length - 1 : logo(i) = CByte((i * 7) Mod 256) : Next
+        Scalar("INSERT INTO ServiceContractDriverAppData (ServiceContractID, ClientLogo) VALUES (@c, @l)", "c", contractId, "l", logo)
+        Dim CheckLogoQuery As String = "SELECT b64 FROM ServiceContractDriverAppData CROSS APPLY (SELECT ClientLogo AS '*' FOR XML PATH('')) T (b64) WHERE ServiceContractId = @contractId"
+        Assert.Equal(Convert.ToBase64String(logo), Scalar(CheckLogoQuery, "contractId", contractId))
+    End Sub
+
+    ' A statement PostgreSQL refuses comes back as a SqlException; the connection stays usable.
+    <Fact>
+    Public Sub BadStatementRaisesSqlException()
+        Using conn As New SqlConnection(Main)
+            conn.Open()
+            Dim ex = Assert.Throws(Of SqlException)(Sub() Call New SqlCommand("SELECT NoSuchColumn FROM Driver", conn).ExecuteScalar())
+            Assert.Contains("nosuchcolumn", ex.Message)
+            Assert.Equal(1, CInt(New SqlCommand("SELECT COUNT(*) FROM Company", conn).ExecuteScalar()))
+        End Using
+    End Sub
 End Class
