@@ -441,7 +441,7 @@ public static class Translator
             switch (name)
             {
                 case "getdate": case "sysdatetime": case "current_timestamp":
-                    o.Add(new Tok(K.Word, "LOCALTIMESTAMP", x.Sp)); i = close; continue;
+                    o.Add(new Tok(K.Word, "statement_timestamp()::timestamp(3)", x.Sp)); i = close; continue;
                 case "getutcdate": case "sysutcdatetime":
                     o.Add(new Tok(K.Word, "(now() AT TIME ZONE 'utc')", x.Sp)); i = close; continue;
                 case "isnull":
@@ -472,7 +472,8 @@ public static class Translator
                         if (a.Count == 2 && a[1].Count == 1 && a[1][0].Kind == K.Str)
                         {
                             var pat = DotNetToPg(a[1][0].Text.Trim('\'').Replace("''", "'"));
-                            Emit("to_char", new[] { a[0], new List<Tok> { new Tok(K.Str, Lit(pat)) } });
+                            var arg = new List<Tok> { new Tok(K.Sym, "(") }; arg.AddRange(a[0]); arg.Add(new Tok(K.Sym, ")", false)); arg.Add(new Tok(K.Sym, "::timestamp", false));
+                            Emit("to_char", new[] { arg, new List<Tok> { new Tok(K.Str, Lit(pat)) } });
                         }
                         else Emit("ts_format", a);
                         i = close; continue;
