@@ -378,6 +378,26 @@ public sealed class Session
         foreach (var store in s.Stores) Program.EnsureStore(pg, store, !s.Ddl);
         var list = new List<ResultSet>();
         affected = -1;
+        for (int attempt = 0; ; attempt++)
+        {
+            try { return Attempt(s, sql, list, out affected); }
+            catch (SqlError) when (attempt < 20 && lastConversion != null)
+            {
+                // SQL Server converts '' to 0 / 1900-01-01 and 'true'/'false' to a bit: put that value in and go again
+                sql = sql.Substring(0, lastConversion.Value.at) + lastConversion.Value.with + sql.Substring(lastConversion.Value.at + lastConversion.Value.len);
+                list.Clear();
+            }
+        }
+    }
+
+    (int at, int len, string with)? lastConversion;
+
+    static readonly System.Text.RegularExpressions.Regex conversion = new(@"^invalid input syntax for type (\w[\w ]*?): ""(.*)""$");
+
+    List<ResultSet> Attempt(Stmt s, string sql, List<ResultSet> list, out long affected)
+    {
+        affected = -1;
+        lastConversion = null;
         if (inTx) Exec("SAVEPOINT ts_stmt");
         try
         {
@@ -401,6 +421,17 @@ public sealed class Session
         catch (PostgresException e)
         {
             if (inTx) try { Exec("ROLLBACK TO SAVEPOINT ts_stmt"); } catch { }
+            var m = conversion.Match(e.MessageText);
+            if (m.Success && e.Position > 0)
+            {
+                var type = m.Groups[1].Value; var val = m.Groups[2].Value.Trim().ToLowerInvariant();
+                string zero = type.StartsWith("timestamp") || type == "date" ? "'1900-01-01'"
+                    : val == "" ? "0" : type == "smallint" && (val == "true" || val == "false") ? (val == "true" ? "1" : "0") : null;
+                int at = e.Position - 1;
+                string lit = "'" + m.Groups[2].Value.Replace("'", "''") + "'";
+                if (zero != null && (val == "" || zero != "'1900-01-01'") && at + lit.Length <= sql.Length && sql.Substring(at, lit.Length) == lit)
+                    lastConversion = (at, lit.Length, zero);
+            }
             if (Environment.GetEnvironmentVariable("STANDIN_DEBUG") != null) Console.Error.WriteLine("ERROR " + e.MessageText + "\n  " + sql);
             throw new SqlError(e.MessageText + (e.Position > 0 ? " (near: " + Near(sql, e.Position) + ")" : ""));
         }
