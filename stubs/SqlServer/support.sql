@@ -106,3 +106,11 @@ DO $$ DECLARE src text; dst text; BEGIN
     END LOOP;
   END LOOP;
 END $$;
+
+-- varchar + int adds (SQL Server converts the text to a number)
+CREATE OR REPLACE FUNCTION public.ts_add_txt_num(text, bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT trim($1)::bigint + $2 $$;
+CREATE OR REPLACE FUNCTION public.ts_add_num_txt(bigint, text) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT $1 + trim($2)::bigint $$;
+DO $$ BEGIN
+  CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_add_txt_num);
+  CREATE OPERATOR public.+ (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_add_num_txt);
+EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
