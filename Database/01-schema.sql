@@ -494,7 +494,7 @@ CREATE TABLE dbo.[Customer] (
     [secondaryContactState] varchar(255) NULL,
     [secondaryContactZip] varchar(255) NULL,
     [State] varchar(50) NULL,
-    [Tanker] varchar(255) NULL,
+    [Tanker] bit NULL DEFAULT 0,
     [TypeID] bigint NULL,
     [Website] varchar(200) NULL,
     [Zip] varchar(50) NULL

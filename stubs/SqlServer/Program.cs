@@ -392,6 +392,7 @@ public sealed class Session
 
     (int at, int len, string with)? lastConversion;
 
+    static readonly System.Text.RegularExpressions.Regex mismatch = new(@"^(COALESCE|CASE) types (citext|text|character varying) and (integer|bigint|numeric) cannot be matched$");
     static readonly System.Text.RegularExpressions.Regex conversion = new(@"^invalid input syntax for type (\w[\w ]*?): ""(.*)""$");
 
     List<ResultSet> Attempt(Stmt s, string sql, List<ResultSet> list, out long affected)
@@ -431,6 +432,14 @@ public sealed class Session
                 string lit = "'" + m.Groups[2].Value.Replace("'", "''") + "'";
                 if (zero != null && (val == "" || zero != "'1900-01-01'") && at + lit.Length <= sql.Length && sql.Substring(at, lit.Length) == lit)
                     lastConversion = (at, lit.Length, zero);
+            }
+            var mm = mismatch.Match(e.MessageText);
+            if (mm.Success && e.Position > 0)
+            {
+                // ISNULL(varchar, 0): SQL Server turns the number into text
+                int at = e.Position - 1, end = at;
+                while (end < sql.Length && (char.IsDigit(sql[end]) || sql[end] == '.' || (end == at && sql[end] == '-'))) end++;
+                if (end > at) lastConversion = (at, end - at, "'" + sql.Substring(at, end - at) + "'");
             }
             if (Environment.GetEnvironmentVariable("STANDIN_DEBUG") != null) Console.Error.WriteLine("ERROR " + e.MessageText + "\n  " + sql);
             throw new SqlError(e.MessageText + (e.Position > 0 ? " (near: " + Near(sql, e.Position) + ")" : ""));
