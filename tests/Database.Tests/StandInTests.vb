@@ -197,4 +197,46 @@ Public Class StandInTests
             Assert.Equal(1, CInt(New SqlCommand("SELECT COUNT(*) FROM Company", conn).ExecuteScalar()))
         End Using
     End Sub
+
+    ' ServiceContractEntry_VehicleMaintenanceRecords: CONVERT(VARCHAR(MAX)), ISNULL, CAST AS VARCHAR(50), STRING_AGG, GROUP BY,
+    ' and ORDER BY ... DESC with the undated item last, as SQL Server sorts NULLs.
+    <Fact>
+    Public Sub MaintenanceRecordsAggregateAndSort()
+        Dim contractId = New Random().Next(100000, 900000)
+        Dim vehicleId = CLng(Scalar("INSERT INTO Vehicle (ContractID, Unit) VALUES (@c, 'T-7'); SELECT SCOPE_IDENTITY()", "c", contractId))
+        Dim oil = CLng(Scalar("INSERT INTO MaintenanceSchedules (contractId, label) VALUES (@c, 'Oil'); SELECT SCOPE_IDENTITY()", "c", contractId))
+        Dim tires = CLng(Scalar("INSERT INTO MaintenanceSchedules (contractId, label) VALUES (@c, 'Tires'); SELECT SCOPE_IDENTITY()", "c", contractId))
+        Dim dated = CLng(Scalar("INSERT INTO VehicleServiceItems (contractId, vehicleId, serviceDate, cost, description) VALUES (@c, @v, '3/1/2024', 125.50, 'Oil and tires'); SELECT SCOPE_IDENTITY()", "c", contractId, "v", vehicleId))
+        Scalar("INSERT INTO VehicleServiceItemTasks (ServiceItemID, ServiceTaskID) VALUES (@i, @a); INSERT INTO VehicleServiceItemTasks (ServiceItemID, ServiceTaskID) VALUES (@i, @b)", "i", dated, "a", oil, "b", tires)
+        Scalar("INSERT INTO VehicleServiceItems (contractId, description) VALUES (@c, 'Yard check')", "c", contractId)
+        Dim table As New DataTable()
+        Using conn As New SqlConnection(Main)
+            Dim cmd = New SqlCommand("
+SELECT vsi.id, ISNULL(CONVERT(VARCHAR(MAX), v.Unit), '(All)') vehicleId,
+                    vsi.serviceDate, vsi.nextServiceDate,   vsi.cost, vsi.miles,
+                    vsi.enteredDate, vsi.enteredBy, vsi.editedDate, vsi.editedBy
+					,CAST(vsi.description AS VARCHAR(50)) AS Description
+					,ISNULL(STRING_AGG(MaintenanceSchedules.Label,','),'') AS Label
+                FROM VehicleServiceItems vsi LEFT JOIN Vehicle v ON v.id=vsi.vehicleId
+				LEFT JOIN VehicleServiceItemTasks ON vsi.ID=VehicleServiceItemTasks.ServiceItemID
+				LEFT JOIN MaintenanceSchedules ON VehicleServiceItemTasks.ServiceTaskID=MaintenanceSchedules.ID
+                WHERE v.ContractId=@contractId or vsi.contractId=@contractId
+				GROUP BY 
+				vsi.id, ISNULL(CONVERT(VARCHAR(MAX), v.Unit), '(All)'),
+                    vsi.serviceDate, vsi.nextServiceDate,   vsi.cost, vsi.miles,
+                    vsi.enteredDate, vsi.enteredBy, vsi.editedDate, vsi.editedBy
+					,CAST(vsi.description AS VARCHAR(50)) 
+                ORDER BY vsi.serviceDate DESC
+", conn)
+            cmd.Parameters.AddWithValue("@contractId", contractId)
+            Call New SqlDataAdapter(cmd).Fill(table)
+        End Using
+        Assert.Equal(2, table.Rows.Count)
+        Assert.Equal("T-7", table.Rows(0)("vehicleId"))
+        Assert.Equal(125.5D, CDec(table.Rows(0)("cost")))
+        Assert.Equal({"Oil", "Tires"}, CStr(table.Rows(0)("Label")).Split(","c).OrderBy(Function(x) x).ToArray())
+        Assert.Equal("(All)", table.Rows(1)("vehicleId"))
+        Assert.Equal("", table.Rows(1)("Label"))
+        Assert.Equal(GetType(Date), table.Columns("serviceDate").DataType)
+    End Sub
 End Class
