@@ -2773,10 +2773,7 @@ CREATE TABLE dbo.[web_DriverApplicationViolations] (
     [Location] varchar(50) NULL,
     [Offense] varchar(256) NULL,
     [VehicleType] varchar(50) NULL,
-    [ViolationDate] datetime NULL,
-    [ViolationsCertHasViolations] bit NULL DEFAULT 0,
-    [ViolationsCertLicenseNumber] varchar(255) NULL,
-    [ViolationsCertLicenseState] varchar(255) NULL
+    [ViolationDate] datetime NULL
 );
 GO
 

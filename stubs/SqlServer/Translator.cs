@@ -83,7 +83,7 @@ public static class Translator
                     foreach (var x in be.StatementList.Statements) st.Then.Add(Statement(x));
                     return st;
                 }
-            case PredicateSetStatement or SetTransactionIsolationLevelStatement or UseStatement or SetRowCountStatement or SetTextSizeStatement:
+            case PredicateSetStatement or SetTransactionIsolationLevelStatement or UseStatement or SetRowCountStatement or SetTextSizeStatement or SetCommandStatement or (SetOnOffStatement and not SetIdentityInsertStatement) or SetErrorLevelStatement:
                 return new Stmt { Kind = "noop" };
             case SetIdentityInsertStatement si:
                 {
