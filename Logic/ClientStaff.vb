@@ -1,0 +1,14 @@
+Imports System.Data.SqlClient
+
+''' <summary>A contact person of a client contract (ClientStaff).</summary>
+Public Class ClientStaff
+    Public Shared Sub Delete(id As Long)
+        Using connection As New SqlConnection(Database.ConnectionString)
+            connection.Open()
+            Using command As New SqlCommand("DELETE FROM ClientStaff WHERE ID=@id", connection)
+                command.Parameters.AddWithValue("id", id)
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+End Class
