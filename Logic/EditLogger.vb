@@ -15,11 +15,6 @@ Public Class EditLogger
         _itemId = itemId
     End Sub
 
-    ''' <summary>Logs changes of a loaded record (its type name is the Item, its id the ItemID).</summary>
-    Public Sub New(record As Object, editBy As String)
-        Me.New(editBy, If(record.GetType().Name = "DrugAlcoholTest", "Drug & Alcohol Test", record.GetType().Name), CLng(Conversion.ToDouble(CallByName(record, "id", CallType.Get))))
-    End Sub
-
     ''' <summary>Logs the change of one field.</summary>
     Public Sub LogChange(fieldName As String, oldValue As Object, newValue As Object)
         If _connection Is Nothing Then

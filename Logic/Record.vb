@@ -19,6 +19,7 @@ End Class
 ''' </summary>
 Public MustInherit Class Record
     Private Shared ReadOnly _tableColumns As New Dictionary(Of String, HashSet(Of String))(StringComparer.OrdinalIgnoreCase)
+    Private Shared ReadOnly _columnTypes As New Dictionary(Of String, Type)(StringComparer.OrdinalIgnoreCase)
 
     Protected MustOverride ReadOnly Property TableName As String
 
@@ -38,6 +39,9 @@ Public MustInherit Class Record
             Using reader = command.ExecuteReader()
                 For i = 0 To reader.FieldCount - 1
                     found.Add(reader.GetName(i))
+                    SyncLock _tableColumns
+                        _columnTypes(table & "." & reader.GetName(i)) = reader.GetFieldType(i)
+                    End SyncLock
                 Next
             End Using
         End Using
@@ -95,6 +99,28 @@ Public MustInherit Class Record
         Return value
     End Function
 
+    ''' <summary>The value as the column's type wants it (Boolean -> 1/0 or "1"/"0", "" -> NULL for a number or date), then ToDb.</summary>
+    Friend Shared Function ToColumn(table As String, column As String, value As Object) As Object
+        Dim type As Type = Nothing
+        SyncLock _tableColumns
+            _columnTypes.TryGetValue(table & "." & column, type)
+        End SyncLock
+        If type Is Nothing OrElse value Is Nothing OrElse value Is DBNull.Value OrElse value.GetType() Is type Then Return ToDb(value)
+        If type Is GetType(String) Then
+            If TypeOf value Is Boolean Then Return If(CBool(value), "1", "0")
+            If TypeOf value Is Date Then Return ToDb(value)
+            Return value.ToString()
+        End If
+        If type Is GetType(Boolean) Then Return Conversion.ToBoolean(value)
+        If type Is GetType(Date) Then Return ToDb(Conversion.ToNullableDate(value))
+        If type Is GetType(Integer) OrElse type Is GetType(Long) OrElse type Is GetType(Short) OrElse type Is GetType(Double) OrElse type Is GetType(Decimal) OrElse type Is GetType(Single) Then
+            Dim number = Conversion.ToNullableDouble(value)
+            If Not number.HasValue Then Return DBNull.Value
+            Return Convert.ChangeType(If(type Is GetType(Double) OrElse type Is GetType(Decimal) OrElse type Is GetType(Single), number.Value, Math.Round(number.Value)), type)
+        End If
+        Return ToDb(value)
+    End Function
+
     Friend Shared Function ToDb(value As Object) As Object
         If value Is Nothing Then Return DBNull.Value
         If TypeOf value Is Date AndAlso (CDate(value) >= DateExtensions.NullDate OrElse CDate(value) < New Date(1753, 1, 1)) Then Return DBNull.Value
@@ -131,12 +157,12 @@ Public MustInherit Class Record
         Dim isNew = id = 0
         Dim values As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         For Each pair In _Mapped(columns)
-            values(pair.Key) = ToDb(pair.Value.GetValue(Me))
+            values(pair.Key) = ToColumn(TableName, pair.Key, pair.Value.GetValue(Me))
         Next
         Dim extra As New Dictionary(Of String, Object)(StringComparer.OrdinalIgnoreCase)
         SaveExtra(extra)
         For Each pair In extra
-            If columns.Contains(pair.Key) Then values(pair.Key) = ToDb(pair.Value)
+            If columns.Contains(pair.Key) Then values(pair.Key) = ToColumn(TableName, pair.Key, pair.Value)
         Next
         For Each stamp In If(isNew, {"enteredBy", "editedBy"}, {"editedBy"})
             If columns.Contains(stamp) Then values(stamp) = If(CObj(by), DBNull.Value)
@@ -246,7 +272,7 @@ Public MustInherit Class Record
         If names.Count = 0 Then Return
         Using command As New SqlCommand("UPDATE " & table & " SET " & String.Join(", ", names.Select(Function(n, i) "[" & n & "]=@p" & i)) & " WHERE ID=@key", connection, transaction)
             For i = 0 To names.Count - 1
-                command.Parameters.AddWithValue("p" & i, ToDb(values(names(i))))
+                command.Parameters.AddWithValue("p" & i, ToColumn(table, names(i), values(names(i))))
             Next
             command.Parameters.AddWithValue("key", key)
             command.ExecuteNonQuery()
