@@ -56,28 +56,33 @@ Public Class ThreadPool
         End SyncLock
     End Sub
 
-    ''' <summary>Runs every queued task, each on its own thread.</summary>
+    ''' <summary>Runs every queued task, each on its own thread (all count as running before the first starts).</summary>
     Public Sub StartAll()
         Dim tasks As List(Of TaskDelegate)
         SyncLock _lock
             tasks = New List(Of TaskDelegate)(_queue)
             _queue.Clear()
         End SyncLock
-        For Each task In tasks
-            Start(task)
-        Next
+        _StartThreads(tasks)
     End Sub
 
     ''' <summary>Runs one task now on its own thread.</summary>
     Public Sub Start(task As TaskDelegate)
-        Dim thread As New Thread(Sub() _Run(task)) With {.IsBackground = True}
+        _StartThreads({task})
+    End Sub
+
+    Private Sub _StartThreads(tasks As IEnumerable(Of TaskDelegate))
+        Dim threads = tasks.Select(Function(task) New Thread(Sub() _Run(task)) With {.IsBackground = True}).ToList()
+        If threads.Count = 0 Then Return
         Dim becameBusy As Boolean
         SyncLock _lock
             becameBusy = _running.Count = 0
-            _running.Add(thread)
+            _running.AddRange(threads)
         End SyncLock
         If becameBusy Then onBusy?.Invoke()
-        thread.Start()
+        For Each thread In threads
+            thread.Start()
+        Next
     End Sub
 
     Private Sub _Run(task As TaskDelegate)
