@@ -74,7 +74,7 @@ Public Class Driver
         profileIds = LoadIds("SELECT profileId FROM DriverProfileMap WHERE driverId=@id", id)
         Using connection As New SqlConnection(Database.ConnectionString)
             connection.Open()
-            Using command As New SqlCommand("SELECT ISNULL(C.HASMAT,0), ISNULL(C.Tanker,0), ISNULL(C.PassengerCarrier,0) FROM ServiceContract SC JOIN Customer C ON SC.CustomerID=C.ID WHERE SC.ID=@id", connection)
+            Using command As New SqlCommand("SELECT C.HASMAT, C.Tanker, C.PassengerCarrier FROM ServiceContract SC JOIN Customer C ON SC.CustomerID=C.ID WHERE SC.ID=@id", connection)
                 command.Parameters.AddWithValue("id", contractID)
                 Using reader = command.ExecuteReader()
                     If reader.Read() Then
