@@ -71,7 +71,7 @@ Public Class ReportProcessQueue
     End Sub
 
     Public Sub SetReport_Name(Report_Name As String)
-        report_name = Report_Name
+        Me.report_name = Report_Name
         Text = Report_Name
     End Sub
     Public Sub SetReport_Setup(Setup As SetupClass)

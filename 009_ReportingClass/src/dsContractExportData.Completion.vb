@@ -434,7 +434,7 @@ Partial Public Class dsContractExportData
             MyBase.Columns.Add(Me.columnDLExpire)
             Me.columnDLClass = New Global.System.Data.DataColumn("DLClass", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDLClass)
-            Me.columnContractID = New Global.System.Data.DataColumn("ContractID", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnContractID = New Global.System.Data.DataColumn("ContractID", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnContractID)
             Me.columnMCExpire = New Global.System.Data.DataColumn("MCExpire", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnMCExpire)
@@ -754,11 +754,11 @@ Partial Public Class dsContractExportData
                 Me(Me.tableDriverDataTable.DLClassColumn) = value
             End Set
         End Property
-        Public Property ContractID() As Object
+        Public Property ContractID() As Long
             Get
-                Return CType(Me(Me.tableDriverDataTable.ContractIDColumn),Object)
+                Return CType(Me(Me.tableDriverDataTable.ContractIDColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableDriverDataTable.ContractIDColumn) = value
             End Set
         End Property
@@ -1053,7 +1053,7 @@ Partial Public Class dsContractExportData
             Me.columnLPIFTA = MyBase.Columns("LPIFTA")
         End Sub
         Private Sub InitClass()
-            Me.columnContractID = New Global.System.Data.DataColumn("ContractID", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnContractID = New Global.System.Data.DataColumn("ContractID", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnContractID)
             Me.columnUnit = New Global.System.Data.DataColumn("Unit", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnUnit)
@@ -1081,13 +1081,13 @@ Partial Public Class dsContractExportData
             MyBase.Columns.Add(Me.columnLocation)
             Me.columnNotes = New Global.System.Data.DataColumn("Notes", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNotes)
-            Me.columnTypeID = New Global.System.Data.DataColumn("TypeID", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnTypeID = New Global.System.Data.DataColumn("TypeID", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnTypeID)
-            Me.columnFuelTypeID = New Global.System.Data.DataColumn("FuelTypeID", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnFuelTypeID = New Global.System.Data.DataColumn("FuelTypeID", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnFuelTypeID)
             Me.columnOwnedLeased = New Global.System.Data.DataColumn("OwnedLeased", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnOwnedLeased)
-            Me.columnDedicatedDriverID = New Global.System.Data.DataColumn("DedicatedDriverID", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnDedicatedDriverID = New Global.System.Data.DataColumn("DedicatedDriverID", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnDedicatedDriverID)
             Me.columnNotInService = New Global.System.Data.DataColumn("NotInService", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnNotInService)
@@ -1145,11 +1145,11 @@ Partial Public Class dsContractExportData
             MyBase.New(rb)
             Me.tableVehicleDataTable = CType(Me.Table,VehicleDataTableDataTable)
         End Sub
-        Public Property ContractID() As Object
+        Public Property ContractID() As Long
             Get
-                Return CType(Me(Me.tableVehicleDataTable.ContractIDColumn),Object)
+                Return CType(Me(Me.tableVehicleDataTable.ContractIDColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableVehicleDataTable.ContractIDColumn) = value
             End Set
         End Property
@@ -1341,11 +1341,11 @@ Partial Public Class dsContractExportData
         Public Sub SetNotesNull()
             Me(Me.tableVehicleDataTable.NotesColumn) = Global.System.Convert.DBNull
         End Sub
-        Public Property TypeID() As Object
+        Public Property TypeID() As Long
             Get
-                Return CType(Me(Me.tableVehicleDataTable.TypeIDColumn),Object)
+                Return CType(Me(Me.tableVehicleDataTable.TypeIDColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableVehicleDataTable.TypeIDColumn) = value
             End Set
         End Property
@@ -1355,11 +1355,11 @@ Partial Public Class dsContractExportData
         Public Sub SetTypeIDNull()
             Me(Me.tableVehicleDataTable.TypeIDColumn) = Global.System.Convert.DBNull
         End Sub
-        Public Property FuelTypeID() As Object
+        Public Property FuelTypeID() As Long
             Get
-                Return CType(Me(Me.tableVehicleDataTable.FuelTypeIDColumn),Object)
+                Return CType(Me(Me.tableVehicleDataTable.FuelTypeIDColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableVehicleDataTable.FuelTypeIDColumn) = value
             End Set
         End Property
@@ -1383,11 +1383,11 @@ Partial Public Class dsContractExportData
         Public Sub SetOwnedLeasedNull()
             Me(Me.tableVehicleDataTable.OwnedLeasedColumn) = Global.System.Convert.DBNull
         End Sub
-        Public Property DedicatedDriverID() As Object
+        Public Property DedicatedDriverID() As Long
             Get
-                Return CType(Me(Me.tableVehicleDataTable.DedicatedDriverIDColumn),Object)
+                Return CType(Me(Me.tableVehicleDataTable.DedicatedDriverIDColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableVehicleDataTable.DedicatedDriverIDColumn) = value
             End Set
         End Property

@@ -6,6 +6,9 @@ Option Explicit On
 Partial Public Class dsMvrReport
     Partial Public Class IncidentPointsDataTableDataTable
         Inherits Global.System.Data.TypedTableBase(Of IncidentPointsDataTableRow)
+        Private columnStatePoints As Global.System.Data.DataColumn
+        Private columnRiskPoints As Global.System.Data.DataColumn
+        Private columnIncidents As Global.System.Data.DataColumn
         Public Sub New()
             Me.TableName = "IncidentPointsDataTable"
             Me.BeginInit()
@@ -16,6 +19,21 @@ Partial Public Class dsMvrReport
             Me.TableName = table.TableName
             Me.InitVars()
         End Sub
+        Public ReadOnly Property StatePointsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStatePoints
+            End Get
+        End Property
+        Public ReadOnly Property RiskPointsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRiskPoints
+            End Get
+        End Property
+        Public ReadOnly Property IncidentsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIncidents
+            End Get
+        End Property
         Public ReadOnly Property Count() As Integer
             Get
                 Return Me.Rows.Count
@@ -42,8 +60,17 @@ Partial Public Class dsMvrReport
             Return New IncidentPointsDataTableDataTable()
         End Function
         Friend Sub InitVars()
+            Me.columnStatePoints = MyBase.Columns("StatePoints")
+            Me.columnRiskPoints = MyBase.Columns("RiskPoints")
+            Me.columnIncidents = MyBase.Columns("Incidents")
         End Sub
         Private Sub InitClass()
+            Me.columnStatePoints = New Global.System.Data.DataColumn("StatePoints", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStatePoints)
+            Me.columnRiskPoints = New Global.System.Data.DataColumn("RiskPoints", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRiskPoints)
+            Me.columnIncidents = New Global.System.Data.DataColumn("Incidents", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIncidents)
         End Sub
         Public Function NewIncidentPointsDataTableRow() As IncidentPointsDataTableRow
             Return CType(Me.NewRow,IncidentPointsDataTableRow)
@@ -78,6 +105,48 @@ Partial Public Class dsMvrReport
             MyBase.New(rb)
             Me.tableIncidentPointsDataTable = CType(Me.Table,IncidentPointsDataTableDataTable)
         End Sub
+        Public Property StatePoints() As Integer
+            Get
+                Return CType(Me(Me.tableIncidentPointsDataTable.StatePointsColumn),Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableIncidentPointsDataTable.StatePointsColumn) = value
+            End Set
+        End Property
+        Public Function IsStatePointsNull() As Boolean
+            Return Me.IsNull(Me.tableIncidentPointsDataTable.StatePointsColumn)
+        End Function
+        Public Sub SetStatePointsNull()
+            Me(Me.tableIncidentPointsDataTable.StatePointsColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property RiskPoints() As Integer
+            Get
+                Return CType(Me(Me.tableIncidentPointsDataTable.RiskPointsColumn),Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableIncidentPointsDataTable.RiskPointsColumn) = value
+            End Set
+        End Property
+        Public Function IsRiskPointsNull() As Boolean
+            Return Me.IsNull(Me.tableIncidentPointsDataTable.RiskPointsColumn)
+        End Function
+        Public Sub SetRiskPointsNull()
+            Me(Me.tableIncidentPointsDataTable.RiskPointsColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property Incidents() As Integer
+            Get
+                Return CType(Me(Me.tableIncidentPointsDataTable.IncidentsColumn),Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableIncidentPointsDataTable.IncidentsColumn) = value
+            End Set
+        End Property
+        Public Function IsIncidentsNull() As Boolean
+            Return Me.IsNull(Me.tableIncidentPointsDataTable.IncidentsColumn)
+        End Function
+        Public Sub SetIncidentsNull()
+            Me(Me.tableIncidentPointsDataTable.IncidentsColumn) = Global.System.Convert.DBNull
+        End Sub
     End Class
     Partial Public Class IncidentPointsDataTableRowChangeEvent
         Inherits Global.System.EventArgs
@@ -103,6 +172,44 @@ Partial Public Class dsMvrReport
     Partial Public Class MvrReportDataTable
         Inherits Global.System.Data.TypedTableBase(Of MvrReportRow)
         Private columnid As Global.System.Data.DataColumn
+        Private columnAbstractDate As Global.System.Data.DataColumn
+        Private columnBirthDate As Global.System.Data.DataColumn
+        Private columnCity As Global.System.Data.DataColumn
+        Private columnClientId As Global.System.Data.DataColumn
+        Private columnClientName As Global.System.Data.DataColumn
+        Private columnClientRiskCategory As Global.System.Data.DataColumn
+        Private columnClientRiskPoints As Global.System.Data.DataColumn
+        Private columncontractId As Global.System.Data.DataColumn
+        Private columnDivisionName As Global.System.Data.DataColumn
+        Private columnDoNotBill As Global.System.Data.DataColumn
+        Private columndriverId As Global.System.Data.DataColumn
+        Private columnDriverReferenceNumber As Global.System.Data.DataColumn
+        Private columnEnvocUnparseOrderData As Global.System.Data.DataColumn
+        Private columnErrorCode As Global.System.Data.DataColumn
+        Private columnErrorDescription As Global.System.Data.DataColumn
+        Private columnExternalReference As Global.System.Data.DataColumn
+        Private columnEyeColor As Global.System.Data.DataColumn
+        Private columnFirstName As Global.System.Data.DataColumn
+        Private columnGender As Global.System.Data.DataColumn
+        Private columnHeight As Global.System.Data.DataColumn
+        Private columnLastName As Global.System.Data.DataColumn
+        Private columnLicenseNumber As Global.System.Data.DataColumn
+        Private columnLicenseState As Global.System.Data.DataColumn
+        Private columnMiddleName As Global.System.Data.DataColumn
+        Private columnNeedsBilled As Global.System.Data.DataColumn
+        Private columnNeedsDriverDoc As Global.System.Data.DataColumn
+        Private columnNeedsNotificationEmail As Global.System.Data.DataColumn
+        Private columnNeedsReportEmail As Global.System.Data.DataColumn
+        Private columnPostalCode As Global.System.Data.DataColumn
+        Private columnpreEmpID As Global.System.Data.DataColumn
+        Private columnreceivedDate As Global.System.Data.DataColumn
+        Private columnreportId As Global.System.Data.DataColumn
+        Private columnReportSource As Global.System.Data.DataColumn
+        Private columnRequestedBy As Global.System.Data.DataColumn
+        Private columnState As Global.System.Data.DataColumn
+        Private columnStreetAddress As Global.System.Data.DataColumn
+        Private columnWeight As Global.System.Data.DataColumn
+        Private columnCustomerName As Global.System.Data.DataColumn
         Public Sub New()
             Me.TableName = "MvrReport"
             Me.BeginInit()
@@ -116,6 +223,196 @@ Partial Public Class dsMvrReport
         Public ReadOnly Property idColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnid
+            End Get
+        End Property
+        Public ReadOnly Property AbstractDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAbstractDate
+            End Get
+        End Property
+        Public ReadOnly Property BirthDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnBirthDate
+            End Get
+        End Property
+        Public ReadOnly Property CityColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCity
+            End Get
+        End Property
+        Public ReadOnly Property ClientIdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnClientId
+            End Get
+        End Property
+        Public ReadOnly Property ClientNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnClientName
+            End Get
+        End Property
+        Public ReadOnly Property ClientRiskCategoryColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnClientRiskCategory
+            End Get
+        End Property
+        Public ReadOnly Property ClientRiskPointsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnClientRiskPoints
+            End Get
+        End Property
+        Public ReadOnly Property contractIdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columncontractId
+            End Get
+        End Property
+        Public ReadOnly Property DivisionNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDivisionName
+            End Get
+        End Property
+        Public ReadOnly Property DoNotBillColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDoNotBill
+            End Get
+        End Property
+        Public ReadOnly Property driverIdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columndriverId
+            End Get
+        End Property
+        Public ReadOnly Property DriverReferenceNumberColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDriverReferenceNumber
+            End Get
+        End Property
+        Public ReadOnly Property EnvocUnparseOrderDataColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEnvocUnparseOrderData
+            End Get
+        End Property
+        Public ReadOnly Property ErrorCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnErrorCode
+            End Get
+        End Property
+        Public ReadOnly Property ErrorDescriptionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnErrorDescription
+            End Get
+        End Property
+        Public ReadOnly Property ExternalReferenceColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnExternalReference
+            End Get
+        End Property
+        Public ReadOnly Property EyeColorColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnEyeColor
+            End Get
+        End Property
+        Public ReadOnly Property FirstNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnFirstName
+            End Get
+        End Property
+        Public ReadOnly Property GenderColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnGender
+            End Get
+        End Property
+        Public ReadOnly Property HeightColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnHeight
+            End Get
+        End Property
+        Public ReadOnly Property LastNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLastName
+            End Get
+        End Property
+        Public ReadOnly Property LicenseNumberColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLicenseNumber
+            End Get
+        End Property
+        Public ReadOnly Property LicenseStateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnLicenseState
+            End Get
+        End Property
+        Public ReadOnly Property MiddleNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnMiddleName
+            End Get
+        End Property
+        Public ReadOnly Property NeedsBilledColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNeedsBilled
+            End Get
+        End Property
+        Public ReadOnly Property NeedsDriverDocColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNeedsDriverDoc
+            End Get
+        End Property
+        Public ReadOnly Property NeedsNotificationEmailColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNeedsNotificationEmail
+            End Get
+        End Property
+        Public ReadOnly Property NeedsReportEmailColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnNeedsReportEmail
+            End Get
+        End Property
+        Public ReadOnly Property PostalCodeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnPostalCode
+            End Get
+        End Property
+        Public ReadOnly Property preEmpIDColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnpreEmpID
+            End Get
+        End Property
+        Public ReadOnly Property receivedDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnreceivedDate
+            End Get
+        End Property
+        Public ReadOnly Property reportIdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnreportId
+            End Get
+        End Property
+        Public ReadOnly Property ReportSourceColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnReportSource
+            End Get
+        End Property
+        Public ReadOnly Property RequestedByColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRequestedBy
+            End Get
+        End Property
+        Public ReadOnly Property StateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnState
+            End Get
+        End Property
+        Public ReadOnly Property StreetAddressColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnStreetAddress
+            End Get
+        End Property
+        Public ReadOnly Property WeightColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnWeight
+            End Get
+        End Property
+        Public ReadOnly Property CustomerNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnCustomerName
             End Get
         End Property
         Public ReadOnly Property Count() As Integer
@@ -145,10 +442,124 @@ Partial Public Class dsMvrReport
         End Function
         Friend Sub InitVars()
             Me.columnid = MyBase.Columns("id")
+            Me.columnAbstractDate = MyBase.Columns("AbstractDate")
+            Me.columnBirthDate = MyBase.Columns("BirthDate")
+            Me.columnCity = MyBase.Columns("City")
+            Me.columnClientId = MyBase.Columns("ClientId")
+            Me.columnClientName = MyBase.Columns("ClientName")
+            Me.columnClientRiskCategory = MyBase.Columns("ClientRiskCategory")
+            Me.columnClientRiskPoints = MyBase.Columns("ClientRiskPoints")
+            Me.columncontractId = MyBase.Columns("contractId")
+            Me.columnDivisionName = MyBase.Columns("DivisionName")
+            Me.columnDoNotBill = MyBase.Columns("DoNotBill")
+            Me.columndriverId = MyBase.Columns("driverId")
+            Me.columnDriverReferenceNumber = MyBase.Columns("DriverReferenceNumber")
+            Me.columnEnvocUnparseOrderData = MyBase.Columns("EnvocUnparseOrderData")
+            Me.columnErrorCode = MyBase.Columns("ErrorCode")
+            Me.columnErrorDescription = MyBase.Columns("ErrorDescription")
+            Me.columnExternalReference = MyBase.Columns("ExternalReference")
+            Me.columnEyeColor = MyBase.Columns("EyeColor")
+            Me.columnFirstName = MyBase.Columns("FirstName")
+            Me.columnGender = MyBase.Columns("Gender")
+            Me.columnHeight = MyBase.Columns("Height")
+            Me.columnLastName = MyBase.Columns("LastName")
+            Me.columnLicenseNumber = MyBase.Columns("LicenseNumber")
+            Me.columnLicenseState = MyBase.Columns("LicenseState")
+            Me.columnMiddleName = MyBase.Columns("MiddleName")
+            Me.columnNeedsBilled = MyBase.Columns("NeedsBilled")
+            Me.columnNeedsDriverDoc = MyBase.Columns("NeedsDriverDoc")
+            Me.columnNeedsNotificationEmail = MyBase.Columns("NeedsNotificationEmail")
+            Me.columnNeedsReportEmail = MyBase.Columns("NeedsReportEmail")
+            Me.columnPostalCode = MyBase.Columns("PostalCode")
+            Me.columnpreEmpID = MyBase.Columns("preEmpID")
+            Me.columnreceivedDate = MyBase.Columns("receivedDate")
+            Me.columnreportId = MyBase.Columns("reportId")
+            Me.columnReportSource = MyBase.Columns("ReportSource")
+            Me.columnRequestedBy = MyBase.Columns("RequestedBy")
+            Me.columnState = MyBase.Columns("State")
+            Me.columnStreetAddress = MyBase.Columns("StreetAddress")
+            Me.columnWeight = MyBase.Columns("Weight")
+            Me.columnCustomerName = MyBase.Columns("CustomerName")
         End Sub
         Private Sub InitClass()
-            Me.columnid = New Global.System.Data.DataColumn("id", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnid = New Global.System.Data.DataColumn("id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnid)
+            Me.columnAbstractDate = New Global.System.Data.DataColumn("AbstractDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAbstractDate)
+            Me.columnBirthDate = New Global.System.Data.DataColumn("BirthDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnBirthDate)
+            Me.columnCity = New Global.System.Data.DataColumn("City", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCity)
+            Me.columnClientId = New Global.System.Data.DataColumn("ClientId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnClientId)
+            Me.columnClientName = New Global.System.Data.DataColumn("ClientName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnClientName)
+            Me.columnClientRiskCategory = New Global.System.Data.DataColumn("ClientRiskCategory", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnClientRiskCategory)
+            Me.columnClientRiskPoints = New Global.System.Data.DataColumn("ClientRiskPoints", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnClientRiskPoints)
+            Me.columncontractId = New Global.System.Data.DataColumn("contractId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columncontractId)
+            Me.columnDivisionName = New Global.System.Data.DataColumn("DivisionName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDivisionName)
+            Me.columnDoNotBill = New Global.System.Data.DataColumn("DoNotBill", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDoNotBill)
+            Me.columndriverId = New Global.System.Data.DataColumn("driverId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columndriverId)
+            Me.columnDriverReferenceNumber = New Global.System.Data.DataColumn("DriverReferenceNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDriverReferenceNumber)
+            Me.columnEnvocUnparseOrderData = New Global.System.Data.DataColumn("EnvocUnparseOrderData", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEnvocUnparseOrderData)
+            Me.columnErrorCode = New Global.System.Data.DataColumn("ErrorCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnErrorCode)
+            Me.columnErrorDescription = New Global.System.Data.DataColumn("ErrorDescription", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnErrorDescription)
+            Me.columnExternalReference = New Global.System.Data.DataColumn("ExternalReference", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnExternalReference)
+            Me.columnEyeColor = New Global.System.Data.DataColumn("EyeColor", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnEyeColor)
+            Me.columnFirstName = New Global.System.Data.DataColumn("FirstName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnFirstName)
+            Me.columnGender = New Global.System.Data.DataColumn("Gender", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnGender)
+            Me.columnHeight = New Global.System.Data.DataColumn("Height", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnHeight)
+            Me.columnLastName = New Global.System.Data.DataColumn("LastName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLastName)
+            Me.columnLicenseNumber = New Global.System.Data.DataColumn("LicenseNumber", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLicenseNumber)
+            Me.columnLicenseState = New Global.System.Data.DataColumn("LicenseState", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnLicenseState)
+            Me.columnMiddleName = New Global.System.Data.DataColumn("MiddleName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnMiddleName)
+            Me.columnNeedsBilled = New Global.System.Data.DataColumn("NeedsBilled", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNeedsBilled)
+            Me.columnNeedsDriverDoc = New Global.System.Data.DataColumn("NeedsDriverDoc", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNeedsDriverDoc)
+            Me.columnNeedsNotificationEmail = New Global.System.Data.DataColumn("NeedsNotificationEmail", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNeedsNotificationEmail)
+            Me.columnNeedsReportEmail = New Global.System.Data.DataColumn("NeedsReportEmail", GetType(Boolean), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnNeedsReportEmail)
+            Me.columnPostalCode = New Global.System.Data.DataColumn("PostalCode", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPostalCode)
+            Me.columnpreEmpID = New Global.System.Data.DataColumn("preEmpID", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnpreEmpID)
+            Me.columnreceivedDate = New Global.System.Data.DataColumn("receivedDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnreceivedDate)
+            Me.columnreportId = New Global.System.Data.DataColumn("reportId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnreportId)
+            Me.columnReportSource = New Global.System.Data.DataColumn("ReportSource", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnReportSource)
+            Me.columnRequestedBy = New Global.System.Data.DataColumn("RequestedBy", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRequestedBy)
+            Me.columnState = New Global.System.Data.DataColumn("State", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnState)
+            Me.columnStreetAddress = New Global.System.Data.DataColumn("StreetAddress", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnStreetAddress)
+            Me.columnWeight = New Global.System.Data.DataColumn("Weight", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnWeight)
+            Me.columnCustomerName = New Global.System.Data.DataColumn("CustomerName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnCustomerName)
         End Sub
         Public Function NewMvrReportRow() As MvrReportRow
             Return CType(Me.NewRow,MvrReportRow)
@@ -183,11 +594,11 @@ Partial Public Class dsMvrReport
             MyBase.New(rb)
             Me.tableMvrReport = CType(Me.Table,MvrReportDataTable)
         End Sub
-        Public Property id() As Object
+        Public Property id() As Long
             Get
-                Return CType(Me(Me.tableMvrReport.idColumn),Object)
+                Return CType(Me(Me.tableMvrReport.idColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableMvrReport.idColumn) = value
             End Set
         End Property
@@ -196,6 +607,538 @@ Partial Public Class dsMvrReport
         End Function
         Public Sub SetidNull()
             Me(Me.tableMvrReport.idColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property AbstractDate() As Date
+            Get
+                Return CType(Me(Me.tableMvrReport.AbstractDateColumn),Date)
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableMvrReport.AbstractDateColumn) = value
+            End Set
+        End Property
+        Public Function IsAbstractDateNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.AbstractDateColumn)
+        End Function
+        Public Sub SetAbstractDateNull()
+            Me(Me.tableMvrReport.AbstractDateColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property BirthDate() As Date
+            Get
+                Return CType(Me(Me.tableMvrReport.BirthDateColumn),Date)
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableMvrReport.BirthDateColumn) = value
+            End Set
+        End Property
+        Public Function IsBirthDateNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.BirthDateColumn)
+        End Function
+        Public Sub SetBirthDateNull()
+            Me(Me.tableMvrReport.BirthDateColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property City() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.CityColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.CityColumn) = value
+            End Set
+        End Property
+        Public Function IsCityNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.CityColumn)
+        End Function
+        Public Sub SetCityNull()
+            Me(Me.tableMvrReport.CityColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property ClientId() As Long
+            Get
+                Return CType(Me(Me.tableMvrReport.ClientIdColumn),Long)
+            End Get
+            Set(ByVal value As Long)
+                Me(Me.tableMvrReport.ClientIdColumn) = value
+            End Set
+        End Property
+        Public Function IsClientIdNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.ClientIdColumn)
+        End Function
+        Public Sub SetClientIdNull()
+            Me(Me.tableMvrReport.ClientIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property ClientName() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.ClientNameColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.ClientNameColumn) = value
+            End Set
+        End Property
+        Public Function IsClientNameNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.ClientNameColumn)
+        End Function
+        Public Sub SetClientNameNull()
+            Me(Me.tableMvrReport.ClientNameColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property ClientRiskCategory() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.ClientRiskCategoryColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.ClientRiskCategoryColumn) = value
+            End Set
+        End Property
+        Public Function IsClientRiskCategoryNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.ClientRiskCategoryColumn)
+        End Function
+        Public Sub SetClientRiskCategoryNull()
+            Me(Me.tableMvrReport.ClientRiskCategoryColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property ClientRiskPoints() As Double
+            Get
+                Return CType(Me(Me.tableMvrReport.ClientRiskPointsColumn),Double)
+            End Get
+            Set(ByVal value As Double)
+                Me(Me.tableMvrReport.ClientRiskPointsColumn) = value
+            End Set
+        End Property
+        Public Function IsClientRiskPointsNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.ClientRiskPointsColumn)
+        End Function
+        Public Sub SetClientRiskPointsNull()
+            Me(Me.tableMvrReport.ClientRiskPointsColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property contractId() As Long
+            Get
+                Return CType(Me(Me.tableMvrReport.contractIdColumn),Long)
+            End Get
+            Set(ByVal value As Long)
+                Me(Me.tableMvrReport.contractIdColumn) = value
+            End Set
+        End Property
+        Public Function IscontractIdNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.contractIdColumn)
+        End Function
+        Public Sub SetcontractIdNull()
+            Me(Me.tableMvrReport.contractIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property DivisionName() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.DivisionNameColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.DivisionNameColumn) = value
+            End Set
+        End Property
+        Public Function IsDivisionNameNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.DivisionNameColumn)
+        End Function
+        Public Sub SetDivisionNameNull()
+            Me(Me.tableMvrReport.DivisionNameColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property DoNotBill() As Boolean
+            Get
+                Return CType(Me(Me.tableMvrReport.DoNotBillColumn),Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableMvrReport.DoNotBillColumn) = value
+            End Set
+        End Property
+        Public Function IsDoNotBillNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.DoNotBillColumn)
+        End Function
+        Public Sub SetDoNotBillNull()
+            Me(Me.tableMvrReport.DoNotBillColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property driverId() As Long
+            Get
+                Return CType(Me(Me.tableMvrReport.driverIdColumn),Long)
+            End Get
+            Set(ByVal value As Long)
+                Me(Me.tableMvrReport.driverIdColumn) = value
+            End Set
+        End Property
+        Public Function IsdriverIdNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.driverIdColumn)
+        End Function
+        Public Sub SetdriverIdNull()
+            Me(Me.tableMvrReport.driverIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property DriverReferenceNumber() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.DriverReferenceNumberColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.DriverReferenceNumberColumn) = value
+            End Set
+        End Property
+        Public Function IsDriverReferenceNumberNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.DriverReferenceNumberColumn)
+        End Function
+        Public Sub SetDriverReferenceNumberNull()
+            Me(Me.tableMvrReport.DriverReferenceNumberColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property EnvocUnparseOrderData() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.EnvocUnparseOrderDataColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.EnvocUnparseOrderDataColumn) = value
+            End Set
+        End Property
+        Public Function IsEnvocUnparseOrderDataNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.EnvocUnparseOrderDataColumn)
+        End Function
+        Public Sub SetEnvocUnparseOrderDataNull()
+            Me(Me.tableMvrReport.EnvocUnparseOrderDataColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property ErrorCode() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.ErrorCodeColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.ErrorCodeColumn) = value
+            End Set
+        End Property
+        Public Function IsErrorCodeNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.ErrorCodeColumn)
+        End Function
+        Public Sub SetErrorCodeNull()
+            Me(Me.tableMvrReport.ErrorCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property ErrorDescription() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.ErrorDescriptionColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.ErrorDescriptionColumn) = value
+            End Set
+        End Property
+        Public Function IsErrorDescriptionNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.ErrorDescriptionColumn)
+        End Function
+        Public Sub SetErrorDescriptionNull()
+            Me(Me.tableMvrReport.ErrorDescriptionColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property ExternalReference() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.ExternalReferenceColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.ExternalReferenceColumn) = value
+            End Set
+        End Property
+        Public Function IsExternalReferenceNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.ExternalReferenceColumn)
+        End Function
+        Public Sub SetExternalReferenceNull()
+            Me(Me.tableMvrReport.ExternalReferenceColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property EyeColor() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.EyeColorColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.EyeColorColumn) = value
+            End Set
+        End Property
+        Public Function IsEyeColorNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.EyeColorColumn)
+        End Function
+        Public Sub SetEyeColorNull()
+            Me(Me.tableMvrReport.EyeColorColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property FirstName() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.FirstNameColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.FirstNameColumn) = value
+            End Set
+        End Property
+        Public Function IsFirstNameNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.FirstNameColumn)
+        End Function
+        Public Sub SetFirstNameNull()
+            Me(Me.tableMvrReport.FirstNameColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property Gender() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.GenderColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.GenderColumn) = value
+            End Set
+        End Property
+        Public Function IsGenderNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.GenderColumn)
+        End Function
+        Public Sub SetGenderNull()
+            Me(Me.tableMvrReport.GenderColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property Height() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.HeightColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.HeightColumn) = value
+            End Set
+        End Property
+        Public Function IsHeightNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.HeightColumn)
+        End Function
+        Public Sub SetHeightNull()
+            Me(Me.tableMvrReport.HeightColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property LastName() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.LastNameColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.LastNameColumn) = value
+            End Set
+        End Property
+        Public Function IsLastNameNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.LastNameColumn)
+        End Function
+        Public Sub SetLastNameNull()
+            Me(Me.tableMvrReport.LastNameColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property LicenseNumber() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.LicenseNumberColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.LicenseNumberColumn) = value
+            End Set
+        End Property
+        Public Function IsLicenseNumberNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.LicenseNumberColumn)
+        End Function
+        Public Sub SetLicenseNumberNull()
+            Me(Me.tableMvrReport.LicenseNumberColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property LicenseState() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.LicenseStateColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.LicenseStateColumn) = value
+            End Set
+        End Property
+        Public Function IsLicenseStateNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.LicenseStateColumn)
+        End Function
+        Public Sub SetLicenseStateNull()
+            Me(Me.tableMvrReport.LicenseStateColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property MiddleName() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.MiddleNameColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.MiddleNameColumn) = value
+            End Set
+        End Property
+        Public Function IsMiddleNameNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.MiddleNameColumn)
+        End Function
+        Public Sub SetMiddleNameNull()
+            Me(Me.tableMvrReport.MiddleNameColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property NeedsBilled() As Boolean
+            Get
+                Return CType(Me(Me.tableMvrReport.NeedsBilledColumn),Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableMvrReport.NeedsBilledColumn) = value
+            End Set
+        End Property
+        Public Function IsNeedsBilledNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.NeedsBilledColumn)
+        End Function
+        Public Sub SetNeedsBilledNull()
+            Me(Me.tableMvrReport.NeedsBilledColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property NeedsDriverDoc() As Boolean
+            Get
+                Return CType(Me(Me.tableMvrReport.NeedsDriverDocColumn),Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableMvrReport.NeedsDriverDocColumn) = value
+            End Set
+        End Property
+        Public Function IsNeedsDriverDocNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.NeedsDriverDocColumn)
+        End Function
+        Public Sub SetNeedsDriverDocNull()
+            Me(Me.tableMvrReport.NeedsDriverDocColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property NeedsNotificationEmail() As Boolean
+            Get
+                Return CType(Me(Me.tableMvrReport.NeedsNotificationEmailColumn),Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableMvrReport.NeedsNotificationEmailColumn) = value
+            End Set
+        End Property
+        Public Function IsNeedsNotificationEmailNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.NeedsNotificationEmailColumn)
+        End Function
+        Public Sub SetNeedsNotificationEmailNull()
+            Me(Me.tableMvrReport.NeedsNotificationEmailColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property NeedsReportEmail() As Boolean
+            Get
+                Return CType(Me(Me.tableMvrReport.NeedsReportEmailColumn),Boolean)
+            End Get
+            Set(ByVal value As Boolean)
+                Me(Me.tableMvrReport.NeedsReportEmailColumn) = value
+            End Set
+        End Property
+        Public Function IsNeedsReportEmailNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.NeedsReportEmailColumn)
+        End Function
+        Public Sub SetNeedsReportEmailNull()
+            Me(Me.tableMvrReport.NeedsReportEmailColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property PostalCode() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.PostalCodeColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.PostalCodeColumn) = value
+            End Set
+        End Property
+        Public Function IsPostalCodeNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.PostalCodeColumn)
+        End Function
+        Public Sub SetPostalCodeNull()
+            Me(Me.tableMvrReport.PostalCodeColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property preEmpID() As Long
+            Get
+                Return CType(Me(Me.tableMvrReport.preEmpIDColumn),Long)
+            End Get
+            Set(ByVal value As Long)
+                Me(Me.tableMvrReport.preEmpIDColumn) = value
+            End Set
+        End Property
+        Public Function IspreEmpIDNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.preEmpIDColumn)
+        End Function
+        Public Sub SetpreEmpIDNull()
+            Me(Me.tableMvrReport.preEmpIDColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property receivedDate() As Date
+            Get
+                Return CType(Me(Me.tableMvrReport.receivedDateColumn),Date)
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableMvrReport.receivedDateColumn) = value
+            End Set
+        End Property
+        Public Function IsreceivedDateNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.receivedDateColumn)
+        End Function
+        Public Sub SetreceivedDateNull()
+            Me(Me.tableMvrReport.receivedDateColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property reportId() As Long
+            Get
+                Return CType(Me(Me.tableMvrReport.reportIdColumn),Long)
+            End Get
+            Set(ByVal value As Long)
+                Me(Me.tableMvrReport.reportIdColumn) = value
+            End Set
+        End Property
+        Public Function IsreportIdNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.reportIdColumn)
+        End Function
+        Public Sub SetreportIdNull()
+            Me(Me.tableMvrReport.reportIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property ReportSource() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.ReportSourceColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.ReportSourceColumn) = value
+            End Set
+        End Property
+        Public Function IsReportSourceNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.ReportSourceColumn)
+        End Function
+        Public Sub SetReportSourceNull()
+            Me(Me.tableMvrReport.ReportSourceColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property RequestedBy() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.RequestedByColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.RequestedByColumn) = value
+            End Set
+        End Property
+        Public Function IsRequestedByNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.RequestedByColumn)
+        End Function
+        Public Sub SetRequestedByNull()
+            Me(Me.tableMvrReport.RequestedByColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property State() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.StateColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.StateColumn) = value
+            End Set
+        End Property
+        Public Function IsStateNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.StateColumn)
+        End Function
+        Public Sub SetStateNull()
+            Me(Me.tableMvrReport.StateColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property StreetAddress() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.StreetAddressColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.StreetAddressColumn) = value
+            End Set
+        End Property
+        Public Function IsStreetAddressNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.StreetAddressColumn)
+        End Function
+        Public Sub SetStreetAddressNull()
+            Me(Me.tableMvrReport.StreetAddressColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property Weight() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.WeightColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.WeightColumn) = value
+            End Set
+        End Property
+        Public Function IsWeightNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.WeightColumn)
+        End Function
+        Public Sub SetWeightNull()
+            Me(Me.tableMvrReport.WeightColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property CustomerName() As String
+            Get
+                Return CType(Me(Me.tableMvrReport.CustomerNameColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableMvrReport.CustomerNameColumn) = value
+            End Set
+        End Property
+        Public Function IsCustomerNameNull() As Boolean
+            Return Me.IsNull(Me.tableMvrReport.CustomerNameColumn)
+        End Function
+        Public Sub SetCustomerNameNull()
+            Me(Me.tableMvrReport.CustomerNameColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     Partial Public Class MvrReportRowChangeEvent
@@ -222,6 +1165,8 @@ Partial Public Class dsMvrReport
     Partial Public Class SuperVision_AdditionalAlertAttributeDataTable
         Inherits Global.System.Data.TypedTableBase(Of SuperVision_AdditionalAlertAttributeRow)
         Private columnalertId As Global.System.Data.DataColumn
+        Private columnText As Global.System.Data.DataColumn
+        Private columnType As Global.System.Data.DataColumn
         Public Sub New()
             Me.TableName = "SuperVision_AdditionalAlertAttribute"
             Me.BeginInit()
@@ -235,6 +1180,16 @@ Partial Public Class dsMvrReport
         Public ReadOnly Property alertIdColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnalertId
+            End Get
+        End Property
+        Public ReadOnly Property TextColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnText
+            End Get
+        End Property
+        Public ReadOnly Property TypeColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnType
             End Get
         End Property
         Public ReadOnly Property Count() As Integer
@@ -264,10 +1219,16 @@ Partial Public Class dsMvrReport
         End Function
         Friend Sub InitVars()
             Me.columnalertId = MyBase.Columns("alertId")
+            Me.columnText = MyBase.Columns("Text")
+            Me.columnType = MyBase.Columns("Type")
         End Sub
         Private Sub InitClass()
-            Me.columnalertId = New Global.System.Data.DataColumn("alertId", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnalertId = New Global.System.Data.DataColumn("alertId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnalertId)
+            Me.columnText = New Global.System.Data.DataColumn("Text", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnText)
+            Me.columnType = New Global.System.Data.DataColumn("Type", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnType)
         End Sub
         Public Function NewSuperVision_AdditionalAlertAttributeRow() As SuperVision_AdditionalAlertAttributeRow
             Return CType(Me.NewRow,SuperVision_AdditionalAlertAttributeRow)
@@ -302,11 +1263,11 @@ Partial Public Class dsMvrReport
             MyBase.New(rb)
             Me.tableSuperVision_AdditionalAlertAttribute = CType(Me.Table,SuperVision_AdditionalAlertAttributeDataTable)
         End Sub
-        Public Property alertId() As Object
+        Public Property alertId() As Long
             Get
-                Return CType(Me(Me.tableSuperVision_AdditionalAlertAttribute.alertIdColumn),Object)
+                Return CType(Me(Me.tableSuperVision_AdditionalAlertAttribute.alertIdColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableSuperVision_AdditionalAlertAttribute.alertIdColumn) = value
             End Set
         End Property
@@ -315,6 +1276,34 @@ Partial Public Class dsMvrReport
         End Function
         Public Sub SetalertIdNull()
             Me(Me.tableSuperVision_AdditionalAlertAttribute.alertIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property Text() As String
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlertAttribute.TextColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableSuperVision_AdditionalAlertAttribute.TextColumn) = value
+            End Set
+        End Property
+        Public Function IsTextNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlertAttribute.TextColumn)
+        End Function
+        Public Sub SetTextNull()
+            Me(Me.tableSuperVision_AdditionalAlertAttribute.TextColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property [Type]() As String
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlertAttribute.TypeColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableSuperVision_AdditionalAlertAttribute.TypeColumn) = value
+            End Set
+        End Property
+        Public Function IsTypeNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlertAttribute.TypeColumn)
+        End Function
+        Public Sub SetTypeNull()
+            Me(Me.tableSuperVision_AdditionalAlertAttribute.TypeColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     Partial Public Class SuperVision_AdditionalAlertAttributeRowChangeEvent
@@ -342,6 +1331,14 @@ Partial Public Class dsMvrReport
         Inherits Global.System.Data.TypedTableBase(Of SuperVision_AdditionalAlertRow)
         Private columnreportId As Global.System.Data.DataColumn
         Private columnid As Global.System.Data.DataColumn
+        Private columnAcknowledgedByFirstName As Global.System.Data.DataColumn
+        Private columnAcknowledgedByLastName As Global.System.Data.DataColumn
+        Private columnAcknowledgementDate As Global.System.Data.DataColumn
+        Private columnAcknowledgementStatus As Global.System.Data.DataColumn
+        Private columnAlertId As Global.System.Data.DataColumn
+        Private columnDate As Global.System.Data.DataColumn
+        Private columnDescription As Global.System.Data.DataColumn
+        Private columnRiskPoints As Global.System.Data.DataColumn
         Public Sub New()
             Me.TableName = "SuperVision_AdditionalAlert"
             Me.BeginInit()
@@ -360,6 +1357,46 @@ Partial Public Class dsMvrReport
         Public ReadOnly Property idColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnid
+            End Get
+        End Property
+        Public ReadOnly Property AcknowledgedByFirstNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAcknowledgedByFirstName
+            End Get
+        End Property
+        Public ReadOnly Property AcknowledgedByLastNameColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAcknowledgedByLastName
+            End Get
+        End Property
+        Public ReadOnly Property AcknowledgementDateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAcknowledgementDate
+            End Get
+        End Property
+        Public ReadOnly Property AcknowledgementStatusColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAcknowledgementStatus
+            End Get
+        End Property
+        Public ReadOnly Property AlertIdColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnAlertId
+            End Get
+        End Property
+        Public ReadOnly Property DateColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDate
+            End Get
+        End Property
+        Public ReadOnly Property DescriptionColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnDescription
+            End Get
+        End Property
+        Public ReadOnly Property RiskPointsColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnRiskPoints
             End Get
         End Property
         Public ReadOnly Property Count() As Integer
@@ -390,12 +1427,36 @@ Partial Public Class dsMvrReport
         Friend Sub InitVars()
             Me.columnreportId = MyBase.Columns("reportId")
             Me.columnid = MyBase.Columns("id")
+            Me.columnAcknowledgedByFirstName = MyBase.Columns("AcknowledgedByFirstName")
+            Me.columnAcknowledgedByLastName = MyBase.Columns("AcknowledgedByLastName")
+            Me.columnAcknowledgementDate = MyBase.Columns("AcknowledgementDate")
+            Me.columnAcknowledgementStatus = MyBase.Columns("AcknowledgementStatus")
+            Me.columnAlertId = MyBase.Columns("AlertId")
+            Me.columnDate = MyBase.Columns("Date")
+            Me.columnDescription = MyBase.Columns("Description")
+            Me.columnRiskPoints = MyBase.Columns("RiskPoints")
         End Sub
         Private Sub InitClass()
-            Me.columnreportId = New Global.System.Data.DataColumn("reportId", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnreportId = New Global.System.Data.DataColumn("reportId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnreportId)
-            Me.columnid = New Global.System.Data.DataColumn("id", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnid = New Global.System.Data.DataColumn("id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnid)
+            Me.columnAcknowledgedByFirstName = New Global.System.Data.DataColumn("AcknowledgedByFirstName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAcknowledgedByFirstName)
+            Me.columnAcknowledgedByLastName = New Global.System.Data.DataColumn("AcknowledgedByLastName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAcknowledgedByLastName)
+            Me.columnAcknowledgementDate = New Global.System.Data.DataColumn("AcknowledgementDate", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAcknowledgementDate)
+            Me.columnAcknowledgementStatus = New Global.System.Data.DataColumn("AcknowledgementStatus", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAcknowledgementStatus)
+            Me.columnAlertId = New Global.System.Data.DataColumn("AlertId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnAlertId)
+            Me.columnDate = New Global.System.Data.DataColumn("Date", GetType(Date), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDate)
+            Me.columnDescription = New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDescription)
+            Me.columnRiskPoints = New Global.System.Data.DataColumn("RiskPoints", GetType(Integer), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnRiskPoints)
         End Sub
         Public Function NewSuperVision_AdditionalAlertRow() As SuperVision_AdditionalAlertRow
             Return CType(Me.NewRow,SuperVision_AdditionalAlertRow)
@@ -430,11 +1491,11 @@ Partial Public Class dsMvrReport
             MyBase.New(rb)
             Me.tableSuperVision_AdditionalAlert = CType(Me.Table,SuperVision_AdditionalAlertDataTable)
         End Sub
-        Public Property reportId() As Object
+        Public Property reportId() As Long
             Get
-                Return CType(Me(Me.tableSuperVision_AdditionalAlert.reportIdColumn),Object)
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.reportIdColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableSuperVision_AdditionalAlert.reportIdColumn) = value
             End Set
         End Property
@@ -444,11 +1505,11 @@ Partial Public Class dsMvrReport
         Public Sub SetreportIdNull()
             Me(Me.tableSuperVision_AdditionalAlert.reportIdColumn) = Global.System.Convert.DBNull
         End Sub
-        Public Property id() As Object
+        Public Property id() As Long
             Get
-                Return CType(Me(Me.tableSuperVision_AdditionalAlert.idColumn),Object)
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.idColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableSuperVision_AdditionalAlert.idColumn) = value
             End Set
         End Property
@@ -457,6 +1518,118 @@ Partial Public Class dsMvrReport
         End Function
         Public Sub SetidNull()
             Me(Me.tableSuperVision_AdditionalAlert.idColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property AcknowledgedByFirstName() As String
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.AcknowledgedByFirstNameColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableSuperVision_AdditionalAlert.AcknowledgedByFirstNameColumn) = value
+            End Set
+        End Property
+        Public Function IsAcknowledgedByFirstNameNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlert.AcknowledgedByFirstNameColumn)
+        End Function
+        Public Sub SetAcknowledgedByFirstNameNull()
+            Me(Me.tableSuperVision_AdditionalAlert.AcknowledgedByFirstNameColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property AcknowledgedByLastName() As String
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.AcknowledgedByLastNameColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableSuperVision_AdditionalAlert.AcknowledgedByLastNameColumn) = value
+            End Set
+        End Property
+        Public Function IsAcknowledgedByLastNameNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlert.AcknowledgedByLastNameColumn)
+        End Function
+        Public Sub SetAcknowledgedByLastNameNull()
+            Me(Me.tableSuperVision_AdditionalAlert.AcknowledgedByLastNameColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property AcknowledgementDate() As Date
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.AcknowledgementDateColumn),Date)
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableSuperVision_AdditionalAlert.AcknowledgementDateColumn) = value
+            End Set
+        End Property
+        Public Function IsAcknowledgementDateNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlert.AcknowledgementDateColumn)
+        End Function
+        Public Sub SetAcknowledgementDateNull()
+            Me(Me.tableSuperVision_AdditionalAlert.AcknowledgementDateColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property AcknowledgementStatus() As String
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.AcknowledgementStatusColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableSuperVision_AdditionalAlert.AcknowledgementStatusColumn) = value
+            End Set
+        End Property
+        Public Function IsAcknowledgementStatusNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlert.AcknowledgementStatusColumn)
+        End Function
+        Public Sub SetAcknowledgementStatusNull()
+            Me(Me.tableSuperVision_AdditionalAlert.AcknowledgementStatusColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property AlertId() As Long
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.AlertIdColumn),Long)
+            End Get
+            Set(ByVal value As Long)
+                Me(Me.tableSuperVision_AdditionalAlert.AlertIdColumn) = value
+            End Set
+        End Property
+        Public Function IsAlertIdNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlert.AlertIdColumn)
+        End Function
+        Public Sub SetAlertIdNull()
+            Me(Me.tableSuperVision_AdditionalAlert.AlertIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property [Date]() As Date
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.DateColumn),Date)
+            End Get
+            Set(ByVal value As Date)
+                Me(Me.tableSuperVision_AdditionalAlert.DateColumn) = value
+            End Set
+        End Property
+        Public Function IsDateNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlert.DateColumn)
+        End Function
+        Public Sub SetDateNull()
+            Me(Me.tableSuperVision_AdditionalAlert.DateColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property Description() As String
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.DescriptionColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableSuperVision_AdditionalAlert.DescriptionColumn) = value
+            End Set
+        End Property
+        Public Function IsDescriptionNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlert.DescriptionColumn)
+        End Function
+        Public Sub SetDescriptionNull()
+            Me(Me.tableSuperVision_AdditionalAlert.DescriptionColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property RiskPoints() As Integer
+            Get
+                Return CType(Me(Me.tableSuperVision_AdditionalAlert.RiskPointsColumn),Integer)
+            End Get
+            Set(ByVal value As Integer)
+                Me(Me.tableSuperVision_AdditionalAlert.RiskPointsColumn) = value
+            End Set
+        End Property
+        Public Function IsRiskPointsNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_AdditionalAlert.RiskPointsColumn)
+        End Function
+        Public Sub SetRiskPointsNull()
+            Me(Me.tableSuperVision_AdditionalAlert.RiskPointsColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     Partial Public Class SuperVision_AdditionalAlertRowChangeEvent
@@ -615,9 +1788,9 @@ Partial Public Class dsMvrReport
             MyBase.Columns.Add(Me.columnEndorsements)
             Me.columnRestrictions = New Global.System.Data.DataColumn("Restrictions", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnRestrictions)
-            Me.columnreportId = New Global.System.Data.DataColumn("reportId", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnreportId = New Global.System.Data.DataColumn("reportId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnreportId)
-            Me.columnid = New Global.System.Data.DataColumn("id", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnid = New Global.System.Data.DataColumn("id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnid)
         End Sub
         Public Function NewSuperVision_ClassRow() As SuperVision_ClassRow
@@ -651,19 +1824,19 @@ Partial Public Class dsMvrReport
             MyBase.New(rb)
             Me.tableSuperVision_Class = CType(Me.Table,SuperVision_ClassDataTable)
         End Sub
-        Public Property reportId() As Object
+        Public Property reportId() As Long
             Get
-                Return CType(Me(Me.tableSuperVision_Class.reportIdColumn),Object)
+                Return CType(Me(Me.tableSuperVision_Class.reportIdColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableSuperVision_Class.reportIdColumn) = value
             End Set
         End Property
-        Public Property id() As Object
+        Public Property id() As Long
             Get
-                Return CType(Me(Me.tableSuperVision_Class.idColumn),Object)
+                Return CType(Me(Me.tableSuperVision_Class.idColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableSuperVision_Class.idColumn) = value
             End Set
         End Property
@@ -883,7 +2056,7 @@ Partial Public Class dsMvrReport
             MyBase.Columns.Add(Me.columnType)
             Me.columnText = New Global.System.Data.DataColumn("Text", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnText)
-            Me.columnincidentId = New Global.System.Data.DataColumn("incidentId", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnincidentId = New Global.System.Data.DataColumn("incidentId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnincidentId)
         End Sub
         Public Function NewSuperVision_IncidentAttributeRow() As SuperVision_IncidentAttributeRow
@@ -917,11 +2090,11 @@ Partial Public Class dsMvrReport
             MyBase.New(rb)
             Me.tableSuperVision_IncidentAttribute = CType(Me.Table,SuperVision_IncidentAttributeDataTable)
         End Sub
-        Public Property incidentId() As Object
+        Public Property incidentId() As Long
             Get
-                Return CType(Me(Me.tableSuperVision_IncidentAttribute.incidentIdColumn),Object)
+                Return CType(Me(Me.tableSuperVision_IncidentAttribute.incidentIdColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableSuperVision_IncidentAttribute.incidentIdColumn) = value
             End Set
         End Property
@@ -1856,6 +3029,7 @@ Partial Public Class dsMvrReport
     Partial Public Class SuperVision_RestrictionDataTable
         Inherits Global.System.Data.TypedTableBase(Of SuperVision_RestrictionRow)
         Private columnclassId As Global.System.Data.DataColumn
+        Private columnText As Global.System.Data.DataColumn
         Public Sub New()
             Me.TableName = "SuperVision_Restriction"
             Me.BeginInit()
@@ -1869,6 +3043,11 @@ Partial Public Class dsMvrReport
         Public ReadOnly Property classIdColumn() As Global.System.Data.DataColumn
             Get
                 Return Me.columnclassId
+            End Get
+        End Property
+        Public ReadOnly Property TextColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnText
             End Get
         End Property
         Public ReadOnly Property Count() As Integer
@@ -1898,10 +3077,13 @@ Partial Public Class dsMvrReport
         End Function
         Friend Sub InitVars()
             Me.columnclassId = MyBase.Columns("classId")
+            Me.columnText = MyBase.Columns("Text")
         End Sub
         Private Sub InitClass()
-            Me.columnclassId = New Global.System.Data.DataColumn("classId", GetType(Object), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnclassId = New Global.System.Data.DataColumn("classId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnclassId)
+            Me.columnText = New Global.System.Data.DataColumn("Text", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnText)
         End Sub
         Public Function NewSuperVision_RestrictionRow() As SuperVision_RestrictionRow
             Return CType(Me.NewRow,SuperVision_RestrictionRow)
@@ -1936,11 +3118,11 @@ Partial Public Class dsMvrReport
             MyBase.New(rb)
             Me.tableSuperVision_Restriction = CType(Me.Table,SuperVision_RestrictionDataTable)
         End Sub
-        Public Property classId() As Object
+        Public Property classId() As Long
             Get
-                Return CType(Me(Me.tableSuperVision_Restriction.classIdColumn),Object)
+                Return CType(Me(Me.tableSuperVision_Restriction.classIdColumn),Long)
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Long)
                 Me(Me.tableSuperVision_Restriction.classIdColumn) = value
             End Set
         End Property
@@ -1949,6 +3131,20 @@ Partial Public Class dsMvrReport
         End Function
         Public Sub SetclassIdNull()
             Me(Me.tableSuperVision_Restriction.classIdColumn) = Global.System.Convert.DBNull
+        End Sub
+        Public Property Text() As String
+            Get
+                Return CType(Me(Me.tableSuperVision_Restriction.TextColumn),String)
+            End Get
+            Set(ByVal value As String)
+                Me(Me.tableSuperVision_Restriction.TextColumn) = value
+            End Set
+        End Property
+        Public Function IsTextNull() As Boolean
+            Return Me.IsNull(Me.tableSuperVision_Restriction.TextColumn)
+        End Function
+        Public Sub SetTextNull()
+            Me(Me.tableSuperVision_Restriction.TextColumn) = Global.System.Convert.DBNull
         End Sub
     End Class
     Partial Public Class SuperVision_RestrictionRowChangeEvent
