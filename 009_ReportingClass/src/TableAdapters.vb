@@ -476,7 +476,7 @@ Namespace dsLiveMVRListingTableAdapters
         Public Sub New()
             MyBase.New("SELECT sc.ID AS ContractID, c.Name, d.ID AS DriverID, d.DocName AS DriverName, d.DLNumber, d.DLState" & vbCrLf &
                 "FROM Driver d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
-                "WHERE sc.Status = 'Active' AND ISNULL(sc.ENLiveMVR, 0) = 1 AND ISNULL(d.Terminated, 0) = 0" & vbCrLf &
+                "WHERE sc.Status = 'Active' AND ISNULL(d.LiveMVR, 0) = 1 AND ISNULL(d.Terminated, 0) = 0" & vbCrLf &
                 "ORDER BY c.Name, d.DocName")
         End Sub
         Public Function Fill(dataTable As dsLiveMVRListing.LiveMVRDataTableDataTable) As Integer
