@@ -1,36 +1,47 @@
+Imports System.Data.SqlClient
 Imports ReportingClass
 Imports Xunit
 
 Public Class ReportTests
+    Private Const CS As String = "Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet"
 
     Private Shared Function PdfText(pdf As Byte()) As String
         Return System.Text.Encoding.GetEncoding(1252).GetString(pdf)
     End Function
 
-    <Fact>
-    Public Sub MvrReportRendersItsRowsToPdf()
-        Dim ds As New dsMvrReport
-        Dim report = ds.MvrReport.NewMvrReportRow()
-        report.id = 7
-        report.FirstName = "JANE"
-        report.LastName = "ROE"
-        report.LicenseNumber = "D1234567"
-        report.LicenseState = "LA"
-        ds.MvrReport.AddMvrReportRow(report)
-        Dim licenseClass = ds.SuperVision_Class.NewSuperVision_ClassRow()
-        licenseClass.id = 1
-        licenseClass.reportId = 7
-        licenseClass.Code = "A"
-        licenseClass.Status = "VALID"
-        ds.SuperVision_Class.AddSuperVision_ClassRow(licenseClass)
+    Private Shared Function Scalar(sql As String) As Object
+        Using cn As New SqlConnection(CS)
+            cn.Open()
+            Return New SqlCommand(sql, cn).ExecuteScalar()
+        End Using
+    End Function
 
-        Using rpt As New crptMvrReport
-            rpt.SetDataSource(ds)
+    <Fact>
+    Public Sub MvrReportPrintRendersTheReportRowsFromTheDatabase()
+        Dim id = CLng(Scalar("INSERT INTO SuperVision_MVRReport (contractId, FirstName, LastName, LicenseNumber, LicenseState) VALUES (1, 'JANE', 'ROE', 'MVRT4711', 'LA'); SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO SuperVision_Class (reportId, Code, Status) VALUES (" & id & ", 'A', 'VALIDCLASS')")
+        Try
+            Dim rpt = ReportingClass.Reporting.MvrReportPrint(New SetupClass(CS, "Co", "Addr", "City", ""), 2, CInt(id), True)
             Dim text = PdfText(ReportingClass.Reporting.StreamToByteArray(rpt))
             Assert.StartsWith("%PDF", text)
-            Assert.Contains("D1234567", text)
-            Assert.Contains("ROE", text)
-            Assert.Contains("VALID", text)
+            Assert.Contains("MVRT4711", text)
+            Assert.Contains("VALIDCLASS", text)
+        Finally
+            Scalar("DELETE FROM SuperVision_Class WHERE reportId = " & id & "; DELETE FROM SuperVision_MVRReport WHERE id = " & id)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub QueueRunsTheNamedReportIntoItsViewer()
+        Dim client = CStr(Scalar("SELECT TOP 1 c.Name FROM ServiceContract sc INNER JOIN Customer c ON c.ID = sc.CustomerID WHERE sc.Status = 'Active'"))
+        Using queue As New ReportProcessQueue
+            queue.SetReport_Name("Tier1CustomerReport")
+            queue.SetReport_Setup(New SetupClass(CS, "Co", "Addr", "City", ""))
+            queue.SetReport_Preview(True)
+            queue.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.Form)
+            queue.ProcessReport()
+            Assert.IsType(Of crptTier1CustomerReport)(queue.CrystalReportViewer1.ReportSource)
+            Assert.Contains(client, PdfText(ReportingClass.Reporting.StreamToByteArray(queue.ReportResult)))
         End Using
     End Sub
 
