@@ -74,6 +74,270 @@ Partial Public Class dsAnnualReview
     End Class
 End Class
 
+Partial Public Class dsAppApplicationCertification
+    Inherits DataSet
+    Public ReadOnly Property ApplicationCertification As ApplicationCertificationDataTable = AddTable(New ApplicationCertificationDataTable())
+    Public Sub New()
+        DataSetName = "dsAppApplicationCertification"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class ApplicationCertificationDataTable
+        Inherits ReportDataTable(Of ApplicationCertificationRow)
+        Public Sub New()
+            MyBase.New("ApplicationCertification")
+        End Sub
+    End Class
+    Public Class ApplicationCertificationRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppComplianceCertificate
+    Inherits DataSet
+    Public ReadOnly Property AppComplianceCertificateDataTable As AppComplianceCertificateDataTableDataTable = AddTable(New AppComplianceCertificateDataTableDataTable())
+    Public Sub New()
+        DataSetName = "dsAppComplianceCertificate"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class AppComplianceCertificateDataTableDataTable
+        Inherits ReportDataTable(Of AppComplianceCertificateDataTableRow)
+        Public Sub New()
+            MyBase.New("AppComplianceCertificateDataTable")
+        End Sub
+    End Class
+    Public Class AppComplianceCertificateDataTableRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppControlledSubstances
+    Inherits DataSet
+    Public ReadOnly Property ControlledSubstances As ControlledSubstancesDataTable = AddTable(New ControlledSubstancesDataTable())
+    Public Sub New()
+        DataSetName = "dsAppControlledSubstances"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class ControlledSubstancesDataTable
+        Inherits ReportDataTable(Of ControlledSubstancesRow)
+        Public Sub New()
+            MyBase.New("ControlledSubstances")
+        End Sub
+    End Class
+    Public Class ControlledSubstancesRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppControlledSubstancesTestConsent
+    Inherits DataSet
+    Public ReadOnly Property ControlledSubstancesTestConsent As ControlledSubstancesTestConsentDataTable = AddTable(New ControlledSubstancesTestConsentDataTable())
+    Public Sub New()
+        DataSetName = "dsAppControlledSubstancesTestConsent"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class ControlledSubstancesTestConsentDataTable
+        Inherits ReportDataTable(Of ControlledSubstancesTestConsentRow)
+        Public Sub New()
+            MyBase.New("ControlledSubstancesTestConsent")
+        End Sub
+    End Class
+    Public Class ControlledSubstancesTestConsentRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppDisclosure
+    Inherits DataSet
+    Public ReadOnly Property Disclosure As DisclosureDataTable = AddTable(New DisclosureDataTable())
+    Public Sub New()
+        DataSetName = "dsAppDisclosure"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class DisclosureDataTable
+        Inherits ReportDataTable(Of DisclosureRow)
+        Public Sub New()
+            MyBase.New("Disclosure")
+        End Sub
+    End Class
+    Public Class DisclosureRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppDrivingExperience
+    Inherits DataSet
+    Public ReadOnly Property AppDrivingExperienceDataTable As AppDrivingExperienceDataTableDataTable = AddTable(New AppDrivingExperienceDataTableDataTable())
+    Public Sub New()
+        DataSetName = "dsAppDrivingExperience"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class AppDrivingExperienceDataTableDataTable
+        Inherits ReportDataTable(Of AppDrivingExperienceDataTableRow)
+        Public Sub New()
+            MyBase.New("AppDrivingExperienceDataTable")
+        End Sub
+    End Class
+    Public Class AppDrivingExperienceDataTableRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppEmploymentHistory
+    Inherits DataSet
+    Public ReadOnly Property AppEmploymentHistoryDataTable As AppEmploymentHistoryDataTableDataTable = AddTable(New AppEmploymentHistoryDataTableDataTable())
+    Public Sub New()
+        DataSetName = "dsAppEmploymentHistory"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class AppEmploymentHistoryDataTableDataTable
+        Inherits ReportDataTable(Of AppEmploymentHistoryDataTableRow)
+        Public Sub New()
+            MyBase.New("AppEmploymentHistoryDataTable")
+        End Sub
+    End Class
+    Public Class AppEmploymentHistoryDataTableRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppGeneralQuestions
+    Inherits DataSet
+    Public ReadOnly Property AppGeneralQuestionsDataTable As AppGeneralQuestionsDataTableDataTable = AddTable(New AppGeneralQuestionsDataTableDataTable())
+    Public Sub New()
+        DataSetName = "dsAppGeneralQuestions"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class AppGeneralQuestionsDataTableDataTable
+        Inherits ReportDataTable(Of AppGeneralQuestionsDataTableRow)
+        Public Sub New()
+            MyBase.New("AppGeneralQuestionsDataTable")
+        End Sub
+    End Class
+    Public Class AppGeneralQuestionsDataTableRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppGeneric
+    Inherits DataSet
+    Public ReadOnly Property AppGenericDataTable As AppGenericDataTableDataTable = AddTable(New AppGenericDataTableDataTable())
+    Public Sub New()
+        DataSetName = "dsAppGeneric"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class AppGenericDataTableDataTable
+        Inherits ReportDataTable(Of AppGenericDataTableRow)
+        Public Sub New()
+            MyBase.New("AppGenericDataTable")
+        End Sub
+    End Class
+    Public Class AppGenericDataTableRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppMedicalCard
+    Inherits DataSet
+    Public ReadOnly Property MedicalCard As MedicalCardDataTable = AddTable(New MedicalCardDataTable())
+    Public Sub New()
+        DataSetName = "dsAppMedicalCard"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class MedicalCardDataTable
+        Inherits ReportDataTable(Of MedicalCardRow)
+        Public Sub New()
+            MyBase.New("MedicalCard")
+        End Sub
+    End Class
+    Public Class MedicalCardRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
+Partial Public Class dsAppSendApplication
+    Inherits DataSet
+    Public ReadOnly Property AppSendApplication As AppSendApplicationDataTable = AddTable(New AppSendApplicationDataTable())
+    Public Sub New()
+        DataSetName = "dsAppSendApplication"
+    End Sub
+    Private Function AddTable(Of T As DataTable)(table As T) As T
+        Tables.Add(table)
+        Return table
+    End Function
+    Public Class AppSendApplicationDataTable
+        Inherits ReportDataTable(Of AppSendApplicationRow)
+        Public Sub New()
+            MyBase.New("AppSendApplication")
+        End Sub
+    End Class
+    Public Class AppSendApplicationRow
+        Inherits DataRow
+        Friend Sub New(rb As DataRowBuilder)
+            MyBase.New(rb)
+        End Sub
+    End Class
+End Class
+
 Partial Public Class dsAuditVehicleReport2
     Inherits DataSet
     Public ReadOnly Property DataTable1 As DataTable1DataTable = AddTable(New DataTable1DataTable())
