@@ -36,11 +36,11 @@ Namespace dsClientAttritionReportTableAdapters
         Public Sub New()
             MyBase.New("SELECT sc.ID AS ContractID, c.Name, sc.Status, sc.ContractDate, sc.BillAmount, sc.editedDate AS StatusDate" & vbCrLf &
                 "FROM ServiceContract sc INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
-                "WHERE sc.Status <> 'Active' AND sc.editedDate >= @StartDate AND sc.editedDate <= @EndDate" & vbCrLf &
-                "ORDER BY c.Name", "StartDate", "EndDate")
+                "WHERE sc.Status <> 'Active' AND sc.editedDate >= CAST(@StartMonth + '-1' AS datetime) AND sc.editedDate < DATEADD(month, 1, CAST(@EndMonth + '-1' AS datetime))" & vbCrLf &
+                "ORDER BY c.Name", "StartMonth", "EndMonth")
         End Sub
-        Public Function Fill(dataTable As dsClientAttritionReport.ClientAttritionDataTable, StartDate As Object, EndDate As Object) As Integer
-            Return FillTable(dataTable, StartDate, EndDate)
+        Public Function Fill(dataTable As dsClientAttritionReport.ClientAttritionDataTable, StartMonth As Object, EndMonth As Object) As Integer
+            Return FillTable(dataTable, StartMonth, EndMonth)
         End Function
     End Class
 End Namespace
@@ -367,11 +367,11 @@ Namespace dsDriverDetailReportTableAdapters
         Inherits ReportTableAdapter
         Public Sub New()
             MyBase.New("SELECT d.*, c.Name AS ClientName FROM Driver d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
-                "WHERE d.ContractID IN (@ids) AND ISNULL(d.Terminated, 0) = @Terminated" & vbCrLf &
-                "ORDER BY c.Name, d.DocName", "Terminated")
+                "WHERE d.ContractID IN (@ids)" & vbCrLf &
+                "ORDER BY c.Name, d.DocName", "ids")
         End Sub
-        Public Function Fill(dataTable As dsDriverDetailReport.DriverDetailReportDataTableDataTable, Terminated As Object) As Integer
-            Return FillTable(dataTable, Terminated)
+        Public Function Fill(dataTable As dsDriverDetailReport.DriverDetailReportDataTableDataTable, ids As Object) As Integer
+            Return FillTable(dataTable, ids)
         End Function
     End Class
 End Namespace
