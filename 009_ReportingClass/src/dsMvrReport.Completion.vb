@@ -490,7 +490,7 @@ Partial Public Class dsMvrReport
             MyBase.Columns.Add(Me.columnBirthDate)
             Me.columnCity = New Global.System.Data.DataColumn("City", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnCity)
-            Me.columnClientId = New Global.System.Data.DataColumn("ClientId", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnClientId = New Global.System.Data.DataColumn("ClientId", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnClientId)
             Me.columnClientName = New Global.System.Data.DataColumn("ClientName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnClientName)
@@ -650,11 +650,11 @@ Partial Public Class dsMvrReport
         Public Sub SetCityNull()
             Me(Me.tableMvrReport.CityColumn) = Global.System.Convert.DBNull
         End Sub
-        Public Property ClientId() As Long
+        Public Property ClientId() As String
             Get
-                Return CType(Me(Me.tableMvrReport.ClientIdColumn),Long)
+                Return CType(Me(Me.tableMvrReport.ClientIdColumn),String)
             End Get
-            Set(ByVal value As Long)
+            Set(ByVal value As String)
                 Me(Me.tableMvrReport.ClientIdColumn) = value
             End Set
         End Property
