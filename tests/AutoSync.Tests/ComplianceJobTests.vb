@@ -1,0 +1,43 @@
+Imports Xunit
+
+' AutoSync's compliance and housekeeping jobs, against the database stand-in.
+<Collection("database")>
+Public Class ComplianceJobTests
+
+    <Fact>
+    Public Sub CreateAutoIssuesOpensAnIssueForAnExpiredLicence()
+        Dim contractId As Long
+        Dim driverId = LiveMvrDriver(Unique(), "TX", contractId)
+        Scalar("UPDATE Driver SET DLExpire = @p0, HireDate = '2020-01-02' WHERE ID = @p1", Today.AddDays(-1), driverId)
+
+        Run("CreateAutoIssues")
+
+        Assert.Equal("Open", Scalar("SELECT Status FROM Issues WHERE ItemID = @p0 AND Category = 'Driver' AND AUTO_Item = 'DL Expire' AND ContractID = @p1", driverId, contractId))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteReportBuilderReportsDropsReportsOlderThanThreeDays()
+        Scalar("INSERT INTO ReportBuilder (ReportDate) VALUES (@p0)", Now.AddDays(-5))
+        Scalar("INSERT INTO ReportBuilder (ReportDate) VALUES (@p0)", Now)
+
+        Run("Delete_Report_Builder_Reports")
+
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM ReportBuilder WHERE ReportDate < @p0", Now.AddDays(-4))))
+        Assert.True(CInt(Scalar("SELECT COUNT(*) FROM ReportBuilder WHERE ReportDate > @p0", Now.AddDays(-1))) > 0)
+    End Sub
+
+    <Fact>
+    Public Sub VehicleMaintenanceEmailsTellTheClientOfServiceDue()
+        Dim u = Unique(), contractId As Long
+        LiveMvrDriver(u, "TX", contractId)
+        Dim vehicleId = Insert("INSERT INTO Vehicle (ContractID, Unit, Make, Model) VALUES (@p0, @p1, 'Kenworth', 'T680')", contractId, "U" & u)
+        Dim itemId = Insert("INSERT INTO VehicleServiceItems (vehicleId, contractId, description, nextServiceDate) VALUES (@p0, @p1, 'Oil change', @p2)", vehicleId, contractId, Today.AddDays(10))
+        Insert("INSERT INTO ClientStaff (ContractID, CategoryID, Email, ENIssueVehicle) VALUES (@p0, 1, @p1, 1)", contractId, $"fleet{u}@example.test")
+
+        Run("VehicleMaintenanceEmails")
+
+        Dim emailId = Scalar("SELECT EmailID FROM VehicleMaintenanceEmailLog WHERE VehicleServiceItemsID = @p0", itemId)
+        Assert.Equal($"fleet{u}@example.test;", Scalar("SELECT EmailTo FROM AutomationServer_EmailsSent WHERE ID = @p0", emailId))
+    End Sub
+
+End Class
