@@ -12,7 +12,6 @@ Public Class Global_asax
 		GlobalConfiguration.Configure(AddressOf WebApiConfig.Register)
 		RouteTable.Routes.MapHttpRoute("DefaultApi2", "api/{controller}/{id}", New With {.id = RouteParameter.Optional})
 		RouteConfig.RegisterRoutes(RouteTable.Routes)
-		BundleConfig.RegisterBundles(BundleTable.Bundles)
 		If My.Settings.IsTestDB = "True" Then
 			Database.IsTestDB = True
 			Database.ConnectionString = Database.CSTest

@@ -59,7 +59,7 @@ Public Class Site_Mobile : Inherits MasterPage
         Catch ex As Threading.ThreadAbortException
             ' The redirect to HTTPS ends the response
         Catch ex As Exception
-            Dim errId = [Error].Log(ex)
+            Dim errId = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
         End Try
 

@@ -28,7 +28,7 @@ Partial Public Class Training
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ifVideo As Global.System.Web.UI.HtmlControls.HtmlIframe
+    Protected WithEvents ifVideo As Global.System.Web.UI.HtmlControls.HtmlGenericControl
     
     '''<summary>
     '''btnCancel control.

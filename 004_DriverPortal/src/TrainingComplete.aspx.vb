@@ -87,15 +87,15 @@ Public Class TrainingComplete
 
     Private Sub _FillData()
         ' Use the updated training values to show the end result
-        Dim t As Training
+        Dim t As Logic.Training
 
         If (TrainingID <> 0) Then
             ' Existing training
-            t = New Training(TrainingID)
+            t = New Logic.Training(TrainingID)
 
         Else
             ' New training
-            t = New Training
+            t = New Logic.Training
 
         End If
 

@@ -1,0 +1,6 @@
+<%@ Control Language="C#" AutoEventWireup="false" Inherits="DriverPortal.YesNoPicker" %>
+<asp:RadioButtonList ID="rbAnswer" runat="server" RepeatDirection="Horizontal" RepeatLayout="Flow">
+    <asp:ListItem Text="Yes" Value="1" />
+    <asp:ListItem Text="No" Value="0" />
+</asp:RadioButtonList>
+<asp:Label ID="ynErrorMessage" runat="server" CssClass="error" Visible="false" />

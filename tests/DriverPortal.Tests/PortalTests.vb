@@ -1,0 +1,82 @@
+Imports System.Net
+Imports Xunit
+
+Public Class PortalTests
+
+    <Fact>
+    Public Sub SignInRefusesWrongPasswordAndSignsInTheDriver()
+        Dim driver = DriverWithAccount()
+        Dim web As New Portal()
+        Assert.Equal(HttpStatusCode.OK, web.Get("/Login2.aspx").StatusCode)
+
+        web.PostBack("/Login2.aspx", "btnLogin", {"txtEmail", driver.email}, {"txtPassword", "wrong"})
+        Assert.Contains("Invalid e-mail or password", web.Html)
+
+        Dim r = web.PostBack("/Login2.aspx", "btnLogin", {"txtEmail", driver.email}, {"txtPassword", "Secret#1"})
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("Dashboard2.aspx", r.Headers.Location.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub ApiCompanyAnswersEmployersAsJson()
+        Dim name = Seed.Unique("Haulers ")
+        Dim id = Insert("INSERT INTO Employer (DBAName, LegalName, Address1, City, State, Zip, PrimaryContact, Phone1, Fax) VALUES (@p0, 'Legal', '1 Main', 'Austin', 'TX', '78701', 'Pat', '5550101', '')", name)
+        Dim web As New Portal()
+
+        Dim r = web.Get("/api/company?str=" & Uri.EscapeDataString(name))
+        Assert.Equal(HttpStatusCode.OK, r.StatusCode)
+        Assert.Equal($"[{{""ID"":{id},""CompanyName"":""{name}""}}]", web.Html)
+
+        web.Get("/api/company/" & id)
+        Assert.Contains("""City"":""Austin""", web.Html)
+    End Sub
+
+    <Fact>
+    Public Sub QuizIsAnsweredToTheEndAndScored()
+        Dim driver = DriverWithAccount()
+        Dim topic = Insert("INSERT INTO TrainingTopic (Name, Description, VideoName, LMS, QuizPassPercent) VALUES (@p0, 'Backing up safely', 'https://video.example.test/1', 1, 50)", Seed.Unique("Backing "))
+        For q = 1 To 2
+            Dim question = Insert("INSERT INTO TrainingQuestion (TrainingID, QuestionText, OrderBy) VALUES (@p0, @p1, @p2)", topic, "Question " & q, q)
+            Insert("INSERT INTO TrainingQuestionAnswer (QuestionID, AnswerText, Correct, OrderBy, InActive) VALUES (@p0, 'right', 1, 1, 0)", question)
+            Insert("INSERT INTO TrainingQuestionAnswer (QuestionID, AnswerText, Correct, OrderBy, InActive) VALUES (@p0, 'wrong', 0, 2, 0)", question)
+        Next
+        Dim training = Insert("INSERT INTO Training (ContractID, DriverID, TopicID, TrainingStatus, TrainingAssignedDate) VALUES (@p0, @p1, @p2, 'Not Started', GETDATE())", driver.DriverContractID, driver.DriverID, topic)
+        Dim web As New Portal()
+        web.SignIn(driver.email, "Secret#1")
+
+        Dim url = "/LMS/TrainingQuiz.aspx?id=" & training
+        web.Get(url)
+        Assert.Contains("Question 1 of 2", web.Html)
+        web.PostBack(url, "btnNext", {"answer", "rbAnswer1"})            ' right
+        web.Get(url)
+        Assert.Contains("Question 2 of 2", web.Html)
+        web.PostBack(url, "btnNext", {"answer", "rbAnswer2"})            ' wrong
+        Dim r = web.Get(url)
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.Contains("TrainingComplete.aspx", r.Headers.Location.ToString())
+
+        Assert.Equal("Complete", Scalar("SELECT TrainingStatus FROM Training WHERE ID=@p0", training))
+        Assert.Equal("50", Convert.ToString(Scalar("SELECT TrainingScore FROM Training WHERE ID=@p0", training)))
+    End Sub
+
+    <Fact>
+    Public Sub UploadedDocumentIsStoredForTheDriver()
+        Dim driver = DriverWithAccount()
+        Dim web As New Portal()
+        web.SignIn(driver.email, "Secret#1")
+        Assert.Equal(HttpStatusCode.OK, web.Get("/DocUpload.aspx").StatusCode)
+        Dim data = Text.Encoding.ASCII.GetBytes("%PDF-1.4 license copy")
+        Assert.Equal(HttpStatusCode.OK, web.Upload("/hn_SimpleFileUploader.ashx", "license.pdf", data).StatusCode)
+
+        web.PostBack("/DocUpload.aspx", "btnSave", {"txtNotes", "front and back"})
+        Assert.Contains("Document(s) uploaded successfully!", web.Html)
+
+        Dim docId = Convert.ToInt32(Scalar("SELECT MAX(ID) FROM DocumentsNew WHERE ContractId=@p0 AND ItemID=@p1 AND UploadNotes='front and back'", driver.DriverContractID, driver.DriverID))
+        Using cn As New Data.SqlClient.SqlConnection(Logic.Database.DocumentMannagerConnectionString("Driver"))
+            cn.Open()
+            Dim cmd As New Data.SqlClient.SqlCommand("SELECT DocBlob FROM Documents WHERE DocumentID=@id", cn)
+            cmd.Parameters.AddWithValue("id", docId)
+            Assert.Equal(data, CType(cmd.ExecuteScalar(), Byte()))
+        End Using
+    End Sub
+End Class
