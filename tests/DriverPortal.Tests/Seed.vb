@@ -24,7 +24,7 @@ Public Module Seed
 
     ''' <summary>A driver of a new contract with a portal account signed in by e-mail/"Secret#1"; answers the account.</summary>
     Public Function DriverWithAccount() As Logic.DriverAccount
-        Dim contract = Insert("INSERT INTO ServiceContract (Name) VALUES (@p0)", Unique("Contract "))
+        Dim contract = Insert("INSERT INTO ServiceContract (DbaName) VALUES (@p0)", Unique("Contract "))
         Dim account As New Logic.DriverAccount With {.email = Unique("drv") & "@example.test", .nameFirst = "Dana", .nameLast = "Driver", .phone = "5550100"}
         account.Create()
         account.ChangePassword("Secret#1")
