@@ -4,10 +4,18 @@ Imports Xunit
 Public Class PortalTests
 
     <Fact>
+    Public Sub SignInPageIsServed()
+        Dim web As New Portal()
+        Assert.Equal(HttpStatusCode.OK, web.Get("/Login2.aspx").StatusCode)
+        Assert.Contains("name=""txtPassword""", web.Html)
+        Assert.Contains("name=""btnLogin""", web.Html)
+    End Sub
+
+    <Fact>
     Public Sub SignInRefusesWrongPasswordAndSignsInTheDriver()
         Dim driver = DriverWithAccount()
         Dim web As New Portal()
-        Assert.Equal(HttpStatusCode.OK, web.Get("/Login2.aspx").StatusCode)
+        web.Get("/Login2.aspx")
 
         web.PostBack("/Login2.aspx", "btnLogin", {"txtEmail", driver.email}, {"txtPassword", "wrong"})
         Assert.Contains("Invalid e-mail or password", web.Html)
