@@ -13,14 +13,13 @@ Public Class PortalTests
 
     <Fact>
     Public Sub SignInRefusesWrongPasswordAndSignsInTheDriver()
-        Dim driver = DriverWithAccount()
         Dim web As New Portal()
         web.Get("/Login2.aspx")
 
-        web.PostBack("/Login2.aspx", "btnLogin", {"txtEmail", driver.email}, {"txtPassword", "wrong"})
+        web.PostBack("/Login2.aspx", "btnLogin", {"txtEmail", DriverEmail}, {"txtPassword", "wrong"})
         Assert.Contains("Invalid e-mail or password", web.Html)
 
-        Dim r = web.PostBack("/Login2.aspx", "btnLogin", {"txtEmail", driver.email}, {"txtPassword", "Secret#1"})
+        Dim r = web.PostBack("/Login2.aspx", "btnLogin", {"txtEmail", DriverEmail}, {"txtPassword", DriverPassword})
         Assert.Equal(HttpStatusCode.Found, r.StatusCode)
         Assert.EndsWith("Dashboard2.aspx", r.Headers.Location.ToString())
     End Sub
@@ -41,7 +40,7 @@ Public Class PortalTests
 
     <Fact>
     Public Sub QuizIsAnsweredToTheEndAndScored()
-        Dim driver = DriverWithAccount()
+        Dim driver As New Logic.DriverAccount(DriverEmail)
         Dim topic = Insert("INSERT INTO TrainingTopic (Name, Description, VideoName, LMS, QuizPassPercent) VALUES (@p0, 'Backing up safely', 'https://video.example.test/1', 1, 50)", Seed.Unique("Backing "))
         For q = 1 To 2
             Dim question = Insert("INSERT INTO TrainingQuestion (TrainingID, QuestionText, OrderBy) VALUES (@p0, @p1, @p2)", topic, "Question " & q, q)
@@ -50,7 +49,7 @@ Public Class PortalTests
         Next
         Dim training = Insert("INSERT INTO Training (ContractID, DriverID, TopicID, TrainingStatus, TrainingAssignedDate) VALUES (@p0, @p1, @p2, 'Not Started', GETDATE())", driver.DriverContractID, driver.DriverID, topic)
         Dim web As New Portal()
-        web.SignIn(driver.email, "Secret#1")
+        web.SignIn(DriverEmail, DriverPassword)
 
         Dim url = "/LMS/TrainingQuiz.aspx?id=" & training
         web.Get(url)
@@ -69,9 +68,9 @@ Public Class PortalTests
 
     <Fact>
     Public Sub UploadedDocumentIsStoredForTheDriver()
-        Dim driver = DriverWithAccount()
+        Dim driver As New Logic.DriverAccount(DriverEmail)
         Dim web As New Portal()
-        web.SignIn(driver.email, "Secret#1")
+        web.SignIn(DriverEmail, DriverPassword)
         Assert.Equal(HttpStatusCode.OK, web.Get("/DocUpload.aspx").StatusCode)
         Dim data = Text.Encoding.ASCII.GetBytes("%PDF-1.4 license copy")
         Assert.Equal(HttpStatusCode.OK, web.Upload("/hn_SimpleFileUploader.ashx", "license.pdf", data).StatusCode)

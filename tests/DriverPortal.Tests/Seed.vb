@@ -2,6 +2,10 @@ Imports System.Data.SqlClient
 
 ''' <summary>Rows the portal tests work on, written straight into the database behind the portal.</summary>
 Public Module Seed
+    ''' <summary>The seeded driver (Database/03-seed.sql): account 1, CAMS driver 1 on contract 1.</summary>
+    Public Const DriverEmail As String = "driver@example.test"
+    Public Const DriverPassword As String = "Secret#1"
+
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
         Using cn As New SqlConnection(Logic.Database.ConnectionString)
             cn.Open()
@@ -20,15 +24,5 @@ Public Module Seed
 
     Public Function Unique(prefix As String) As String
         Return prefix & Guid.NewGuid().ToString("N").Substring(0, 10)
-    End Function
-
-    ''' <summary>A driver of a new contract with a portal account signed in by e-mail/"Secret#1"; answers the account.</summary>
-    Public Function DriverWithAccount() As Logic.DriverAccount
-        Dim contract = Insert("INSERT INTO ServiceContract (DbaName) VALUES (@p0)", Unique("Contract "))
-        Dim account As New Logic.DriverAccount With {.email = Unique("drv") & "@example.test", .nameFirst = "Dana", .nameLast = "Driver", .phone = "5550100"}
-        account.Create()
-        account.ChangePassword("Secret#1")
-        Insert("INSERT INTO Driver (ContractID, FirstName, LastName, MiddleName, Email, DriverAccountID) VALUES (@p0, 'Dana', 'Driver', '', @p1, @p2)", contract, account.email, account.id)
-        Return New Logic.DriverAccount(account.id)
     End Function
 End Module
