@@ -64,6 +64,16 @@ Public Class PortalTests
 
         Assert.Equal("Complete", Scalar("SELECT TrainingStatus FROM Training WHERE ID=@p0", training))
         Assert.Equal("50", Convert.ToString(Scalar("SELECT TrainingScore FROM Training WHERE ID=@p0", training)))
+
+        Assert.Equal(HttpStatusCode.OK, web.Get(r.Headers.Location.ToString()).StatusCode)
+        Assert.Contains("You answered 1 out of 2 questions correctly. Quiz status: Pass", web.Html)
+        Dim certificate = Convert.ToInt32(Scalar("SELECT ID FROM DocumentsNew WHERE ItemID=@p0 AND SubCategoryID=69", training))
+        Using cn As New Data.SqlClient.SqlConnection(Logic.Database.DocumentMannagerConnectionString("Training"))
+            cn.Open()
+            Dim cmd As New Data.SqlClient.SqlCommand("SELECT DocBlob FROM Documents WHERE DocumentID=@id", cn)
+            cmd.Parameters.AddWithValue("id", certificate)
+            Assert.StartsWith("%PDF", Text.Encoding.ASCII.GetString(CType(cmd.ExecuteScalar(), Byte()), 0, 4))
+        End Using
     End Sub
 
     <Fact>
