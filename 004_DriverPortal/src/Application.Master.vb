@@ -154,7 +154,7 @@ Public Class Application
         Catch ex As Threading.ThreadAbortException
             'Ignore we are seeing response.redirect in try-catch
         Catch ex As Exception
-            Dim id = [Error].Log(ex)
+            Dim id = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         End Try
     End Sub
