@@ -6,6 +6,7 @@ set -euo pipefail
 ROOT=$(cd "$(dirname "$0")/../.." && pwd)
 SITE="$ROOT/004_DriverPortal/src"
 RUN=/tmp/portal-nginx
+export MONO_IOMAP=all   # the code names its pages in any letter case (/login2.aspx), as on IIS
 answers() { curl -s -o /dev/null -m 60 -w '%{http_code}' http://localhost:8082/Login2.aspx | grep -q '^200$'; }
 answers && exit 0
 
