@@ -32,6 +32,24 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub DrugRandomizerSelectionSaveShowsTheDriverWithTheSocialMasked()
+        Assert.True(Logic.User.Login("admin", "admin"))
+        Dim testId = CLng(Scalar("INSERT INTO DrugRandomizerTest (ProfileName, EnteredBy, EnteredDate) VALUES ('Pool A', 'admin', GETDATE()); SELECT SCOPE_IDENTITY()"))
+        Dim ssn = Logic.StringExtensions.passwordEncrypt("123-45-6789", Logic.Database.EncryptionKey)
+        Scalar("INSERT INTO DrugRandomizerTestReportDetail (TestID, ContractID, PoolName, DriverName, SSNCrypt, DrugSelection) VALUES (" & testId & ", 1, 'Pool A', 'PAT POOL', '" & ssn & "', 1)")
+        Try
+            Dim saved = ReportingClass.Reporting.DrugRandomizerSelectionDetailsReportSave(New SetupClass(CS, "Co", "Addr", "City", ""), CInt(testId), 1)
+            Dim text = PdfText(saved.Item2)
+            Assert.Equal(saved.Item2.Length, saved.Item1)
+            Assert.Contains("PAT POOL", text)
+            Assert.Contains("XXX-XX-6789", text)
+            Assert.DoesNotContain("123-45-6789", text)
+        Finally
+            Scalar("DELETE FROM DrugRandomizerTestReportDetail WHERE TestID = " & testId & "; DELETE FROM DrugRandomizerTest WHERE ID = " & testId)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub QueueRunsTheNamedReportIntoItsViewer()
         Dim client = CStr(Scalar("SELECT TOP 1 c.Name FROM ServiceContract sc INNER JOIN Customer c ON c.ID = sc.CustomerID WHERE sc.Status = 'Active'"))
         Using queue As New ReportProcessQueue
