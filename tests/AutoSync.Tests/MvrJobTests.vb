@@ -4,10 +4,10 @@ Imports Xunit
 <Collection("database")>
 Public Class MvrJobTests
 
-    Private Shared Function Report(driverId As Long, contractId As Long, doNotBill As Integer) As Long
+    Private Shared Function Report(driverId As Long, contractId As Long, doNotBill As Integer, Optional needs As String = "0, 0, 1") As Long
         Return Insert("INSERT INTO SuperVision_MVRReport (driverId, contractId, receivedDate, ReportId, ClientName, FirstName, MiddleName, LastName, BirthDate, LicenseNumber, LicenseState,
             NeedsNotificationEmail, NeedsReportEmail, NeedsDriverDoc, NeedsBilled, DoNotBill, ReportSource)
-            VALUES (@p0, @p1, GETDATE(), 9001, 'Bayou Freight', 'Ann', '', 'Lee', '1980-03-04', 'X1', 'TX', 0, 0, 0, 1, @p2, '[SuperVision]')", driverId, contractId, doNotBill)
+            VALUES (@p0, @p1, GETDATE(), 9001, 'Bayou Freight', 'Ann', '', 'Lee', '1980-03-04', 'X1', 'TX', 0, " & needs & ", @p2, '[SuperVision]')", driverId, contractId, doNotBill)
     End Function
 
     Private Shared Sub LiveMvrTask()
@@ -39,6 +39,36 @@ Public Class MvrJobTests
 
         Assert.Equal("Completed - Review Needed", Scalar("SELECT DPQMVRStatus FROM Driver WHERE ID = @p0", driverId))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM CustomerContact WHERE ContractID = @p0", contractId)))
+    End Sub
+
+    <Fact>
+    Public Sub EmailMvrReportMailsTheReportAsPdf()
+        Dim contractId As Long
+        Dim reportId = Report(LiveMvrDriver(Unique(), "TX", contractId), contractId, 0, "1, 0, 0")
+
+        Run("EmailMvrReport")
+
+        Assert.False(CBool(Scalar("SELECT NeedsReportEmail FROM SuperVision_MVRReport WHERE id = @p0", reportId)))
+        Dim pdf = CType(Scalar("SELECT AttachmentData FROM AutomationServer_EmailsSent WHERE AttachmentName = @p0", $"MVR_{reportId}.pdf"), Byte())
+        Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(pdf, 0, 4))
+    End Sub
+
+    <Fact>
+    Public Sub AttachMvrToDriverFilesTheReportAndRenewsTheMvrDate()
+        Dim contractId As Long
+        Dim driverId = LiveMvrDriver(Unique(), "TX", contractId)
+        Report(driverId, contractId, 0, "0, 1, 0")
+
+        Run("AttachMvrToDriver")
+
+        Dim docId = Scalar("SELECT ID FROM DocumentsNew WHERE ItemID = @p0 AND CategoryID = 3 AND SubCategoryId = 32", driverId)
+        Assert.True(CBool(Scalar("SELECT DocAnnualMVR FROM Driver WHERE ID = @p0", driverId)))
+        Using conn As New Data.SqlClient.SqlConnection(AutoSync.My.MySettings.Default.CSDriverDoc)
+            conn.Open()
+            Dim cmd As New Data.SqlClient.SqlCommand("SELECT DocSize FROM Documents WHERE DocumentID = @id", conn)
+            cmd.Parameters.AddWithValue("id", docId)
+            Assert.True(CLng(cmd.ExecuteScalar()) > 0)
+        End Using
     End Sub
 
 End Class
