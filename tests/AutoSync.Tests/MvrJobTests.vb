@@ -71,4 +71,19 @@ Public Class MvrJobTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub AttachMvrToDriverPreEmpFilesAnApplicantsReport()
+        Dim contractId As Long
+        LiveMvrDriver(Unique(), "TX", contractId)
+        Dim reportId = Report(0, contractId, 0, "0, 1, 0")
+        Scalar("UPDATE SuperVision_MVRReport SET driverId = NULL WHERE id = @p0", reportId)
+        Dim requestId = Insert("INSERT INTO SuperVision_MVRRequest (rContractId, reportId) VALUES (@p0, @p1)", contractId, reportId)
+        Dim preEmpId = Insert("INSERT INTO DriverPreEmploymentMVR (MVRRequestID) VALUES (@p0)", requestId)
+
+        Run("AttachMvrToDriverPreEmp")
+
+        Assert.Equal(preEmpId, CLng(Scalar("SELECT preEmpID FROM SuperVision_MVRReport WHERE id = @p0", reportId)))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM DocumentsNew WHERE ItemID = @p0 AND SubCategoryId = 31", preEmpId)))
+    End Sub
+
 End Class
