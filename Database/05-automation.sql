@@ -3,3 +3,6 @@
 UPDATE dbo.Company SET SuperVisionSyncFromTime = '2000-01-01', SuperVisionSyncToTime = '2000-01-01',
     SuperVisionWebLogin = 'obdavio', SuperVisionWebPassword = 'obdavio', SuperVisionWebDestination = 'http://127.0.0.1:8081/'
 WHERE SuperVisionSyncToTime IS NULL;
+-- AutoSync's MVR report mails go out from this address (EmailMvrReport); SendAllEmails sends as a company mail account.
+INSERT INTO dbo.CompanyEmails ([Address], [User], [Password])
+SELECT 'support@fleetdesk.example', 'support@fleetdesk.example', '' WHERE NOT EXISTS (SELECT 1 FROM dbo.CompanyEmails WHERE [User] = 'support@fleetdesk.example');

@@ -25,6 +25,8 @@ Public Class MailJobTests
         SignIn("noreply@obdavio.test")
         Dim id = Insert("INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, KeepSubject)
             VALUES ('noreply@obdavio.test', 'OBDAVIO', @p0, 'Your MVR', 'Body text', 0, 1)", recipient)
+        ' the queue holds only this mail (rows other parts' runs left behind are not this job's input)
+        Scalar("UPDATE AutomationServer_EmailsSent SET EmailSent = 1 WHERE EmailSent = 0 AND ID <> @p0", id)
 
         Run("SendAllEmails")
 
