@@ -31,4 +31,15 @@ Public Class EnvocJobTests
         Assert.StartsWith("SPEEDING 15 OVER", CStr(Scalar("SELECT StateDescription FROM SuperVision_Incident WHERE reportId = @p0", reportId)))
     End Sub
 
+    <Fact>
+    Public Sub GetMvrsMarksARefusedRequestAndMailsTheClient()
+        Dim clientId = Unique(), contractId As Long
+        Dim requestId = Insert("INSERT INTO SuperVision_MVRRequest (driverId, dateSent, sentBy) VALUES (@p0, GETDATE(), 'tester')", LiveMvrDriver(clientId, "LA", contractId))
+
+        Run("TorvevikGetMvrs")
+
+        Assert.Equal("Error", Scalar("SELECT RequestStatus FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject = 'LADPS AutoServ Fatal Error' AND EmailBody LIKE @p0", $"%DL{clientId}%No driving record%")))
+    End Sub
+
 End Class
