@@ -2,26 +2,26 @@ Imports System.ServiceModel
 
 
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0"),  _
- System.ServiceModel.ServiceContractAttribute(Namespace:="https://services.example/WebServices/obviVio_Live/", ConfigurationName:="obviVioLiveLocalService.IobviVio_Live")>  _
+ System.ServiceModel.ServiceContractAttribute(Namespace:="https://www.portal-host.example/WebServices/obviVio_Live/", ConfigurationName:="obviVioLiveLocalService.IobviVio_Live")>  _
 Public Interface IobviVio_Live
     
-    <System.ServiceModel.OperationContractAttribute(Action:="https://services.example/WebServices/obviVio_Live/IobviVio_Live/Backg"& _ 
-        "roundReports", ReplyAction:="https://services.example/WebServices/obviVio_Live/IobviVio_Live/Backg"& _ 
+    <System.ServiceModel.OperationContractAttribute(Action:="https://www.portal-host.example/WebServices/obviVio_Live/IobviVio_Live/Backg"& _ 
+        "roundReports", ReplyAction:="https://www.portal-host.example/WebServices/obviVio_Live/IobviVio_Live/Backg"& _ 
         "roundReportsResponse")>  _
     Function BackgroundReports(ByVal request As BackgroundReportsIn) As BackgroundReportsOut
     
-    <System.ServiceModel.OperationContractAttribute(Action:="https://services.example/WebServices/obviVio_Live/IobviVio_Live/Backg"& _ 
-        "roundReports", ReplyAction:="https://services.example/WebServices/obviVio_Live/IobviVio_Live/Backg"& _ 
+    <System.ServiceModel.OperationContractAttribute(Action:="https://www.portal-host.example/WebServices/obviVio_Live/IobviVio_Live/Backg"& _ 
+        "roundReports", ReplyAction:="https://www.portal-host.example/WebServices/obviVio_Live/IobviVio_Live/Backg"& _ 
         "roundReportsResponse")>  _
     Function BackgroundReportsAsync(ByVal request As BackgroundReportsIn) As System.Threading.Tasks.Task(Of BackgroundReportsOut)
     
-    <System.ServiceModel.OperationContractAttribute(Action:="https://services.example/WebServices/obviVio_Live/IobviVio_Live/HelloWo"& _ 
-        "rld", ReplyAction:="https://services.example/WebServices/obviVio_Live/IobviVio_Live/HelloWo"& _ 
+    <System.ServiceModel.OperationContractAttribute(Action:="https://www.portal-host.example/WebServices/obviVio_Live/IobviVio_Live/HelloWo"& _ 
+        "rld", ReplyAction:="https://www.portal-host.example/WebServices/obviVio_Live/IobviVio_Live/HelloWo"& _ 
         "rldResponse")>  _
     Function HelloWorld(ByVal request As HelloWorldIn) As HelloWorldOut
     
-    <System.ServiceModel.OperationContractAttribute(Action:="https://services.example/WebServices/obviVio_Live/IobviVio_Live/HelloWo"& _ 
-        "rld", ReplyAction:="https://services.example/WebServices/obviVio_Live/IobviVio_Live/HelloWo"& _ 
+    <System.ServiceModel.OperationContractAttribute(Action:="https://www.portal-host.example/WebServices/obviVio_Live/IobviVio_Live/HelloWo"& _ 
+        "rld", ReplyAction:="https://www.portal-host.example/WebServices/obviVio_Live/IobviVio_Live/HelloWo"& _ 
         "rldResponse")>  _
     Function HelloWorldAsync(ByVal request As HelloWorldIn) As System.Threading.Tasks.Task(Of HelloWorldOut)
 End Interface
@@ -32,13 +32,13 @@ End Interface
  System.ServiceModel.MessageContractAttribute(IsWrapped:=false)>  _
 Public Class BackgroundReportsIn
     
-    <System.ServiceModel.MessageBodyMemberAttribute(Namespace:="https://services.example/WebServices/obviVio_Live/", Order:=0)>  _
+    <System.ServiceModel.MessageBodyMemberAttribute(Namespace:="https://www.portal-host.example/WebServices/obviVio_Live/", Order:=0)>  _
     Public userid As String
     
-    <System.ServiceModel.MessageBodyMemberAttribute(Namespace:="https://services.example/WebServices/obviVio_Live/", Order:=1)>  _
+    <System.ServiceModel.MessageBodyMemberAttribute(Namespace:="https://www.portal-host.example/WebServices/obviVio_Live/", Order:=1)>  _
     Public password As String
     
-    <System.ServiceModel.MessageBodyMemberAttribute(Namespace:="https://services.example/WebServices/obviVio_Live/", Order:=2)>  _
+    <System.ServiceModel.MessageBodyMemberAttribute(Namespace:="https://www.portal-host.example/WebServices/obviVio_Live/", Order:=2)>  _
     Public data As String
     
     Public Sub New()

@@ -2,7 +2,7 @@ Imports Logic
 Imports obviVio.BackgroundReportUpdate
 Imports System.ServiceModel
 
-Class BackgroundReportUpdate
+Public Class BackgroundReportUpdate
     Public Property payload As String
     Public Property CustomerOrgId As String
     Public Property ProviderReferenceId As String
@@ -1076,7 +1076,7 @@ Class BackgroundReportUpdate
     End Sub
 
     Private Function _Translate(i3Value As String, i3Values As String(), ourValues As String()) As String
-        Diagnostics.Debug.Assert(i3Values.Count = ourValues.Count)
+        System.Diagnostics.Debug.Assert(i3Values.Count = ourValues.Count)
         If i3Value Is Nothing Then i3Value = ""
         Dim index = Array.IndexOf(i3Values, i3Value)
         If index < LBound(i3Values) Then Return Nothing

@@ -7,8 +7,8 @@ Imports i3.Web
 Public Class Application2
     Inherits System.Web.UI.MasterPage
 
-    Protected WithEvents analytics As Global.GoogleAnalytics
-    Protected WithEvents nav As Global.SideNav
+    Protected WithEvents analytics As Global.Web.GoogleAnalytics
+    Protected WithEvents nav As Global.Web.SideNav
     Protected WithEvents btnBack As Global.System.Web.UI.WebControls.Button
     Protected WithEvents btnNext As Global.System.Web.UI.WebControls.Button
     Protected WithEvents phContent As Global.System.Web.UI.WebControls.ContentPlaceHolder

@@ -16,7 +16,7 @@ Partial Public Class Test
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ynCurrentAddress3Years As Global.YesNoPicker
+    Protected WithEvents ynCurrentAddress3Years As Global.Web.YesNoPicker
 
     '''<summary>
     '''YesNoPicker1 control.
@@ -25,7 +25,7 @@ Partial Public Class Test
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents YesNoPicker1 As Global.YesNoPicker
+    Protected WithEvents YesNoPicker1 As Global.Web.YesNoPicker
 
     '''<summary>
     '''txtTest control.

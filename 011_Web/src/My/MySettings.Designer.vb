@@ -80,9 +80,9 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("<API_KEY>")>  _
-        Public ReadOnly Property TorvevikApiKey() As String
+        Public ReadOnly Property EnvocApiKey() As String
             Get
-                Return CType(Me("TorvevikApiKey"),String)
+                Return CType(Me("EnvocApiKey"),String)
             End Get
         End Property
 
@@ -158,4 +158,20 @@ Namespace My
             End Get
         End Property
     End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.Web.My.MySettings
+            Get
+                Return Global.Web.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
