@@ -1,0 +1,4 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.CreateAccount1" MasterPageFile="~/ClientMaster.Master" Title="CreateAccount1" %>
+<asp:Content ContentPlaceHolderID="phContent" runat="server">
+    
+</asp:Content>

@@ -1,0 +1,15 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.DocumentsUploads" MasterPageFile="~/ClientMaster.Master" Title="DocumentsUploads" %>
+<asp:Content ContentPlaceHolderID="phContent" runat="server">
+    <asp:DropDownList ID="ddlCategory" runat="server" />
+    <asp:DropDownList ID="ddlExtra" runat="server" />
+    <asp:DropDownList ID="ddlSubCategory" runat="server" />
+    <asp:TextBox ID="txtNotes" runat="server" TextMode="MultiLine" />
+    <asp:PlaceHolder ID="phMarkDocumentsAsReviewed" runat="server"></asp:PlaceHolder>
+    <asp:CheckBox ID="chkMarkDocumentAsReviewed" runat="server" Text="MarkDocumentAsReviewed" />
+    <asp:CheckBox ID="chkActiveItemOnly" runat="server" Text="ActiveItemOnly" />
+    <asp:Label ID="lblError" runat="server" />
+    <asp:Button ID="btnUncategorizedDocs" runat="server" Text="Uncategorized Docs" />
+    <asp:Button ID="btnOtherDocs" runat="server" Text="Other Docs" />
+    <asp:Button ID="btnSave" runat="server" Text="Save" />
+    <asp:PlaceHolder ID="phDocUploader" runat="server"></asp:PlaceHolder>
+</asp:Content>

@@ -1,0 +1,10 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.Document" %>
+<!DOCTYPE html>
+<html>
+<head runat="server"><title>Document</title></head>
+<body>
+  <form runat="server">
+    
+  </form>
+</body>
+</html>

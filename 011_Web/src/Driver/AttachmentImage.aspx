@@ -1,0 +1,10 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.AttachmentImage" %>
+<!DOCTYPE html>
+<html>
+<head runat="server"><title>AttachmentImage</title></head>
+<body>
+  <form runat="server">
+    
+  </form>
+</body>
+</html>
