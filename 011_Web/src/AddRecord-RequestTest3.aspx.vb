@@ -49,7 +49,7 @@ Partial Public Class RequestTest3
             End If
 
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
     End Sub
@@ -173,7 +173,7 @@ Partial Public Class RequestTest3
                 Session("SchedulingUrl") = ""
             End Using
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
 
@@ -400,7 +400,7 @@ Partial Public Class RequestTest3
                 Return True
             End Using
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
             Return False
         End Try
@@ -457,7 +457,7 @@ Partial Public Class RequestTest3
             End Using
 
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
             Return False
         End Try
@@ -589,7 +589,7 @@ Partial Public Class RequestTest3
 
             Return True
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
             Return False
         End Try

@@ -38,7 +38,7 @@ Public Class CBCRelease
                 _SaveDocument()
             End If
         Catch ex As Exception
-            Dim errId As Integer = [Error].Log(ex)
+            Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
         End Try
     End Sub
@@ -54,7 +54,7 @@ Public Class CBCRelease
                 _LoadAddressList(1)
             End If
         Catch ex As Exception
-            Dim errId As Integer = [Error].Log(ex)
+            Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
         End Try
     End Sub
@@ -69,7 +69,7 @@ Public Class CBCRelease
                 _LoadNameList()
             End If
         Catch ex As Exception
-            Dim errId As Integer = [Error].Log(ex)
+            Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
         End Try
     End Sub
@@ -93,7 +93,7 @@ Public Class CBCRelease
 
             _LoadNameList()
         Catch ex As Exception
-            Dim errId As Integer = [Error].Log(ex)
+            Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
         End Try
     End Sub
@@ -116,7 +116,7 @@ Public Class CBCRelease
 
             _LoadAddressList()
         Catch ex As Exception
-            Dim errId As Integer = [Error].Log(ex)
+            Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
         End Try
     End Sub

@@ -19,6 +19,18 @@ Public Class ClientMaster
     Public Property CurrentContractName As String = "(no contract selected)"
     Public Property ActiveItem As String
 
+    ''' <summary>Whether the current contract has child contracts (ServiceContractParentChildMap).</summary>
+    Public ReadOnly Property HasChildren As Boolean
+        Get
+            Using conn As New SqlConnection(Database.ConnectionString)
+                conn.Open()
+                Dim cmd As New SqlCommand("SELECT COUNT(*) FROM ServiceContractParentChildMap WHERE ParentID=@contractId", conn)
+                cmd.Parameters.AddWithValue("contractId", CurrentContractId)
+                Return ToInteger(cmd.ExecuteScalar()) > 0
+            End Using
+        End Get
+    End Property
+
     Public Sub SetParentPage(filename As String)
         ' Keeps the text before the first dot, e.g. "Dashboard.aspx" becomes "Dashboard".
         ActiveItem = filename.Split("."c).First()

@@ -53,7 +53,7 @@ Public Class EditSchedule
             ' a redirect from being logged and sent to the error page.
             Throw
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
 
@@ -81,7 +81,7 @@ Public Class EditSchedule
             schedule.Save($"[Web: {Master.CurrentClient.username}]")
 
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
 

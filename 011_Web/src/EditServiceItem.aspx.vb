@@ -58,7 +58,7 @@ Partial Public Class EditServiceItem
         Catch ex As Threading.ThreadAbortException
             Throw
         Catch ex As Exception
-            Dim errorID As Integer = [Error].Log(ex)
+            Dim errorID As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorID)
         End Try
     End Sub
@@ -94,7 +94,7 @@ Partial Public Class EditServiceItem
         Catch ex As Threading.ThreadAbortException
             Throw
         Catch ex As Exception
-            Dim errorID As Integer = [Error].Log(ex)
+            Dim errorID As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorID)
         End Try
     End Sub

@@ -12,7 +12,7 @@ Public Class InternalAPIBase
         Get
             If _CurrentClient Is Nothing Then
                 Try
-                    _CurrentClient = New Logic.ClientAccount(ClientId(Session))
+                    _CurrentClient = New Logic.ClientAccount(SessionVars.ClientId(Session))
                 Catch oor As IndexOutOfRangeException
                 End Try
             End If

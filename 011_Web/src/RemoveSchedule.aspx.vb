@@ -36,7 +36,7 @@ Public Class RemoveSchedule
             'nothing
             Throw
         Catch ex As Exception
-            Dim id As Integer = [Error].Log(ex)
+            Dim id As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         End Try
     End Sub
@@ -56,7 +56,7 @@ Public Class RemoveSchedule
                 cmd.ExecuteScalar()
             End Using
         Catch ex As Exception
-            Dim id As Integer = [Error].Log(ex)
+            Dim id As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         End Try
         ' Outside the Try, so this redirect's ThreadAbortException is not logged as an error.

@@ -47,7 +47,7 @@ Public Class RemoveServiceItem
         Catch ex As Threading.ThreadAbortException
             Throw
         Catch ex As Exception
-            Dim id As Integer = [Error].Log(ex)
+            Dim id As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         End Try
     End Sub
@@ -67,7 +67,7 @@ Public Class RemoveServiceItem
                 cmd.ExecuteScalar()
             End Using
         Catch ex As Exception
-            Dim id As Integer = [Error].Log(ex)
+            Dim id As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         End Try
         ' Outside the Try, so this redirect's ThreadAbortException is not logged; after a logged

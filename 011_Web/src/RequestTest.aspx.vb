@@ -31,7 +31,7 @@ Public Class RequestTest
                 End If
             End If
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
     End Sub
@@ -73,7 +73,7 @@ Public Class RequestTest
                 End If
             End Using
         Catch ex As System.Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
         phSubmitted.Visible = True

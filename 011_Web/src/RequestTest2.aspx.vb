@@ -53,7 +53,7 @@ Public Class RequestTest2
             End If
 
         Catch ex As Exception
-            Dim errId As Integer = [Error].Log(ex)
+            Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
         End Try
     End Sub
@@ -250,7 +250,7 @@ Public Class RequestTest2
 
 
         Catch ex As Exception
-            Dim errId As Integer = [Error].Log(ex)
+            Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
 
         End Try

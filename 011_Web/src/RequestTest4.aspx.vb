@@ -549,7 +549,7 @@ ORDER BY  Sqrt((ABS(Latitude - @latitude) * (111132.92 + -559.82 * Cos(2 * (2 * 
                 _UpdateLogPayload(checkRequest.payload, logId, cn)
                 Dim responseText As String = checkRequest.Send(False)
                 _UpdateLogResponse(responseText, logId, cn)
-                Dim checkResponse = New obviVio.BackgroundCheckResponse(responseText)
+                Dim checkResponse = New Global.obviVio.BackgroundCheckResponse(responseText)
                 If String.IsNullOrEmpty(checkResponse.ErrorReason) Then
                     Session("ProviderReferenceId") = checkResponse.ProviderReferenceId
                     Session("ClientReferenceId") = checkResponse.ClientReferenceId
@@ -802,7 +802,7 @@ ORDER BY  Sqrt((ABS(Latitude - @latitude) * (111132.92 + -559.82 * Cos(2 * (2 * 
         cmd.Parameters.AddWithValue("i3Name", i3Name)
         Return cmd.ExecuteScalar
     End Function
-    Private Function _CreateRequest(connection As SqlConnection) As obviVio.BackgroundCheckRequest
+    Private Function _CreateRequest(connection As SqlConnection) As Global.obviVio.BackgroundCheckRequest
         Dim cmd As New SqlCommand("", connection)
         cmd.Parameters.Add("itemId", SqlDbType.BigInt)
         cmd.CommandText = "SELECT sc.obviVioOrgId, sc.LabAccountNumber, cust.Name, sc.obviVioLocationCode
@@ -821,7 +821,7 @@ ORDER BY  Sqrt((ABS(Latitude - @latitude) * (111132.92 + -559.82 * Cos(2 * (2 * 
         End Using
         If accountNum.StartsWith("DOT") Then accountNum = Mid(accountNum, 4).Trim
 
-        Dim checkRequest As New obviVio.BackgroundCheckRequest() With {
+        Dim checkRequest As New Global.obviVio.BackgroundCheckRequest() With {
             .userId = My.Settings.obviVio_LiveUserId,
             .password = My.Settings.obviVio_LivePassword,
             .CustomerName = customer,

@@ -18,7 +18,7 @@ Public Class SPHSubmittal
                 End If
             End If
         Catch ex As Exception
-            Dim eid As Integer = [Error].Log(ex)
+            Dim eid As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & eid)
         End Try
 
@@ -103,7 +103,7 @@ Public Class SPHSubmittal
         Catch tex As Threading.ThreadAbortException
             Throw
         Catch ex As Exception
-            Dim eid As Integer = [Error].Log(ex)
+            Dim eid As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & eid)
         End Try
     End Sub

@@ -19,7 +19,7 @@ Partial Public Class SPHSubmittalForm
                 End If
             End If
         Catch ex As Exception
-            Dim temp As Integer = [Error].Log(ex)
+            Dim temp As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & temp)
         End Try
         If Complete Then
@@ -102,7 +102,7 @@ Partial Public Class SPHSubmittalForm
         Catch tx As System.Threading.ThreadAbortException
             Throw
         Catch ex As Exception
-            Dim temp As Integer = [Error].Log(ex)
+            Dim temp As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & temp)
         End Try
     End Sub

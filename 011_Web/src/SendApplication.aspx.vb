@@ -90,7 +90,7 @@ Public Class SendApplication
                 End Using
             End Using
         Catch ex As Exception
-            Dim id As Integer = [Error].Log(ex)
+            Dim id As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         End Try
         Response.Redirect("Recruiting.aspx?cid=" & cid)
@@ -108,7 +108,7 @@ Public Class SendApplication
             cid = app.contractId
             app = Nothing
         Catch ex As Exception
-            Dim id As Integer = [Error].Log(ex)
+            Dim id As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         End Try
     End Sub

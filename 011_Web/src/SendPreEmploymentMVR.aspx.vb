@@ -77,7 +77,7 @@ Partial Public Class SendPreEmploymentMVR
                 End If
             End Using
         Catch ex As Exception
-            Dim errLogId As Integer = [Error].Log(ex)
+            Dim errLogId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errLogId)
         End Try
         Response.Redirect("Recruiting2.aspx?cid=" & cid)
@@ -103,7 +103,7 @@ Partial Public Class SendPreEmploymentMVR
                 reader.Close()
             End Using
         Catch ex As Exception
-            Dim errorId As Integer = [Error].Log(ex)
+            Dim errorId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
     End Sub

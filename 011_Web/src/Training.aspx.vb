@@ -25,7 +25,7 @@ Public Class Training
                 Master.SetParentPage("Training.aspx?cid=" & contractId)
             End If
         Catch ex As Exception
-            Dim num = [Error].Log(ex)
+            Dim num = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & num)
         End Try
     End Sub
