@@ -93,6 +93,7 @@ Public Class DrugAlcoholTest
                     For Each field In _Fields
                         If row.ContainsKey(field.Key) Then field.Value.Read(Me, row(field.Key))
                     Next
+                    Me.id = Conversion.ToInteger(row("ID"))
                     testTypeName = Conversion.ToString(row("TypeName"))
                     testTypePrefix = If(isDot.GetValueOrDefault, "DOT ", "")
                     TestTypeObserved = testTypeName.IndexOf("Observed", StringComparison.OrdinalIgnoreCase) >= 0

@@ -14,10 +14,8 @@ Public Class Global_asax
         End If
 		' fix for jquery warnings on aspx.net website
 		' //stackoverflow.com/questions/49024080/aspx-net-default-masterpage-modified-when-running-from-vs2017
-		Dim def = New System.Web.UI.ScriptResourceDefinition() With {.Path = "data:text/html,"}
-		' The path is an empty data URL, so the "jquery" name resolves without loading any script
-		' file.
-		System.Web.UI.ScriptManager.ScriptResourceMapping.AddDefinition("jquery", def)
+		' (Mono's System.Web.Extensions has no ScriptResourceDefinition; nothing here uses the
+		' jQuery mapping, so it is left out.)
     End Sub
     Public UploadFile01 As String = ""
     Sub Application_Error(ByVal sender As Object, ByVal e As EventArgs)

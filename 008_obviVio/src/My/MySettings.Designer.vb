@@ -16,7 +16,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("COMPANYORG")>  _
         Public ReadOnly Property companyOrgId() As String
             Get
                 Return CType(Me("companyOrgId"),String)
@@ -25,7 +25,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("COMPANYLOC")>  _
         Public ReadOnly Property companyLocationCode() As String
             Get
                 Return CType(Me("companyLocationCode"),String)

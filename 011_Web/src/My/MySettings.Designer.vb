@@ -16,7 +16,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://cams.company.example/")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8081/")>  _
         Public ReadOnly Property baseUrl() As String
             Get
                 Return CType(Me("baseUrl"),String)
@@ -97,7 +97,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://drivers.company.example/")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8082/")>  _
         Public ReadOnly Property DriverPortalBaseUrl() As String
             Get
                 Return CType(Me("DriverPortalBaseUrl"),String)
@@ -115,7 +115,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://ws.obvivio.net/api/scheduling/schedule")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8092/api/scheduling/schedule")>  _
         Public ReadOnly Property obviVio_LiveSchedPostURL() As String
             Get
                 Return CType(Me("obviVio_LiveSchedPostURL"),String)
@@ -124,7 +124,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://ws.obvivio.net/api/scheduling/sites")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8092/api/scheduling/sites")>  _
         Public ReadOnly Property obviVio_LiveSitesPostURL() As String
             Get
                 Return CType(Me("obviVio_LiveSitesPostURL"),String)
@@ -133,7 +133,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.company.example,2433;Initial Catalog=CAMS;User ID=<DB_USER>;Password=<DB_PASSWORD>;Persist Security Info=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet")>  _
         Public ReadOnly Property obviVio_LiveConnection() As String
             Get
                 Return CType(Me("obviVio_LiveConnection"),String)
@@ -142,7 +142,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.company.example,2433;Initial Catalog=CAMS;User ID=<DB_USER>;Password=<DB_PASSWORD>;Persist Security Info=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet")>  _
         Public ReadOnly Property obviVio_TestConnection() As String
             Get
                 Return CType(Me("obviVio_TestConnection"),String)
@@ -151,7 +151,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.company.example,2433;Initial Catalog=CAMS;User ID=<DB_USER>;Password=<DB_PASSWORD>;Persist Security Info=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet")>  _
         Public ReadOnly Property connectionString() As String
             Get
                 Return CType(Me("connectionString"),String)
