@@ -200,7 +200,7 @@ WHERE Training.ID=@TrainingID AND Training.DriverID=@DriverID"
                     )
     End Sub
 
-    Private Sub _GetData(ByVal training As Training)
+    Private Sub _GetData(ByVal training As Logic.Training)
         ' -- Clip values based on range specifications.
         With training
             .driverID = CInt(ddlDriver.SelectedValue)
