@@ -29,5 +29,5 @@ Partial Public Class ReviewCourseLMS
     '''Auto-generated field.
     '''To modify move field declaration from designer file to code-behind file.
     '''</remarks>
-    Protected WithEvents ifVideo As Global.System.Web.UI.HtmlControls.HtmlIframe
+    Protected WithEvents ifVideo As Global.System.Web.UI.HtmlControls.HtmlGenericControl
 End Class

@@ -1,8 +1,10 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RoadsideInspections" MasterPageFile="~/ClientMaster.Master" Title="RoadsideInspections" %>
+<%-- hand --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
+    <h1>Roadside inspections</h1>
     <asp:Button ID="btnAdd" runat="server" Text="Add" />
     <asp:GridView ID="gvInspections" runat="server" AutoGenerateColumns="true" DataSourceID="dsInspections" EmptyDataText="No records." />
-    <asp:SqlDataSource ID="dsInspections" runat="server" SelectCommand="" CancelSelectOnNullParameter="false">
+    <asp:SqlDataSource ID="dsInspections" runat="server" SelectCommand="SELECT ID AS id, ContractID, InspectionDate AS [Date], DriverName AS Driver, Vehicle1Desc AS Vehicle, LevelOfInspection AS [Level], Jurisdiction, ViolationDiscovered AS Violation FROM RoadsideInspection WHERE ContractID=@contractId ORDER BY InspectionDate DESC, ID DESC" CancelSelectOnNullParameter="false">
       <SelectParameters>
         <asp:Parameter Name="contractId" />
       </SelectParameters>

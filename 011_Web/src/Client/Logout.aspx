@@ -1,0 +1,5 @@
+<%@ Page Language="C#" Title="Signed out" %>
+<%-- Opening the sign-in page signs the client out. --%>
+<!DOCTYPE html>
+<html><head><meta http-equiv="refresh" content="0; url=Login.aspx" /><title>Signed out</title></head>
+<body><a href="Login.aspx">Sign in</a></body></html>

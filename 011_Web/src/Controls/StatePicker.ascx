@@ -1,0 +1,2 @@
+<%@ Control Language="C#" AutoEventWireup="false" Inherits="Web.StatePicker" %>
+<asp:DropDownList ID="ddlState" runat="server" />
