@@ -34,6 +34,13 @@ Public Class Site
         Return r
     End Function
 
+    ''' <summary>Signs in at the client portal.</summary>
+    Public Sub SignInClient(username As String, password As String)
+        [Get]("/Client/Login.aspx")
+        Dim r = PostBack("/Client/Login.aspx", "btnLogin", {"txtUsername", username}, {"txtPassword", password})
+        If r.StatusCode <> HttpStatusCode.Found Then Throw New InvalidOperationException("sign-in failed: " & Html)
+    End Sub
+
     Private Function FieldName(id As String) As String
         Dim m = Regex.Match(Html, "name=""([^""]*\$)?" & Regex.Escape(id) & """")
         Return If(m.Success, m.Groups(1).Value & id, id)

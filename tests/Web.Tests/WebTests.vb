@@ -27,6 +27,22 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub SeededClientAddsAnAccident()
+        Dim place = Unique("Austin ")
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Assert.Equal(HttpStatusCode.OK, web.Get("/Client/EditAccident.aspx?cid=1").StatusCode)
+
+        Dim r = web.PostBack("/Client/EditAccident.aspx?cid=1", "btnSave", {"txtDate", Today.ToString("yyyy-MM-dd")},
+                             {"txtCityState", place}, {"txtInjured", "1"}, {"txtFatal", "0"}, {"txtDescription", "rear-ended at a light"})
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("/Client/Accidents.aspx?cid=1", r.Headers.Location.ToString())
+
+        web.Get("/Client/Accidents.aspx?cid=1")
+        Assert.Contains(place, web.Html)
+    End Sub
+
+    <Fact>
     Public Sub LiveServiceAnswersHelloWorld()
         Assert.Equal("<?xml version=""1.0"" encoding=""UTF-8""?><HelloWorld>Hello, Tester.</HelloWorld>", LiveService().HelloWorld("Tester"))
     End Sub
