@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.Document" %>
+<%-- pretty --%>
 <!DOCTYPE html>
 <html>
 <head runat="server"><title>Document</title></head>

@@ -27,6 +27,24 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub DriverCreatesAnAccountAndSignsIn()
+        Dim email = Unique("driver") & "@example.test"
+        Dim web As New Site()
+        web.Get("/Driver/CreateAccount.aspx")
+        Dim r = web.PostBack("/Driver/CreateAccount.aspx", "btnCreate", {"txtEmail", email}, {"txtPassword", "Secret#2"}, {"txtPassword2", "Secret#2"},
+                             {"txtNameFirst", "Dana"}, {"txtNameLast", "Driver"}, {"txtPhone", "5125550100"})
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("CreateAccount_Success.aspx", r.Headers.Location.ToString())
+
+        Dim other As New Site()
+        other.Get("/Driver/Login.aspx")
+        other.PostBack("/Driver/Login.aspx", "btnLogin", {"txtEmail", email}, {"txtPassword", "wrong"})
+        Assert.Contains("Invalid e-mail or password.", other.Html)
+        r = other.PostBack("/Driver/Login.aspx", "btnLogin", {"txtEmail", email}, {"txtPassword", "Secret#2"})
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+    End Sub
+
+    <Fact>
     Public Sub SeededClientAddsAnAccident()
         Dim place = Unique("Austin ")
         Dim web As New Site()

@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.DeleteApplication" MasterPageFile="~/Dashboard.Master" Title="DeleteApplication" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:Literal ID="litTitle" runat="server" />
     <asp:Literal ID="litId" runat="server" />

@@ -1,9 +1,10 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.DocumentsUploads" MasterPageFile="~/ClientMaster.Master" Title="DocumentsUploads" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:DropDownList ID="ddlCategory" runat="server" />
-    <asp:DropDownList ID="ddlExtra" runat="server" />
-    <asp:DropDownList ID="ddlSubCategory" runat="server" />
-    <asp:TextBox ID="txtNotes" runat="server" TextMode="MultiLine" />
+    <div><label>Category</label> <asp:DropDownList ID="ddlCategory" runat="server" /></div>
+    <div><label>Extra</label> <asp:DropDownList ID="ddlExtra" runat="server" /></div>
+    <div><label>Sub Category</label> <asp:DropDownList ID="ddlSubCategory" runat="server" /></div>
+    <div><label>Notes</label> <asp:TextBox ID="txtNotes" runat="server" TextMode="MultiLine" /></div>
     <asp:PlaceHolder ID="phMarkDocumentsAsReviewed" runat="server"></asp:PlaceHolder>
     <asp:CheckBox ID="chkMarkDocumentAsReviewed" runat="server" Text="MarkDocumentAsReviewed" />
     <asp:CheckBox ID="chkActiveItemOnly" runat="server" Text="ActiveItemOnly" />

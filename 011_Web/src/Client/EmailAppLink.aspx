@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.EmailAppLink" %>
+<%-- pretty --%>
 <!DOCTYPE html>
 <html>
 <head runat="server"><title>EmailAppLink</title></head>

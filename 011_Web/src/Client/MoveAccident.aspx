@@ -1,7 +1,8 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.MoveAccident" MasterPageFile="~/ClientMaster.Master" Title="MoveAccident" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:TextBox ID="txtAccidentName" runat="server" />
-    <asp:TextBox ID="txtFromContract" runat="server" />
-    <asp:DropDownList ID="ddlToContract" runat="server" />
+    <div><label>Accident Name</label> <asp:TextBox ID="txtAccidentName" runat="server" /></div>
+    <div><label>From Contract</label> <asp:TextBox ID="txtFromContract" runat="server" /></div>
+    <div><label>To Contract</label> <asp:DropDownList ID="ddlToContract" runat="server" /></div>
     <asp:Button ID="btnMove" runat="server" Text="Move" />
 </asp:Content>

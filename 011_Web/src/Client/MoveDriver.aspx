@@ -1,7 +1,8 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.MoveDriver" MasterPageFile="~/ClientMaster.Master" Title="MoveDriver" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:TextBox ID="txtDriverName" runat="server" />
-    <asp:TextBox ID="txtFromContract" runat="server" />
-    <asp:DropDownList ID="ddlToContract" runat="server" />
+    <div><label>Driver Name</label> <asp:TextBox ID="txtDriverName" runat="server" /></div>
+    <div><label>From Contract</label> <asp:TextBox ID="txtFromContract" runat="server" /></div>
+    <div><label>To Contract</label> <asp:DropDownList ID="ddlToContract" runat="server" /></div>
     <asp:Button ID="btnMove" runat="server" Text="Move" />
 </asp:Content>

@@ -1,7 +1,8 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.MoveRoadsideInspection" MasterPageFile="~/ClientMaster.Master" Title="MoveRoadsideInspection" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:TextBox ID="txtInspectionName" runat="server" />
-    <asp:TextBox ID="txtFromContract" runat="server" />
-    <asp:DropDownList ID="ddlToContract" runat="server" />
+    <div><label>Inspection Name</label> <asp:TextBox ID="txtInspectionName" runat="server" /></div>
+    <div><label>From Contract</label> <asp:TextBox ID="txtFromContract" runat="server" /></div>
+    <div><label>To Contract</label> <asp:DropDownList ID="ddlToContract" runat="server" /></div>
     <asp:Button ID="btnMove" runat="server" Text="Move" />
 </asp:Content>

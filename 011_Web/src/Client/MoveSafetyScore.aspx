@@ -1,7 +1,8 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.MoveSafetyScore" MasterPageFile="~/ClientMaster.Master" Title="MoveSafetyScore" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:TextBox ID="txtScoreName" runat="server" />
-    <asp:TextBox ID="txtFromContract" runat="server" />
-    <asp:DropDownList ID="ddlToContract" runat="server" />
+    <div><label>Score Name</label> <asp:TextBox ID="txtScoreName" runat="server" /></div>
+    <div><label>From Contract</label> <asp:TextBox ID="txtFromContract" runat="server" /></div>
+    <div><label>To Contract</label> <asp:DropDownList ID="ddlToContract" runat="server" /></div>
     <asp:Button ID="btnMove" runat="server" Text="Move" />
 </asp:Content>

@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RejectPreEmploymentMVR" MasterPageFile="~/ClientMaster.Master" Title="RejectPreEmploymentMVR" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:Literal ID="litId" runat="server" />
     <asp:Literal ID="litName" runat="server" />

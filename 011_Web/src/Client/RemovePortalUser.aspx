@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RemovePortalUser" MasterPageFile="~/ClientMaster.Master" Title="RemovePortalUser" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:Literal ID="litFName" runat="server" />
     <asp:Literal ID="litLName" runat="server" />

@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RemoveTraining" MasterPageFile="~/ClientMaster.Master" Title="RemoveTraining" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:Literal ID="litDriver" runat="server" />
     <asp:Literal ID="litDriverName" runat="server" />

@@ -1,32 +1,33 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RequestTest2" MasterPageFile="~/ClientMaster.Master" Title="RequestTest2" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:PlaceHolder ID="phSubmitted" runat="server"></asp:PlaceHolder>
     <asp:Literal ID="txttest" runat="server" />
     <asp:PlaceHolder ID="phForm" runat="server"></asp:PlaceHolder>
-    <asp:DropDownList ID="ddlTestTypeDrug" runat="server" />
-    <asp:DropDownList ID="ddlTestTypeAlcohol" runat="server" />
-    <asp:DropDownList ID="ddlReason" runat="server" />
-    <asp:TextBox ID="txtNameFirst" runat="server" />
-    <asp:TextBox ID="txtNameMiddle" runat="server" />
-    <asp:TextBox ID="txtNameLast" runat="server" />
-    <asp:TextBox ID="txtDLNumber" runat="server" />
-    <web:StatePicker ID="ddlDLState" runat="server" />
-    <asp:TextBox ID="txtDateBirth" runat="server" />
-    <asp:TextBox ID="txtPhone" runat="server" />
-    <asp:TextBox ID="txtPhone2" runat="server" />
-    <asp:TextBox ID="txtEmail" runat="server" />
-    <asp:TextBox ID="txtEmailCC" runat="server" />
-    <asp:TextBox ID="txtOrderExpires" runat="server" />
-    <asp:DropDownList ID="ddlFederalAgency" runat="server" />
-    <asp:DropDownList ID="ddlObservedCollectionRequired" runat="server" />
-    <asp:TextBox ID="txtAddress" runat="server" />
-    <asp:TextBox ID="txtAddress2" runat="server" />
-    <asp:TextBox ID="txtCity" runat="server" />
-    <web:StatePicker ID="ddlState" runat="server" />
-    <asp:TextBox ID="txtZip" runat="server" />
-    <asp:TextBox ID="txtNotes" runat="server" TextMode="MultiLine" />
-    <asp:TextBox ID="txtTestDate" runat="server" />
-    <asp:TextBox ID="txtMiles" runat="server" />
+    <div><label>Test Type Drug</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server" /></div>
+    <div><label>Test Type Alcohol</label> <asp:DropDownList ID="ddlTestTypeAlcohol" runat="server" /></div>
+    <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" /></div>
+    <div><label>Name First</label> <asp:TextBox ID="txtNameFirst" runat="server" /></div>
+    <div><label>Name Middle</label> <asp:TextBox ID="txtNameMiddle" runat="server" /></div>
+    <div><label>Name Last</label> <asp:TextBox ID="txtNameLast" runat="server" /></div>
+    <div><label>DLNumber</label> <asp:TextBox ID="txtDLNumber" runat="server" /></div>
+    <div><label>DLState</label> <web:StatePicker ID="ddlDLState" runat="server" /></div>
+    <div><label>Date Birth</label> <asp:TextBox ID="txtDateBirth" runat="server" /></div>
+    <div><label>Phone</label> <asp:TextBox ID="txtPhone" runat="server" /></div>
+    <div><label>Phone2</label> <asp:TextBox ID="txtPhone2" runat="server" /></div>
+    <div><label>Email</label> <asp:TextBox ID="txtEmail" runat="server" /></div>
+    <div><label>Email CC</label> <asp:TextBox ID="txtEmailCC" runat="server" /></div>
+    <div><label>Order Expires</label> <asp:TextBox ID="txtOrderExpires" runat="server" /></div>
+    <div><label>Federal Agency</label> <asp:DropDownList ID="ddlFederalAgency" runat="server" /></div>
+    <div><label>Observed Collection Required</label> <asp:DropDownList ID="ddlObservedCollectionRequired" runat="server" /></div>
+    <div><label>Address</label> <asp:TextBox ID="txtAddress" runat="server" /></div>
+    <div><label>Address2</label> <asp:TextBox ID="txtAddress2" runat="server" /></div>
+    <div><label>City</label> <asp:TextBox ID="txtCity" runat="server" /></div>
+    <div><label>State</label> <web:StatePicker ID="ddlState" runat="server" /></div>
+    <div><label>Zip</label> <asp:TextBox ID="txtZip" runat="server" /></div>
+    <div><label>Notes</label> <asp:TextBox ID="txtNotes" runat="server" TextMode="MultiLine" /></div>
+    <div><label>Test Date</label> <asp:TextBox ID="txtTestDate" runat="server" /></div>
+    <div><label>Miles</label> <asp:TextBox ID="txtMiles" runat="server" /></div>
     <asp:CheckBox ID="chkECCF" runat="server" Text="ECCF" />
     <asp:CheckBox ID="chkAlcohol" runat="server" Text="Alcohol" />
     <asp:Button ID="btnSearch" runat="server" Text="Search" />

@@ -1,13 +1,14 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.ReviewDriver" MasterPageFile="~/ClientMaster.Master" Title="ReviewDriver" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:HiddenField ID="hidAgencyId" runat="server" />
     <asp:Button ID="btnGet" runat="server" Text="Get" />
-    <asp:TextBox ID="txtFirstName" runat="server" />
-    <asp:TextBox ID="txtMiddleName" runat="server" />
-    <asp:TextBox ID="txtLastName" runat="server" />
-    <asp:TextBox ID="txtNameSuffix" runat="server" />
-    <web:SocialBox ID="txtSocial" runat="server" />
-    <asp:TextBox ID="dtBirth" runat="server" />
+    <div><label>First Name</label> <asp:TextBox ID="txtFirstName" runat="server" /></div>
+    <div><label>Middle Name</label> <asp:TextBox ID="txtMiddleName" runat="server" /></div>
+    <div><label>Last Name</label> <asp:TextBox ID="txtLastName" runat="server" /></div>
+    <div><label>Name Suffix</label> <asp:TextBox ID="txtNameSuffix" runat="server" /></div>
+    <div><label>Social</label> <web:SocialBox ID="txtSocial" runat="server" /></div>
+    <div><label>Birth</label> <asp:TextBox ID="dtBirth" runat="server" /></div>
     <asp:GridView ID="gvDocs" runat="server" AutoGenerateColumns="true" DataSourceID="dsDocs" EmptyDataText="No records." />
     <asp:SqlDataSource ID="dsDocs" runat="server" SelectCommand="" CancelSelectOnNullParameter="false">
       <SelectParameters>

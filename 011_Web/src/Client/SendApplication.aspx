@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.SendApplication" MasterPageFile="~/ClientMaster.Master" Title="SendApplication" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:Literal ID="litId" runat="server" />
     <asp:Literal ID="litName" runat="server" />
@@ -11,8 +12,8 @@
     <asp:CheckBox ID="chkSubstanceTest" runat="server" Text="SubstanceTest" />
     <asp:CheckBox ID="chkPSP" runat="server" Text="PSP" />
     <asp:CheckBox ID="chkCriminalBackgroundDatabase" runat="server" Text="CriminalBackgroundDatabase" />
-    <asp:TextBox ID="txtRequestorName" runat="server" />
-    <asp:TextBox ID="txtRequestorTitle" runat="server" />
+    <div><label>Requestor Name</label> <asp:TextBox ID="txtRequestorName" runat="server" /></div>
+    <div><label>Requestor Title</label> <asp:TextBox ID="txtRequestorTitle" runat="server" /></div>
     <web:Signature ID="signature" runat="server" />
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
     <asp:Button ID="btnSubmit" runat="server" Text="Submit" />

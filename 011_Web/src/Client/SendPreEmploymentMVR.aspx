@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.SendPreEmploymentMVR" MasterPageFile="~/ClientMaster.Master" Title="SendPreEmploymentMVR" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:Literal ID="litId" runat="server" />
     <asp:Literal ID="litName" runat="server" />
@@ -20,11 +21,11 @@
     <asp:CheckBox ID="chkAddApplicantToDriverList" runat="server" Text="AddApplicantToDriverList" />
     <asp:PlaceHolder ID="phAddApplicanttoDriverList" runat="server"></asp:PlaceHolder>
     <asp:CheckBox ID="chkAddApplicantToDriverListAck" runat="server" Text="AddApplicantToDriverListAck" />
-    <asp:TextBox ID="txtHireDate" runat="server" />
-    <asp:DropDownList ID="cmbCDL" runat="server" />
-    <asp:TextBox ID="txtApplicantNotes" runat="server" TextMode="MultiLine" />
-    <asp:TextBox ID="txtRequestorName" runat="server" />
-    <asp:TextBox ID="txtRequestorTitle" runat="server" />
+    <div><label>Hire Date</label> <asp:TextBox ID="txtHireDate" runat="server" /></div>
+    <div><label>CDL</label> <asp:DropDownList ID="cmbCDL" runat="server" /></div>
+    <div><label>Applicant Notes</label> <asp:TextBox ID="txtApplicantNotes" runat="server" TextMode="MultiLine" /></div>
+    <div><label>Requestor Name</label> <asp:TextBox ID="txtRequestorName" runat="server" /></div>
+    <div><label>Requestor Title</label> <asp:TextBox ID="txtRequestorTitle" runat="server" /></div>
     <web:Signature ID="signature" runat="server" />
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
     <asp:Button ID="btnSubmit" runat="server" Text="Submit" />

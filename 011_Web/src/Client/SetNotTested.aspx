@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.SetNotTested" %>
+<%-- pretty --%>
 <!DOCTYPE html>
 <html>
 <head runat="server"><title>SetNotTested</title></head>

@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.Training2" MasterPageFile="~/ClientMaster.Master" Title="Training2" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
     <asp:PlaceHolder ID="phLMS" runat="server"></asp:PlaceHolder>
     <asp:PlaceHolder ID="phLMS2" runat="server"></asp:PlaceHolder>

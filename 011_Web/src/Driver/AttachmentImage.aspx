@@ -1,4 +1,5 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.AttachmentImage" %>
+<%-- pretty --%>
 <!DOCTYPE html>
 <html>
 <head runat="server"><title>AttachmentImage</title></head>

@@ -1,9 +1,10 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.Login" MasterPageFile="~/_Public.Master" Title="Login" %>
+<%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:PlaceHolder ID="phInvalid" runat="server"></asp:PlaceHolder>
-    <asp:TextBox ID="txtEmail" runat="server" />
-    <asp:TextBox ID="txtPassword" runat="server" TextMode="Password" />
-    <asp:Button ID="btnDefault" runat="server" Text="Default" />
+    <asp:PlaceHolder ID="phInvalid" runat="server" Visible="false"><p class="error">Invalid e-mail or password.</p></asp:PlaceHolder>
+    <div><label>Email</label> <asp:TextBox ID="txtEmail" runat="server" /></div>
+    <div><label>Password</label> <asp:TextBox ID="txtPassword" runat="server" TextMode="Password" /></div>
+    <asp:Button ID="btnDefault" runat="server" Text="" style="display:none" />
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
     <asp:Button ID="btnLogin" runat="server" Text="Login" />
 </asp:Content>
