@@ -5,7 +5,7 @@
 # with "calendars/"). Sign-in consents at once for the login_hint user; clients are GOOGLE_CLIENTS ("id:secret,...").
 # Every API call needs a bearer token this server issued. A user's mailbox is the mail kept by the SMTP sink
 # (SMTP_SINK_DIR): messages to the user are INBOX, from the user SENT. Tokens and events live in GOOGLE_STATE.
-import base64, email, email.policy, json, os, re, secrets, sys, threading, time, datetime
+import base64, email, email.policy, gzip, json, os, re, secrets, sys, threading, time, datetime
 from urllib.parse import urlparse, parse_qs, urlencode, unquote
 from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
 
@@ -82,6 +82,8 @@ class Handler(BaseHTTPRequestHandler):
         url = urlparse(self.path)
         q = {k: v[0] for k, v in parse_qs(url.query).items()}
         raw = self.rfile.read(int(self.headers.get("Content-Length") or 0))
+        if self.headers.get("Content-Encoding") == "gzip":
+            raw = gzip.decompress(raw)
         with lock:
             state = load()
             code, reply, headers = self.dispatch(method, url.path, q, raw, state)

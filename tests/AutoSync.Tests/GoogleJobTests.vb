@@ -20,12 +20,15 @@ Public Class GoogleJobTests
     End Function
 
     <Fact>
-    Public Sub GmailMessagesFromClientStaffBecomeContacts()
+    Public Sub VisitsGoToTheCalendarAndClientMailBecomesContacts()
         Dim u = Unique(), contractId As Long
         LiveMvrDriver(u, "TX", contractId)
         Dim employee = $"specialist{u}@obdavio.test", staff = $"staff{u}@example.test"
-        Insert("INSERT INTO Employee (FirstName, LastName, UserName, Email, OBDAVIOEmployee, Inactive, GoogleAPICredentials) VALUES ('Sam', 'Spec', @p0, @p1, 1, 0, @p2)",
+        Dim employeeId = Insert("INSERT INTO Employee (FirstName, LastName, UserName, Email, OBDAVIOEmployee, Inactive, GoogleAPICredentials) VALUES ('Sam', 'Spec', @p0, @p1, 1, 0, @p2)",
                "spec" & u, employee, SignIn(employee))
+        Insert("INSERT INTO ContractLoad (ContractID, ContractSpecialistID) VALUES (@p0, @p1)", contractId, employeeId)
+        Dim visitId = Insert("INSERT INTO CustomerContact (ContractID, StartTime, EndTime, Status, ShortDescription, Description, Location) VALUES (@p0, @p1, @p2, 'Open', 'Audit', 'Annual audit', 'Yard')",
+               contractId, Today.AddDays(3).AddHours(9), Today.AddDays(3).AddHours(11))
         Insert("INSERT INTO ClientStaff (ContractID, CategoryID, Email) VALUES (@p0, 1, @p1)", contractId, staff)
         Using smtp As New Mail.SmtpClient("127.0.0.1", 2525)
             smtp.Send(staff, employee, $"Question {u}", "When is the next audit?")
@@ -37,6 +40,7 @@ Public Class GoogleJobTests
         engine.Initialize("YES")
         engine.RunItem("GoogleAPISync")
 
+        Assert.NotEmpty(CStr(Scalar("SELECT GoogleCalendarID FROM CustomerContact WHERE ID = @p0", visitId)))
         Assert.Equal("RECEIVE", Scalar("SELECT SendReceive FROM CustomerContact WHERE ContractID = @p0 AND Source = 'GMAIL' AND ShortDescription = @p1", contractId, $"Question {u}"))
     End Sub
 
