@@ -93,15 +93,15 @@ Namespace EASendMail
         Public Property Subject As String = ""
         Public Property TextBody As String = ""
         Public Property HtmlBody As String = ""
-        Friend ReadOnly Attachments As New List(Of String)
+        Friend ReadOnly Attachments As New List(Of KeyValuePair(Of String, Byte()))
 
         Public Sub New(licenseCode As String)
             Me.LicenseCode = licenseCode
         End Sub
 
+        ' The file is read now, as EASendMail does.
         Public Sub AddAttachment(fileName As String)
-            If Not File.Exists(fileName) Then Throw New FileNotFoundException("Attachment not found", fileName)
-            Attachments.Add(fileName)
+            Attachments.Add(New KeyValuePair(Of String, Byte())(Path.GetFileName(fileName.Replace("\"c, "/"c)), File.ReadAllBytes(fileName)))
         End Sub
 
         ' Pictures and style sheets stay as linked in the HTML.
@@ -130,7 +130,7 @@ Namespace EASendMail
                     message.Body = mail.TextBody
                 End If
                 For Each f In mail.Attachments
-                    message.Attachments.Add(New Mail.Attachment(f))
+                    message.Attachments.Add(New Mail.Attachment(New MemoryStream(f.Value), f.Key))
                 Next
                 Using client As New Mail.SmtpClient(server.Server, server.Port)
                     ' System.Net.Mail has no opportunistic TLS: only the explicit SSL/TLS modes turn it on.

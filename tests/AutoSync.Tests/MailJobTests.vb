@@ -23,8 +23,10 @@ Public Class MailJobTests
     Public Sub SendAllEmailsDeliversQueuedMail()
         Dim recipient = $"driver{Unique()}@example.test"
         SignIn("noreply@obdavio.test")
-        Dim id = Insert("INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, KeepSubject)
-            VALUES ('noreply@obdavio.test', 'OBDAVIO', @p0, 'Your MVR', 'Body text', 0, 1)", recipient)
+        ' attachments pass through the folder the job names C:\temp: under MONO_IOMAP, C:/temp below the working folder
+        Directory.CreateDirectory("C:/temp")
+        Dim id = Insert("INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, KeepSubject, AttachmentName, AttachmentData, AttachmentLength)
+            VALUES ('noreply@obdavio.test', 'OBDAVIO', @p0, 'Your MVR', 'Body text', 0, 1, 'MVR_1.pdf', @p1, 4)", recipient, New Byte() {37, 80, 68, 70})
         ' the queue holds only this mail (rows other parts' runs left behind are not this job's input)
         Scalar("UPDATE AutomationServer_EmailsSent SET EmailSent = 1 WHERE EmailSent = 0 AND ID <> @p0", id)
 
@@ -34,6 +36,7 @@ Public Class MailJobTests
         Dim delivered = Directory.GetFiles("/tmp/smtp-sink").Select(Function(f) File.ReadAllText(f)).Where(Function(t) t.Contains(recipient)).ToList()
         Assert.Single(delivered)
         Assert.Contains("Subject: Your MVR", delivered(0))
+        Assert.Contains($"filename={id}_MVR_1.pdf", delivered(0))
     End Sub
 
     <Fact>

@@ -1,6 +1,9 @@
 Imports System.Data.SqlClient
 Imports Xunit
 
+' The SFTP folder and the company's sync clock are shared: this assembly's tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' The SuperVision sync program (010): its form started as the program starts it, its buttons pressed, against the
 ' database, SFTP and order stand-ins on this machine.
 Public Class SuperVisionAutoSyncTests
@@ -25,7 +28,8 @@ Public Class SuperVisionAutoSyncTests
         Dim contractId = Scalar("INSERT INTO ServiceContract (CustomerID, Status, SuperVisionClientId) VALUES (1, 'Active', @p0)", u)
         Dim driverId = Scalar("INSERT INTO Driver (ContractID, FirstName, LastName, DLNumber, DLState, DOB, CDL, DocMVRReleaseForm) VALUES (@p0, 'Ann', 'Lee', @p1, 'TX', '1980-03-04', 1, 1)", contractId, "SV" & u)
         Dim ordered = Scalar("INSERT INTO SuperVision_MVRRequest (driverId, ReportType) VALUES (@p0, '3')", driverId)
-        SftpTests.Put($"1000.mvr.{u}.1.xml", MvrReportFileTests.Report().Replace("<ClientID>77</ClientID>", $"<ClientID>{u}</ClientID>").Replace("D1234567", "SV" & u))
+        SftpTests.Put($"1000.mvr.{u}.1.xml", MvrReportFileTests.Report().Replace("<ClientID>77</ClientID>", $"<ClientID>{u}</ClientID>").Replace("D1234567", "SV" & u) _
+            .Replace("Quoteback=""17""", $"Quoteback=""{ordered}"""))
 
         Using form As New SuperVisionAutoSync.Form1
             form.Show()
