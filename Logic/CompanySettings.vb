@@ -12,6 +12,7 @@ Imports System.Reflection
 Public Class CompanySettings
     Private Shared _cached As CompanySettings
     Private ReadOnly _columns As New List(Of PropertyInfo)
+    Private _noLogo As Image
 
     ''' <summary>One safety score category: its name and its thresholds for general, hazmat and passenger carriers.</summary>
     Public Class SafetyScore
@@ -199,7 +200,10 @@ Public Class CompanySettings
                     End If
                 End Using
             End Using
-            If logo Is Nothing Then logo = New Bitmap(1, 1)
+            If logo Is Nothing Then
+                _noLogo = New Bitmap(1, 1)
+                logo = _noLogo
+            End If
 
             Using command As New SqlCommand("SELECT * FROM SafetyScoreSetup WHERE ID=1", connection)
                 Using reader = command.ExecuteReader()
@@ -228,7 +232,9 @@ Public Class CompanySettings
                 Using command As New SqlCommand("UPDATE Company SET " & String.Join(", ", _columns.Select(Function(p) "[" & p.Name & "]=@" & p.Name)), connection)
                     For Each prop In _columns
                         Dim value = prop.GetValue(Me)
-                        If TypeOf value Is Image Then
+                        If value Is _noLogo Then
+                            command.Parameters.Add("@" & prop.Name, SqlDbType.VarBinary).Value = DBNull.Value
+                        ElseIf TypeOf value Is Image Then
                             Using stream As New MemoryStream()
                                 CType(value, Image).Save(stream, Imaging.ImageFormat.Png)
                                 command.Parameters.Add("@" & prop.Name, SqlDbType.VarBinary).Value = stream.ToArray()
