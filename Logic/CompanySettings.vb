@@ -20,12 +20,21 @@ Public Class CompanySettings
         Public Property general As Double
         Public Property hazmat As Double
         Public Property passenger As Double
+        Public Property warninggeneral As Double
+        Public Property warninghazmat As Double
+        Public Property warningpassenger As Double
     End Class
 
     Public Property isOBDAVIO As Boolean
     ''' <summary>Server time minus local time; add it to Now for the server's clock.</summary>
     Public Property serverTimeDifference As TimeSpan
     Public Property logo As Image
+    Public Property keypressDelay As Integer
+    Public Property taxRate As Double
+    Public Property filePreviewMaxSize As Integer
+    Public Property QBConnectionStringURL As String = ""
+    Public Property QBConnectionStringUser As String = ""
+    Public Property QBConnectionStringPW As String = ""
     Public Property scores As SafetyScore() = Enumerable.Range(0, 12).Select(Function(i) New SafetyScore).ToArray()
     Public Property address1 As String = ""
     Public Property automationServerEmailFooter As String = ""
@@ -193,6 +202,8 @@ Public Class CompanySettings
                                 prop.SetValue(Me, Conversion.ToBoolean(value))
                             ElseIf prop.PropertyType Is GetType(Integer) Then
                                 prop.SetValue(Me, Conversion.ToInteger(value))
+                            ElseIf prop.PropertyType Is GetType(Double) Then
+                                prop.SetValue(Me, Conversion.ToDouble(value))
                             Else
                                 prop.SetValue(Me, Conversion.ToString(value))
                             End If
@@ -208,11 +219,9 @@ Public Class CompanySettings
             Using command As New SqlCommand("SELECT * FROM SafetyScoreSetup WHERE ID=1", connection)
                 Using reader = command.ExecuteReader()
                     If reader.Read() Then
-                        For i = 0 To 11
-                            scores(i).name = Conversion.ToString(reader("Score" & (i + 1) & "Name"))
-                            scores(i).general = Conversion.ToDouble(reader("Score" & (i + 1)))
-                            scores(i).hazmat = Conversion.ToDouble(reader("Score" & (i + 1) & "Hazmat"))
-                            scores(i).passenger = Conversion.ToDouble(reader("Score" & (i + 1) & "Passenger"))
+                        Dim names = Enumerable.Range(0, reader.FieldCount).Select(Function(i) reader.GetName(i)).ToList()
+                        For Each pair In _ScoreColumns()
+                            If names.Contains(pair.Key, StringComparer.OrdinalIgnoreCase) Then pair.Value.Item2.SetValue(scores(pair.Value.Item1), Record.FromDb(reader(pair.Key), pair.Value.Item2.PropertyType))
                         Next
                     End If
                 End Using
@@ -246,21 +255,31 @@ Public Class CompanySettings
                     command.ExecuteNonQuery()
                 End Using
             End If
-            Dim sets As New List(Of String)
-            Using command As New SqlCommand("", connection)
-                For i = 1 To 12
-                    sets.Add($"Score{i}Name=@name{i}, Score{i}=@general{i}, Score{i}Hazmat=@hazmat{i}, Score{i}Passenger=@passenger{i}")
-                    command.Parameters.AddWithValue("name" & i, scores(i - 1).name)
-                    command.Parameters.AddWithValue("general" & i, scores(i - 1).general)
-                    command.Parameters.AddWithValue("hazmat" & i, scores(i - 1).hazmat)
-                    command.Parameters.AddWithValue("passenger" & i, scores(i - 1).passenger)
+            Dim columns = Record.Columns(connection, "SafetyScoreSetup")
+            Dim scoreColumns = _ScoreColumns().Where(Function(pair) columns.Contains(pair.Key)).ToList()
+            Using command As New SqlCommand("UPDATE SafetyScoreSetup SET " & String.Join(", ", scoreColumns.Select(Function(pair, i) "[" & pair.Key & "]=@s" & i)) & " WHERE ID=1", connection)
+                For i = 0 To scoreColumns.Count - 1
+                    command.Parameters.AddWithValue("s" & i, scoreColumns(i).Value.Item2.GetValue(scores(scoreColumns(i).Value.Item1)))
                 Next
-                command.CommandText = "UPDATE SafetyScoreSetup SET " & String.Join(", ", sets) & " WHERE ID=1"
-                command.ExecuteNonQuery()
+                If scoreColumns.Count > 0 Then command.ExecuteNonQuery()
             End Using
         End Using
         _cached = Me
     End Sub
+
+    ''' <summary>SafetyScoreSetup column -> (score index, SafetyScore property): ScoreN, ScoreNName, ScoreNHazmat, ScoreNPassenger, ScoreNWarning...</summary>
+    Private Shared Function _ScoreColumns() As Dictionary(Of String, Tuple(Of Integer, PropertyInfo))
+        Dim result As New Dictionary(Of String, Tuple(Of Integer, PropertyInfo))(StringComparer.OrdinalIgnoreCase)
+        Dim suffixes As New Dictionary(Of String, String) From {
+            {"", "general"}, {"Name", "name"}, {"Hazmat", "hazmat"}, {"Passenger", "passenger"},
+            {"Warning", "warninggeneral"}, {"WarningHazmat", "warninghazmat"}, {"WarningPassenger", "warningpassenger"}}
+        For i = 0 To 11
+            For Each suffix In suffixes
+                result("Score" & (i + 1) & suffix.Key) = Tuple.Create(i, GetType(SafetyScore).GetProperty(suffix.Value))
+            Next
+        Next
+        Return result
+    End Function
 
     Public Sub Update()
         Save()

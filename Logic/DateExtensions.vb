@@ -37,7 +37,7 @@ Public Module DateExtensions
 
     ''' <summary>Start of the day, or with epoch True its last moment (for inclusive range ends).</summary>
     <Extension>
-    Public Function RoundToDay(value As Date, epoch As Boolean) As Date
+    Public Function RoundToDay(value As Date, Optional epoch As Boolean = False) As Date
         If epoch Then Return value.Date.AddDays(1).AddSeconds(-1)
         Return value.Date
     End Function
