@@ -16,7 +16,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://cams.company.example/")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8081/")>  _
         Public ReadOnly Property baseUrl() As String
             Get
                 Return CType(Me("baseUrl"),String)
@@ -80,9 +80,18 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("<API_KEY>")>  _
-        Public ReadOnly Property TorvevikApiKey() As String
+        Public ReadOnly Property EnvocApiKey() As String
             Get
-                Return CType(Me("TorvevikApiKey"),String)
+                Return CType(Me("EnvocApiKey"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8091/api/v1/")>  _
+        Public ReadOnly Property EnvocApiUrl() As String
+            Get
+                Return CType(Me("EnvocApiUrl"),String)
             End Get
         End Property
 
@@ -97,7 +106,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://drivers.company.example/")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8082/")>  _
         Public ReadOnly Property DriverPortalBaseUrl() As String
             Get
                 Return CType(Me("DriverPortalBaseUrl"),String)
@@ -115,7 +124,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://ws.obvivio.net/api/scheduling/schedule")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8092/api/scheduling/schedule")>  _
         Public ReadOnly Property obviVio_LiveSchedPostURL() As String
             Get
                 Return CType(Me("obviVio_LiveSchedPostURL"),String)
@@ -124,7 +133,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://ws.obvivio.net/api/scheduling/sites")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8092/api/scheduling/sites")>  _
         Public ReadOnly Property obviVio_LiveSitesPostURL() As String
             Get
                 Return CType(Me("obviVio_LiveSitesPostURL"),String)
@@ -133,7 +142,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.company.example,2433;Initial Catalog=CAMS;User ID=<DB_USER>;Password=<DB_PASSWORD>;Persist Security Info=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet")>  _
         Public ReadOnly Property obviVio_LiveConnection() As String
             Get
                 Return CType(Me("obviVio_LiveConnection"),String)
@@ -142,7 +151,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.company.example,2433;Initial Catalog=CAMS;User ID=<DB_USER>;Password=<DB_PASSWORD>;Persist Security Info=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet")>  _
         Public ReadOnly Property obviVio_TestConnection() As String
             Get
                 Return CType(Me("obviVio_TestConnection"),String)
@@ -151,11 +160,27 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=dbserver.company.example,2433;Initial Catalog=CAMS;User ID=<DB_USER>;Password=<DB_PASSWORD>;Persist Security Info=True")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet")>  _
         Public ReadOnly Property connectionString() As String
             Get
                 Return CType(Me("connectionString"),String)
             End Get
         End Property
     End Class
+End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.Web.My.MySettings
+            Get
+                Return Global.Web.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
