@@ -184,8 +184,13 @@ Public MustInherit Class Record
                 command.ExecuteNonQuery()
             End If
         End Using
+        AfterSave(connection, transaction)
         Return isNew
     End Function
+
+    ''' <summary>Writes what belongs to the row in other tables (a class overrides it); runs after the row is saved.</summary>
+    Protected Overridable Sub AfterSave(connection As SqlConnection, transaction As SqlTransaction)
+    End Sub
 
     ''' <summary>Deletes the row.</summary>
     Protected Sub DeleteRecord(Optional connection As SqlConnection = Nothing, Optional transaction As SqlTransaction = Nothing)
