@@ -42,6 +42,7 @@ Public Class OauthDesktopWrapper
     ''' <summary>Loads the tokens saved for the key, if any.</summary>
     Public Sub LoadTokenCache(key As String)
         _cacheKey = key
+        If String.IsNullOrEmpty(Provider.UserEmail) Then Provider.UserEmail = key
         Dim file = _CachePath(key)
         If Not IO.File.Exists(file) Then Return
         Dim cache = _Read(Of TokenCache)(IO.File.ReadAllBytes(file))
