@@ -109,4 +109,37 @@ Public Class DatabaseTests
             target.Delete()
         End Try
     End Sub
+
+    <Fact>
+    Public Sub RandomSelectionPoolsTheProfilesActiveDriversAndSavesTheDraw()
+        Dim profile As New Logic.DrugRandomizerProfile With {.Name = "Pool test", .Occurrence = "Quarterly", .NextOccurrence = #1/1/2030#,
+            .DrugSelectionRate = 50, .AlcoholSelectionRate = 10, .DrugTestTypeId = 3, .AlcoholTestTypeId = 4, .DrugAlternates = 1}
+        profile.Save("tester")
+        Dim drivers = Enumerable.Range(1, 4).Select(Function(i) New Logic.Driver With {.contractID = 1, .firstName = "Pool" & i, .lastName = "Driver", .terminated = (i = 4),
+                                                                                 .profileIds = New List(Of Integer) From {profile.id}}).ToList()
+        drivers.ForEach(Sub(d) d.Save("tester", 0))
+        Dim testId = 0
+        Try
+            Dim selection As New Logic.DrugSelection
+            selection.LoadProfile(profile.id)
+            ' the terminated driver is not in the pool; 3 drivers at 50% a year in 4 draws -> 1, at 10% -> 1
+            Assert.Equal(3, selection.PoolSize)
+            Assert.Equal(1, selection.TargetDrugCount)
+            Assert.Equal(1, selection.TargetAlcoholCount)
+            selection.BuildSelection()
+            testId = selection.SavePool("tester")
+            Assert.Equal(3, Logic.Conversion.ToInteger(Execute("SELECT COUNT(*) FROM DrugRandomizerTestReportDetail WHERE TestID=@t AND GroupName='Random Selection - Eligible Pool'", New SqlParameter("t", testId))))
+            Assert.InRange(Logic.Conversion.ToInteger(Execute("SELECT COUNT(*) FROM DrugRandomizerTestReportDetail WHERE TestID=@t AND GroupName='Random Selection - Selected Participants'", New SqlParameter("t", testId))), 1, 2)
+            Assert.Equal(#4/1/2030#, New Logic.DrugRandomizerProfile(profile.id).NextOccurrence)
+        Finally
+            For Each table In {"DrugRandomizerTestReportDetail", "DrugRandomizerTestDetail"}
+                Execute("DELETE FROM " & table & " WHERE TestID=@t", New SqlParameter("t", testId))
+            Next
+            Execute("DELETE FROM DrugRandomizerTest WHERE ID=@t", New SqlParameter("t", testId))
+            For Each d In drivers
+                Execute("DELETE FROM DriverProfileMap WHERE driverId=@d; DELETE FROM Driver WHERE ID=@d", New SqlParameter("d", d.id))
+            Next
+            profile.Delete()
+        End Try
+    End Sub
 End Class
