@@ -97,12 +97,13 @@ Public Class User
     End Sub
 
     ''' <summary>
-    ''' Whether the user holds the permission. Admins hold every permission; a name that is not in the
-    ''' Permission table gives defaultValue.
+    ''' Whether the user holds the permission. Admins hold every permission; for other users a name that is not in
+    ''' the Permission table gives defaultValue.
     ''' </summary>
     Public Function HasPermission(name As String, Optional defaultValue As Boolean = False) As Boolean
+        If isAdmin Then Return True
         If Not _knownPermissions.Contains(name) Then Return defaultValue
-        Return isAdmin OrElse _permissions.Contains(name)
+        Return _permissions.Contains(name)
     End Function
 
     ''' <summary>The permission check as a function, for the screens' UpdatePerPermissions.</summary>

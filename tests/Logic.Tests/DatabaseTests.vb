@@ -20,6 +20,7 @@ Public Class DatabaseTests
         Assert.True(Logic.User.Login("admin", "admin"))
         Assert.Equal("admin", Logic.User.current.username)
         Assert.True(Logic.User.current.HasPermission("Driver Entry/Edit"))
+        Assert.True(Logic.User.current.HasPermission("No Such Permission"))
         Logic.User.Logout()
         Assert.Null(Logic.User.current)
     End Sub
