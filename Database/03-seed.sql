@@ -232,6 +232,8 @@ INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (29, 17
 INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (30, 3, 'Annual Review');
 INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (31, 3, 'MVR');
 INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (32, 3, 'MVR Report');
+INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (33, 4, 'SAP Evaluation');
+INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (34, 4, 'SAP Follow Up Plan');
 INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (172, 13, 'Pre-Employment MVR');
 SET IDENTITY_INSERT dbo.DocumentsSubCategory OFF;
 GO
@@ -309,7 +311,7 @@ INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (1, 'Pre-E
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (2, 'Post-Accident', 'Post-Accident');
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (3, 'Reasonable Suspicion', 'Reasonable Suspicion');
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (4, 'Return to Duty', 'Return to Duty');
-INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (5, 'Follow-Up', 'Follow-Up');
+INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (5, 'Follow Up', 'Follow-Up');
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (6, 'Random', 'Random');
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (7, 'Other', 'Other');
 SET IDENTITY_INSERT dbo.DrugAlcoholTestReason OFF;

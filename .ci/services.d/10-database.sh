@@ -12,6 +12,12 @@ read -r cver cname _ < <(pg_lsclusters -h | head -1)
 pg_ctlcluster "$cver" "$cname" start >/dev/null 2>&1 || true
 for i in $(seq 1 60); do pg_isready -q -h 127.0.0.1 -p 5432 && break; sleep 1; done
 su postgres -c "psql -qc \"ALTER USER postgres PASSWORD 'fleet'\"" >/dev/null
+# each SqlClient connection (pooled by every program) holds one PostgreSQL session
+if [ "$(su postgres -c "psql -tAc 'SHOW max_connections'")" -lt 500 ]; then
+  su postgres -c "psql -qc 'ALTER SYSTEM SET max_connections = 500'" >/dev/null
+  pg_ctlcluster "$cver" "$cname" restart >/dev/null 2>&1
+  for i in $(seq 1 60); do pg_isready -q -h 127.0.0.1 -p 5432 && break; sleep 1; done
+fi
 
 # 2. The stand-in (built with the solution; built here when started by hand)
 port_open() { (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; }

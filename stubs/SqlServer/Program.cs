@@ -23,7 +23,7 @@ public static class Program
     {
         int port = args.Length > 0 && int.TryParse(args[0], out var p) ? p : 1433;
         await EnsureDatabase();
-        Source = NpgsqlDataSource.Create(PgBase + ";Database=" + PgDatabase + ";Pooling=true;Maximum Pool Size=200;Timeout=30;Command Timeout=0;No Reset On Close=true");
+        Source = NpgsqlDataSource.Create(PgBase + ";Database=" + PgDatabase + ";Pooling=true;Maximum Pool Size=450;Timeout=30;Command Timeout=0;No Reset On Close=true");
         await using (var c = await Source.OpenConnectionAsync())
         {
             using var s = new StreamReader(typeof(Program).Assembly.GetManifestResourceStream("support.sql"));
