@@ -28,7 +28,7 @@ public static class Check
                     foreach (var s in Flatten(list))
                     {
                         foreach (var st in s.Stores) Program.EnsureStore(c, st, true);
-                        sql = System.Text.RegularExpressions.Regex.Replace(s.Sql, "\u0001[^\u0002]*\u0002", "NULL");
+                        sql = System.Text.RegularExpressions.Regex.Replace(s.Sql, "\u0001([^\u0002]*)\u0002", m => Guess(m.Groups[1].Value));
                         using var cmd = new NpgsqlCommand(sql, c);
                         using var r = cmd.ExecuteReader();
                         while (r.NextResult()) { }
@@ -46,6 +46,17 @@ public static class Check
         }
         Console.WriteLine($"{n - bad} of {n} ran");
         return 0;
+    }
+
+    // STANDIN_CHECK_GUESS=1: a value of the type the parameter's name suggests instead of NULL
+    static string Guess(string name)
+    {
+        if (Environment.GetEnvironmentVariable("STANDIN_CHECK_GUESS") == null) return "NULL";
+        if (name == "@@rowcount") return "0";
+        var n = name.ToLowerInvariant();
+        if (n.Contains("date") || n.Contains("expir") || n.EndsWith("time") || n.StartsWith("dt")) return "'2024-01-02 00:00:00.000'";
+        if (n.EndsWith("id") || n.EndsWith("ids") || n.StartsWith("is") || n.StartsWith("en") || n.Contains("count") || n.Contains("qty") || n.Contains("size") || n.Contains("amount")) return "1";
+        return "'x'";
     }
 
     static IEnumerable<Stmt> Flatten(IEnumerable<Stmt> list)

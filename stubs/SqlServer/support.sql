@@ -4,26 +4,33 @@ CREATE EXTENSION IF NOT EXISTS citext;
 CREATE TABLE IF NOT EXISTS public.ts_names(lname text PRIMARY KEY, name text);
 CREATE TABLE IF NOT EXISTS public.ts_procedures(name text PRIMARY KEY, params text, body text);
 
+-- CREATE OPERATOR unless it exists
+CREATE OR REPLACE FUNCTION public.ts_operator(def text) RETURNS void LANGUAGE plpgsql AS $$
+BEGIN EXECUTE 'CREATE OPERATOR ' || def; EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
+DROP OPERATOR IF EXISTS public.= (citext, bigint); DROP OPERATOR IF EXISTS public.<> (citext, bigint);
+DROP OPERATOR IF EXISTS public.= (bigint, citext); DROP OPERATOR IF EXISTS public.<> (bigint, citext);
+
 CREATE OR REPLACE FUNCTION public.ts_concat(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT $1 || $2 $$;
 CREATE OR REPLACE FUNCTION public.ts_addday(timestamp, integer) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT $1 + $2 * interval '1 day' $$;
 CREATE OR REPLACE FUNCTION public.ts_subday(timestamp, integer) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT $1 - $2 * interval '1 day' $$;
 CREATE OR REPLACE FUNCTION public.ts_ilike_num(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text ILIKE $2 $$;
 CREATE OR REPLACE FUNCTION public.ts_nilike_num(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text NOT ILIKE $2 $$;
-CREATE OR REPLACE FUNCTION public.ts_eq_txt_num(citext, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text = $2::text $$;
-CREATE OR REPLACE FUNCTION public.ts_ne_txt_num(citext, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text <> $2::text $$;
-CREATE OR REPLACE FUNCTION public.ts_eq_num_txt(bigint, citext) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text = $2::text $$;
-CREATE OR REPLACE FUNCTION public.ts_ne_num_txt(bigint, citext) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text <> $2::text $$;
-DO $$ BEGIN
-  CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = public.ts_concat);
-  CREATE OPERATOR public.+ (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.ts_addday);
-  CREATE OPERATOR public.- (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.ts_subday);
-  CREATE OPERATOR public.~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_ilike_num);
-  CREATE OPERATOR public.!~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_nilike_num);
-  CREATE OPERATOR public.= (LEFTARG = citext, RIGHTARG = bigint, FUNCTION = public.ts_eq_txt_num);
-  CREATE OPERATOR public.<> (LEFTARG = citext, RIGHTARG = bigint, FUNCTION = public.ts_ne_txt_num);
-  CREATE OPERATOR public.= (LEFTARG = bigint, RIGHTARG = citext, FUNCTION = public.ts_eq_num_txt);
-  CREATE OPERATOR public.<> (LEFTARG = bigint, RIGHTARG = citext, FUNCTION = public.ts_ne_num_txt);
-EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
+-- varchar compared with a number: SQL Server compares as numbers
+CREATE OR REPLACE FUNCTION public.ts_txt_num(text) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$
+SELECT CASE WHEN $1 ~ '^\s*[-+]?(\d+\.?\d*|\.\d+)\s*$' THEN trim($1)::numeric END $$;
+CREATE OR REPLACE FUNCTION public.ts_eq_txt_num(text, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT public.ts_txt_num($1) = $2 $$;
+CREATE OR REPLACE FUNCTION public.ts_ne_txt_num(text, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT public.ts_txt_num($1) <> $2 $$;
+CREATE OR REPLACE FUNCTION public.ts_eq_num_txt(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 = public.ts_txt_num($2) $$;
+CREATE OR REPLACE FUNCTION public.ts_ne_num_txt(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 <> public.ts_txt_num($2) $$;
+SELECT public.ts_operator($op$public.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = public.ts_concat)$op$);
+SELECT public.ts_operator($op$public.+ (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.ts_addday)$op$);
+SELECT public.ts_operator($op$public.- (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.ts_subday)$op$);
+SELECT public.ts_operator($op$public.~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_ilike_num)$op$);
+SELECT public.ts_operator($op$public.!~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_nilike_num)$op$);
+SELECT public.ts_operator($op$public.= (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_eq_txt_num)$op$);
+SELECT public.ts_operator($op$public.<> (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_ne_txt_num)$op$);
+SELECT public.ts_operator($op$public.= (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_eq_num_txt)$op$);
+SELECT public.ts_operator($op$public.<> (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_ne_num_txt)$op$);
 
 CREATE OR REPLACE FUNCTION public.scope_identity() RETURNS numeric LANGUAGE plpgsql AS $$
 BEGIN RETURN lastval(); EXCEPTION WHEN others THEN RETURN NULL; END $$;
@@ -110,7 +117,5 @@ END $$;
 -- varchar + int adds (SQL Server converts the text to a number)
 CREATE OR REPLACE FUNCTION public.ts_add_txt_num(text, bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT trim($1)::bigint + $2 $$;
 CREATE OR REPLACE FUNCTION public.ts_add_num_txt(bigint, text) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT $1 + trim($2)::bigint $$;
-DO $$ BEGIN
-  CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_add_txt_num);
-  CREATE OPERATOR public.+ (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_add_num_txt);
-EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
+SELECT public.ts_operator($op$public.+ (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_add_txt_num)$op$);
+SELECT public.ts_operator($op$public.+ (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_add_num_txt)$op$);
