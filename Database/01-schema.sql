@@ -214,6 +214,12 @@ CREATE TABLE dbo.[ClientStaffCategory] (
 );
 GO
 
+CREATE TABLE dbo.[CommodityHauled] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Name] varchar(255) NULL
+);
+GO
+
 CREATE TABLE dbo.[Company] (
     [address1] varchar(255) NULL,
     [AutomationServerEmailFooter] varchar(255) NULL,
@@ -1382,6 +1388,12 @@ CREATE TABLE dbo.[GoogleAPISyncLog] (
 );
 GO
 
+CREATE TABLE dbo.[HOSError] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Name] varchar(255) NULL
+);
+GO
+
 CREATE TABLE dbo.[IncidentCodePoint] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CodeName] varchar(255) NULL,
@@ -1544,6 +1556,101 @@ CREATE TABLE dbo.[MVRByState] (
 );
 GO
 
+CREATE TABLE dbo.[MVRReportFile_Utah] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ReportData] varchar(max) NULL,
+    [Key] varchar(255) NULL,
+    [TransactionID] varchar(255) NULL,
+    [LicenseNumber] varchar(255) NULL,
+    [LicenseState] varchar(50) NULL,
+    [RecordType] varchar(50) NULL,
+    [RequestedBy] varchar(255) NULL,
+    [RequestedDate] datetime NULL
+);
+GO
+
+CREATE TABLE dbo.[NewClientSetupCheckList] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ContractID] bigint NULL,
+    [isSharefileAccountCreated] bit NULL DEFAULT 0,
+    [dateSharefileAccountCreated] datetime NULL,
+    [bySharefileAccountCreated] varchar(255) NULL,
+    [isServiceItemsChecked] bit NULL DEFAULT 0,
+    [dateServiceItemsChecked] datetime NULL,
+    [byServiceItemsChecked] varchar(255) NULL,
+    [isMCS150_OnFile] bit NULL DEFAULT 0,
+    [dateMCS150_OnFile] datetime NULL,
+    [byMCS150_OnFile] varchar(255) NULL,
+    [isMCS90_OnFile] bit NULL DEFAULT 0,
+    [dateMCS90_OnFile] datetime NULL,
+    [byMCS90_OnFile] varchar(255) NULL,
+    [isFmcsaPortalAccess] bit NULL DEFAULT 0,
+    [dateFmcsaPortalAccess] datetime NULL,
+    [byFmcsaPortalAccess] varchar(255) NULL,
+    [isDriversEntered] bit NULL DEFAULT 0,
+    [dateDriversEntered] datetime NULL,
+    [byDriversEntered] varchar(255) NULL,
+    [isDriverFoldersCreated] bit NULL DEFAULT 0,
+    [dateDriverFoldersCreated] datetime NULL,
+    [byDriverFoldersCreated] varchar(255) NULL,
+    [isVehiclesEntered] bit NULL DEFAULT 0,
+    [dateVehiclesEntered] datetime NULL,
+    [byVehiclesEntered] varchar(255) NULL,
+    [isVehicleFoldersCreated] bit NULL DEFAULT 0,
+    [dateVehicleFoldersCreated] datetime NULL,
+    [byVehicleFoldersCreated] varchar(255) NULL,
+    [isAccidentsEntered] bit NULL DEFAULT 0,
+    [dateAccidentsEntered] datetime NULL,
+    [byAccidentsEntered] varchar(255) NULL,
+    [isAccidentRegisterCreated] bit NULL DEFAULT 0,
+    [dateAccidentRegisterCreated] datetime NULL,
+    [byAccidentRegisterCreated] varchar(255) NULL,
+    [isRoadsideInspectionsEntered] bit NULL DEFAULT 0,
+    [dateRoadsideInspectionsEntered] datetime NULL,
+    [byRoadsideInspectionsEntered] varchar(255) NULL,
+    [isSmsScoresEntered] bit NULL DEFAULT 0,
+    [dateSmsScoresEntered] datetime NULL,
+    [bySmsScoresEntered] varchar(255) NULL,
+    [isHazmatRegistration] bit NULL DEFAULT 0,
+    [dateHazmatRegistration] datetime NULL,
+    [byHazmatRegistration] varchar(255) NULL,
+    [isHazmatTrainingOnFile] bit NULL DEFAULT 0,
+    [dateHazmatTrainingOnFile] datetime NULL,
+    [byHazmatTrainingOnFile] varchar(255) NULL,
+    [isCompanyPolieisGenerated] bit NULL DEFAULT 0,
+    [dateCompanyPolieisGenerated] datetime NULL,
+    [byCompanyPolieisGenerated] varchar(255) NULL,
+    [isClientTrainingScheduled] bit NULL DEFAULT 0,
+    [dateClientTrainingScheduled] datetime NULL,
+    [byClientTrainingScheduled] varchar(255) NULL,
+    [isDACCFFormsSent] bit NULL DEFAULT 0,
+    [dateDACCFFormsSent] datetime NULL,
+    [byDACCFFormsSent] varchar(255) NULL,
+    [isDAClinicRelationshipsEstablished] bit NULL DEFAULT 0,
+    [dateDAClinicRelationshipsEstablished] datetime NULL,
+    [byDAClinicRelationshipsEstablished] varchar(255) NULL,
+    [isDAConsortiumSetup] bit NULL DEFAULT 0,
+    [dateDAConsortiumSetup] datetime NULL,
+    [byDAConsortiumSetup] varchar(255) NULL,
+    [isDAReasonableSuspicionTraining] bit NULL DEFAULT 0,
+    [dateDAReasonableSuspicionTraining] datetime NULL,
+    [byDAReasonableSuspicionTraining] varchar(255) NULL
+);
+GO
+
+CREATE TABLE dbo.[NewContractSetupCheckList] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ContractID] bigint NULL,
+    [TitleID] int NULL,
+    [Complete] bit NULL DEFAULT 0,
+    [Comments] varchar(max) NULL,
+    [StaffID] bigint NULL,
+    [NA] bit NULL DEFAULT 0,
+    [CompletedBy] varchar(255) NULL,
+    [CompletedDate] datetime NULL
+);
+GO
+
 CREATE TABLE dbo.[obviVioLog] (
     [id] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [direction] varchar(255) NULL,
@@ -1554,11 +1661,26 @@ CREATE TABLE dbo.[obviVioLog] (
 );
 GO
 
+CREATE TABLE dbo.[OnsiteContractTemplate] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [UserID] bigint NULL,
+    [OutlookLocation] varchar(255) NULL,
+    [ReportData] varbinary(max) NULL
+);
+GO
+
+CREATE TABLE dbo.[OperationClassification] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [Name] varchar(255) NULL
+);
+GO
+
 CREATE TABLE dbo.[PartnerAgreement] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [DiscPercent] int NULL,
     [DiscPercentEnable] int NULL,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [MinTerm] int NULL
 );
 GO
 
@@ -1618,6 +1740,16 @@ CREATE TABLE dbo.[ProspectContact] (
     [StartTime] datetime NULL,
     [Status] varchar(255) NULL,
     [TravelTime] float NULL
+);
+GO
+
+CREATE TABLE dbo.[ProspectServiceMap] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ProspectID] bigint NULL,
+    [ServiceItemID] bigint NULL,
+    [Checked] bit NULL DEFAULT 0,
+    [EditedBy] varchar(255) NULL,
+    [EditedDate] datetime NULL
 );
 GO
 
