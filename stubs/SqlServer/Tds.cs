@@ -128,6 +128,9 @@ public sealed class TdsWriter
 /// <summary>Reads the request bodies.</summary>
 public sealed class TdsReader
 {
+    // varchar values come in the collation's code page (1252)
+    static readonly Encoding Ansi = GetAnsi();
+    static Encoding GetAnsi() { Encoding.RegisterProvider(CodePagesEncodingProvider.Instance); return Encoding.GetEncoding(1252); }
     readonly byte[] d; public int Pos;
     public TdsReader(byte[] data, int pos = 0) { d = data; Pos = pos; }
     public bool Eof => Pos >= d.Length;
@@ -255,7 +258,7 @@ public sealed class TdsReader
                     if (max == 0xFFFF) raw = Plp();
                     else { int n = UShort(); raw = n == 0xFFFF ? null : Bytes(n); }
                     if (raw == null) return (DBNull.Value, ParamKind.String);
-                    return (wide ? Encoding.Unicode.GetString(raw) : Encoding.Latin1.GetString(raw), ParamKind.String);
+                    return (wide ? Encoding.Unicode.GetString(raw) : Ansi.GetString(raw), ParamKind.String);
                 }
             case 0xA5: case 0xAD: // BIGVARBINARY BIGBINARY
                 {
@@ -271,7 +274,7 @@ public sealed class TdsReader
                     int n = Int();
                     if (n == -1) return (DBNull.Value, ParamKind.String);
                     var raw = Bytes(n);
-                    return (t == 0x63 ? Encoding.Unicode.GetString(raw) : Encoding.Latin1.GetString(raw), ParamKind.String);
+                    return (t == 0x63 ? Encoding.Unicode.GetString(raw) : Ansi.GetString(raw), ParamKind.String);
                 }
             case 0x22: // IMAGE
                 {
