@@ -239,4 +239,24 @@ SELECT vsi.id, ISNULL(CONVERT(VARCHAR(MAX), v.Unit), '(All)') vehicleId,
         Assert.Equal("", table.Rows(1)("Label"))
         Assert.Equal(GetType(Date), table.Columns("serviceDate").DataType)
     End Sub
+
+    ' CreateAutoIssues: open auto issues older than 30 days (DATEADD, GETDATE, LIKE without regard to case).
+    <Fact>
+    Public Sub OldSafetyScoreIssuesFound()
+        Dim sql = "INSERT INTO Issues (ContractID, Category, Status, EnteredBy, EnteredDate, AUTO_Item) VALUES (1, 'Safety Score', 'Open', 'AUTO SERVER', DATEADD(day, @age, GETDATE()), 'safety score: Unsafe Driving'); SELECT SCOPE_IDENTITY()"
+        Dim oldId = CLng(Scalar(sql, "age", -40))
+        Dim newId = CLng(Scalar(sql, "age", -10))
+        Dim found As New List(Of Long)
+        Using conn As New SqlConnection(Main)
+            conn.Open()
+            Dim SqlText = "SELECT ID FROM Issues WHERE Status='Open' AND EnteredBy = 'AUTO SERVER' AND AUTO_Item LIKE 'Safety Score: %' AND (DATEADD(day,30,Issues.EnteredDate)<GETDATE())"
+            Using dr = New SqlCommand(SqlText, conn).ExecuteReader()
+                While dr.Read()
+                    found.Add(dr.GetInt64(0))
+                End While
+            End Using
+        End Using
+        Assert.Contains(oldId, found)
+        Assert.DoesNotContain(newId, found)
+    End Sub
 End Class
