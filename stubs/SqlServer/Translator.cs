@@ -408,7 +408,7 @@ public static class Translator
         ["len"] = "ts_len", ["charindex"] = "ts_charindex", ["patindex"] = "ts_patindex", ["isnumeric"] = "ts_isnumeric",
         ["year"] = "ts_year", ["month"] = "ts_month", ["day"] = "ts_day", ["space"] = "ts_space", ["replicate"] = "repeat",
         ["datalength"] = "ts_datalength", ["eomonth"] = "ts_eomonth", ["str"] = "ts_str", ["newid"] = "gen_random_uuid",
-        ["ceiling"] = "ceiling", ["square"] = "ts_square", ["stuff"] = "ts_stuff", ["iif"] = "ts_iif",
+        ["ceiling"] = "ceiling", ["square"] = "ts_square", ["stuff"] = "ts_stuff",
     };
 
     static List<Tok> Sub(List<Tok> t) => Functions(t, false);
@@ -520,6 +520,15 @@ public static class Translator
                         var type = new List<Tok>(); MapType(t.GetRange(asAt + 1, close - asAt - 1), 0, type);
                         o.AddRange(type);
                         o.Add(new Tok(K.Sym, ")", false));
+                        i = close; continue;
+                    }
+                case "iif":
+                    {
+                        var a = A();
+                        if (a.Count != 3) { o.Add(x); continue; }
+                        o.Add(new Tok(K.Word, "CASE WHEN", x.Sp)); o.AddRange(Sub(a[0]));
+                        o.Add(new Tok(K.Word, "THEN")); o.AddRange(Sub(a[1]));
+                        o.Add(new Tok(K.Word, "ELSE")); o.AddRange(Sub(a[2])); o.Add(new Tok(K.Word, "END"));
                         i = close; continue;
                     }
                 case "identity" when ddl:

@@ -70,6 +70,7 @@ CREATE OR REPLACE FUNCTION public.ts_day(timestamp) RETURNS integer LANGUAGE sql
 CREATE OR REPLACE FUNCTION public.ts_eomonth(timestamp) RETURNS date LANGUAGE sql IMMUTABLE AS $$ SELECT (date_trunc('month', $1) + interval '1 month - 1 day')::date $$;
 
 CREATE OR REPLACE FUNCTION public.ts_len(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT length(rtrim($1)) $$;
+CREATE OR REPLACE FUNCTION public.ts_len(bigint) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT length($1::text) $$;
 CREATE OR REPLACE FUNCTION public.ts_datalength(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT octet_length($1) $$;
 CREATE OR REPLACE FUNCTION public.ts_datalength(bytea) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT length($1) $$;
 CREATE OR REPLACE FUNCTION public.ts_charindex(text, text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT strpos(lower($2), lower($1)) $$;
