@@ -1711,7 +1711,10 @@ CREATE TABLE dbo.[Prospect] (
     [Trucks] int NULL,
     [TrucksNonCDL] bit NULL DEFAULT 0,
     [Zip] varchar(255) NULL,
-    [TypeID] bigint NULL
+    [TypeID] bigint NULL,
+    [ClientTypeID] bigint NULL,
+    [SourceID] bigint NULL,
+    [PartnerAgreementID] bigint NULL
 );
 GO
 
