@@ -120,3 +120,13 @@ CREATE OR REPLACE FUNCTION public.ts_add_txt_num(text, bigint) RETURNS bigint LA
 CREATE OR REPLACE FUNCTION public.ts_add_num_txt(bigint, text) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT $1 + trim($2)::bigint $$;
 SELECT public.ts_operator($op$public.+ (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_add_txt_num)$op$);
 SELECT public.ts_operator($op$public.+ (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_add_num_txt)$op$);
+
+-- text built from case-insensitive columns stays case-insensitive (SQL Server's collation applies to the result too)
+CREATE OR REPLACE FUNCTION public.ts_concat_ci(citext, citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT ($1::text || $2::text)::citext $$;
+SELECT public.ts_operator($op$public.+ (LEFTARG = citext, RIGHTARG = citext, FUNCTION = public.ts_concat_ci)$op$);
+CREATE OR REPLACE FUNCTION public.ts_isnull_empty(citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce($1, '') $$;
+CREATE OR REPLACE FUNCTION public.left(citext, integer) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.left($1::text, $2)::citext $$;
+CREATE OR REPLACE FUNCTION public.right(citext, integer) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.right($1::text, $2)::citext $$;
+CREATE OR REPLACE FUNCTION public.substring(citext, integer, integer) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.substr($1::text, $2, $3)::citext $$;
+CREATE OR REPLACE FUNCTION public.ltrim(citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.ltrim($1::text)::citext $$;
+CREATE OR REPLACE FUNCTION public.rtrim(citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.rtrim($1::text)::citext $$;
