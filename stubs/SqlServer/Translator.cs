@@ -408,7 +408,7 @@ public static class Translator
         ["len"] = "ts_len", ["charindex"] = "ts_charindex", ["patindex"] = "ts_patindex", ["isnumeric"] = "ts_isnumeric",
         ["year"] = "ts_year", ["month"] = "ts_month", ["day"] = "ts_day", ["space"] = "ts_space", ["replicate"] = "repeat",
         ["datalength"] = "ts_datalength", ["eomonth"] = "ts_eomonth", ["str"] = "ts_str", ["newid"] = "gen_random_uuid",
-        ["ceiling"] = "ceiling", ["square"] = "ts_square", ["stuff"] = "ts_stuff",
+        ["ceiling"] = "ceiling", ["square"] = "ts_square", ["stuff"] = "ts_stuff", ["sum"] = "ts_sum", ["avg"] = "ts_avg",
     };
 
     static List<Tok> Sub(List<Tok> t) => Functions(t, false);

@@ -130,3 +130,22 @@ CREATE OR REPLACE FUNCTION public.right(citext, integer) RETURNS citext LANGUAGE
 CREATE OR REPLACE FUNCTION public.substring(citext, integer, integer) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.substr($1::text, $2, $3)::citext $$;
 CREATE OR REPLACE FUNCTION public.ltrim(citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.ltrim($1::text)::citext $$;
 CREATE OR REPLACE FUNCTION public.rtrim(citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.rtrim($1::text)::citext $$;
+
+-- SUM and AVG give the argument's type as in SQL Server (SUM(int) int, SUM(bigint) bigint, AVG(int) truncated int)
+CREATE OR REPLACE FUNCTION public.ts_avg_int(bigint[]) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $1[1] = 0 THEN NULL ELSE ($1[2] / $1[1])::integer END $$;
+CREATE OR REPLACE FUNCTION public.ts_avg_acc(numeric[], numeric) RETURNS numeric[] LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $2 IS NULL THEN $1 ELSE ARRAY[$1[1] + 1, $1[2] + $2] END $$;
+CREATE OR REPLACE FUNCTION public.ts_avg_acc_big(numeric[], bigint) RETURNS numeric[] LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $2 IS NULL THEN $1 ELSE ARRAY[$1[1] + 1, $1[2] + $2] END $$;
+CREATE OR REPLACE FUNCTION public.ts_avg_big(numeric[]) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $1[1] = 0 THEN NULL ELSE trunc($1[2] / $1[1])::bigint END $$;
+CREATE OR REPLACE FUNCTION public.ts_avg_num(numeric[]) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $1[1] = 0 THEN NULL ELSE $1[2] / $1[1] END $$;
+CREATE OR REPLACE FUNCTION public.ts_aggregate(def text) RETURNS void LANGUAGE plpgsql AS $$
+BEGIN EXECUTE 'CREATE AGGREGATE ' || def; EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
+SELECT public.ts_aggregate($a$public.ts_sum(integer) (SFUNC = int4pl, STYPE = integer)$a$);
+CREATE OR REPLACE FUNCTION public.ts_sum2(integer, smallint) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $2 IS NULL THEN $1 ELSE coalesce($1, 0) + $2 END $$;
+SELECT public.ts_aggregate($a$public.ts_sum(smallint) (SFUNC = public.ts_sum2, STYPE = integer)$a$);
+SELECT public.ts_aggregate($a$public.ts_sum(bigint) (SFUNC = int8pl, STYPE = bigint)$a$);
+SELECT public.ts_aggregate($a$public.ts_sum(numeric) (SFUNC = numeric_add, STYPE = numeric)$a$);
+SELECT public.ts_aggregate($a$public.ts_sum(double precision) (SFUNC = float8pl, STYPE = double precision)$a$);
+SELECT public.ts_aggregate($a$public.ts_avg(integer) (SFUNC = int4_avg_accum, STYPE = bigint[], FINALFUNC = public.ts_avg_int, INITCOND = '{0,0}')$a$);
+SELECT public.ts_aggregate($a$public.ts_avg(bigint) (SFUNC = public.ts_avg_acc_big, STYPE = numeric[], FINALFUNC = public.ts_avg_big, INITCOND = '{0,0}')$a$);
+SELECT public.ts_aggregate($a$public.ts_avg(numeric) (SFUNC = public.ts_avg_acc, STYPE = numeric[], FINALFUNC = public.ts_avg_num, INITCOND = '{0,0}')$a$);
+SELECT public.ts_aggregate($a$public.ts_avg(double precision) (SFUNC = float8_accum, STYPE = double precision[], FINALFUNC = float8_avg, INITCOND = '{0,0,0}')$a$);
