@@ -22,6 +22,8 @@ fi
 # 2. The stand-in (built with the solution; built here when started by hand)
 port_open() { (exec 3<>/dev/tcp/127.0.0.1/1433) 2>/dev/null; }
 if ! port_open; then
+  # a CI run starts from the schema and seed alone
+  [ "${CI:-}" = "true" ] && su postgres -c "dropdb --if-exists obdavio" >/dev/null
   dll=stubs/SqlServer/bin/Debug/SqlServer.dll
   [ -f "$dll" ] || dotnet build stubs/SqlServer/SqlServer.csproj -v q -nologo >/dev/null
   setsid nohup dotnet "$dll" 1433 >/tmp/sqlserver-standin.log 2>&1 </dev/null &
