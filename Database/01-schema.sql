@@ -214,12 +214,6 @@ CREATE TABLE dbo.[ClientStaffCategory] (
 );
 GO
 
-CREATE TABLE dbo.[CommodityHauled] (
-    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Name] varchar(255) NULL
-);
-GO
-
 CREATE TABLE dbo.[Company] (
     [address1] varchar(255) NULL,
     [AutomationServerEmailFooter] varchar(255) NULL,
@@ -447,7 +441,13 @@ CREATE TABLE dbo.[ContractServiceItems] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CategoryId] bigint NULL,
     [InternalCode] varchar(255) NULL,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [Description] varchar(max) NULL,
+    [FrequencyInDays] int NULL,
+    [OrderBy] int NULL,
+    [BillableMileageItem] bit NULL DEFAULT 0,
+    [HideOnReport] bit NULL DEFAULT 0,
+    [CustomerContactTypeId] bigint NULL
 );
 GO
 
@@ -455,7 +455,9 @@ CREATE TABLE dbo.[ContractServiceMap] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Checked] bit NULL DEFAULT 0,
     [ServiceContractID] bigint NULL,
-    [ServiceItemID] bigint NULL
+    [ServiceItemID] bigint NULL,
+    [EditedBy] varchar(255) NULL,
+    [EditedDate] datetime NULL
 );
 GO
 
@@ -503,13 +505,16 @@ CREATE TABLE dbo.[Customer] (
     [Tanker] bit NULL DEFAULT 0,
     [TypeID] bigint NULL,
     [Website] varchar(200) NULL,
-    [Zip] varchar(50) NULL
+    [Zip] varchar(50) NULL,
+    [Notification] varchar(max) NULL,
+    [NotificationActive] bit NULL DEFAULT 0
 );
 GO
 
 CREATE TABLE dbo.[CustomerClientType] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [MinTermExpire] varchar(255) NULL
 );
 GO
 
@@ -568,7 +573,13 @@ GO
 CREATE TABLE dbo.[CustomerContactType] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [MgmtReport] int NULL,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [Description] varchar(max) NULL,
+    [MileageTaskTypeId] bigint NULL,
+    [QuickEmailTask] bit NULL DEFAULT 0,
+    [QuickPhoneTask] bit NULL DEFAULT 0,
+    [QuickMvrTask] bit NULL DEFAULT 0,
+    [QuickComplianceCheckTask] bit NULL DEFAULT 0
 );
 GO
 
@@ -1388,12 +1399,6 @@ CREATE TABLE dbo.[GoogleAPISyncLog] (
 );
 GO
 
-CREATE TABLE dbo.[HOSError] (
-    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Name] varchar(255) NULL
-);
-GO
-
 CREATE TABLE dbo.[IncidentCodePoint] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CodeName] varchar(255) NULL,
@@ -1556,101 +1561,6 @@ CREATE TABLE dbo.[MVRByState] (
 );
 GO
 
-CREATE TABLE dbo.[MVRReportFile_Utah] (
-    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [ReportData] varchar(max) NULL,
-    [Key] varchar(255) NULL,
-    [TransactionID] varchar(255) NULL,
-    [LicenseNumber] varchar(255) NULL,
-    [LicenseState] varchar(50) NULL,
-    [RecordType] varchar(50) NULL,
-    [RequestedBy] varchar(255) NULL,
-    [RequestedDate] datetime NULL
-);
-GO
-
-CREATE TABLE dbo.[NewClientSetupCheckList] (
-    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [ContractID] bigint NULL,
-    [isSharefileAccountCreated] bit NULL DEFAULT 0,
-    [dateSharefileAccountCreated] datetime NULL,
-    [bySharefileAccountCreated] varchar(255) NULL,
-    [isServiceItemsChecked] bit NULL DEFAULT 0,
-    [dateServiceItemsChecked] datetime NULL,
-    [byServiceItemsChecked] varchar(255) NULL,
-    [isMCS150_OnFile] bit NULL DEFAULT 0,
-    [dateMCS150_OnFile] datetime NULL,
-    [byMCS150_OnFile] varchar(255) NULL,
-    [isMCS90_OnFile] bit NULL DEFAULT 0,
-    [dateMCS90_OnFile] datetime NULL,
-    [byMCS90_OnFile] varchar(255) NULL,
-    [isFmcsaPortalAccess] bit NULL DEFAULT 0,
-    [dateFmcsaPortalAccess] datetime NULL,
-    [byFmcsaPortalAccess] varchar(255) NULL,
-    [isDriversEntered] bit NULL DEFAULT 0,
-    [dateDriversEntered] datetime NULL,
-    [byDriversEntered] varchar(255) NULL,
-    [isDriverFoldersCreated] bit NULL DEFAULT 0,
-    [dateDriverFoldersCreated] datetime NULL,
-    [byDriverFoldersCreated] varchar(255) NULL,
-    [isVehiclesEntered] bit NULL DEFAULT 0,
-    [dateVehiclesEntered] datetime NULL,
-    [byVehiclesEntered] varchar(255) NULL,
-    [isVehicleFoldersCreated] bit NULL DEFAULT 0,
-    [dateVehicleFoldersCreated] datetime NULL,
-    [byVehicleFoldersCreated] varchar(255) NULL,
-    [isAccidentsEntered] bit NULL DEFAULT 0,
-    [dateAccidentsEntered] datetime NULL,
-    [byAccidentsEntered] varchar(255) NULL,
-    [isAccidentRegisterCreated] bit NULL DEFAULT 0,
-    [dateAccidentRegisterCreated] datetime NULL,
-    [byAccidentRegisterCreated] varchar(255) NULL,
-    [isRoadsideInspectionsEntered] bit NULL DEFAULT 0,
-    [dateRoadsideInspectionsEntered] datetime NULL,
-    [byRoadsideInspectionsEntered] varchar(255) NULL,
-    [isSmsScoresEntered] bit NULL DEFAULT 0,
-    [dateSmsScoresEntered] datetime NULL,
-    [bySmsScoresEntered] varchar(255) NULL,
-    [isHazmatRegistration] bit NULL DEFAULT 0,
-    [dateHazmatRegistration] datetime NULL,
-    [byHazmatRegistration] varchar(255) NULL,
-    [isHazmatTrainingOnFile] bit NULL DEFAULT 0,
-    [dateHazmatTrainingOnFile] datetime NULL,
-    [byHazmatTrainingOnFile] varchar(255) NULL,
-    [isCompanyPolieisGenerated] bit NULL DEFAULT 0,
-    [dateCompanyPolieisGenerated] datetime NULL,
-    [byCompanyPolieisGenerated] varchar(255) NULL,
-    [isClientTrainingScheduled] bit NULL DEFAULT 0,
-    [dateClientTrainingScheduled] datetime NULL,
-    [byClientTrainingScheduled] varchar(255) NULL,
-    [isDACCFFormsSent] bit NULL DEFAULT 0,
-    [dateDACCFFormsSent] datetime NULL,
-    [byDACCFFormsSent] varchar(255) NULL,
-    [isDAClinicRelationshipsEstablished] bit NULL DEFAULT 0,
-    [dateDAClinicRelationshipsEstablished] datetime NULL,
-    [byDAClinicRelationshipsEstablished] varchar(255) NULL,
-    [isDAConsortiumSetup] bit NULL DEFAULT 0,
-    [dateDAConsortiumSetup] datetime NULL,
-    [byDAConsortiumSetup] varchar(255) NULL,
-    [isDAReasonableSuspicionTraining] bit NULL DEFAULT 0,
-    [dateDAReasonableSuspicionTraining] datetime NULL,
-    [byDAReasonableSuspicionTraining] varchar(255) NULL
-);
-GO
-
-CREATE TABLE dbo.[NewContractSetupCheckList] (
-    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [ContractID] bigint NULL,
-    [TitleID] int NULL,
-    [Complete] bit NULL DEFAULT 0,
-    [Comments] varchar(max) NULL,
-    [StaffID] bigint NULL,
-    [NA] bit NULL DEFAULT 0,
-    [CompletedBy] varchar(255) NULL,
-    [CompletedDate] datetime NULL
-);
-GO
-
 CREATE TABLE dbo.[obviVioLog] (
     [id] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [direction] varchar(255) NULL,
@@ -1661,26 +1571,12 @@ CREATE TABLE dbo.[obviVioLog] (
 );
 GO
 
-CREATE TABLE dbo.[OnsiteContractTemplate] (
-    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [UserID] bigint NULL,
-    [OutlookLocation] varchar(255) NULL,
-    [ReportData] varbinary(max) NULL
-);
-GO
-
-CREATE TABLE dbo.[OperationClassification] (
-    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Name] varchar(255) NULL
-);
-GO
-
 CREATE TABLE dbo.[PartnerAgreement] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [DiscPercent] int NULL,
     [DiscPercentEnable] int NULL,
     [Name] varchar(255) NULL,
-    [MinTerm] int NULL
+    [MinTerm] varchar(255) NULL
 );
 GO
 
@@ -1714,7 +1610,23 @@ CREATE TABLE dbo.[Prospect] (
     [TypeID] bigint NULL,
     [ClientTypeID] bigint NULL,
     [SourceID] bigint NULL,
-    [PartnerAgreementID] bigint NULL
+    [PartnerAgreementID] bigint NULL,
+    [SoldByID] bigint NULL,
+    [BillPeriodID] bigint NULL,
+    [BmsFee] float NULL,
+    [HourlyRate] float NULL,
+    [PaidAmountAtSigning] float NULL,
+    [ProjectedMilesPerVisit] float NULL,
+    [BillingStartDate] datetime NULL,
+    [MinTermExpire] datetime NULL,
+    [CreditCardAuth] varchar(255) NULL,
+    [MileageBillFrom] varchar(255) NULL,
+    [SplitMileageWith] varchar(255) NULL,
+    [BillingPOC] varchar(255) NULL,
+    [DerName] varchar(255) NULL,
+    [DerEmail] varchar(255) NULL,
+    [DerTitle] varchar(255) NULL,
+    [DerPhone] varchar(255) NULL
 );
 GO
 
@@ -1743,16 +1655,6 @@ CREATE TABLE dbo.[ProspectContact] (
     [StartTime] datetime NULL,
     [Status] varchar(255) NULL,
     [TravelTime] float NULL
-);
-GO
-
-CREATE TABLE dbo.[ProspectServiceMap] (
-    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [ProspectID] bigint NULL,
-    [ServiceItemID] bigint NULL,
-    [Checked] bit NULL DEFAULT 0,
-    [EditedBy] varchar(255) NULL,
-    [EditedDate] datetime NULL
 );
 GO
 
@@ -1820,7 +1722,11 @@ CREATE TABLE dbo.[RegistrationDoc] (
     [ContractID] bigint NULL,
     [ExpDate] datetime NULL,
     [Notes] varchar(max) NULL,
-    [TypeID] bigint NULL
+    [TypeID] bigint NULL,
+    [EnteredBy] varchar(255) NULL,
+    [EditedBy] varchar(255) NULL,
+    [EnteredDate] datetime NULL,
+    [EditedDate] datetime NULL
 );
 GO
 
@@ -2070,7 +1976,33 @@ CREATE TABLE dbo.[ServiceContract] (
     [TCSFMCSAPassword] varchar(255) NULL,
     [TCSFMCSAUserName] varchar(255) NULL,
     [UsesDPQ] bit NULL DEFAULT 0,
-    [Zip] varchar(50) NULL
+    [Zip] varchar(50) NULL,
+    [TabNotification_Accidents] varchar(max) NULL,
+    [TabNotification_Billing] varchar(max) NULL,
+    [TabNotification_ClientContacts] varchar(max) NULL,
+    [TabNotification_ClientInfo] varchar(max) NULL,
+    [TabNotification_Drivers] varchar(max) NULL,
+    [TabNotification_DrugAlcohol] varchar(max) NULL,
+    [TabNotification_Issues] varchar(max) NULL,
+    [TabNotification_Notes] varchar(max) NULL,
+    [TabNotification_Notifications] varchar(max) NULL,
+    [TabNotification_RegistrationDocs] varchar(max) NULL,
+    [TabNotification_Reports] varchar(max) NULL,
+    [TabNotification_RoadsideInspections] varchar(max) NULL,
+    [TabNotification_SafetyScores] varchar(max) NULL,
+    [TabNotification_ServiceItems] varchar(max) NULL,
+    [TabNotification_Training] varchar(max) NULL,
+    [TabNotification_Vehicles] varchar(max) NULL,
+    [OvernightNeeded] varchar(255) NULL,
+    [OvernightBillable] varchar(255) NULL,
+    [OnboardingLink] varchar(255) NULL,
+    [ContractEndReason] varchar(255) NULL,
+    [UsesCBC] bit NULL DEFAULT 0,
+    [AppIncludePSP] bit NULL DEFAULT 0,
+    [OnboardingLinkEnabled] bit NULL DEFAULT 0,
+    [ContractEndReasonID] bigint NULL,
+    [ContractEndDate] datetime NULL,
+    [ProjectedMileage] float NULL
 );
 GO
 

@@ -380,36 +380,9 @@ INSERT INTO dbo.TrainingTopic ([ID], [Name], [Description], [LMS], [QuizPassPerc
 INSERT INTO dbo.TrainingTopic ([ID], [Name], [Description], [LMS], [QuizPassPercent]) VALUES (3, 'Drug & Alcohol Awareness', 'Supervisor reasonable suspicion training', 0, 80);
 SET IDENTITY_INSERT dbo.TrainingTopic OFF;
 GO
-SET IDENTITY_INSERT dbo.CommodityHauled ON;
-INSERT INTO dbo.CommodityHauled ([ID], [Name]) VALUES (1, 'General Freight');
-INSERT INTO dbo.CommodityHauled ([ID], [Name]) VALUES (2, 'Hazardous Materials');
-INSERT INTO dbo.CommodityHauled ([ID], [Name]) VALUES (3, 'Liquids/Gases');
-INSERT INTO dbo.CommodityHauled ([ID], [Name]) VALUES (4, 'Passengers');
-SET IDENTITY_INSERT dbo.CommodityHauled OFF;
-GO
-SET IDENTITY_INSERT dbo.OperationClassification ON;
-INSERT INTO dbo.OperationClassification ([ID], [Name]) VALUES (1, 'Authorized For-Hire');
-INSERT INTO dbo.OperationClassification ([ID], [Name]) VALUES (2, 'Exempt For-Hire');
-INSERT INTO dbo.OperationClassification ([ID], [Name]) VALUES (3, 'Private Property');
-INSERT INTO dbo.OperationClassification ([ID], [Name]) VALUES (4, 'Private Passengers');
-SET IDENTITY_INSERT dbo.OperationClassification OFF;
-GO
-SET IDENTITY_INSERT dbo.HOSError ON;
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (1, 'Form and Manner');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (2, 'Missing Log');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (3, '11 Hour Rule');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (4, '14 Hour Rule');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (5, '30 Minute Break');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (6, '60/70 Hour Rule');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (7, 'Falsification');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (8, 'Missing Signature');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (9, 'Missing Supporting Documents');
-INSERT INTO dbo.HOSError ([ID], [Name]) VALUES (10, 'Other');
-SET IDENTITY_INSERT dbo.HOSError OFF;
-GO
 SET IDENTITY_INSERT dbo.PartnerAgreement ON;
-INSERT INTO dbo.PartnerAgreement ([ID], [Name], [MinTerm]) VALUES (1, 'Standard', 12);
-INSERT INTO dbo.PartnerAgreement ([ID], [Name], [MinTerm]) VALUES (2, 'Partner', 24);
+INSERT INTO dbo.PartnerAgreement ([ID], [Name], [MinTerm]) VALUES (1, 'Standard', '12');
+INSERT INTO dbo.PartnerAgreement ([ID], [Name], [MinTerm]) VALUES (2, 'Partner', '24');
 SET IDENTITY_INSERT dbo.PartnerAgreement OFF;
 GO
 SET IDENTITY_INSERT dbo.VehicleType ON;

@@ -102,7 +102,7 @@ public static class Translator
             case DeleteStatement d when d.DeleteSpecification.FromClause != null: return Delete(d);
         }
         var r = FromTokens(toks, s.FirstTokenIndex, s.LastTokenIndex, null);
-        if (s is CreateTableStatement) r.Ddl = true;
+        if (s is CreateTableStatement or AlterTableStatement) r.Ddl = true;
         return r;
     }
 
@@ -577,6 +577,8 @@ public static class Translator
     {
         var o = new List<Tok>();
         bool createTable = ddl && t.Count > 2 && t[1].Is("TABLE");
+        bool alterTable = t.Count > 3 && t[0].Is("ALTER") && t[1].Is("TABLE") && t.Any(z => z.Is("ADD"));
+        int depth = 0;
         for (int i = 0; i < t.Count; i++)
         {
             var x = t[i];
@@ -647,7 +649,9 @@ public static class Translator
             if (x.Is("DELETE") && i + 1 < t.Count && !t[i + 1].Is("FROM")) { o.Add(x); o.Add(new Tok(K.Word, "FROM")); continue; }
             if (ddl && (x.Is("CLUSTERED") || x.Is("NONCLUSTERED"))) continue;
             if (ddl && x.Is("ON") && i + 1 < t.Count && (t[i + 1].Text.Equals("PRIMARY", StringComparison.OrdinalIgnoreCase) || t[i + 1].Text.Equals("\"primary\"", StringComparison.OrdinalIgnoreCase))) { i++; continue; }
-            if (createTable && x.Kind != K.Sym && i > 0 && (t[i - 1].Is("(") || t[i - 1].Is(",")) && i + 1 < t.Count && typeMap.ContainsKey(t[i + 1].Text))
+            if (x.Is("(")) depth++; else if (x.Is(")")) depth--;
+            if (alterTable && depth == 0 && x.Is(",")) { o.Add(x); o.Add(new Tok(K.Word, "ADD")); continue; }
+            if ((createTable || alterTable) && x.Kind != K.Sym && i > 0 && (t[i - 1].Is("(") || t[i - 1].Is(",") || t[i - 1].Is("ADD")) && i + 1 < t.Count && typeMap.ContainsKey(t[i + 1].Text))
             {
                 // column definition: name type
                 o.Add(x);
