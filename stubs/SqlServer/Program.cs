@@ -366,7 +366,7 @@ public sealed class Session
         }
         foreach (var rs in results)
         {
-            rs.Write(w, s.Names);
+            rs.Write(w, s.Names, s.Tables);
             lastRowCount = rs.Rows.Count;
             w.Done(doneToken, TdsWriter.DoneMore | TdsWriter.DoneCount, 0xC1, rs.Rows.Count);
         }
@@ -463,6 +463,20 @@ public sealed class Session
                     Program.SchemaNames[kv.Key] = kv.Value;
                     sb.Append(sb.Length == 0 ? "" : ",").Append('(').Append(Translator.Lit(kv.Key)).Append(',').Append(Translator.Lit(kv.Value)).Append(')');
                 }
+        // and per table, for SELECT * (the same column name is spelt differently in different tables)
+        var m = System.Text.RegularExpressions.Regex.Match(s.Sql, @"^(CREATE|ALTER)\s+TABLE\s+([\w.""]+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+        if (m.Success)
+        {
+            var table = m.Groups[2].Value.Replace("\"", "").Split('.').Last().ToLowerInvariant();
+            lock (Program.SchemaNames)
+                foreach (var kv in s.Names)
+                {
+                    var key = table + "." + kv.Key;
+                    if (kv.Key == table || Program.SchemaNames.ContainsKey(key)) continue;
+                    Program.SchemaNames[key] = kv.Value;
+                    sb.Append(sb.Length == 0 ? "" : ",").Append('(').Append(Translator.Lit(key)).Append(',').Append(Translator.Lit(kv.Value)).Append(')');
+                }
+        }
         if (sb.Length > 0) Exec("INSERT INTO public.ts_names(lname, name) VALUES " + sb + " ON CONFLICT DO NOTHING");
     }
 

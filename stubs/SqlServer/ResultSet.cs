@@ -65,7 +65,7 @@ public sealed class ResultSet
         catch (OverflowException) { return decimal.Parse(r.GetFieldValue<string>(i), System.Globalization.CultureInfo.InvariantCulture); }
     }
 
-    public void Write(TdsWriter w, Dictionary<string, string> stmtNames)
+    public void Write(TdsWriter w, Dictionary<string, string> stmtNames, List<string> tables = null)
     {
         int n = Names.Count;
         scale = new int[n]; big = new bool[n];
@@ -92,7 +92,7 @@ public sealed class ResultSet
                 case Col.Binary: w.Byte(0xA5); w.UShort(big[i] ? 0xFFFF : 8000); break;
                 default: w.Byte(0xE7); w.UShort(big[i] ? 0xFFFF : 8000); w.Bytes(TdsWriter.Collation); break;
             }
-            w.BVarChar(ColumnName(Names[i], stmtNames));
+            w.BVarChar(ColumnName(Names[i], stmtNames, tables));
         }
         foreach (var row in Rows)
         {
@@ -101,11 +101,17 @@ public sealed class ResultSet
         }
     }
 
-    static string ColumnName(string pgName, Dictionary<string, string> stmtNames)
+    static string ColumnName(string pgName, Dictionary<string, string> stmtNames, List<string> tables)
     {
         if (pgName == "?column?") return "";
         if (stmtNames != null && stmtNames.TryGetValue(pgName, out var s)) return s;
-        lock (Program.SchemaNames) if (Program.SchemaNames.TryGetValue(pgName, out var g)) return g;
+        lock (Program.SchemaNames)
+        {
+            if (tables != null)
+                foreach (var t in tables)
+                    if (Program.SchemaNames.TryGetValue(t + "." + pgName, out var tc)) return tc;
+            if (Program.SchemaNames.TryGetValue(pgName, out var g)) return g;
+        }
         return pgName;
     }
 

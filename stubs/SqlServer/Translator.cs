@@ -14,6 +14,7 @@ public sealed class Stmt
     public List<Stmt> Then = new(), Else = new();
     public Dictionary<string, string> Names = new();   // lower-case name -> spelling in the T-SQL
     public HashSet<string> Stores = new();             // document-store schemas the statement names
+    public List<string> Tables = new();                // tables named after FROM/JOIN/INTO/UPDATE, for SELECT * column spelling
     public bool Ddl;
 }
 
@@ -291,6 +292,12 @@ public static class Translator
             if (x.Kind == K.Word || x.Kind == K.QIdent) st.Names.TryAdd(x.L, x.Text);
         bool ddl = t.Count > 1 && t[0].Is("CREATE");
         t = Names(t, st.Stores);
+        for (int k = 0; k + 1 < t.Count; k++)
+            if ((t[k].Is("FROM") || t[k].Is("JOIN") || t[k].Is("INTO") || t[k].Is("UPDATE")) && (t[k + 1].Kind == K.QIdent || (t[k + 1].Kind == K.Word && !t[k + 1].Keyword)))
+            {
+                var name = t[k + 1].Text.Replace("\"", ""); name = name.Substring(name.LastIndexOf('.') + 1).ToLowerInvariant();
+                if (!st.Tables.Contains(name)) st.Tables.Add(name);
+            }
         t = Functions(t, ddl);
         t = Misc(t, vars, ddl);
         t = OrderBy(t);
