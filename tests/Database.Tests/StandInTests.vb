@@ -259,4 +259,18 @@ SELECT vsi.id, ISNULL(CONVERT(VARCHAR(MAX), v.Unit), '(All)') vehicleId,
         Assert.Contains(oldId, found)
         Assert.DoesNotContain(newId, found)
     End Sub
+
+    ' TrainingQuiz: the n-th question of a topic by ROW_NUMBER() OVER (PARTITION BY ... ORDER BY OrderBy, ID).
+    <Fact>
+    Public Sub QuizQuestionByRowNumber()
+        Dim topic = New Random().Next(100000, 900000)
+        For Each q In {"Second", "First", "Third"}
+            Scalar("INSERT INTO TrainingQuestion (TrainingID, QuestionText, OrderBy) VALUES (@t, @q, @o)", "t", topic, "q", q, "o", Array.IndexOf({"First", "Second", "Third"}, q))
+        Next
+        Dim mySQL = "SELECT * FROM 
+                                    (SELECT TrainingQuestion.QuestionText,TrainingQuestion.ID,ROW_NUMBER() OVER(PARTITION BY TrainingID ORDER BY OrderBy,ID) AS RowNo
+                                    FROM TrainingQuestion WHERE TrainingQuestion.TrainingID=@TopicID) Q WHERE RowNo=@QuestionNo"
+        Assert.Equal("Second", Scalar(mySQL, "TopicID", topic, "QuestionNo", 2))
+        Assert.Null(Scalar(mySQL, "TopicID", topic, "QuestionNo", 4))
+    End Sub
 End Class
