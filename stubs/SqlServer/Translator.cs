@@ -521,8 +521,13 @@ public static class Translator
                             else if (d == 1 && t[k].Is("AS")) asAt = k;
                         }
                         if (asAt < 0) { o.Add(x); continue; }
+                        // VARCHAR(n) cuts the text to n characters
+                        bool cut = asAt + 4 < close && (t[asAt + 1].Is("VARCHAR") || t[asAt + 1].Is("NVARCHAR") || t[asAt + 1].Is("CHAR") || t[asAt + 1].Is("NCHAR"))
+                                   && t[asAt + 2].Is("(") && t[asAt + 3].Kind == K.Num;
                         o.Add(new Tok(K.Word, "CAST", x.Sp)); o.Add(new Tok(K.Sym, "(", false));
+                        if (cut) { o.Add(new Tok(K.Word, "CAST", false)); o.Add(new Tok(K.Sym, "(", false)); }
                         o.AddRange(Sub(t.GetRange(i + 2, asAt - i - 2)));
+                        if (cut) { o.Add(new Tok(K.Word, "AS varchar")); o.Add(new Tok(K.Sym, "(", false)); o.Add(new Tok(K.Num, t[asAt + 3].Text, false)); o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, ")", false)); }
                         o.Add(new Tok(K.Word, "AS"));
                         var type = new List<Tok>(); MapType(t.GetRange(asAt + 1, close - asAt - 1), 0, type);
                         o.AddRange(type);
