@@ -290,6 +290,9 @@ public static class Translator
         var t = Tokens(toks, a, b);
         foreach (var x in t)
             if (x.Kind == K.Word || x.Kind == K.QIdent) st.Names.TryAdd(x.L, x.Text);
+        // a column alias (AS Name) is spelt as the alias says
+        for (int k = 0; k + 1 < t.Count; k++)
+            if (t[k].Is("AS") && (t[k + 1].Kind == K.Word || t[k + 1].Kind == K.QIdent)) st.Names[t[k + 1].L] = t[k + 1].Text;
         bool ddl = t.Count > 1 && t[0].Is("CREATE");
         t = Names(t, st.Stores);
         for (int k = 0; k + 1 < t.Count; k++)
