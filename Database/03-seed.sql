@@ -344,10 +344,12 @@ INSERT INTO dbo.ContactTaskType ([ID], [Name], [Description], [BillableAmount], 
 SET IDENTITY_INSERT dbo.ContactTaskType OFF;
 GO
 SET IDENTITY_INSERT dbo.CustomerContactType ON;
-INSERT INTO dbo.CustomerContactType ([ID], [Name]) VALUES (1, 'Phone Call');
-INSERT INTO dbo.CustomerContactType ([ID], [Name]) VALUES (2, 'Email');
-INSERT INTO dbo.CustomerContactType ([ID], [Name]) VALUES (3, 'Meeting');
-INSERT INTO dbo.CustomerContactType ([ID], [Name]) VALUES (4, 'Site Visit');
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (1, 'Phone Call', 1, 0, 0, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (2, 'Email', 0, 1, 0, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (3, 'Meeting', 0, 0, 0, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (4, 'Site Visit', 0, 0, 0, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (5, 'MVR', 0, 0, 1, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (6, 'Compliance Check', 0, 0, 0, 1);
 SET IDENTITY_INSERT dbo.CustomerContactType OFF;
 GO
 SET IDENTITY_INSERT dbo.ContractServiceItems ON;
