@@ -4,9 +4,14 @@
 cd "$(dirname "$0")/../.."
 SITE=$(pwd)/011_Web/src
 ok() { curl -s -o /dev/null -m 60 -w '%{http_code}' http://127.0.0.1:8081/Default.aspx | grep -q '^[23]'; }
+# A fresh Mono server for the freshly built bin/ (Mono may not survive reloading a running application).
+if [ -f /tmp/web-fastcgi.pid ] && kill -0 "$(cat /tmp/web-fastcgi.pid)" 2>/dev/null; then
+  kill "$(cat /tmp/web-fastcgi.pid)"; sleep 1
+fi
 if ! ss -ltn | grep -q '127.0.0.1:9001 '; then
   MONO_IOMAP=all setsid nohup fastcgi-mono-server4 /applications=/:"$SITE" /socket=tcp:127.0.0.1:9001 \
     /printlog=True >/tmp/web-fastcgi.log 2>&1 < /dev/null &
+  echo $! > /tmp/web-fastcgi.pid
 fi
 if ! ss -ltn | grep -q '127.0.0.1:8081 '; then
   mkdir -p /tmp/web-nginx
