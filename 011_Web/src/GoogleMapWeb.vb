@@ -9,7 +9,7 @@ Public Class GoogleMapWeb
 
     Public Shared Function GetLocation(query As String, Optional ByVal key As String = Nothing) As GeoPosition
         System.Net.ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
-        Dim reqs As String = String.Format("https://maps.googleapis.com/maps/api/geocode/xml?address={0}&key={1}&v=3.47", Uri.EscapeDataString(query), If(key Is Nothing, GAPIKey, key))
+        Dim reqs As String = String.Format(My.Settings.GoogleGeocodeUrl & "?address={0}&key={1}&v=3.47", Uri.EscapeDataString(query), If(key Is Nothing, GAPIKey, key))
 
         Dim req As WebRequest = WebRequest.Create(reqs)
         Dim res As WebResponse = req.GetResponse()

@@ -1,9 +1,9 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RequestTest3" MasterPageFile="~/ClientMaster.Master" Title="RequestTest3" %>
 <%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:PlaceHolder ID="phSubmitted" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phSubmitted" runat="server" Visible="false"><p>The test has been requested.</p></asp:PlaceHolder>
     <asp:Literal ID="txttest" runat="server" />
-    <asp:PlaceHolder ID="phForm" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phForm" runat="server">
     <div><label>Test Type Drug</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server" /></div>
     <div><label>Test Type Alcohol</label> <asp:DropDownList ID="ddlTestTypeAlcohol" runat="server" /></div>
     <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" /></div>
@@ -58,4 +58,5 @@
       </SelectParameters>
     </asp:SqlDataSource>
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
+    </asp:PlaceHolder>
 </asp:Content>

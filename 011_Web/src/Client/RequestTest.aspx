@@ -1,9 +1,9 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RequestTest" MasterPageFile="~/ClientMaster.Master" Title="RequestTest" %>
 <%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:PlaceHolder ID="phSubmitted" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phSubmitted" runat="server" Visible="false"><p>The test has been requested.</p></asp:PlaceHolder>
     <asp:Literal ID="txttest" runat="server" />
-    <asp:PlaceHolder ID="phForm" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phForm" runat="server">
     <div><label>Test Type</label> <asp:DropDownList ID="ddlTestType" runat="server" /></div>
     <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" /></div>
     <div><label>Name First</label> <asp:TextBox ID="txtNameFirst" runat="server" /></div>
@@ -28,4 +28,5 @@
     <div><label>Test Date</label> <asp:TextBox ID="txtTestDate" runat="server" /></div>
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
     <asp:Button ID="btnSubmit" runat="server" Text="Submit" />
+    </asp:PlaceHolder>
 </asp:Content>

@@ -1,14 +1,28 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RequestTest4" MasterPageFile="~/ClientMaster.Master" Title="RequestTest4" %>
-<%-- pretty --%>
+<%-- hand --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:PlaceHolder ID="phSubmitted" runat="server"></asp:PlaceHolder>
+    <h1>Request a drug or alcohol test</h1>
+    <asp:PlaceHolder ID="phSubmitted" runat="server" Visible="false"><p>The test has been requested.</p></asp:PlaceHolder>
     <asp:Literal ID="txttest" runat="server" />
-    <asp:PlaceHolder ID="phForm" runat="server"></asp:PlaceHolder>
-    <div><label>Test Type Drug</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server" /></div>
-    <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" /></div>
-    <div><label>Federal Agency</label> <asp:DropDownList ID="ddlFederalAgency" runat="server" /></div>
-    <div><label>Observed Collection Required</label> <asp:DropDownList ID="ddlObservedCollectionRequired" runat="server" /></div>
-    <div><label>Driver</label> <asp:DropDownList ID="ddlDriver" runat="server" /></div>
+    <asp:PlaceHolder ID="phForm" runat="server">
+    <div><label>Test</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server" AutoPostBack="true">
+        <asp:ListItem Value="None">(no drug test)</asp:ListItem>
+        <asp:ListItem Value="TCDOTU" Selected="True">DOT drug test (urine)</asp:ListItem>
+        <asp:ListItem Value="TCDOTBAT">DOT breath alcohol test</asp:ListItem>
+        <asp:ListItem Value="TCDOTUBAT">DOT drug and breath alcohol tests</asp:ListItem>
+        <asp:ListItem Value="TC5UDOTLIKE">Non-DOT 5 panel (urine)</asp:ListItem>
+        <asp:ListItem Value="TC10UOXYMDMA">Non-DOT 10 panel (urine)</asp:ListItem>
+        <asp:ListItem Value="TCSALC">Alcohol test (non-DOT)</asp:ListItem>
+    </asp:DropDownList></div>
+    <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" AutoPostBack="true" /></div>
+    <div><label>Federal agency</label> <asp:DropDownList ID="ddlFederalAgency" runat="server">
+        <asp:ListItem>FMCSA</asp:ListItem><asp:ListItem>FAA</asp:ListItem><asp:ListItem>FRA</asp:ListItem>
+        <asp:ListItem>FTA</asp:ListItem><asp:ListItem>PHMSA</asp:ListItem><asp:ListItem>USCG</asp:ListItem>
+    </asp:DropDownList></div>
+    <div><label>Observed collection</label> <asp:DropDownList ID="ddlObservedCollectionRequired" runat="server">
+        <asp:ListItem Value="0">No</asp:ListItem><asp:ListItem Value="1">Yes</asp:ListItem>
+    </asp:DropDownList></div>
+    <div><label>Driver</label> <asp:DropDownList ID="ddlDriver" runat="server" AutoPostBack="true" /></div>
     <div><label>Name First</label> <asp:TextBox ID="txtNameFirst" runat="server" /></div>
     <div><label>Name Middle</label> <asp:TextBox ID="txtNameMiddle" runat="server" /></div>
     <div><label>Name Last</label> <asp:TextBox ID="txtNameLast" runat="server" /></div>
@@ -20,7 +34,10 @@
     <div><label>Email</label> <asp:TextBox ID="txtEmail" runat="server" /></div>
     <div><label>Email CC</label> <asp:TextBox ID="txtEmailCC" runat="server" /></div>
     <div><label>Order Expires</label> <asp:TextBox ID="txtOrderExpires" runat="server" /></div>
-    <div><label>Address Source</label> <asp:DropDownList ID="ddlAddressSource" runat="server" /></div>
+    <div><label>Address</label> <asp:DropDownList ID="ddlAddressSource" runat="server" AutoPostBack="true">
+        <asp:ListItem Value="Manual">Enter an address</asp:ListItem><asp:ListItem Value="Company">Company address</asp:ListItem>
+        <asp:ListItem Value="Driver">Driver's address</asp:ListItem>
+    </asp:DropDownList></div>
     <div><label>Address</label> <asp:TextBox ID="txtAddress" runat="server" /></div>
     <div><label>City</label> <asp:TextBox ID="txtCity" runat="server" /></div>
     <div><label>State</label> <web:StatePicker ID="ddlState" runat="server" /></div>
@@ -33,7 +50,20 @@
     <asp:CheckBox ID="chkDOTPhysicalExam" runat="server" Text="DOTPhysicalExam" />
     <asp:CheckBox ID="chkPreferredClinics" runat="server" Text="PreferredClinics" />
     <asp:Button ID="btnSearch" runat="server" Text="Search" />
-    <asp:GridView ID="gvClinics" runat="server" AutoGenerateColumns="true" EmptyDataText="No records." />
+    <asp:GridView ID="gvClinics" runat="server" AutoGenerateColumns="false" EmptyDataText="No collection sites found.">
+        <Columns>
+            <asp:BoundField DataField="Name" HeaderText="Collection site" />
+            <asp:BoundField DataField="Address1" HeaderText="Address" />
+            <asp:BoundField DataField="CityStateZip" HeaderText="City" />
+            <asp:BoundField DataField="Phone1" HeaderText="Phone" />
+            <asp:BoundField DataField="Hours" HeaderText="Hours" />
+            <asp:BoundField DataField="miDelta" HeaderText="Miles" />
+            <asp:BoundField DataField="OverageFee" HeaderText="Overage fee" />
+            <asp:TemplateField><ItemTemplate>
+                <asp:Button ID="btnSelect" runat="server" Text="Select" CommandName="SelectVendor" CommandArgument='<%# Eval("CommandData") %>' CausesValidation="false" />
+            </ItemTemplate></asp:TemplateField>
+        </Columns>
+    </asp:GridView>
     <asp:SqlDataSource ID="dsClinics" runat="server" SelectCommand="" CancelSelectOnNullParameter="false">
       <SelectParameters>
         <asp:Parameter Name="afterHoursTesting" />
@@ -60,4 +90,5 @@
       </SelectParameters>
     </asp:SqlDataSource>
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
+    </asp:PlaceHolder>
 </asp:Content>

@@ -1,9 +1,9 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.RequestTestSubmit" MasterPageFile="~/ClientMaster.Master" Title="RequestTestSubmit" %>
 <%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <asp:PlaceHolder ID="phSubmitted" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phSubmitted" runat="server" Visible="false"><p>The test has been requested.</p></asp:PlaceHolder>
     <asp:Literal ID="txttest" runat="server" />
-    <asp:PlaceHolder ID="phForm" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phForm" runat="server">
     <div><label>Test Type Drug</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server" /></div>
     <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" /></div>
     <div><label>Federal Agency</label> <asp:DropDownList ID="ddlFederalAgency" runat="server" /></div>
@@ -31,4 +31,5 @@
     <asp:Label ID="txtECCF" runat="server" />
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
     <asp:Button ID="btnSubmit" runat="server" Text="Submit" />
+    </asp:PlaceHolder>
 </asp:Content>

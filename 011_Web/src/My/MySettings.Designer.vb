@@ -97,6 +97,15 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8092/maps/api/geocode/xml")>  _
+        Public ReadOnly Property GoogleGeocodeUrl() As String
+            Get
+                Return CType(Me("GoogleGeocodeUrl"),String)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public ReadOnly Property IsTestDB() As String
             Get
