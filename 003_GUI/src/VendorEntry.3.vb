@@ -4,7 +4,6 @@ Imports Logic
 Partial Public Class VendorEntry
     Inherits System.Windows.Forms.Form
 
-    Public Property onChange As OnChangeCallback
 
     Private Sub LoadVendors()
         Dim cmdTemp As New SqlCommand

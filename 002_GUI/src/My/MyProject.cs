@@ -1,6 +1,7 @@
 // The My.MyProject that the VB compiler generated for these classes when they were built in one VB assembly with the
-// forms of the VB program. The C# half is now its own assembly below the VB program, so My.Forms is a registry of the
-// program's default form instances (see FormRegistry), late-bound; Application, Computer and DataSources as in VB.
+// forms of the VB program. The C# half is now its own assembly below the VB program, so My.Forms hands out the
+// program's default form instances (FormRegistry, filled by the program): late-bound for the VB forms, typed for the
+// C# forms; Application, Computer and DataSources as in VB. (GUI.Ext has a smaller one for the extension classes.)
 using System;
 using Microsoft.VisualBasic.ApplicationServices;
 using Microsoft.VisualBasic.Devices;
@@ -21,7 +22,7 @@ namespace GUI.My
             public static dynamic YesNoPrompt => FormRegistry.Get("YesNoPrompt");
             public static dynamic MessageError => FormRegistry.Get("MessageError");
             public static dynamic ProspectContactEntry => FormRegistry.Get("ProspectContactEntry");
-            public static dynamic ServiceItemEntry => FormRegistry.Get("ServiceItemEntry");
+            public static dynamic ServiceItemEntry => FormRegistry.Get("ServiceItemEntry");  // typed once ServiceItemEntry.cs compiles
             public static dynamic MaintenanceScheduleEntry => FormRegistry.Get("MaintenanceScheduleEntry");
             public static dynamic VendorEntry => FormRegistry.Get("VendorEntry");
             public static dynamic ServiceContractEntry_OBDAVIO => FormRegistry.Get("ServiceContractEntry_OBDAVIO");
