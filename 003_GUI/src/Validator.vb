@@ -27,7 +27,7 @@ Public Class Validator
                     If TypeOf kv.Key Is TabPage Then _SetTabIcon(kv.Key, Nothing)
                 Next
             Else
-                For Each kv As KeyValuePair(Of Control, String) In _errors
+                For Each kv As KeyValuePair(Of Control, String) In _errors.ToList()
                     SetError(kv.Key, kv.Value)
                 Next
             End If

@@ -1,0 +1,44 @@
+Imports Xunit
+
+'The program's own controls that the entry screens rest on.
+Public Class ControlTests
+
+    <Fact>
+    Public Sub ValidatorMarksTabPageAndHidesMarkWhileDisabled()
+        Dim tabs As New TabControl()
+        Dim page As New TabPage("Info")
+        tabs.TabPages.Add(page)
+        Dim v As New GUI.Validator()
+
+        v.SetError(page, "Name is required")
+        Assert.True(v.HasErrors())
+        Assert.Equal("__validator_icon", page.ImageKey)
+
+        v.Enabled = False
+        Assert.True(String.IsNullOrEmpty(page.ImageKey))
+        v.Enabled = True
+        Assert.Equal("__validator_icon", page.ImageKey)
+
+        v.SetError(page, "")
+        Assert.False(v.HasErrors())
+    End Sub
+
+    <Fact>
+    Public Sub SaveMonitorSeesEditsInsideGroupsUntilReset()
+        Dim frm As New Form()
+        Dim grp As New GroupBox()
+        Dim txt As New TextBox()
+        Dim ddl As New ComboBox()
+        grp.Controls.Add(txt)
+        grp.Controls.Add(ddl)
+        frm.Controls.Add(grp)
+        Dim monitor As New GUI.SaveMonitor(frm)
+
+        Assert.False(monitor.Edited)
+        txt.Text = "changed"
+        Assert.True(monitor.Edited)
+        monitor.Reset()
+        Assert.False(monitor.Edited)
+    End Sub
+
+End Class
