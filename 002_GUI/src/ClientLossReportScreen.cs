@@ -1,5 +1,4 @@
 using System;
-using i3.View;
 using Logic;
 using Microsoft.VisualBasic;
 using System.Collections.Generic;

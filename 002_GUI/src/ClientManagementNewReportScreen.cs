@@ -1,4 +1,3 @@
-using i3.View;
 using Microsoft.VisualBasic;
 using System;
 using System.Collections.Generic;
