@@ -66,9 +66,9 @@ Public Class DriverEntry
 
   Private Sub btnMove_Click() Handles btnMove.Click
     Try
-      MoveDriverPrompt.ShowModal(Me)
-      MoveDriverPrompt.LoadDriver(Me._driver.id, GUI.MoveDriverPrompt.MoveDriverTypeEnum.ContractDriver)
-      MoveDriverPrompt.OnMoveComplete =
+      My.Forms.MoveDriverPrompt.ShowModal(Me)
+      My.Forms.MoveDriverPrompt.LoadDriver(Me._driver.id, GUI.MoveDriverPrompt.MoveDriverTypeEnum.ContractDriver)
+      My.Forms.MoveDriverPrompt.OnMoveComplete =
         Sub()
           Close()
           onChange?.Invoke()

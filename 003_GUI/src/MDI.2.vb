@@ -248,8 +248,8 @@ Partial Public Class MDI
     End Sub
 
     Private Sub optAdministrative_ClientEntry_Click(sender As Object, e As EventArgs) Handles optAdministrative_ClientEntry.Click
-        ClientEntry_OBDAVIO.ShowNormal()
-        ClientEntry_OBDAVIO.LoadNew()
+        My.Forms.ClientEntry_OBDAVIO.ShowNormal()
+        My.Forms.ClientEntry_OBDAVIO.LoadNew()
     End Sub
 
     Private Sub optAdministrative_ClientServiceTypeEntry_Click(sender As Object, e As EventArgs) Handles optAdministrative_ClientServiceTypeEntry.Click
@@ -283,7 +283,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub optAdministrative_OnsiteContractReportTemplate_Click(sender As Object, e As EventArgs) Handles optAdministrative_OnsiteContractReportTemplate.Click
-        OnsiteContractReportTemplateEntry.ShowDefault()
+        My.Forms.OnsiteContractReportTemplateEntry.ShowDefault()
     End Sub
 
     Private Sub optAdministrative_ProspectActionEntry_Click(sender As Object, e As EventArgs) Handles optAdministrative_ProspectActionEntry.Click

@@ -48,7 +48,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub DrugSelectionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        DrugSelectionTest.ShowNormal()
+        My.Forms.DrugSelectionTest.ShowNormal()
     End Sub
 
     Private Sub optDocumentManager_Click(sender As Object, e As EventArgs) Handles optDocumentManager.Click
@@ -69,7 +69,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub optDrugRandomizer_Navigator_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optDrugRandomizer_Navigator.Click
-        DrugRandomizerNavigator.ShowNormal()
+        My.Forms.DrugRandomizerNavigator.ShowNormal()
     End Sub
 
     Private Sub optEmployeeTime_Entry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optEmployeeTime_Entry.Click
@@ -114,7 +114,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub optReports_AuditReports_DriverDetail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optReports_AuditReports_DriverDetail.Click
-        DriverDetailReportScreen.ShowModal(Me)
+        My.Forms.DriverDetailReportScreen.ShowModal(Me)
     End Sub
 
     Private Sub optReports_AuditReports_VehicleDetail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optReports_AuditReports_VehicleDetail.Click
@@ -130,7 +130,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub optReports_DrugAlcoholRandomizer_DrugPoolEligibilityReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optReports_DrugAlcoholRandomizer_DrugPoolEligibilityReport.Click
-        DrugPoolEligibilityReportScreen.ShowModal(Me)
+        My.Forms.DrugPoolEligibilityReportScreen.ShowModal(Me)
     End Sub
 
     Private Sub optReports_DrugAlcoholRandomizer_DrugPoolProfileListingReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optReports_DrugAlcoholRandomizer_DrugPoolProfileListingReport.Click
@@ -207,7 +207,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub optReports_EmployeeReports_EmployeeActivityReport_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optReports_EmployeeReports_EmployeeActivityReport.Click
-        EmployeeActivityReportScreen.ShowModal(Me)
+        My.Forms.EmployeeActivityReportScreen.ShowModal(Me)
     End Sub
 
     Private Sub optReports_EmployeeReports_PermissionsDetail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optReports_EmployeeReports_PermissionsDetail.Click
@@ -367,12 +367,12 @@ Partial Public Class MDI
     End Sub
 
     Private Sub ClientLossReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClientLossReportToolStripMenuItem.Click
-        ClientLossReportScreen.ShowNormal()
+        My.Forms.ClientLossReportScreen.ShowNormal()
     End Sub
 
     Private Sub ClientResidualServicesReportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClientResidualServicesReportToolStripMenuItem.Click
-        ClientResidualServicesReportScreen.ShowDefault()
-        ClientResidualServicesReportScreen.WindowState = FormWindowState.Maximized
+        My.Forms.ClientResidualServicesReportScreen.ShowDefault()
+        My.Forms.ClientResidualServicesReportScreen.WindowState = FormWindowState.Maximized
     End Sub
 
     Private Sub NewDriverPreQualStatusToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optReports_DriverReports_DriverPreQualStatusReportExport.Click
@@ -434,19 +434,19 @@ Partial Public Class MDI
     End Sub
 
     Private Sub optServiceContracts_HoursOfService_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optServiceContracts_HoursOfService.Click
-        HoursOfService.ShowDefault()
+        My.Forms.HoursOfService.ShowDefault()
     End Sub
 
     Private Sub optServiceContracts_Navigator_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optServiceContracts_Navigator.Click
-        SearchNavigator.ShowDefault()
+        My.Forms.SearchNavigator.ShowDefault()
     End Sub
 
     Private Sub optServiceContracts_HOSMassUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optServiceContracts_HOSMassUpdate.Click
-        HOSMassUpdate.ShowNormal()
+        My.Forms.HOSMassUpdate.ShowNormal()
     End Sub
 
     Private Sub optServiceContracts_TrainingMassEntry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optServiceContracts_TrainingMassEntry.Click
-        TrainingMassEntry.ShowNormal()
+        My.Forms.TrainingMassEntry.ShowNormal()
     End Sub
 
     Private Sub DPQNavigatorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DPQNavigatorToolStripMenuItem.Click
@@ -473,7 +473,7 @@ Partial Public Class MDI
     End Sub
 
     Private Sub MVRDACHNavigatorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MVRDACHNavigatorToolStripMenuItem.Click
-        MVRDACHNavigator.ShowNormal()
+        My.Forms.MVRDACHNavigator.ShowNormal()
     End Sub
 
 #End Region

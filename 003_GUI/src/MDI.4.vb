@@ -240,11 +240,11 @@ End Sub
     End Sub
 
     Private Sub DocMigrationToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        DocumentsMoveFromOldTableToNew.ShowNormal()
+        My.Forms.DocumentsMoveFromOldTableToNew.ShowNormal()
     End Sub
 
     Private Sub optDocMgrLogReport_Click(sender As Object, e As EventArgs) Handles optDocMgrLogReport.Click
-        DocumentLogReportScreen.ShowNormal()
+        My.Forms.DocumentLogReportScreen.ShowNormal()
     End Sub
 
     Private Sub EmployerEntryEditToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optAdministrative_EmployerEntryEdit.Click
@@ -252,9 +252,9 @@ End Sub
     End Sub
 
     Private Sub FMCSAImportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optFMCSAImport.Click
-        FMCSAAutoProcess.MdiParent = MDI
-        FMCSAAutoProcess.Show()
-        FMCSAAutoProcess.BringToFront()
+        My.Forms.FMCSAAutoProcess.MdiParent = Me
+        My.Forms.FMCSAAutoProcess.Show()
+        My.Forms.FMCSAAutoProcess.BringToFront()
     End Sub
 
     Private Sub mainStatusStrip_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles mainStatusStrip.ItemClicked
@@ -262,9 +262,9 @@ End Sub
     End Sub
 
     Private Sub GoogleCalendarSetupToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        GoogleCalendarSetup.MdiParent = MDI
-        GoogleCalendarSetup.Show()
-        GoogleCalendarSetup.BringToFront()
+        My.Forms.GoogleCalendarSetup.MdiParent = Me
+        My.Forms.GoogleCalendarSetup.Show()
+        My.Forms.GoogleCalendarSetup.BringToFront()
     End Sub
 
     Private Sub clkStatusUpdate_Tick(sender As Object, e As EventArgs) Handles clkTimeUpdate.Tick
@@ -275,21 +275,21 @@ End Sub
     End Sub
 
     Private Sub GoogleAPISetupToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles GoogleAPISetupToolStripMenuItem1.Click
-        GoogleAPIConnectionSetup.MdiParent = MDI
+        GoogleAPIConnectionSetup.MdiParent = Me
         GoogleAPIConnectionSetup.Show()
         GoogleAPIConnectionSetup.BringToFront()
     End Sub
 
     Private Sub GoogleAPISyncToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GoogleAPISyncToolStripMenuItem.Click
-        GoogleAPISync.MdiParent = MDI
-        GoogleAPISync.Show()
-        GoogleAPISync.BringToFront()
+        My.Forms.GoogleAPISync.MdiParent = Me
+        My.Forms.GoogleAPISync.Show()
+        My.Forms.GoogleAPISync.BringToFront()
     End Sub
 
     Private Sub EmailTestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EmailTestToolStripMenuItem.Click
-        SendEmailTest.MdiParent = MDI
-        SendEmailTest.Show()
-        SendEmailTest.BringToFront()
+        My.Forms.SendEmailTest.MdiParent = Me
+        My.Forms.SendEmailTest.Show()
+        My.Forms.SendEmailTest.BringToFront()
 
     End Sub
 
@@ -301,7 +301,7 @@ End Sub
     End Sub
 
     Private Sub MapBuilderToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles optSCMapBuilder.Click
-        MapBuilder.MdiParent = MDI
+        MapBuilder.MdiParent = Me
         MapBuilder.Show()
         MapBuilder.BringToFront()
     End Sub
@@ -312,13 +312,13 @@ End Sub
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles optReports_ClientValuation.Click
-        ClientValuationReportScreen.ShowModal(Me)
+        My.Forms.ClientValuationReportScreen.ShowModal(Me)
     End Sub
 
     Private Sub FollowUpTestingNavigatorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FollowUpTestingNavigatorToolStripMenuItem.Click
-        FollowUpTestNavigator.MdiParent = MDI
-        FollowUpTestNavigator.Show()
-        FollowUpTestNavigator.BringToFront()
+        My.Forms.FollowUpTestNavigator.MdiParent = Me
+        My.Forms.FollowUpTestNavigator.Show()
+        My.Forms.FollowUpTestNavigator.BringToFront()
     End Sub
 
     Private Sub ClientManagementReportNewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optReports_ManagementReports_ClientManagementNewReport.Click
@@ -326,15 +326,15 @@ End Sub
     End Sub
 
     Private Sub TaskAssignmentEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optAdmin_TaskAssignment.Click
-        TaskAssignmentsEntry.MdiParent = MDI
+        TaskAssignmentsEntry.MdiParent = Me
         TaskAssignmentsEntry.Show()
         TaskAssignmentsEntry.BringToFront()
     End Sub
 
     Private Sub DACHQueryFileImportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optSC_DACHQueryFileImport.Click
-        DACHQueryFileImport.MdiParent = MDI
-        DACHQueryFileImport.Show()
-        DACHQueryFileImport.BringToFront()
+        My.Forms.DACHQueryFileImport.MdiParent = Me
+        My.Forms.DACHQueryFileImport.Show()
+        My.Forms.DACHQueryFileImport.BringToFront()
     End Sub
 
     Private Sub ParticipationSummaryReportByProfileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optReports_DrugAlcoholRandomizer_ParticipationSummaryByProfile.Click
@@ -342,13 +342,13 @@ End Sub
     End Sub
 
     Private Sub MapTestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MapTestToolStripMenuItem.Click
-        GmapTest.MdiParent = MDI
+        GmapTest.MdiParent = Me
         GmapTest.Show()
         GmapTest.BringToFront()
     End Sub
 
     Private Sub CollectionSiteSurveyNewToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        CollectionSiteSearchNew.MdiParent = MDI
+        CollectionSiteSearchNew.MdiParent = Me
         CollectionSiteSearchNew.Show()
         CollectionSiteSearchNew.BringToFront()
     End Sub
@@ -358,34 +358,34 @@ End Sub
     End Sub
 
     Private Sub optFinancial_BillingNavigatorLiveMVR_Click(sender As Object, e As EventArgs) Handles optFinancial_BillingNavigatorLiveMVR.Click
-        BillingNavigator_LiveMVR.ShowNormal()
+        My.Forms.BillingNavigator_LiveMVR.ShowNormal()
     End Sub
 
     Private Sub optAdmin_ImportDrivers_Click(sender As Object, e As EventArgs) Handles optAdmin_ImportDrivers.Click
-        ImportDrivers.MdiParent = MDI
+        ImportDrivers.MdiParent = Me
         ImportDrivers.Show()
         ImportDrivers.BringToFront()
     End Sub
 
     Private Sub optAdmin_ImportVehicles_Click(sender As Object, e As EventArgs) Handles optAdmin_ImportVehicles.Click
-        ImportVehicles.MdiParent = MDI
+        ImportVehicles.MdiParent = Me
         ImportVehicles.Show()
         ImportVehicles.BringToFront()
     End Sub
 
     Private Sub ErrorCodeLookupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ErrorCodeLookupToolStripMenuItem.Click
-        ErrorLookup.MdiParent = MDI
+        ErrorLookup.MdiParent = Me
         ErrorLookup.Show()
     End Sub
 
     Private Sub I3APITestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles I3APITestToolStripMenuItem.Click
-        APITest.MdiParent = MDI
+        APITest.MdiParent = Me
         APITest.Show()
 
     End Sub
 
     Private Sub optAdminServiceContractParentChildSetupToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optAdminServiceContractParentChildSetupToolStripMenuItem.Click
-        ServiceContractChildEntryEdit.MdiParent = MDI
+        ServiceContractChildEntryEdit.MdiParent = Me
         ServiceContractChildEntryEdit.Show()
         ServiceContractChildEntryEdit.BringToFront()
     End Sub
@@ -395,7 +395,7 @@ End Sub
     End Sub
 
     Private Sub optAdmin_EmailsSent_Click(sender As Object, e As EventArgs) Handles optAdmin_EmailsSent.Click
-        AutoServerEmailsSent.MdiParent = MDI
+        AutoServerEmailsSent.MdiParent = Me
         AutoServerEmailsSent.Show()
         AutoServerEmailsSent.BringToFront()
     End Sub
@@ -415,17 +415,17 @@ End Sub
 
         report.ProcessReport()
 
-        report.MdiParent = MDI
+        report.MdiParent = Me
         report.Show()
     End Sub
 
     Private Sub DriverSaveTestToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DriverSaveTestToolStripMenuItem.Click
-        DriverUpdateTest.MdiParent = MDI
+        DriverUpdateTest.MdiParent = Me
         DriverUpdateTest.Show()
     End Sub
 
     Private Sub FMCSAManualImportToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles optFMCSAImportManual.Click
-        FMCSAProcessor.MdiParent = MDI
+        FMCSAProcessor.MdiParent = Me
         FMCSAProcessor.Show()
         FMCSAProcessor.BringToFront()
     End Sub
@@ -439,7 +439,7 @@ End Sub
     End Sub
 
     Private Sub optSalesNavigator_Click(sender As Object, e As EventArgs) Handles optSalesNavigator.Click
-        SalesNavigator.MdiParent = MDI
+        SalesNavigator.MdiParent = Me
         SalesNavigator.Show()
         SalesNavigator.BringToFront()
     End Sub

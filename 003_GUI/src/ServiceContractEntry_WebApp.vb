@@ -229,13 +229,13 @@ Partial Public Class ServiceContractEntry_WebApp
         Try
             Dim row = gvApps.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
-            WebAppEntry.LoadById(appId)
-            WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+            My.Forms.WebAppEntry.LoadById(appId)
+            My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
         End Try
@@ -257,7 +257,7 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim row = gvApps.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId").Value
             Dim driverId As Long = row.Cells("DriverID").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
@@ -266,8 +266,8 @@ Partial Public Class ServiceContractEntry_WebApp
                 DriverEntry.LoadById(CInt(driverId))
                 DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
-                WebAppEntry.LoadById(appId)
-                WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.LoadById(appId)
+                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -281,7 +281,7 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim row = gvInc.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId1").Value
             Dim driverId As Long = row.Cells("DriverID1").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
@@ -290,8 +290,8 @@ Partial Public Class ServiceContractEntry_WebApp
                 DriverEntry.LoadById(CInt(driverId))
                 DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
-                WebAppEntry.LoadById(appId)
-                WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.LoadById(appId)
+                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -305,7 +305,7 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim row = gvSub.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId2").Value
             Dim driverId As Long = row.Cells("DriverID2").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
@@ -314,8 +314,8 @@ Partial Public Class ServiceContractEntry_WebApp
                 DriverEntry.LoadById(CInt(driverId))
                 DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
-                WebAppEntry.LoadById(appId)
-                WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.LoadById(appId)
+                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -329,7 +329,7 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim row = gvOBDAVIO.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId3").Value
             Dim driverId As Long = row.Cells("DriverID3").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
@@ -338,8 +338,8 @@ Partial Public Class ServiceContractEntry_WebApp
                 DriverEntry.LoadById(CInt(driverId))
                 DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
-                WebAppEntry.LoadById(appId)
-                WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.LoadById(appId)
+                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -353,7 +353,7 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim row = gvDPQ.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId4").Value
             Dim driverId As Long = row.Cells("DriverID4").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
@@ -362,8 +362,8 @@ Partial Public Class ServiceContractEntry_WebApp
                 DriverEntry.LoadById(CInt(driverId))
                 DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
-                WebAppEntry.LoadById(appId)
-                WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.LoadById(appId)
+                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -377,7 +377,7 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim row = gvHired.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId5").Value
             Dim driverId As Long = row.Cells("DriverID5").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
@@ -386,8 +386,8 @@ Partial Public Class ServiceContractEntry_WebApp
                 DriverEntry.LoadById(CInt(driverId))
                 DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
-                WebAppEntry.LoadById(appId)
-                WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.LoadById(appId)
+                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -401,7 +401,7 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim row = gvNotHired.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId6").Value
             Dim driverId As Long = row.Cells("DriverID6").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
@@ -410,8 +410,8 @@ Partial Public Class ServiceContractEntry_WebApp
                 DriverEntry.LoadById(CInt(driverId))
                 DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
-                WebAppEntry.LoadById(appId)
-                WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.LoadById(appId)
+                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -425,7 +425,7 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim row = gvTxfr.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId7").Value
             Dim driverId As Long = row.Cells("DriverID7").Value
-            WebAppEntry.onChange = Sub()
+            My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
                                        ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
@@ -434,8 +434,8 @@ Partial Public Class ServiceContractEntry_WebApp
                 DriverEntry.LoadById(CInt(driverId))
                 DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
-                WebAppEntry.LoadById(appId)
-                WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.LoadById(appId)
+                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
