@@ -116,7 +116,7 @@ namespace GUI
             if (validator.HasErrors())
                 return;
 
-            var prompt = new GUI.YesNoPrompt();
+            var prompt = FormRegistry.Create("YesNoPrompt");
             prompt.ShowDialog("Confirm Mass Deletion", "This will delete all log transactions dated after a driver was terminated for the selected " + (lstContracts.SelectedIndices.Count > 1 ? "contracts" : "contract") + ". This cannot be undone. Are you sure you want to continue?");
 
             if (!prompt.choice)
@@ -142,7 +142,7 @@ namespace GUI
             if (validator.HasErrors())
                 return;
             
-            var prompt = new GUI.YesNoPrompt();
+            var prompt = FormRegistry.Create("YesNoPrompt");
             prompt.ShowDialog("Confirm Processing", "This will overwrite records for the selected Driver Contracts and Date Range. This cannot be undone. Are you sure you want to continue?");
 
             if (!prompt.choice)

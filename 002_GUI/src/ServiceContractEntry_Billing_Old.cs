@@ -226,7 +226,7 @@ namespace GUI
                 var selectedRow = gvInvoices.SelectedCells[0].OwningRow;
                 var id = Conversions.ToInteger(selectedRow.Cells["colInvoice"].Value);
 
-                using (var prompt = new YesNoPrompt())
+                using (var prompt = FormRegistry.Create("YesNoPrompt"))
                 {
                     prompt.ShowDialog("Confirm Deletion", "Are you sure you want to delete this invoice?", null);
                     if (!prompt.choice) return;

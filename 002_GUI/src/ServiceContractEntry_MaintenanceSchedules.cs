@@ -110,7 +110,7 @@ namespace GUI
                 // through HandleException.
                 var row = gvMaintenance.SelectedCells[0].OwningRow;
 
-                using (var prompt = new YesNoPrompt())
+                using (var prompt = FormRegistry.Create("YesNoPrompt"))
                 {
                     prompt.ShowDialog("Confirm Deletion", "Are you sure you want to delete this maintenance schedule and all associated records?", null);
                     if (!prompt.choice)

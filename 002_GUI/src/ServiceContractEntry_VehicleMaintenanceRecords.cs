@@ -125,7 +125,7 @@ namespace GUI
                 // HandleException.
                 var selectedRow = gvServiceItems.SelectedCells[0].OwningRow;
 
-                using (var prompt = new YesNoPrompt())
+                using (var prompt = FormRegistry.Create("YesNoPrompt"))
                 {
                     prompt.ShowDialog("Confirm Deletion", "Are you sure you want to delete this service item?", null);
                     if (!prompt.choice)
