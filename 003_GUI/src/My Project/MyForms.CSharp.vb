@@ -1,0 +1,259 @@
+Namespace My
+    'My.Forms' default instances of the C# forms (another assembly, so the compiler does not make these itself).
+    Partial Friend Module MyProject
+        Partial Friend NotInheritable Class MyForms
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_ClientLossReportScreen As Global.GUI.ClientLossReportScreen
+            Public Property ClientLossReportScreen As Global.GUI.ClientLossReportScreen
+                Get
+                    m_ClientLossReportScreen = Create__Instance__(m_ClientLossReportScreen)
+                    Return m_ClientLossReportScreen
+                End Get
+                Set(value As Global.GUI.ClientLossReportScreen)
+                    If value Is m_ClientLossReportScreen Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ClientLossReportScreen)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_ClientResidualServicesReportScreen As Global.GUI.ClientResidualServicesReportScreen
+            Public Property ClientResidualServicesReportScreen As Global.GUI.ClientResidualServicesReportScreen
+                Get
+                    m_ClientResidualServicesReportScreen = Create__Instance__(m_ClientResidualServicesReportScreen)
+                    Return m_ClientResidualServicesReportScreen
+                End Get
+                Set(value As Global.GUI.ClientResidualServicesReportScreen)
+                    If value Is m_ClientResidualServicesReportScreen Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ClientResidualServicesReportScreen)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_ClientValuationReportScreen As Global.GUI.ClientValuationReportScreen
+            Public Property ClientValuationReportScreen As Global.GUI.ClientValuationReportScreen
+                Get
+                    m_ClientValuationReportScreen = Create__Instance__(m_ClientValuationReportScreen)
+                    Return m_ClientValuationReportScreen
+                End Get
+                Set(value As Global.GUI.ClientValuationReportScreen)
+                    If value Is m_ClientValuationReportScreen Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ClientValuationReportScreen)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DocumentLogReportScreen As Global.GUI.DocumentLogReportScreen
+            Public Property DocumentLogReportScreen As Global.GUI.DocumentLogReportScreen
+                Get
+                    m_DocumentLogReportScreen = Create__Instance__(m_DocumentLogReportScreen)
+                    Return m_DocumentLogReportScreen
+                End Get
+                Set(value As Global.GUI.DocumentLogReportScreen)
+                    If value Is m_DocumentLogReportScreen Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DocumentLogReportScreen)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DocumentsMoveFromOldTableToNew As Global.GUI.DocumentsMoveFromOldTableToNew
+            Public Property DocumentsMoveFromOldTableToNew As Global.GUI.DocumentsMoveFromOldTableToNew
+                Get
+                    m_DocumentsMoveFromOldTableToNew = Create__Instance__(m_DocumentsMoveFromOldTableToNew)
+                    Return m_DocumentsMoveFromOldTableToNew
+                End Get
+                Set(value As Global.GUI.DocumentsMoveFromOldTableToNew)
+                    If value Is m_DocumentsMoveFromOldTableToNew Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DocumentsMoveFromOldTableToNew)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DriverDetailReportScreen As Global.GUI.DriverDetailReportScreen
+            Public Property DriverDetailReportScreen As Global.GUI.DriverDetailReportScreen
+                Get
+                    m_DriverDetailReportScreen = Create__Instance__(m_DriverDetailReportScreen)
+                    Return m_DriverDetailReportScreen
+                End Get
+                Set(value As Global.GUI.DriverDetailReportScreen)
+                    If value Is m_DriverDetailReportScreen Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DriverDetailReportScreen)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DrugPoolEligibilityReportScreen As Global.GUI.DrugPoolEligibilityReportScreen
+            Public Property DrugPoolEligibilityReportScreen As Global.GUI.DrugPoolEligibilityReportScreen
+                Get
+                    m_DrugPoolEligibilityReportScreen = Create__Instance__(m_DrugPoolEligibilityReportScreen)
+                    Return m_DrugPoolEligibilityReportScreen
+                End Get
+                Set(value As Global.GUI.DrugPoolEligibilityReportScreen)
+                    If value Is m_DrugPoolEligibilityReportScreen Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DrugPoolEligibilityReportScreen)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DrugRandomizerNavigator As Global.GUI.DrugRandomizerNavigator
+            Public Property DrugRandomizerNavigator As Global.GUI.DrugRandomizerNavigator
+                Get
+                    m_DrugRandomizerNavigator = Create__Instance__(m_DrugRandomizerNavigator)
+                    Return m_DrugRandomizerNavigator
+                End Get
+                Set(value As Global.GUI.DrugRandomizerNavigator)
+                    If value Is m_DrugRandomizerNavigator Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DrugRandomizerNavigator)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DrugSelectionTest As Global.GUI.DrugSelectionTest
+            Public Property DrugSelectionTest As Global.GUI.DrugSelectionTest
+                Get
+                    m_DrugSelectionTest = Create__Instance__(m_DrugSelectionTest)
+                    Return m_DrugSelectionTest
+                End Get
+                Set(value As Global.GUI.DrugSelectionTest)
+                    If value Is m_DrugSelectionTest Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DrugSelectionTest)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_EmployeeActivityReportScreen As Global.GUI.EmployeeActivityReportScreen
+            Public Property EmployeeActivityReportScreen As Global.GUI.EmployeeActivityReportScreen
+                Get
+                    m_EmployeeActivityReportScreen = Create__Instance__(m_EmployeeActivityReportScreen)
+                    Return m_EmployeeActivityReportScreen
+                End Get
+                Set(value As Global.GUI.EmployeeActivityReportScreen)
+                    If value Is m_EmployeeActivityReportScreen Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_EmployeeActivityReportScreen)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_FollowUpTestNavigator As Global.GUI.FollowUpTestNavigator
+            Public Property FollowUpTestNavigator As Global.GUI.FollowUpTestNavigator
+                Get
+                    m_FollowUpTestNavigator = Create__Instance__(m_FollowUpTestNavigator)
+                    Return m_FollowUpTestNavigator
+                End Get
+                Set(value As Global.GUI.FollowUpTestNavigator)
+                    If value Is m_FollowUpTestNavigator Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_FollowUpTestNavigator)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_GoogleAPISync As Global.GUI.GoogleAPISync
+            Public Property GoogleAPISync As Global.GUI.GoogleAPISync
+                Get
+                    m_GoogleAPISync = Create__Instance__(m_GoogleAPISync)
+                    Return m_GoogleAPISync
+                End Get
+                Set(value As Global.GUI.GoogleAPISync)
+                    If value Is m_GoogleAPISync Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_GoogleAPISync)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_HoursOfService As Global.GUI.HoursOfService
+            Public Property HoursOfService As Global.GUI.HoursOfService
+                Get
+                    m_HoursOfService = Create__Instance__(m_HoursOfService)
+                    Return m_HoursOfService
+                End Get
+                Set(value As Global.GUI.HoursOfService)
+                    If value Is m_HoursOfService Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_HoursOfService)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_MVRDACHNavigator As Global.GUI.MVRDACHNavigator
+            Public Property MVRDACHNavigator As Global.GUI.MVRDACHNavigator
+                Get
+                    m_MVRDACHNavigator = Create__Instance__(m_MVRDACHNavigator)
+                    Return m_MVRDACHNavigator
+                End Get
+                Set(value As Global.GUI.MVRDACHNavigator)
+                    If value Is m_MVRDACHNavigator Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_MVRDACHNavigator)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_MoveDriverPrompt As Global.GUI.MoveDriverPrompt
+            Public Property MoveDriverPrompt As Global.GUI.MoveDriverPrompt
+                Get
+                    m_MoveDriverPrompt = Create__Instance__(m_MoveDriverPrompt)
+                    Return m_MoveDriverPrompt
+                End Get
+                Set(value As Global.GUI.MoveDriverPrompt)
+                    If value Is m_MoveDriverPrompt Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_MoveDriverPrompt)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_SearchNavigator As Global.GUI.SearchNavigator
+            Public Property SearchNavigator As Global.GUI.SearchNavigator
+                Get
+                    m_SearchNavigator = Create__Instance__(m_SearchNavigator)
+                    Return m_SearchNavigator
+                End Get
+                Set(value As Global.GUI.SearchNavigator)
+                    If value Is m_SearchNavigator Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_SearchNavigator)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_SendEmailTest As Global.GUI.SendEmailTest
+            Public Property SendEmailTest As Global.GUI.SendEmailTest
+                Get
+                    m_SendEmailTest = Create__Instance__(m_SendEmailTest)
+                    Return m_SendEmailTest
+                End Get
+                Set(value As Global.GUI.SendEmailTest)
+                    If value Is m_SendEmailTest Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_SendEmailTest)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DriverAnnualReviewForm As Global.GUI.DriverAnnualReviewForm
+            Public Property DriverAnnualReviewForm As Global.GUI.DriverAnnualReviewForm
+                Get
+                    m_DriverAnnualReviewForm = Create__Instance__(m_DriverAnnualReviewForm)
+                    Return m_DriverAnnualReviewForm
+                End Get
+                Set(value As Global.GUI.DriverAnnualReviewForm)
+                    If value Is m_DriverAnnualReviewForm Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DriverAnnualReviewForm)
+                End Set
+            End Property
+        End Class
+    End Module
+End Namespace
