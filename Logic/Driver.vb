@@ -265,7 +265,7 @@ Public Class Driver
         {"MCMVRExpire", "MC MVR Expire"}, {"MVRExpire", "MVR Expire"}, {"COVExpire", "Annual Review of Driving Record Expires"}}
 
     ''' <summary>
-    ''' Opens an issue for each of the driver's dates that is due within its alert's days in advance (the contract's
+    ''' Opens an issue for each of the driver's dates that is due within its alert's days to create issues in advance (the contract's
     ''' AutomationServer_Alert2 row, else the default with ContractID 0, when it creates issues) and has no open issue yet.
     ''' </summary>
     Public Sub CheckIssues()
@@ -274,7 +274,7 @@ Public Class Driver
             For i = 0 To _issueDates.GetLength(0) - 1
                 Dim column = _issueDates(i, 0), item = _issueDates(i, 1)
                 Using command As New SqlCommand(
-                    "SELECT D." & column & ", ISNULL(A.DaysInAdvance, Def.DaysInAdvance), ISNULL(A.CreateIssue, Def.CreateIssue), ISNULL(A.IssuePriority, Def.IssuePriority), " &
+                    "SELECT D." & column & ", ISNULL(A.CreateIssueDaysInAdvance, Def.CreateIssueDaysInAdvance), ISNULL(A.CreateIssue, Def.CreateIssue), ISNULL(A.IssuePriority, Def.IssuePriority), " &
                     "(SELECT COUNT(*) FROM Issues WHERE Category='Driver' AND ItemID=@idText AND AUTO_Item=@item AND (Status='Open' OR Status='Non-Resolvable')) " &
                     "FROM Driver D LEFT JOIN (SELECT * FROM AutomationServer_Alert2 WHERE ContractID=0 AND Category='Driver' AND Item=@item) Def ON 1=1 " &
                     "LEFT JOIN (SELECT * FROM AutomationServer_Alert2 WHERE ContractID=@contractId AND Category='Driver' AND Item=@item) A ON 1=1 WHERE D.ID=@id", connection)

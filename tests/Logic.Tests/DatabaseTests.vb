@@ -1,4 +1,5 @@
 Imports System.Data.SqlClient
+Imports Logic
 Imports Xunit
 
 ''' <summary>Rules that rest on the database (the SQL Server stand-in on 127.0.0.1:1433 with the seed of Database/).</summary>
@@ -141,6 +142,40 @@ Public Class DatabaseTests
                 Execute("DELETE FROM DriverProfileMap WHERE driverId=@d; DELETE FROM Driver WHERE ID=@d", New SqlParameter("d", d.id))
             Next
             profile.Delete()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ADriversDateDueWithinTheAlertsDaysOpensOneIssue()
+        Dim driver As New Logic.Driver With {.contractID = 1, .firstName = "Ike", .lastName = "Issue", .dlExpire = Date.Today.AddDays(10), .hireDate = Date.Today.AddYears(-1)}
+        driver.Save("tester", 0)
+        Try
+            driver.CheckIssues()
+            driver.CheckIssues()
+            Assert.Equal(1, Logic.Conversion.ToInteger(Execute("SELECT COUNT(*) FROM Issues WHERE Category='Driver' AND ItemID=@d AND AUTO_Item='DL Expire' AND Status='Open'", New SqlParameter("d", driver.id.ToString()))))
+            ' the MVR date is far off, so no MVR issue
+            Assert.Equal(0, Logic.Conversion.ToInteger(Execute("SELECT COUNT(*) FROM Issues WHERE Category='Driver' AND ItemID=@d AND AUTO_Item='MVR Expire'", New SqlParameter("d", driver.id.ToString()))))
+        Finally
+            Execute("DELETE FROM Issues WHERE Category='Driver' AND ItemID=@d", New SqlParameter("d", driver.id.ToString()))
+            Execute("DELETE FROM Driver WHERE ID=@d", New SqlParameter("d", driver.id))
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AQueuedEmailWithOnlyASenderIdGetsThatMailAccount()
+        Dim email As New Logic.AutomationServer_EmailsSent With {.EmailFromId = 2, .EmailTo = "someone@example.test", .EmailSubject = "Queued", .EmailBody = "Body",
+            .EmailAttachmentName = "a.txt", .EmailAttachmentData = "abc".ToBytes(), .EmailAttachmentLength = 3}
+        Using connection As New SqlConnection(Logic.Database.ConnectionString)
+            connection.Open()
+            email.Create(connection)
+        End Using
+        Try
+            Assert.True(email.id > 0)
+            Assert.Equal("compliance@obdavio.test", Logic.Conversion.ToString(Execute("SELECT EmailFrom FROM AutomationServer_EmailsSent WHERE ID=@id", New SqlParameter("id", email.id))))
+            Assert.Equal(0, Logic.Conversion.ToInteger(Execute("SELECT ISNULL(EmailSent,0) FROM AutomationServer_EmailsSent WHERE ID=@id", New SqlParameter("id", email.id))))
+            Assert.Equal(3, CType(Execute("SELECT AttachmentData FROM AutomationServer_EmailsSent WHERE ID=@id", New SqlParameter("id", email.id)), Byte()).Length)
+        Finally
+            Execute("DELETE FROM AutomationServer_EmailsSent WHERE ID=@id", New SqlParameter("id", email.id))
         End Try
     End Sub
 End Class
