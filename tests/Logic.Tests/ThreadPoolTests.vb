@@ -39,4 +39,26 @@ Public Class ThreadPoolTests
         Assert.True(done.Wait(5000))
         Assert.IsType(Of InvalidOperationException)(caught)
     End Sub
+
+    <Fact>
+    Public Sub AbortStopsRunningTasksWithoutReportingAnError()
+        Dim pool As New Logic.ThreadPool(New Windows.Forms.Control())
+        Dim started As New ManualResetEventSlim(False), done As New ManualResetEventSlim(False)
+        Dim errors As Integer, finished As Boolean
+        pool.onError = Sub(ex) Interlocked.Increment(errors)
+        pool.onNotBusy = Sub() done.Set()
+        pool.Enqueue(Sub()
+                         started.Set()
+                         Thread.Sleep(30000)
+                         finished = True
+                     End Sub)
+        pool.Enqueue(Sub() Thread.Sleep(30000))
+        pool.StartAll()
+        Assert.True(started.Wait(5000))
+        pool.Abort()
+        Assert.True(done.Wait(5000))
+        Assert.False(finished)
+        Assert.Equal(0, errors)
+        Assert.False(pool.IsBusy())
+    End Sub
 End Class
