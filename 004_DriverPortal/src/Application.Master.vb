@@ -16,6 +16,10 @@ Public Class Application
 
     Public Sub EnableNextPage()
         Dim nextPage = nav.GetNext
+        If nextPage.status = SideNavItem.ItemStatus.Disabled Then
+            app.currentFile = nextPage.target
+            app.Update("[Driver]", False)
+        End If
     End Sub
 
     ''' <summary>
@@ -113,7 +117,6 @@ Public Class Application
 
                 'Highlight the current nav & disable any future links
                 If String.IsNullOrEmpty(app.currentFile) Then app.currentFile = myNav(0, 1)
-                app.currentFile = myNav(0, 1)
                 Dim itemStatus As SideNavItem.ItemStatus = SideNavItem.ItemStatus.Complete
                 For i = 0 To UBound(myNav)
                     Dim title As String = myNav(i, 0)
