@@ -1,0 +1,9 @@
+''' <summary>
+''' Application step "Controlled Substances & Alcohol Testing Consent Form and Application Certification": the step's text only; no answer of it is kept in the application tables.
+''' </summary>
+Public Class AgreementControlledSubstanceTest
+    Inherits ApplicationStep
+
+    Protected Overrides Sub MapFields()
+    End Sub
+End Class

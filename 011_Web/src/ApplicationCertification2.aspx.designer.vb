@@ -1,0 +1,2 @@
+Partial Public Class ApplicationCertification2
+End Class

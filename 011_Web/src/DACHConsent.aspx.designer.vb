@@ -1,0 +1,7 @@
+Partial Public Class DACHConsent
+
+    '''<summary>
+    '''sigDachConsentSignatureId control.
+    '''</summary>
+    Protected WithEvents sigDachConsentSignatureId As Global.Web.Signature
+End Class

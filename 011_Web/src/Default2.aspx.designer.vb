@@ -1,0 +1,7 @@
+Partial Public Class Default2
+
+    '''<summary>
+    '''rptApps control.
+    '''</summary>
+    Protected WithEvents rptApps As Global.System.Web.UI.WebControls.Repeater
+End Class

@@ -1,0 +1,6 @@
+<%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.AgreementPSP" MasterPageFile="~/Application2.Master" Title="Important Disclosure Regarding Background Reports from the PSP Online Service" %>
+<asp:Content ContentPlaceHolderID="phContent" runat="server">
+    <h2>Important Disclosure Regarding Background Reports from the PSP Online Service</h2>
+    <asp:ValidationSummary runat="server" />
+    <p>The company may obtain your crash and inspection history from the FMCSA Pre-Employment Screening Program (PSP).</p>
+</asp:Content>

@@ -1,0 +1,2 @@
+Partial Public Class GeneralQuestions
+End Class

@@ -1,0 +1,2 @@
+Partial Public Class Instructions
+End Class
