@@ -2644,6 +2644,7 @@ CREATE TABLE dbo.[web_DriverApplication] (
     [CurrentLicenseBack] varchar(255) NULL,
     [CurrentLicenseFront] varchar(255) NULL,
     [CurrentTWIC] bit NULL DEFAULT 0,
+    [currentFile] varchar(255) NULL,
     [DachConsentSignatureId] bigint NULL,
     [dateSubmitted] datetime NULL,
     [defaultSignatureId] bigint NULL,

@@ -1,6 +1,3 @@
-Imports System.Data.SqlClient
-Imports Logic
-
 ''' <summary>
 ''' Where the last step's Submit leads (the master's next page after the last step). An incomplete
 ''' application whose last step was saved (the master then moved currentFile on to Submit.aspx) is
@@ -17,12 +14,8 @@ Public Class Submit
         ElseIf app.currentFile <> "Submit.aspx" Then
             litStatus.Text = "Please complete every step before submitting."
         Else
-            Using cn As New SqlConnection(Database.ConnectionString)
-                cn.Open()
-                Dim cm As New SqlCommand("UPDATE web_DriverApplication SET status='in review', dateSubmitted=GETDATE() WHERE id=@appId", cn)
-                cm.Parameters.AddWithValue("appId", app.id)
-                cm.ExecuteNonQuery()
-            End Using
+            app.status = "in review"
+            app.Update("[Driver]", True)
             litStatus.Text = "Thank you, your application has been submitted."
         End If
     End Sub
