@@ -458,7 +458,14 @@ public static class Translator
                     {
                         var a = A();
                         if (a.Count == 2 && a[1].Count == 1 && a[1][0].Text == "''") Emit("ts_isnull_empty", a.Take(1));
-                        else Emit("COALESCE", a);
+                        else
+                        {
+                            // ISNULL(bit, 0) stays bit as on SQL Server: an untyped literal takes the first argument's type
+                            if (a.Count == 2 && a[1].Count == 1 && a[1][0].Kind == K.Num && (a[1][0].Text == "0" || a[1][0].Text == "1")
+                                && !(a[0].Count == 1 && a[0][0].Kind == K.Var))
+                                a[1] = new List<Tok> { new Tok(K.Str, "'" + a[1][0].Text + "'", a[1][0].Sp) };
+                            Emit("COALESCE", a);
+                        }
                         i = close; continue;
                     }
                 case "datediff": case "dateadd": case "datepart": case "datename":

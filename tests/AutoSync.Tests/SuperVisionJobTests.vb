@@ -67,6 +67,18 @@ Public Class SuperVisionJobTests
     End Sub
 
     <Fact>
+    Public Sub RosterToUploadsTheLiveMvrDrivers()
+        Dim clientId = Unique(), contractId As Long
+        LiveMvrDriver(clientId, "TX", contractId)
+
+        Dim log = Run("SuperVisionSyncRosterTo")
+
+        Assert.DoesNotContain(log, Function(l) l.Contains("Failed"))
+        Dim roster = CStr(Scalar("SELECT RosterData FROM SuperVision_RosterLog ORDER BY ID DESC"))
+        Assert.Contains($"""{clientId}"",""TX"",""DL{clientId}"",""Ann"",,""Lee"",""03/04/1980""", roster)
+    End Sub
+
+    <Fact>
     Public Sub CleanFtpDeletesFilesPastTheCompanysCleanDays()
         Dim name = $"1000.mvr.{Unique()}.old.xml"
         Using sftp As New SftpClient("127.0.0.1", 2222, "supervision", "supervision")
