@@ -74,7 +74,7 @@ Public Class SuperVisionJobTests
         Dim log = Run("SuperVisionSyncRosterTo")
 
         Assert.DoesNotContain(log, Function(l) l.Contains("Failed"))
-        Dim roster = CStr(Scalar("SELECT RosterData FROM SuperVision_RosterLog ORDER BY ID DESC"))
+        Dim roster = CStr(Scalar("SELECT TOP 1 RosterData FROM SuperVision_RosterLog ORDER BY RosterDate DESC"))
         Assert.Contains($"""{clientId}"",""TX"",""DL{clientId}"",""Ann"",,""Lee"",""03/04/1980""", roster)
     End Sub
 
