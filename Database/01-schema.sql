@@ -371,7 +371,13 @@ CREATE TABLE dbo.[Company] (
     [zip] varchar(255) NULL,
     [automationServerPoll] int NULL,
     [automationServerEmailPassword] varchar(255) NULL,
-    [automationServerEmailUseSSLTLS] bit NULL DEFAULT 0
+    [automationServerEmailUseSSLTLS] bit NULL DEFAULT 0,
+    [keypressDelay] int NULL,
+    [filePreviewMaxSize] int NULL,
+    [taxRate] float NULL,
+    [QBConnectionStringURL] varchar(255) NULL,
+    [QBConnectionStringUser] varchar(255) NULL,
+    [QBConnectionStringPW] varchar(255) NULL
 );
 GO
 
@@ -1165,7 +1171,12 @@ CREATE TABLE dbo.[DrugAlcoholTestType] (
     [i3Name] varchar(255) NULL,
     [IsDrugTest] bit NULL DEFAULT 0,
     [IsTestDOT] bit NULL DEFAULT 0,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [Description] varchar(max) NULL,
+    [EnteredBy] varchar(255) NULL,
+    [EnteredDate] datetime NULL,
+    [EditedBy] varchar(255) NULL,
+    [EditedDate] datetime NULL
 );
 GO
 
@@ -1870,7 +1881,43 @@ CREATE TABLE dbo.[SafetyScoreSetup] (
     [Score9] float NULL,
     [Score9Hazmat] float NULL,
     [Score9Name] varchar(255) NULL,
-    [Score9Passenger] float NULL
+    [Score9Passenger] float NULL,
+    [Score1Warning] float NULL,
+    [Score1WarningHazmat] float NULL,
+    [Score1WarningPassenger] float NULL,
+    [Score2Warning] float NULL,
+    [Score2WarningHazmat] float NULL,
+    [Score2WarningPassenger] float NULL,
+    [Score3Warning] float NULL,
+    [Score3WarningHazmat] float NULL,
+    [Score3WarningPassenger] float NULL,
+    [Score4Warning] float NULL,
+    [Score4WarningHazmat] float NULL,
+    [Score4WarningPassenger] float NULL,
+    [Score5Warning] float NULL,
+    [Score5WarningHazmat] float NULL,
+    [Score5WarningPassenger] float NULL,
+    [Score6Warning] float NULL,
+    [Score6WarningHazmat] float NULL,
+    [Score6WarningPassenger] float NULL,
+    [Score7Warning] float NULL,
+    [Score7WarningHazmat] float NULL,
+    [Score7WarningPassenger] float NULL,
+    [Score8Warning] float NULL,
+    [Score8WarningHazmat] float NULL,
+    [Score8WarningPassenger] float NULL,
+    [Score9Warning] float NULL,
+    [Score9WarningHazmat] float NULL,
+    [Score9WarningPassenger] float NULL,
+    [Score10Warning] float NULL,
+    [Score10WarningHazmat] float NULL,
+    [Score10WarningPassenger] float NULL,
+    [Score11Warning] float NULL,
+    [Score11WarningHazmat] float NULL,
+    [Score11WarningPassenger] float NULL,
+    [Score12Warning] float NULL,
+    [Score12WarningHazmat] float NULL,
+    [Score12WarningPassenger] float NULL
 );
 GO
 
