@@ -1926,7 +1926,7 @@ CREATE TABLE dbo.[ServiceContract] (
     [Address1] varchar(100) NULL,
     [Address2] varchar(100) NULL,
     [ApplicationSubmissionEmail] varchar(255) NULL,
-    [BillAmount] int NULL,
+    [BillAmount] money NULL,
     [BillPeriodID] bigint NULL,
     [BillTo] varchar(255) NULL,
     [BillToContractID] bigint NULL,
