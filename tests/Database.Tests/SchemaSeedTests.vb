@@ -51,4 +51,19 @@ Public Class SchemaSeedTests
             transaction.Rollback()
         End Using
     End Sub
+
+    ' The billing tab's amount keeps its cents (BillingNavigator invoices it as the price).
+    <Fact>
+    Public Sub BillAmountKeepsCents()
+        Using connection As New SqlConnection(Main)
+            connection.Open()
+            Dim transaction = connection.BeginTransaction()
+            Dim command As New SqlCommand("UPDATE ServiceContract SET [BillAmount]=@p0 WHERE ID=1", connection, transaction)
+            command.Parameters.AddWithValue("p0", 125.5)
+            command.ExecuteNonQuery()
+            command.CommandText = "SELECT ServiceContract.BillAmount FROM ServiceContract WHERE ID=1"
+            Assert.Equal(125.5D, CDec(command.ExecuteScalar()))
+            transaction.Rollback()
+        End Using
+    End Sub
 End Class
