@@ -36,6 +36,12 @@ Public Class AutomationServer_EmailsSent
                     End If
                 End Using
             End Using
+        ElseIf String.IsNullOrEmpty(EmailFrom) Then
+            ' no sender given: the automation server's account sends it, as the other queue inserts do
+            Using command As New SqlCommand("SELECT AutomationServerEmailUser FROM Company", connection, transaction)
+                EmailFrom = Conversion.ToString(command.ExecuteScalar())
+                If String.IsNullOrEmpty(EmailFromName) Then EmailFromName = EmailFrom
+            End Using
         End If
         Using command As New SqlCommand(
             "INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, KeepSubject, isHTML, AttachmentName, AttachmentData, AttachmentLength) " &
