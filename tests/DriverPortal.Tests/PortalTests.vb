@@ -96,4 +96,28 @@ Public Class PortalTests
             Assert.Equal(data, CType(cmd.ExecuteScalar(), Byte()))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub MailedResetCodeSetsANewPasswordOnceAndABadCodeIsRefused()
+        Dim email = Seed.Unique("reset") & "@example.test"
+        Insert("INSERT INTO web_DriverAccount (email, nameFirst, nameLast) VALUES (@p0, 'Pat', 'Reset')", email)
+        Dim web As New Portal()
+        web.Get("/ForgotPassword1.aspx")
+        Assert.Contains("ForgotPassword_Success.aspx", web.PostBack("/ForgotPassword1.aspx", "btnSubmit", {"txtEmail", email}).Headers.Location.ToString())
+
+        Dim body = Convert.ToString(Scalar("SELECT TOP 1 EmailBody FROM AutomationServer_EmailsSent WHERE EmailTo=@p0 ORDER BY ID DESC", email))
+        Dim url = "/ResetPassword.aspx?code=" & Text.RegularExpressions.Regex.Match(body, "ResetPassword\.aspx\?code=([\w%-]+)").Groups(1).Value
+        web.Get(url)
+        Dim r = web.PostBack(url, "btnSubmit", {"txtPassword", "New#Pass1"}, {"txtPassword2", "New#Pass1"})
+        Assert.EndsWith("/Login2.aspx", r.Headers.Location.ToString())
+        web.SignIn(email, "New#Pass1")
+        web.Get("/Dashboard2.aspx")
+        Assert.Contains("Upload documents", web.Html)
+
+        web.Get(url)
+        Assert.Contains("invalid or has expired", web.Html)
+        web.Get("/ResetPassword.aspx?code=bad")
+        Assert.Contains("invalid or has expired", web.Html)
+        Assert.DoesNotContain("txtPassword", web.Html)
+    End Sub
 End Class
