@@ -9,13 +9,12 @@ Public Class Dashboard2
     Inherits System.Web.UI.Page
 
     Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
+        Dim driverId As Integer = SessionVars.DriverId(Session)
+        If driverId = 0 Then
+            SessionVars.PostLoginUrl(Session) = Request.Url.ToString()
+            Response.Redirect("/Login2.aspx")
+        End If
         Try
-            Dim driverId As Integer = SessionVars.DriverId(Session)
-            If driverId = 0 Then
-                SessionVars.PostLoginUrl(Session) = Request.Url.ToString()
-                Response.Redirect("/Login2.aspx", False)
-                Exit Sub
-            End If
             Dim driver As New DriverAccount(driverId)
             lblName.Text = HttpUtility.HtmlEncode(driver.nameFull)
             Using cn As New SqlConnection(Database.ConnectionString)
