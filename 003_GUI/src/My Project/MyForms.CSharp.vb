@@ -242,6 +242,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_TrainingMassEntry As Global.GUI.TrainingMassEntry
+            Public Property TrainingMassEntry As Global.GUI.TrainingMassEntry
+                Get
+                    m_TrainingMassEntry = Create__Instance__(m_TrainingMassEntry)
+                    Return m_TrainingMassEntry
+                End Get
+                Set(value As Global.GUI.TrainingMassEntry)
+                    If value Is m_TrainingMassEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_TrainingMassEntry)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_DriverAnnualReviewForm As Global.GUI.DriverAnnualReviewForm
             Public Property DriverAnnualReviewForm As Global.GUI.DriverAnnualReviewForm
                 Get
