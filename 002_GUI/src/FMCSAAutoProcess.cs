@@ -1086,7 +1086,7 @@ namespace GUI
                 mCommand.Parameters.Add(new SqlParameter("@Score12", SqlDbType.VarChar)).Value = SS12;
                 mCommand.Parameters.Add(new SqlParameter("@Notes", SqlDbType.VarChar)).Value = "";
                 mCommand.Parameters.Add(new SqlParameter("@EnteredBy", SqlDbType.VarChar)).Value = "FMCSA";
-                mID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                mID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
 
                 // Add Safety Score Customer Issues
                 if (mID > 0L)
@@ -1167,9 +1167,9 @@ namespace GUI
                 ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score8Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold08"]), "]): "), mReadDataSS["Score8"]), "\r\n")));
                 // Scores 9 to 11 are rounded to one decimal place before printing. For example,
                 // "12.345" prints as 12.3. The other scores are printed as stored.
-                ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score9Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold09"]), "]): "), Math.Round(VALLAREN.GetValue(Conversions.ToString(mReadDataSS["Score9"])), 1)), "\r\n")));
-                ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score10Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold10"]), "]): "), Math.Round(VALLAREN.GetValue(Conversions.ToString(mReadDataSS["Score10"])), 1)), "\r\n")));
-                ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score11Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold11"]), "]): "), Math.Round(VALLAREN.GetValue(Conversions.ToString(mReadDataSS["Score11"])), 1)), "\r\n")));
+                ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score9Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold09"]), "]): "), Math.Round(JR.GetValue(Conversions.ToString(mReadDataSS["Score9"])), 1)), "\r\n")));
+                ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score10Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold10"]), "]): "), Math.Round(JR.GetValue(Conversions.ToString(mReadDataSS["Score10"])), 1)), "\r\n")));
+                ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score11Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold11"]), "]): "), Math.Round(JR.GetValue(Conversions.ToString(mReadDataSS["Score11"])), 1)), "\r\n")));
                 // #CUSTOMERNAME# is the only placeholder filled in the subject.
                 mBodySubject = mBodySubject.Replace("#CUSTOMERNAME#", Conversions.ToString(mReadDataSS["CustomerName"]));
             }
@@ -1226,7 +1226,7 @@ namespace GUI
                 mCommand.Parameters.Add(new SqlParameter("@ContractID", SqlDbType.BigInt)).Value = mContractID;
                 mCommand.Parameters.Add(new SqlParameter("@FMCSAID", SqlDbType.BigInt)).Value = mID;
                 // A result of 0 means the FMCSA id is not yet stored for this contract.
-                mInspectionID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                mInspectionID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                 if (mInspectionID == 0L)
                 {
                     // The driver is matched only when license number, license state and date of
@@ -1240,7 +1240,7 @@ namespace GUI
                         mCommand.Parameters.Add(new SqlParameter("@DOB", SqlDbType.Date)).Value = mDriverDOB;
                         mCommand.Parameters.Add(new SqlParameter("@DLNumber", SqlDbType.VarChar)).Value = mDriverLicense;
                         mCommand.Parameters.Add(new SqlParameter("@DLState", SqlDbType.VarChar)).Value = mDriverState;
-                        mDriverID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                        mDriverID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     }
 
                     // @VIN is added once, before the three lookups, so each lookup only changes
@@ -1253,7 +1253,7 @@ namespace GUI
                         mSQL = "SELECT ISNULL(ID,0) FROM Vehicle WHERE ContractID=@ContractID AND VIN=@VIN";
                         mCommand.CommandText = mSQL;
                         mCommand.Parameters["@VIN"].Value = mInspVIN[0];
-                        mVehicleID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                        mVehicleID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     }
 
                     if (Operators.CompareString(mInspVIN[1], "", false) != 0)
@@ -1261,7 +1261,7 @@ namespace GUI
                         mSQL = "SELECT ISNULL(ID,0) FROM Vehicle WHERE ContractID=@ContractID AND VIN=@VIN";
                         mCommand.CommandText = mSQL;
                         mCommand.Parameters["@VIN"].Value = mInspVIN[1];
-                        mVehicle2ID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                        mVehicle2ID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     }
 
                     if (Operators.CompareString(mInspVIN[2], "", false) != 0)
@@ -1269,7 +1269,7 @@ namespace GUI
                         mSQL = "SELECT ISNULL(ID,0) FROM Vehicle WHERE ContractID=@ContractID AND VIN=@VIN";
                         mCommand.CommandText = mSQL;
                         mCommand.Parameters["@VIN"].Value = mInspVIN[2];
-                        mVehicle3ID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                        mVehicle3ID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     }
 
                     mSQL = "INSERT INTO RoadsideInspection (ContractID, InspectionDate, DriverID, DriverName, Vehicle1ID, Vehicle1Desc, Vehicle2ID, Vehicle2Desc, Vehicle3ID, Vehicle3Desc, HaveCopy, InspectionDesc, EnteredBy, EnteredDate, EditedBy, EditedDate, LevelOfInspection, Jurisdiction, NoViolations, EvidenceOfRepair, ViolationDiscovered, FMCSAID, InspectionTime, InspectionState, InspectionReportNo, InspectionCounty, InspectionLocation, InspectionHM, InspectionViolationCount, InspectionOOSCount, InspectionDriverLicense, InspectionDriverState, InspectionDriverDOB, InspectionVehicleType1, InspectionVehicleLicense1, InspectionVehicleVIN1, InspectionVehicleUnit1, InspectionVehicleType2, InspectionVehicleLicense2, InspectionVehicleVIN2, InspectionVehicleUnit2, InspectionVehicleType3, InspectionVehicleLicense3, InspectionVehicleVIN3, InspectionVehicleUnit3, InspectionVehicleType4, InspectionVehicleLicense4, InspectionVehicleVIN4, InspectionVehicleUnit4)";
@@ -1294,9 +1294,9 @@ namespace GUI
                     // NoViolations and ViolationDiscovered are always opposites. Both come from
                     // the violation count plus the out-of-service count, and only a sum of exactly
                     // 0 counts as clean.
-                    mCommand.Parameters.Add(new SqlParameter("@NoViolations", SqlDbType.Bit)).Value = RuntimeHelpers.GetObjectValue(Interaction.IIf(VALLAREN.GetValue(mViolationCount) + VALLAREN.GetValue(mOOSCount) == 0d, true, false));
+                    mCommand.Parameters.Add(new SqlParameter("@NoViolations", SqlDbType.Bit)).Value = RuntimeHelpers.GetObjectValue(Interaction.IIf(JR.GetValue(mViolationCount) + JR.GetValue(mOOSCount) == 0d, true, false));
                     mCommand.Parameters.Add(new SqlParameter("@EvidenceOfRepair", SqlDbType.Bit)).Value = false;
-                    mCommand.Parameters.Add(new SqlParameter("@ViolationDiscovered", SqlDbType.Bit)).Value = RuntimeHelpers.GetObjectValue(Interaction.IIf(VALLAREN.GetValue(mViolationCount) + VALLAREN.GetValue(mOOSCount) == 0d, false, true));
+                    mCommand.Parameters.Add(new SqlParameter("@ViolationDiscovered", SqlDbType.Bit)).Value = RuntimeHelpers.GetObjectValue(Interaction.IIf(JR.GetValue(mViolationCount) + JR.GetValue(mOOSCount) == 0d, false, true));
                     mCommand.Parameters.Add(new SqlParameter("@EnteredBy", SqlDbType.VarChar)).Value = "FMCSA";
                     mCommand.Parameters.Add(new SqlParameter("@InspectionTime", SqlDbType.VarChar)).Value = mTime;
                     mCommand.Parameters.Add(new SqlParameter("@InspectionState", SqlDbType.VarChar)).Value = mState;
@@ -1327,7 +1327,7 @@ namespace GUI
                     mCommand.Parameters.Add(new SqlParameter("@InspectionVehicleUnit4", SqlDbType.VarChar)).Value = mInspCompany[3];
                     // scope_identity returns the id of the inspection just inserted. The violation
                     // rows below are linked to it.
-                    mInspectionID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                    mInspectionID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     mSQL = "INSERT INTO Violations (ContractID, RoadsideInspectionID, DriverID, VehicleID, Unit, Category, OOS, Crash, EnteredDate, EnteredBy, EditedDate, EditedBy)";
                     mSQL += " VALUES (@ContractID, @RoadsideInspectionID, @DriverID, @VehicleID, @Unit, @Category, @OOS, @Crash, GETDATE(), @EnteredBy, GETDATE(), @EnteredBy);SELECT scope_identity();";
                     mCommand.CommandText = mSQL;
@@ -1502,7 +1502,7 @@ namespace GUI
                 mCommand.Parameters.Add(new SqlParameter("@ContractID", SqlDbType.BigInt)).Value = mContractID;
                 mCommand.Parameters.Add(new SqlParameter("@CrashReportNo", SqlDbType.VarChar)).Value = mReportNo;
                 mCommand.Parameters.Add(new SqlParameter("@CrashDate", SqlDbType.Date)).Value = mdate;
-                mAccidentID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                mAccidentID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                 if (mAccidentID == 0L)
                 {
                     // The driver is matched only when license number, state and date of birth are
@@ -1514,7 +1514,7 @@ namespace GUI
                         mCommand.Parameters.Add(new SqlParameter("@DOB", SqlDbType.Date)).Value = mDriverDOB;
                         mCommand.Parameters.Add(new SqlParameter("@DLNumber", SqlDbType.VarChar)).Value = mDriverLicense;
                         mCommand.Parameters.Add(new SqlParameter("@DLState", SqlDbType.VarChar)).Value = mDriverState;
-                        mDriverID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                        mDriverID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     }
 
                     // The vehicle is matched by tag number and state, and only when both are
@@ -1525,7 +1525,7 @@ namespace GUI
                         mCommand.CommandText = mSQL;
                         mCommand.Parameters.Add(new SqlParameter("@TagNumber", SqlDbType.VarChar)).Value = mVehicleLicense;
                         mCommand.Parameters.Add(new SqlParameter("@TagState", SqlDbType.VarChar)).Value = mVehicleState;
-                        mVehicleID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                        mVehicleID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     }
 
                     mSQL = "INSERT INTO Accident (ContractID, DriverID, DriverName, VehicleID, VehicleDesc, AccidentDate,CityState, NumberInjured,NumberFatal,VehicleTowed,HazMatRelease,AccidentReport,Recordable,Description, EnteredBy, EnteredDate, EditedBy, EditedDate, Cited,PostAccidentDocumentation,Vehicle2ID,Vehicle2Desc,Vehicle3ID,Vehicle3Desc,FMCSAID,CrashTime,CrashCounty,CrashLocation,CrashReportNo,DriverLicense,DriverState,DriverDOB)";
@@ -1539,8 +1539,8 @@ namespace GUI
                     mCommand.Parameters.Add(new SqlParameter("@AccidentDate", SqlDbType.DateTime)).Value = mdate;
                     mCommand.Parameters.Add(new SqlParameter("@CityState", SqlDbType.VarChar)).Value = mCity + " " + mState;
                     // The injury and fatality texts are converted to numbers for the Int columns.
-                    mCommand.Parameters.Add(new SqlParameter("@NumberInjured", SqlDbType.Int)).Value = VALLAREN.GetValue(mInjured);
-                    mCommand.Parameters.Add(new SqlParameter("@NumberFatal", SqlDbType.Int)).Value = VALLAREN.GetValue(mFatal);
+                    mCommand.Parameters.Add(new SqlParameter("@NumberInjured", SqlDbType.Int)).Value = JR.GetValue(mInjured);
+                    mCommand.Parameters.Add(new SqlParameter("@NumberFatal", SqlDbType.Int)).Value = JR.GetValue(mFatal);
                     // Only the exact upper-case "YES" counts as towed. Any other text, including
                     // "Yes", gives false.
                     mCommand.Parameters.Add(new SqlParameter("@VehicleTowed", SqlDbType.Bit)).Value = RuntimeHelpers.GetObjectValue(Interaction.IIf(Operators.CompareString(mTowaway, "YES", false) == 0, true, false));
@@ -1567,7 +1567,7 @@ namespace GUI
                     mCommand.Parameters.Add(new SqlParameter("@DriverState", SqlDbType.VarChar)).Value = mDriverState;
                     mCommand.Parameters.Add(new SqlParameter("@DriverDOB", SqlDbType.VarChar)).Value = mDriverDOB;
                     mCommand.Parameters.Add(new SqlParameter("@FMCSAID", SqlDbType.VarChar)).Value = mID;
-                    mAccidentID = Convert.ToInt64(Math.Round(VALLAREN.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
+                    mAccidentID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     // Send Notification
                     SendEmailAccident(ref Connection, mAccidentID, Conversions.ToLong(mContractID));
                 }

@@ -1700,18 +1700,18 @@ namespace GUI
         {
             SafetyScore safetyScore = this._score;
             safetyScore.scoreDate = this.dtDate.Value.Unclip();
-            safetyScore.score1 = VALLAREN.GetValue(this.txtScore1.Text);
-            safetyScore.score2 = VALLAREN.GetValue(this.txtScore2.Text);
-            safetyScore.score3 = VALLAREN.GetValue(this.txtScore3.Text);
-            safetyScore.score4 = VALLAREN.GetValue(this.txtScore4.Text);
-            safetyScore.score5 = VALLAREN.GetValue(this.txtScore5.Text);
-            safetyScore.score6 = VALLAREN.GetValue(this.txtScore6.Text);
-            safetyScore.score7 = VALLAREN.GetValue(this.txtScore7.Text);
-            safetyScore.score8 = VALLAREN.GetValue(this.txtScore8.Text);
-            safetyScore.score9 = VALLAREN.GetValue(this.txtScore9.Text);
-            safetyScore.score10 = VALLAREN.GetValue(this.txtScore10.Text);
-            safetyScore.score11 = VALLAREN.GetValue(this.txtScore11.Text);
-            safetyScore.score12 = VALLAREN.GetValue(this.txtScore12.Text);
+            safetyScore.score1 = JR.GetValue(this.txtScore1.Text);
+            safetyScore.score2 = JR.GetValue(this.txtScore2.Text);
+            safetyScore.score3 = JR.GetValue(this.txtScore3.Text);
+            safetyScore.score4 = JR.GetValue(this.txtScore4.Text);
+            safetyScore.score5 = JR.GetValue(this.txtScore5.Text);
+            safetyScore.score6 = JR.GetValue(this.txtScore6.Text);
+            safetyScore.score7 = JR.GetValue(this.txtScore7.Text);
+            safetyScore.score8 = JR.GetValue(this.txtScore8.Text);
+            safetyScore.score9 = JR.GetValue(this.txtScore9.Text);
+            safetyScore.score10 = JR.GetValue(this.txtScore10.Text);
+            safetyScore.score11 = JR.GetValue(this.txtScore11.Text);
+            safetyScore.score12 = JR.GetValue(this.txtScore12.Text);
             safetyScore.notes = this.txtNotes.Text;
         }
 

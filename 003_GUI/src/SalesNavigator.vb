@@ -99,9 +99,9 @@ WHERE ProspectAction.ID <> 10 AND (@AssignedTo=0 OR (@AssignedTo=Prospect.Assign
         lblActive.Text = reader.Item("ActiveCount")
         lblWon.Text = reader.Item("WonCount")
         lblLost.Text = reader.Item("LostCount")
-        If VALLAREN.GetValue(reader.Item("TotalCount")) <> 0 Then
-          lblWonPerc.Text = Math.Round(100 * VALLAREN.GetValue(reader.Item("WonCount")) / VALLAREN.GetValue(reader.Item("TotalCount")), 2) & "%"
-          lblLostPerc.Text = Math.Round(100 * VALLAREN.GetValue(reader.Item("LostCount")) / VALLAREN.GetValue(reader.Item("TotalCount")), 2) & "%"
+        If JR.GetValue(reader.Item("TotalCount")) <> 0 Then
+          lblWonPerc.Text = Math.Round(100 * JR.GetValue(reader.Item("WonCount")) / JR.GetValue(reader.Item("TotalCount")), 2) & "%"
+          lblLostPerc.Text = Math.Round(100 * JR.GetValue(reader.Item("LostCount")) / JR.GetValue(reader.Item("TotalCount")), 2) & "%"
         End If
       End If
       reader.Close()

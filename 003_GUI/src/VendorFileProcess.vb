@@ -104,7 +104,7 @@ Public Class VendorFileProcess
                         cmdLookup.CommandText = "SELECT ISNULL(Fee,0) AS Fee FROM Vendor WHERE ID=@ID"
                         cmdLookup.Parameters.Add(New SqlClient.SqlParameter("@ID", SqlDbType.BigInt)).Value = CType(cmbVendor.SelectedItem, ListItem).Value.ToString()
                         cmdLookup.Parameters.Add(New SqlClient.SqlParameter("@SpecimenID", SqlDbType.VarChar)).Value = ""
-                        Vendor = VALLAREN.GetValue(CStr(cmdLookup.ExecuteScalar))
+                        Vendor = JR.GetValue(CStr(cmdLookup.ExecuteScalar))
                     Catch ex As Exception
                         MessageBox.Show(ex.ToString)
                     Finally
@@ -148,11 +148,11 @@ Public Class VendorFileProcess
 
                         Row += 1
                         SpecimenID = Replace(Trim(data(cmbSpecimenIDColumn.SelectedIndex)), "'", "")
-                        If Vendor < VALLAREN.GetValue(Trim(data(16))) Then
+                        If Vendor < JR.GetValue(Trim(data(16))) Then
                             Dim NewRow As Long = Me.dgResults.Rows.Add()
                             Me.dgResults.Rows(CInt(NewRow)).Cells(0).Value = Row
                             Me.dgResults.Rows(CInt(NewRow)).Cells(1).Value = "Invalid Rate"
-                            Me.dgResults.Rows(CInt(NewRow)).Cells(2).Value = "Specimen ID:" & SpecimenID & " - " & VALLAREN.GetValue(Trim(data(16)))
+                            Me.dgResults.Rows(CInt(NewRow)).Cells(2).Value = "Specimen ID:" & SpecimenID & " - " & JR.GetValue(Trim(data(16)))
                         End If
 
                         If SpecimenID <> "" Then
@@ -163,7 +163,7 @@ Public Class VendorFileProcess
 
                                 cmdLookup.CommandText = "SELECT ISNULL(COUNT(*),0) AS TheCount FROM DrugAlcoholTest WHERE ((ISNULL(Billable,0)=0 AND ISNULL(DPQ,0)=1) OR (ISNULL(Billable,0)=1)) AND SUBSTRING(SpecimenID, PATINDEX('%[^0]%', SpecimenID+'.'), LEN(SpecimenID))=@SpecimenID"
                                 cmdLookup.Parameters("@SpecimenID").Value = SpecimenID
-                                If VALLAREN.GetValue(CStr(cmdLookup.ExecuteScalar)) = 0 Then
+                                If JR.GetValue(CStr(cmdLookup.ExecuteScalar)) = 0 Then
                                     Dim NewRow As Long = Me.dgResults.Rows.Add()
                                     Me.dgResults.Rows(CInt(NewRow)).Cells(0).Value = Row
                                     Me.dgResults.Rows(CInt(NewRow)).Cells(1).Value = "Specimen ID Not Found"

@@ -8,6 +8,12 @@ using Microsoft.VisualBasic.Devices;
 
 namespace GUI.My
 {
+    // My.Settings of the program (its MySettings), as the VB compiler's My.MySettingsProperty.Settings named it.
+    internal static class MySettingsProperty
+    {
+        public static dynamic Settings => FormRegistry.Get("Settings");
+    }
+
     internal static class MyProject
     {
         public static readonly ApplicationBase Application = new ApplicationBase();

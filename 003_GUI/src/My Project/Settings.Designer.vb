@@ -2,7 +2,7 @@ Namespace My
 
     'My.Settings of the program (Settings.settings; values in app.config).
     <Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>
-    Partial Friend NotInheritable Class MySettings
+    Partial Public NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
 
         Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()), MySettings)
