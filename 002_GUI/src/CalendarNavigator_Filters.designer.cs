@@ -541,7 +541,7 @@ namespace GUI
                 CalendarFilter.SaveIdsForCurrentUser("Items", lstItems.SelectedIds());
                 CalendarFilter.SaveIdsForCurrentUser("Service Items", lstServiceItems.SelectedIds());
                 My.MyProject.Forms.MessageSuccess.ShowDialog("Saved", "Your filter has been saved.");
-                ((CalendarNavigator)ParentForm).RefreshData();
+                ((dynamic)ParentForm).RefreshData();
             }
             catch (Exception ex)
             {
