@@ -1,5 +1,6 @@
 Namespace My
-    'My.Forms' default instances of the C# forms (another assembly, so the compiler does not make these itself).
+    'My.Forms' default instances of the C# forms (another assembly, so the compiler does not make these itself); a plain
+    'pending window for each C# form that GUI.CSharp does not build yet. Written by tools/gen_myforms.py.
     Partial Friend Module MyProject
         Partial Friend NotInheritable Class MyForms
 
@@ -267,6 +268,110 @@ Namespace My
                     If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
                     Dispose__Instance__(m_DriverAnnualReviewForm)
                 End Set
+            End Property
+
+            Private m_BillingNavigator_LiveMVR As PendingScreen
+            Public ReadOnly Property BillingNavigator_LiveMVR As PendingScreen
+                Get
+                    If m_BillingNavigator_LiveMVR Is Nothing OrElse m_BillingNavigator_LiveMVR.IsDisposed Then m_BillingNavigator_LiveMVR = New PendingScreen("BillingNavigator_LiveMVR")
+                    Return m_BillingNavigator_LiveMVR
+                End Get
+            End Property
+
+            Private m_ClientEntry_OBDAVIO As PendingScreen
+            Public ReadOnly Property ClientEntry_OBDAVIO As PendingScreen
+                Get
+                    If m_ClientEntry_OBDAVIO Is Nothing OrElse m_ClientEntry_OBDAVIO.IsDisposed Then m_ClientEntry_OBDAVIO = New PendingScreen("ClientEntry_OBDAVIO")
+                    Return m_ClientEntry_OBDAVIO
+                End Get
+            End Property
+
+            Private m_DACHQueryFileImport As PendingScreen
+            Public ReadOnly Property DACHQueryFileImport As PendingScreen
+                Get
+                    If m_DACHQueryFileImport Is Nothing OrElse m_DACHQueryFileImport.IsDisposed Then m_DACHQueryFileImport = New PendingScreen("DACHQueryFileImport")
+                    Return m_DACHQueryFileImport
+                End Get
+            End Property
+
+            Private m_FMCSAAutoProcess As PendingScreen
+            Public ReadOnly Property FMCSAAutoProcess As PendingScreen
+                Get
+                    If m_FMCSAAutoProcess Is Nothing OrElse m_FMCSAAutoProcess.IsDisposed Then m_FMCSAAutoProcess = New PendingScreen("FMCSAAutoProcess")
+                    Return m_FMCSAAutoProcess
+                End Get
+            End Property
+
+            Private m_GoogleCalendarSetup As PendingScreen
+            Public ReadOnly Property GoogleCalendarSetup As PendingScreen
+                Get
+                    If m_GoogleCalendarSetup Is Nothing OrElse m_GoogleCalendarSetup.IsDisposed Then m_GoogleCalendarSetup = New PendingScreen("GoogleCalendarSetup")
+                    Return m_GoogleCalendarSetup
+                End Get
+            End Property
+
+            Private m_HOSMassUpdate As PendingScreen
+            Public ReadOnly Property HOSMassUpdate As PendingScreen
+                Get
+                    If m_HOSMassUpdate Is Nothing OrElse m_HOSMassUpdate.IsDisposed Then m_HOSMassUpdate = New PendingScreen("HOSMassUpdate")
+                    Return m_HOSMassUpdate
+                End Get
+            End Property
+
+            Private m_OnsiteContractReportTemplateEntry As PendingScreen
+            Public ReadOnly Property OnsiteContractReportTemplateEntry As PendingScreen
+                Get
+                    If m_OnsiteContractReportTemplateEntry Is Nothing OrElse m_OnsiteContractReportTemplateEntry.IsDisposed Then m_OnsiteContractReportTemplateEntry = New PendingScreen("OnsiteContractReportTemplateEntry")
+                    Return m_OnsiteContractReportTemplateEntry
+                End Get
+            End Property
+
+            Private m_WebAppEntry As PendingScreen
+            Public ReadOnly Property WebAppEntry As PendingScreen
+                Get
+                    If m_WebAppEntry Is Nothing OrElse m_WebAppEntry.IsDisposed Then m_WebAppEntry = New PendingScreen("WebAppEntry")
+                    Return m_WebAppEntry
+                End Get
+            End Property
+
+            Private m_DriverEntry As PendingScreen
+            Public ReadOnly Property DriverEntry As PendingScreen
+                Get
+                    If m_DriverEntry Is Nothing OrElse m_DriverEntry.IsDisposed Then m_DriverEntry = New PendingScreen("DriverEntry")
+                    Return m_DriverEntry
+                End Get
+            End Property
+
+            Private m_ClientContactEntry As PendingScreen
+            Public ReadOnly Property ClientContactEntry As PendingScreen
+                Get
+                    If m_ClientContactEntry Is Nothing OrElse m_ClientContactEntry.IsDisposed Then m_ClientContactEntry = New PendingScreen("ClientContactEntry")
+                    Return m_ClientContactEntry
+                End Get
+            End Property
+
+            Private m_ServiceItemEntry As PendingScreen
+            Public ReadOnly Property ServiceItemEntry As PendingScreen
+                Get
+                    If m_ServiceItemEntry Is Nothing OrElse m_ServiceItemEntry.IsDisposed Then m_ServiceItemEntry = New PendingScreen("ServiceItemEntry")
+                    Return m_ServiceItemEntry
+                End Get
+            End Property
+
+            Private m_DriverFollowUpTestingEntry As PendingScreen
+            Public ReadOnly Property DriverFollowUpTestingEntry As PendingScreen
+                Get
+                    If m_DriverFollowUpTestingEntry Is Nothing OrElse m_DriverFollowUpTestingEntry.IsDisposed Then m_DriverFollowUpTestingEntry = New PendingScreen("DriverFollowUpTestingEntry")
+                    Return m_DriverFollowUpTestingEntry
+                End Get
+            End Property
+
+            Private m_SafetyScoreEntry As PendingScreen
+            Public ReadOnly Property SafetyScoreEntry As PendingScreen
+                Get
+                    If m_SafetyScoreEntry Is Nothing OrElse m_SafetyScoreEntry.IsDisposed Then m_SafetyScoreEntry = New PendingScreen("SafetyScoreEntry")
+                    Return m_SafetyScoreEntry
+                End Get
             End Property
         End Class
     End Module
