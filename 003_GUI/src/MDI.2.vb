@@ -54,8 +54,8 @@ Partial Public Class MDI
         ' This call is required by the designer.
         InitializeComponent()
         With My.Application.Info
-            If System.Deployment.Application.ApplicationDeployment.IsNetworkDeployed Then
-                Text = "CAMS.Net " & System.Deployment.Application.ApplicationDeployment.CurrentDeployment.CurrentVersion.ToString()
+            If ClickOnce.IsNetworkDeployed Then
+                Text = "CAMS.Net " & ClickOnce.CurrentVersion.ToString()
             Else
                 Text = If(.Title = "", System.IO.Path.GetFileNameWithoutExtension(.AssemblyName), .Title)
             End If
