@@ -41,4 +41,14 @@ Public Class ControlTests
         Assert.False(monitor.Edited)
     End Sub
 
+    <Fact>
+    Public Sub NumericTextboxKeepsOnlyNumbersPaddedToLength()
+        Dim txt As New GUI.NumericTextbox With {.paddedLength = 3}
+        txt.Text = "7"
+        Assert.Equal("007", txt.Text)
+        Assert.Equal(7.0, txt.Value)
+        txt.Text = "abc"
+        Assert.Equal("", txt.Text)
+    End Sub
+
 End Class
