@@ -7,7 +7,7 @@ wanted = """BillingNavigator_LiveMVR ClientEntry_OBDAVIO ClientLossReportScreen 
 ClientValuationReportScreen DACHQueryFileImport DocumentLogReportScreen DocumentsMoveFromOldTableToNew DriverDetailReportScreen
 DrugPoolEligibilityReportScreen DrugRandomizerNavigator DrugSelectionTest EmployeeActivityReportScreen FMCSAAutoProcess
 FollowUpTestNavigator GoogleAPISync GoogleCalendarSetup HOSMassUpdate HoursOfService MVRDACHNavigator MoveDriverPrompt
-OnsiteContractReportTemplateEntry SearchNavigator SendEmailTest TrainingMassEntry WebAppEntry DriverEntry ClientContactEntry
+OnsiteContractReportTemplateEntry SearchNavigator SendEmailTest TrainingMassEntry WebAppEntry
 ServiceItemEntry DriverFollowUpTestingEntry SafetyScoreEntry DriverAnnualReviewForm""".split()
 built = set(sys.argv[1:])
 names = [n for n in wanted if n in built]

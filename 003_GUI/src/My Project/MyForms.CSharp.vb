@@ -334,22 +334,6 @@ Namespace My
                 End Get
             End Property
 
-            Private m_DriverEntry As PendingScreen
-            Public ReadOnly Property DriverEntry As PendingScreen
-                Get
-                    If m_DriverEntry Is Nothing OrElse m_DriverEntry.IsDisposed Then m_DriverEntry = New PendingScreen("DriverEntry")
-                    Return m_DriverEntry
-                End Get
-            End Property
-
-            Private m_ClientContactEntry As PendingScreen
-            Public ReadOnly Property ClientContactEntry As PendingScreen
-                Get
-                    If m_ClientContactEntry Is Nothing OrElse m_ClientContactEntry.IsDisposed Then m_ClientContactEntry = New PendingScreen("ClientContactEntry")
-                    Return m_ClientContactEntry
-                End Get
-            End Property
-
             Private m_ServiceItemEntry As PendingScreen
             Public ReadOnly Property ServiceItemEntry As PendingScreen
                 Get
