@@ -14,6 +14,7 @@ public sealed class Stmt
     public List<Stmt> Then = new(), Else = new();
     public Dictionary<string, string> Names = new();   // lower-case name -> spelling in the T-SQL
     public HashSet<string> Stores = new();             // document-store schemas the statement names
+    public List<string> Tables = new();                // tables named after FROM/JOIN/INTO/UPDATE, for SELECT * column spelling
     public bool Ddl;
 }
 
@@ -102,7 +103,7 @@ public static class Translator
             case DeleteStatement d when d.DeleteSpecification.FromClause != null: return Delete(d);
         }
         var r = FromTokens(toks, s.FirstTokenIndex, s.LastTokenIndex, null);
-        if (s is CreateTableStatement) r.Ddl = true;
+        if (s is CreateTableStatement or AlterTableStatement) r.Ddl = true;
         return r;
     }
 
@@ -289,8 +290,17 @@ public static class Translator
         var t = Tokens(toks, a, b);
         foreach (var x in t)
             if (x.Kind == K.Word || x.Kind == K.QIdent) st.Names.TryAdd(x.L, x.Text);
+        // a column alias (AS Name) is spelt as the alias says
+        for (int k = 0; k + 1 < t.Count; k++)
+            if (t[k].Is("AS") && (t[k + 1].Kind == K.Word || t[k + 1].Kind == K.QIdent)) st.Names[t[k + 1].L] = t[k + 1].Text;
         bool ddl = t.Count > 1 && t[0].Is("CREATE");
         t = Names(t, st.Stores);
+        for (int k = 0; k + 1 < t.Count; k++)
+            if ((t[k].Is("FROM") || t[k].Is("JOIN") || t[k].Is("INTO") || t[k].Is("UPDATE")) && (t[k + 1].Kind == K.QIdent || (t[k + 1].Kind == K.Word && !t[k + 1].Keyword)))
+            {
+                var name = t[k + 1].Text.Replace("\"", ""); name = name.Substring(name.LastIndexOf('.') + 1).ToLowerInvariant();
+                if (!st.Tables.Contains(name)) st.Tables.Add(name);
+            }
         t = Functions(t, ddl);
         t = Misc(t, vars, ddl);
         t = OrderBy(t);
@@ -408,7 +418,7 @@ public static class Translator
         ["len"] = "ts_len", ["charindex"] = "ts_charindex", ["patindex"] = "ts_patindex", ["isnumeric"] = "ts_isnumeric",
         ["year"] = "ts_year", ["month"] = "ts_month", ["day"] = "ts_day", ["space"] = "ts_space", ["replicate"] = "repeat",
         ["datalength"] = "ts_datalength", ["eomonth"] = "ts_eomonth", ["str"] = "ts_str", ["newid"] = "gen_random_uuid",
-        ["ceiling"] = "ceiling", ["square"] = "ts_square", ["stuff"] = "ts_stuff", ["iif"] = "ts_iif",
+        ["ceiling"] = "ceiling", ["square"] = "ts_square", ["stuff"] = "ts_stuff", ["sum"] = "ts_sum", ["avg"] = "ts_avg",
     };
 
     static List<Tok> Sub(List<Tok> t) => Functions(t, false);
@@ -448,7 +458,14 @@ public static class Translator
                     {
                         var a = A();
                         if (a.Count == 2 && a[1].Count == 1 && a[1][0].Text == "''") Emit("ts_isnull_empty", a.Take(1));
-                        else Emit("COALESCE", a);
+                        else
+                        {
+                            // ISNULL(bit, 0) stays bit as on SQL Server: an untyped literal takes the first argument's type
+                            if (a.Count == 2 && a[1].Count == 1 && a[1][0].Kind == K.Num && (a[1][0].Text == "0" || a[1][0].Text == "1")
+                                && !(a[0].Count == 1 && a[0][0].Kind == K.Var))
+                                a[1] = new List<Tok> { new Tok(K.Str, "'" + a[1][0].Text + "'", a[1][0].Sp) };
+                            Emit("COALESCE", a);
+                        }
                         i = close; continue;
                     }
                 case "datediff": case "dateadd": case "datepart": case "datename":
@@ -514,12 +531,26 @@ public static class Translator
                             else if (d == 1 && t[k].Is("AS")) asAt = k;
                         }
                         if (asAt < 0) { o.Add(x); continue; }
+                        // VARCHAR(n) cuts the text to n characters
+                        bool cut = asAt + 4 < close && (t[asAt + 1].Is("VARCHAR") || t[asAt + 1].Is("NVARCHAR") || t[asAt + 1].Is("CHAR") || t[asAt + 1].Is("NCHAR"))
+                                   && t[asAt + 2].Is("(") && t[asAt + 3].Kind == K.Num;
                         o.Add(new Tok(K.Word, "CAST", x.Sp)); o.Add(new Tok(K.Sym, "(", false));
+                        if (cut) { o.Add(new Tok(K.Word, "CAST", false)); o.Add(new Tok(K.Sym, "(", false)); }
                         o.AddRange(Sub(t.GetRange(i + 2, asAt - i - 2)));
+                        if (cut) { o.Add(new Tok(K.Word, "AS varchar")); o.Add(new Tok(K.Sym, "(", false)); o.Add(new Tok(K.Num, t[asAt + 3].Text, false)); o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, ")", false)); }
                         o.Add(new Tok(K.Word, "AS"));
                         var type = new List<Tok>(); MapType(t.GetRange(asAt + 1, close - asAt - 1), 0, type);
                         o.AddRange(type);
                         o.Add(new Tok(K.Sym, ")", false));
+                        i = close; continue;
+                    }
+                case "iif":
+                    {
+                        var a = A();
+                        if (a.Count != 3) { o.Add(x); continue; }
+                        o.Add(new Tok(K.Word, "CASE WHEN", x.Sp)); o.AddRange(Sub(a[0]));
+                        o.Add(new Tok(K.Word, "THEN")); o.AddRange(Sub(a[1]));
+                        o.Add(new Tok(K.Word, "ELSE")); o.AddRange(Sub(a[2])); o.Add(new Tok(K.Word, "END"));
                         i = close; continue;
                     }
                 case "identity" when ddl:
@@ -568,6 +599,8 @@ public static class Translator
     {
         var o = new List<Tok>();
         bool createTable = ddl && t.Count > 2 && t[1].Is("TABLE");
+        bool alterTable = t.Count > 3 && t[0].Is("ALTER") && t[1].Is("TABLE") && t.Any(z => z.Is("ADD"));
+        int depth = 0;
         for (int i = 0; i < t.Count; i++)
         {
             var x = t[i];
@@ -638,7 +671,9 @@ public static class Translator
             if (x.Is("DELETE") && i + 1 < t.Count && !t[i + 1].Is("FROM")) { o.Add(x); o.Add(new Tok(K.Word, "FROM")); continue; }
             if (ddl && (x.Is("CLUSTERED") || x.Is("NONCLUSTERED"))) continue;
             if (ddl && x.Is("ON") && i + 1 < t.Count && (t[i + 1].Text.Equals("PRIMARY", StringComparison.OrdinalIgnoreCase) || t[i + 1].Text.Equals("\"primary\"", StringComparison.OrdinalIgnoreCase))) { i++; continue; }
-            if (createTable && x.Kind != K.Sym && i > 0 && (t[i - 1].Is("(") || t[i - 1].Is(",")) && i + 1 < t.Count && typeMap.ContainsKey(t[i + 1].Text))
+            if (x.Is("(")) depth++; else if (x.Is(")")) depth--;
+            if (alterTable && depth == 0 && x.Is(",")) { o.Add(x); o.Add(new Tok(K.Word, "ADD")); continue; }
+            if ((createTable || alterTable) && x.Kind != K.Sym && i > 0 && (t[i - 1].Is("(") || t[i - 1].Is(",") || t[i - 1].Is("ADD")) && i + 1 < t.Count && typeMap.ContainsKey(t[i + 1].Text))
             {
                 // column definition: name type
                 o.Add(x);

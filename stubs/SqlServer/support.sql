@@ -4,26 +4,33 @@ CREATE EXTENSION IF NOT EXISTS citext;
 CREATE TABLE IF NOT EXISTS public.ts_names(lname text PRIMARY KEY, name text);
 CREATE TABLE IF NOT EXISTS public.ts_procedures(name text PRIMARY KEY, params text, body text);
 
+-- CREATE OPERATOR unless it exists
+CREATE OR REPLACE FUNCTION public.ts_operator(def text) RETURNS void LANGUAGE plpgsql AS $$
+BEGIN EXECUTE 'CREATE OPERATOR ' || def; EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
+DROP OPERATOR IF EXISTS public.= (citext, bigint); DROP OPERATOR IF EXISTS public.<> (citext, bigint);
+DROP OPERATOR IF EXISTS public.= (bigint, citext); DROP OPERATOR IF EXISTS public.<> (bigint, citext);
+
 CREATE OR REPLACE FUNCTION public.ts_concat(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS $$ SELECT $1 || $2 $$;
 CREATE OR REPLACE FUNCTION public.ts_addday(timestamp, integer) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT $1 + $2 * interval '1 day' $$;
 CREATE OR REPLACE FUNCTION public.ts_subday(timestamp, integer) RETURNS timestamp LANGUAGE sql IMMUTABLE AS $$ SELECT $1 - $2 * interval '1 day' $$;
 CREATE OR REPLACE FUNCTION public.ts_ilike_num(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text ILIKE $2 $$;
 CREATE OR REPLACE FUNCTION public.ts_nilike_num(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text NOT ILIKE $2 $$;
-CREATE OR REPLACE FUNCTION public.ts_eq_txt_num(citext, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text = $2::text $$;
-CREATE OR REPLACE FUNCTION public.ts_ne_txt_num(citext, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text <> $2::text $$;
-CREATE OR REPLACE FUNCTION public.ts_eq_num_txt(bigint, citext) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text = $2::text $$;
-CREATE OR REPLACE FUNCTION public.ts_ne_num_txt(bigint, citext) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1::text <> $2::text $$;
-DO $$ BEGIN
-  CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = public.ts_concat);
-  CREATE OPERATOR public.+ (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.ts_addday);
-  CREATE OPERATOR public.- (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.ts_subday);
-  CREATE OPERATOR public.~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_ilike_num);
-  CREATE OPERATOR public.!~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_nilike_num);
-  CREATE OPERATOR public.= (LEFTARG = citext, RIGHTARG = bigint, FUNCTION = public.ts_eq_txt_num);
-  CREATE OPERATOR public.<> (LEFTARG = citext, RIGHTARG = bigint, FUNCTION = public.ts_ne_txt_num);
-  CREATE OPERATOR public.= (LEFTARG = bigint, RIGHTARG = citext, FUNCTION = public.ts_eq_num_txt);
-  CREATE OPERATOR public.<> (LEFTARG = bigint, RIGHTARG = citext, FUNCTION = public.ts_ne_num_txt);
-EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
+-- varchar compared with a number: SQL Server compares as numbers
+CREATE OR REPLACE FUNCTION public.ts_txt_num(text) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$
+SELECT CASE WHEN $1 ~ '^\s*[-+]?(\d+\.?\d*|\.\d+)\s*$' THEN trim($1)::numeric END $$;
+CREATE OR REPLACE FUNCTION public.ts_eq_txt_num(text, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT public.ts_txt_num($1) = $2 $$;
+CREATE OR REPLACE FUNCTION public.ts_ne_txt_num(text, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT public.ts_txt_num($1) <> $2 $$;
+CREATE OR REPLACE FUNCTION public.ts_eq_num_txt(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 = public.ts_txt_num($2) $$;
+CREATE OR REPLACE FUNCTION public.ts_ne_num_txt(bigint, text) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT $1 <> public.ts_txt_num($2) $$;
+SELECT public.ts_operator($op$public.+ (LEFTARG = text, RIGHTARG = text, FUNCTION = public.ts_concat)$op$);
+SELECT public.ts_operator($op$public.+ (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.ts_addday)$op$);
+SELECT public.ts_operator($op$public.- (LEFTARG = timestamp, RIGHTARG = integer, FUNCTION = public.ts_subday)$op$);
+SELECT public.ts_operator($op$public.~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_ilike_num)$op$);
+SELECT public.ts_operator($op$public.!~~* (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_nilike_num)$op$);
+SELECT public.ts_operator($op$public.= (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_eq_txt_num)$op$);
+SELECT public.ts_operator($op$public.<> (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_ne_txt_num)$op$);
+SELECT public.ts_operator($op$public.= (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_eq_num_txt)$op$);
+SELECT public.ts_operator($op$public.<> (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_ne_num_txt)$op$);
 
 CREATE OR REPLACE FUNCTION public.scope_identity() RETURNS numeric LANGUAGE plpgsql AS $$
 BEGIN RETURN lastval(); EXCEPTION WHEN others THEN RETURN NULL; END $$;
@@ -63,6 +70,7 @@ CREATE OR REPLACE FUNCTION public.ts_day(timestamp) RETURNS integer LANGUAGE sql
 CREATE OR REPLACE FUNCTION public.ts_eomonth(timestamp) RETURNS date LANGUAGE sql IMMUTABLE AS $$ SELECT (date_trunc('month', $1) + interval '1 month - 1 day')::date $$;
 
 CREATE OR REPLACE FUNCTION public.ts_len(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT length(rtrim($1)) $$;
+CREATE OR REPLACE FUNCTION public.ts_len(bigint) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT length($1::text) $$;
 CREATE OR REPLACE FUNCTION public.ts_datalength(text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT octet_length($1) $$;
 CREATE OR REPLACE FUNCTION public.ts_datalength(bytea) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT length($1) $$;
 CREATE OR REPLACE FUNCTION public.ts_charindex(text, text) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT strpos(lower($2), lower($1)) $$;
@@ -110,7 +118,34 @@ END $$;
 -- varchar + int adds (SQL Server converts the text to a number)
 CREATE OR REPLACE FUNCTION public.ts_add_txt_num(text, bigint) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT trim($1)::bigint + $2 $$;
 CREATE OR REPLACE FUNCTION public.ts_add_num_txt(bigint, text) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT $1 + trim($2)::bigint $$;
-DO $$ BEGIN
-  CREATE OPERATOR public.+ (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_add_txt_num);
-  CREATE OPERATOR public.+ (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_add_num_txt);
-EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
+SELECT public.ts_operator($op$public.+ (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_add_txt_num)$op$);
+SELECT public.ts_operator($op$public.+ (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_add_num_txt)$op$);
+
+-- text built from case-insensitive columns stays case-insensitive (SQL Server's collation applies to the result too)
+CREATE OR REPLACE FUNCTION public.ts_concat_ci(citext, citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT ($1::text || $2::text)::citext $$;
+SELECT public.ts_operator($op$public.+ (LEFTARG = citext, RIGHTARG = citext, FUNCTION = public.ts_concat_ci)$op$);
+CREATE OR REPLACE FUNCTION public.ts_isnull_empty(citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT coalesce($1, '') $$;
+CREATE OR REPLACE FUNCTION public.left(citext, integer) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.left($1::text, $2)::citext $$;
+CREATE OR REPLACE FUNCTION public.right(citext, integer) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.right($1::text, $2)::citext $$;
+CREATE OR REPLACE FUNCTION public.substring(citext, integer, integer) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.substr($1::text, $2, $3)::citext $$;
+CREATE OR REPLACE FUNCTION public.ltrim(citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.ltrim($1::text)::citext $$;
+CREATE OR REPLACE FUNCTION public.rtrim(citext) RETURNS citext LANGUAGE sql IMMUTABLE AS $$ SELECT pg_catalog.rtrim($1::text)::citext $$;
+
+-- SUM and AVG give the argument's type as in SQL Server (SUM(int) int, SUM(bigint) bigint, AVG(int) truncated int)
+CREATE OR REPLACE FUNCTION public.ts_avg_int(bigint[]) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $1[1] = 0 THEN NULL ELSE ($1[2] / $1[1])::integer END $$;
+CREATE OR REPLACE FUNCTION public.ts_avg_acc(numeric[], numeric) RETURNS numeric[] LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $2 IS NULL THEN $1 ELSE ARRAY[$1[1] + 1, $1[2] + $2] END $$;
+CREATE OR REPLACE FUNCTION public.ts_avg_acc_big(numeric[], bigint) RETURNS numeric[] LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $2 IS NULL THEN $1 ELSE ARRAY[$1[1] + 1, $1[2] + $2] END $$;
+CREATE OR REPLACE FUNCTION public.ts_avg_big(numeric[]) RETURNS bigint LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $1[1] = 0 THEN NULL ELSE trunc($1[2] / $1[1])::bigint END $$;
+CREATE OR REPLACE FUNCTION public.ts_avg_num(numeric[]) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $1[1] = 0 THEN NULL ELSE $1[2] / $1[1] END $$;
+CREATE OR REPLACE FUNCTION public.ts_aggregate(def text) RETURNS void LANGUAGE plpgsql AS $$
+BEGIN EXECUTE 'CREATE AGGREGATE ' || def; EXCEPTION WHEN duplicate_function OR duplicate_object THEN NULL; END $$;
+SELECT public.ts_aggregate($a$public.ts_sum(integer) (SFUNC = int4pl, STYPE = integer)$a$);
+CREATE OR REPLACE FUNCTION public.ts_sum2(integer, smallint) RETURNS integer LANGUAGE sql IMMUTABLE AS $$ SELECT CASE WHEN $2 IS NULL THEN $1 ELSE coalesce($1, 0) + $2 END $$;
+SELECT public.ts_aggregate($a$public.ts_sum(smallint) (SFUNC = public.ts_sum2, STYPE = integer)$a$);
+SELECT public.ts_aggregate($a$public.ts_sum(bigint) (SFUNC = int8pl, STYPE = bigint)$a$);
+SELECT public.ts_aggregate($a$public.ts_sum(numeric) (SFUNC = numeric_add, STYPE = numeric)$a$);
+SELECT public.ts_aggregate($a$public.ts_sum(double precision) (SFUNC = float8pl, STYPE = double precision)$a$);
+SELECT public.ts_aggregate($a$public.ts_avg(integer) (SFUNC = int4_avg_accum, STYPE = bigint[], FINALFUNC = public.ts_avg_int, INITCOND = '{0,0}')$a$);
+SELECT public.ts_aggregate($a$public.ts_avg(bigint) (SFUNC = public.ts_avg_acc_big, STYPE = numeric[], FINALFUNC = public.ts_avg_big, INITCOND = '{0,0}')$a$);
+SELECT public.ts_aggregate($a$public.ts_avg(numeric) (SFUNC = public.ts_avg_acc, STYPE = numeric[], FINALFUNC = public.ts_avg_num, INITCOND = '{0,0}')$a$);
+SELECT public.ts_aggregate($a$public.ts_avg(double precision) (SFUNC = float8_accum, STYPE = double precision[], FINALFUNC = float8_avg, INITCOND = '{0,0,0}')$a$);
