@@ -102,7 +102,7 @@ def sites_near(case_number, radius, postal_code):
                 "collection_site_city": site["city"], "collection_site_state": site["state"],
                 "collection_site_zip": site["zip"], "collection_site_phone": site["phone"],
                 "collection_site_phone_2": site["phone_2"], "collection_site_fax": site["fax"],
-                "distance_miles_numeric": "%.1f" % distance, "is_electronic_ordering": site["electronic"],
+                "distance_miles_numeric": "%d" % round(distance), "is_electronic_ordering": site["electronic"],
                 "hours": site["hours"]}))
     return 200, {"collection_sites": [f for _, f in sorted(found, key=lambda x: x[0])]}
 

@@ -41,7 +41,8 @@ Public Class Site
         If r.StatusCode <> HttpStatusCode.Found Then Throw New InvalidOperationException("sign-in failed: " & Html)
     End Sub
 
-    Private Function FieldName(id As String) As String
+    ''' <summary>The posted name of the first control whose name ends with the id (master pages prefix it).</summary>
+    Public Function FieldName(id As String) As String
         Dim m = Regex.Match(Html, "name=""([^""]*\$)?" & Regex.Escape(id) & """")
         Return If(m.Success, m.Groups(1).Value & id, id)
     End Function

@@ -61,6 +61,35 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub DrugTestIsOrderedAndScheduledThroughRequestTest4()
+        Scalar("UPDATE ServiceContract SET obviVioOrgId='ORG1001', obviVioLocationCode='LOC1', LabAccountNumber='DOT 4455' WHERE ID=1")
+        Scalar("IF NOT EXISTS (SELECT 1 FROM Vendor WHERE obviVioId='5125550101') INSERT INTO Vendor (Name, Address1, City, State, Zip, Phone1,
+            Latitude, Longitude, DOTDrugTest, ECCF, obviVioId, TimeOpen, TimeClosed, ExcludeFromSearch) VALUES ('Capitol Occupational Health',
+            '500 Congress Ave', 'Austin', 'TX', '78701', '5125550101', 30.2711, -97.7437, 1, 1, '5125550101', '1900-01-01 08:00', '1900-01-01 17:00', 0)")
+        Dim last = Unique("Driver")
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Const page As String = "/Client/RequestTest4.aspx?cid=1"
+        web.Get(page)
+        web.PostBack(page, "btnSearch", {"ddlTestTypeDrug", "TCDOTU"}, {"ddlReason", "1"}, {"txtNameFirst", "Pat"}, {"txtNameLast", last},
+                     {"txtDLNumber", "D1234567"}, {"ddlDLState$ddlState", "TX"}, {"txtDateBirth", "1980-01-02"}, {"txtPhone", "5125550199"},
+                     {"txtOrderExpires", Today.AddDays(7).ToString("yyyy-MM-dd")}, {"txtAddress", "1 Main St"}, {"txtCity", "Austin"},
+                     {"ddlState$ddlState", "TX"}, {"txtZip", "78701"}, {"txtMiles", "25"}, {"chkECCF", "on"})
+        Assert.Contains("Capitol Occupational Health", web.Html)
+
+        Dim r = web.PostBack(page, web.FieldName("gvClinics$ctl02$btnSelect"))
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Dim submit = r.Headers.Location.ToString()
+        web.Get(submit)
+        web.PostBack(submit, "btnSubmit")
+        Assert.Contains("The test has been requested.", web.Html)
+
+        Dim requestId = CInt(Text.RegularExpressions.Regex.Match(submit, "id=(\d+)").Groups(1).Value)
+        Assert.Equal("Success", Scalar("SELECT Result FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId))
+        Assert.Matches("^\d+$", CStr(Scalar("SELECT i3TestIDProvider FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId)))
+    End Sub
+
+    <Fact>
     Public Sub LiveServiceAnswersHelloWorld()
         Assert.Equal("<?xml version=""1.0"" encoding=""UTF-8""?><HelloWorld>Hello, Tester.</HelloWorld>", LiveService().HelloWorld("Tester"))
     End Sub
