@@ -90,6 +90,23 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub ForgottenClientPasswordMailsAResetLink()
+        Dim email = Unique("reset") & "@example.test"
+        Dim account As New Logic.ClientAccount With {.username = Unique("client"), .email = email, .nameFirst = "Robin", .nameLast = "Client"}
+        account.Create()
+        Dim sink = If(Environment.GetEnvironmentVariable("SMTP_SINK_DIR"), "/tmp/smtp-sink")
+        Dim web As New Site()
+        web.Get("/Client/ForgotPassword.aspx")
+
+        Dim r = web.PostBack("/Client/ForgotPassword.aspx", "btnSubmit", {"txtEmail", email})
+
+        Assert.EndsWith("ForgotPassword_Success.aspx", r.Headers.Location.ToString())
+        Dim code = CStr(Scalar("SELECT code FROM web_PasswordReset WHERE accountType='client' AND accountId=@p0", account.id))
+        Dim mail = IO.Directory.GetFiles(sink).Select(Function(f) IO.File.ReadAllText(f)).Single(Function(m) m.Contains("To: " & email))
+        Assert.Contains("Client/ResetPassword.aspx?code=" & code, mail.Replace("=" & vbCrLf, ""))
+    End Sub
+
+    <Fact>
     Public Sub LiveServiceAnswersHelloWorld()
         Assert.Equal("<?xml version=""1.0"" encoding=""UTF-8""?><HelloWorld>Hello, Tester.</HelloWorld>", LiveService().HelloWorld("Tester"))
     End Sub
