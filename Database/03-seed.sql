@@ -232,6 +232,8 @@ INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (29, 17
 INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (30, 3, 'Annual Review');
 INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (31, 3, 'MVR');
 INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (32, 3, 'MVR Report');
+INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (33, 4, 'SAP Evaluation');
+INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (34, 4, 'SAP Follow Up Plan');
 INSERT INTO dbo.DocumentsSubCategory ([ID], [CategoryId], [Name]) VALUES (172, 13, 'Pre-Employment MVR');
 SET IDENTITY_INSERT dbo.DocumentsSubCategory OFF;
 GO
@@ -309,7 +311,7 @@ INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (1, 'Pre-E
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (2, 'Post-Accident', 'Post-Accident');
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (3, 'Reasonable Suspicion', 'Reasonable Suspicion');
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (4, 'Return to Duty', 'Return to Duty');
-INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (5, 'Follow-Up', 'Follow-Up');
+INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (5, 'Follow Up', 'Follow-Up');
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (6, 'Random', 'Random');
 INSERT INTO dbo.DrugAlcoholTestReason ([ID], [Name], [i3Name]) VALUES (7, 'Other', 'Other');
 SET IDENTITY_INSERT dbo.DrugAlcoholTestReason OFF;
@@ -342,10 +344,12 @@ INSERT INTO dbo.ContactTaskType ([ID], [Name], [Description], [BillableAmount], 
 SET IDENTITY_INSERT dbo.ContactTaskType OFF;
 GO
 SET IDENTITY_INSERT dbo.CustomerContactType ON;
-INSERT INTO dbo.CustomerContactType ([ID], [Name]) VALUES (1, 'Phone Call');
-INSERT INTO dbo.CustomerContactType ([ID], [Name]) VALUES (2, 'Email');
-INSERT INTO dbo.CustomerContactType ([ID], [Name]) VALUES (3, 'Meeting');
-INSERT INTO dbo.CustomerContactType ([ID], [Name]) VALUES (4, 'Site Visit');
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (1, 'Phone Call', 1, 0, 0, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (2, 'Email', 0, 1, 0, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (3, 'Meeting', 0, 0, 0, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (4, 'Site Visit', 0, 0, 0, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (5, 'MVR', 0, 0, 1, 0);
+INSERT INTO dbo.CustomerContactType ([ID], [Name], [QuickPhoneTask], [QuickEmailTask], [QuickMvrTask], [QuickComplianceCheckTask]) VALUES (6, 'Compliance Check', 0, 0, 0, 1);
 SET IDENTITY_INSERT dbo.CustomerContactType OFF;
 GO
 SET IDENTITY_INSERT dbo.ContractServiceItems ON;
@@ -377,6 +381,11 @@ INSERT INTO dbo.TrainingTopic ([ID], [Name], [Description], [LMS], [QuizPassPerc
 INSERT INTO dbo.TrainingTopic ([ID], [Name], [Description], [LMS], [QuizPassPercent]) VALUES (2, 'Hours of Service', 'HOS rules', 0, 80);
 INSERT INTO dbo.TrainingTopic ([ID], [Name], [Description], [LMS], [QuizPassPercent]) VALUES (3, 'Drug & Alcohol Awareness', 'Supervisor reasonable suspicion training', 0, 80);
 SET IDENTITY_INSERT dbo.TrainingTopic OFF;
+GO
+SET IDENTITY_INSERT dbo.PartnerAgreement ON;
+INSERT INTO dbo.PartnerAgreement ([ID], [Name], [MinTerm]) VALUES (1, 'Standard', '12');
+INSERT INTO dbo.PartnerAgreement ([ID], [Name], [MinTerm]) VALUES (2, 'Partner', '24');
+SET IDENTITY_INSERT dbo.PartnerAgreement OFF;
 GO
 SET IDENTITY_INSERT dbo.VehicleType ON;
 INSERT INTO dbo.VehicleType ([ID], [Name]) VALUES (1, 'Tractor');

@@ -21,9 +21,9 @@ public static class Program
 
     public static async Task Main(string[] args)
     {
-        int port = args.Length > 0 ? int.Parse(args[0]) : 1433;
+        int port = args.Length > 0 && int.TryParse(args[0], out var p) ? p : 1433;
         await EnsureDatabase();
-        Source = NpgsqlDataSource.Create(PgBase + ";Database=" + PgDatabase + ";Pooling=true;Maximum Pool Size=200;Timeout=30;Command Timeout=0;No Reset On Close=true");
+        Source = NpgsqlDataSource.Create(PgBase + ";Database=" + PgDatabase + ";Pooling=true;Maximum Pool Size=450;Timeout=30;Command Timeout=0;No Reset On Close=true");
         await using (var c = await Source.OpenConnectionAsync())
         {
             using var s = new StreamReader(typeof(Program).Assembly.GetManifestResourceStream("support.sql"));
@@ -33,6 +33,7 @@ public static class Program
             while (await r.ReadAsync()) SchemaNames[r.GetString(0)] = r.GetString(1);
         }
         await Source.ReloadTypesAsync();
+        if (args.Length > 1 && args[0] == "--check") { Check.Run(args[1]); return; }
         var l = new TcpListener(IPAddress.Loopback, port);
         l.Start();
         Console.WriteLine($"SQL Server stand-in listening on 127.0.0.1:{port} (PostgreSQL database {PgDatabase})");
@@ -365,7 +366,7 @@ public sealed class Session
         }
         foreach (var rs in results)
         {
-            rs.Write(w, s.Names);
+            rs.Write(w, s.Names, s.Tables);
             lastRowCount = rs.Rows.Count;
             w.Done(doneToken, TdsWriter.DoneMore | TdsWriter.DoneCount, 0xC1, rs.Rows.Count);
         }
@@ -377,6 +378,27 @@ public sealed class Session
         foreach (var store in s.Stores) Program.EnsureStore(pg, store, !s.Ddl);
         var list = new List<ResultSet>();
         affected = -1;
+        for (int attempt = 0; ; attempt++)
+        {
+            try { return Attempt(s, sql, list, out affected); }
+            catch (SqlError) when (attempt < 20 && lastConversion != null)
+            {
+                // SQL Server converts '' to 0 / 1900-01-01 and 'true'/'false' to a bit: put that value in and go again
+                sql = sql.Substring(0, lastConversion.Value.at) + lastConversion.Value.with + sql.Substring(lastConversion.Value.at + lastConversion.Value.len);
+                list.Clear();
+            }
+        }
+    }
+
+    (int at, int len, string with)? lastConversion;
+
+    static readonly System.Text.RegularExpressions.Regex mismatch = new(@"^(COALESCE|CASE) types (citext|text|character varying) and (integer|bigint|numeric) cannot be matched$");
+    static readonly System.Text.RegularExpressions.Regex conversion = new(@"^invalid input syntax for type (\w[\w ]*?): ""(.*)""$");
+
+    List<ResultSet> Attempt(Stmt s, string sql, List<ResultSet> list, out long affected)
+    {
+        affected = -1;
+        lastConversion = null;
         if (inTx) Exec("SAVEPOINT ts_stmt");
         try
         {
@@ -400,6 +422,25 @@ public sealed class Session
         catch (PostgresException e)
         {
             if (inTx) try { Exec("ROLLBACK TO SAVEPOINT ts_stmt"); } catch { }
+            var m = conversion.Match(e.MessageText);
+            if (m.Success && e.Position > 0)
+            {
+                var type = m.Groups[1].Value; var val = m.Groups[2].Value.Trim().ToLowerInvariant();
+                string zero = type.StartsWith("timestamp") || type == "date" ? "'1900-01-01'"
+                    : val == "" ? "0" : type == "smallint" && (val == "true" || val == "false") ? (val == "true" ? "1" : "0") : null;
+                int at = e.Position - 1;
+                string lit = "'" + m.Groups[2].Value.Replace("'", "''") + "'";
+                if (zero != null && (val == "" || zero != "'1900-01-01'") && at + lit.Length <= sql.Length && sql.Substring(at, lit.Length) == lit)
+                    lastConversion = (at, lit.Length, zero);
+            }
+            var mm = mismatch.Match(e.MessageText);
+            if (mm.Success && e.Position > 0)
+            {
+                // ISNULL(varchar, 0): SQL Server turns the number into text
+                int at = e.Position - 1, end = at;
+                while (end < sql.Length && (char.IsDigit(sql[end]) || sql[end] == '.' || (end == at && sql[end] == '-'))) end++;
+                if (end > at) lastConversion = (at, end - at, "'" + sql.Substring(at, end - at) + "'");
+            }
             if (Environment.GetEnvironmentVariable("STANDIN_DEBUG") != null) Console.Error.WriteLine("ERROR " + e.MessageText + "\n  " + sql);
             throw new SqlError(e.MessageText + (e.Position > 0 ? " (near: " + Near(sql, e.Position) + ")" : ""));
         }
@@ -422,6 +463,20 @@ public sealed class Session
                     Program.SchemaNames[kv.Key] = kv.Value;
                     sb.Append(sb.Length == 0 ? "" : ",").Append('(').Append(Translator.Lit(kv.Key)).Append(',').Append(Translator.Lit(kv.Value)).Append(')');
                 }
+        // and per table, for SELECT * (the same column name is spelt differently in different tables)
+        var m = System.Text.RegularExpressions.Regex.Match(s.Sql, @"^(CREATE|ALTER)\s+TABLE\s+([\w.""]+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase);
+        if (m.Success)
+        {
+            var table = m.Groups[2].Value.Replace("\"", "").Split('.').Last().ToLowerInvariant();
+            lock (Program.SchemaNames)
+                foreach (var kv in s.Names)
+                {
+                    var key = table + "." + kv.Key;
+                    if (kv.Key == table || Program.SchemaNames.ContainsKey(key)) continue;
+                    Program.SchemaNames[key] = kv.Value;
+                    sb.Append(sb.Length == 0 ? "" : ",").Append('(').Append(Translator.Lit(key)).Append(',').Append(Translator.Lit(kv.Value)).Append(')');
+                }
+        }
         if (sb.Length > 0) Exec("INSERT INTO public.ts_names(lname, name) VALUES " + sb + " ON CONFLICT DO NOTHING");
     }
 

@@ -14,6 +14,7 @@ public sealed class Stmt
     public List<Stmt> Then = new(), Else = new();
     public Dictionary<string, string> Names = new();   // lower-case name -> spelling in the T-SQL
     public HashSet<string> Stores = new();             // document-store schemas the statement names
+    public List<string> Tables = new();                // tables named after FROM/JOIN/INTO/UPDATE, for SELECT * column spelling
     public bool Ddl;
 }
 
@@ -83,7 +84,7 @@ public static class Translator
                     foreach (var x in be.StatementList.Statements) st.Then.Add(Statement(x));
                     return st;
                 }
-            case PredicateSetStatement or SetTransactionIsolationLevelStatement or UseStatement or SetRowCountStatement or SetTextSizeStatement:
+            case PredicateSetStatement or SetTransactionIsolationLevelStatement or UseStatement or SetRowCountStatement or SetTextSizeStatement or SetCommandStatement or (SetOnOffStatement and not SetIdentityInsertStatement) or SetErrorLevelStatement:
                 return new Stmt { Kind = "noop" };
             case SetIdentityInsertStatement si:
                 {
@@ -102,7 +103,7 @@ public static class Translator
             case DeleteStatement d when d.DeleteSpecification.FromClause != null: return Delete(d);
         }
         var r = FromTokens(toks, s.FirstTokenIndex, s.LastTokenIndex, null);
-        if (s is CreateTableStatement) r.Ddl = true;
+        if (s is CreateTableStatement or AlterTableStatement) r.Ddl = true;
         return r;
     }
 
@@ -195,9 +196,16 @@ public static class Translator
             {
                 var real = FromTokens(toks, match.SchemaObject.FirstTokenIndex, match.SchemaObject.LastTokenIndex, null).Sql;
                 var refName = Ident(match.Alias?.Value ?? match.SchemaObject.BaseIdentifier.Value);
-                sb.Append(real).Append(" AS ts_target SET ").Append(string.Join(", ", sets)).Append(' ').Append(Part(us.FromClause));
-                sb.Append(" WHERE ts_target.ctid = ").Append(refName).Append(".ctid");
-                if (us.WhereClause != null) sb.Append(" AND (").Append(Part(us.WhereClause.SearchCondition)).Append(')');
+                // names inside the sub-selects resolve to the FROM copy of the target, as in SQL Server
+                var from = Part(us.FromClause);
+                var where = us.WhereClause != null ? " AND (" + Part(us.WhereClause.SearchCondition) + ")" : "";
+                var cols = sets.Select(x => x.Substring(0, x.IndexOf(" = "))).ToList();
+                var vals = sets.Select(x => x.Substring(x.IndexOf(" = ") + 3)).ToList();
+                sb.Append(real).Append(" AS ts_target SET ");
+                var sub = $" {from} WHERE ts_target.ctid = {refName}.ctid{where} LIMIT 1)";
+                if (cols.Count == 1) sb.Append(cols[0]).Append(" = (SELECT ").Append(vals[0]).Append(sub);
+                else sb.Append('(').Append(string.Join(", ", cols)).Append(") = (SELECT ").Append(string.Join(", ", vals)).Append(sub);
+                sb.Append($" WHERE ts_target.ctid IN (SELECT {refName}.ctid {from} WHERE 1=1{where})");
             }
         }
         return new Stmt { Sql = sb.ToString(), Names = names, Stores = stores };
@@ -282,8 +290,17 @@ public static class Translator
         var t = Tokens(toks, a, b);
         foreach (var x in t)
             if (x.Kind == K.Word || x.Kind == K.QIdent) st.Names.TryAdd(x.L, x.Text);
+        // a column alias (AS Name) is spelt as the alias says
+        for (int k = 0; k + 1 < t.Count; k++)
+            if (t[k].Is("AS") && (t[k + 1].Kind == K.Word || t[k + 1].Kind == K.QIdent)) st.Names[t[k + 1].L] = t[k + 1].Text;
         bool ddl = t.Count > 1 && t[0].Is("CREATE");
         t = Names(t, st.Stores);
+        for (int k = 0; k + 1 < t.Count; k++)
+            if ((t[k].Is("FROM") || t[k].Is("JOIN") || t[k].Is("INTO") || t[k].Is("UPDATE")) && (t[k + 1].Kind == K.QIdent || (t[k + 1].Kind == K.Word && !t[k + 1].Keyword)))
+            {
+                var name = t[k + 1].Text.Replace("\"", ""); name = name.Substring(name.LastIndexOf('.') + 1).ToLowerInvariant();
+                if (!st.Tables.Contains(name)) st.Tables.Add(name);
+            }
         t = Functions(t, ddl);
         t = Misc(t, vars, ddl);
         t = OrderBy(t);
@@ -297,7 +314,7 @@ public static class Translator
         var sb = new StringBuilder();
         foreach (var x in t)
         {
-            if (sb.Length > 0 && x.Sp) sb.Append(' ');
+            if (sb.Length > 0 && (x.Sp || (x.Kind != K.Sym && x.Kind != K.Var && (char.IsLetterOrDigit(sb[^1]) || sb[^1] == '"' || sb[^1] == '_')))) sb.Append(' ');
             sb.Append(x.Text);
         }
         return sb.ToString();
@@ -340,13 +357,18 @@ public static class Translator
                     else o.Add(x);
                     continue;
                 }
-                if (parts.Count >= 3 && (parts[^2] == "" || parts[^2].Equals("dbo", StringComparison.OrdinalIgnoreCase)) && parts[^1] != "*")
+                int dbo = parts.FindIndex(1, p => p == "" || p.Equals("dbo", StringComparison.OrdinalIgnoreCase));
+                if (dbo >= 1 && dbo < parts.Count - 1 && parts.Count - dbo <= 3)
                 {
-                    var db = parts[^3];
-                    if (IsStore(db)) { var sch = StoreSchema(db); stores.Add(sch); parts = new List<string> { sch, parts[^1] }; }
-                    else parts = new List<string> { parts[^1] };
+                    var db = parts[dbo - 1];
+                    var rest = parts.Skip(dbo + 1).ToList();
+                    if (dbo >= 2 || (dbo == 1 && parts.Count >= 3 && !(parts.Count == 3 && parts[0].Equals("dbo", StringComparison.OrdinalIgnoreCase))))
+                    {
+                        if (IsStore(db)) { var sch = StoreSchema(db); stores.Add(sch); rest.Insert(0, sch); }
+                        parts = rest;
+                    }
                 }
-                else if (parts.Count >= 2 && parts[0].Equals("dbo", StringComparison.OrdinalIgnoreCase) && parts[^1] != "*")
+                if (parts.Count >= 2 && parts[0].Equals("dbo", StringComparison.OrdinalIgnoreCase) && parts[^1] != "*")
                     parts.RemoveAt(0);
                 var text = string.Join(".", parts.Select(p => p == "*" ? "*" : Ident(p)));
                 o.Add(new Tok(K.QIdent, text, x.Sp) { Keyword = false });
@@ -396,7 +418,7 @@ public static class Translator
         ["len"] = "ts_len", ["charindex"] = "ts_charindex", ["patindex"] = "ts_patindex", ["isnumeric"] = "ts_isnumeric",
         ["year"] = "ts_year", ["month"] = "ts_month", ["day"] = "ts_day", ["space"] = "ts_space", ["replicate"] = "repeat",
         ["datalength"] = "ts_datalength", ["eomonth"] = "ts_eomonth", ["str"] = "ts_str", ["newid"] = "gen_random_uuid",
-        ["ceiling"] = "ceiling", ["square"] = "ts_square", ["stuff"] = "ts_stuff", ["iif"] = "ts_iif",
+        ["ceiling"] = "ceiling", ["square"] = "ts_square", ["stuff"] = "ts_stuff", ["sum"] = "ts_sum", ["avg"] = "ts_avg",
     };
 
     static List<Tok> Sub(List<Tok> t) => Functions(t, false);
@@ -429,7 +451,7 @@ public static class Translator
             switch (name)
             {
                 case "getdate": case "sysdatetime": case "current_timestamp":
-                    o.Add(new Tok(K.Word, "LOCALTIMESTAMP", x.Sp)); i = close; continue;
+                    o.Add(new Tok(K.Word, "statement_timestamp()::timestamp(3)", x.Sp)); i = close; continue;
                 case "getutcdate": case "sysutcdatetime":
                     o.Add(new Tok(K.Word, "(now() AT TIME ZONE 'utc')", x.Sp)); i = close; continue;
                 case "isnull":
@@ -451,7 +473,7 @@ public static class Translator
                         bool over = close + 1 < t.Count && t[close + 1].Is("OVER");
                         if (over || name == "count_big") { o.Add(new Tok(K.Word, "count", x.Sp)); continue; }
                         o.Add(new Tok(K.Sym, "(", x.Sp));
-                        Emit("count", A()); o.Add(new Tok(K.Sym, ")::int", false));
+                        Emit("count", A()); o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, "::int", false));
                         i = close; continue;
                     }
                 case "format":
@@ -460,7 +482,8 @@ public static class Translator
                         if (a.Count == 2 && a[1].Count == 1 && a[1][0].Kind == K.Str)
                         {
                             var pat = DotNetToPg(a[1][0].Text.Trim('\'').Replace("''", "'"));
-                            Emit("to_char", new[] { a[0], new List<Tok> { new Tok(K.Str, Lit(pat)) } });
+                            var arg = new List<Tok> { new Tok(K.Sym, "(") }; arg.AddRange(a[0]); arg.Add(new Tok(K.Sym, ")", false)); arg.Add(new Tok(K.Sym, "::timestamp", false));
+                            Emit("to_char", new[] { arg, new List<Tok> { new Tok(K.Str, Lit(pat)) } });
                         }
                         else Emit("ts_format", a);
                         i = close; continue;
@@ -481,13 +504,13 @@ public static class Translator
                                 "108" => "HH24:MI:SS", "110" => "MM-DD-YYYY", "112" => "YYYYMMDD", "102" => "YYYY.MM.DD", "126" => "YYYY-MM-DD\"T\"HH24:MI:SS.MS",
                                 _ => "Mon DD YYYY FMHH12:MIAM"
                             };
-                            o.Add(new Tok(K.Word, "to_char((", x.Sp)); o.AddRange(val);
-                            o.Add(new Tok(K.Sym, ")::timestamp, " + Lit(fmt) + ")", false));
+                            o.Add(new Tok(K.Word, "to_char", x.Sp)); o.Add(new Tok(K.Sym, "(", false)); o.Add(new Tok(K.Sym, "(", false)); o.AddRange(val);
+                            o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, "::timestamp,", false)); o.Add(new Tok(K.Str, Lit(fmt))); o.Add(new Tok(K.Sym, ")", false));
                         }
                         else
                         {
-                            o.Add(new Tok(K.Word, "CAST(", x.Sp)); o.AddRange(val);
-                            o.Add(new Tok(K.Word, "AS " + tt + ")"));
+                            o.Add(new Tok(K.Word, "CAST", x.Sp)); o.Add(new Tok(K.Sym, "(", false)); o.AddRange(val);
+                            o.Add(new Tok(K.Word, "AS " + tt)); o.Add(new Tok(K.Sym, ")", false));
                         }
                         i = close; continue;
                     }
@@ -501,12 +524,26 @@ public static class Translator
                             else if (d == 1 && t[k].Is("AS")) asAt = k;
                         }
                         if (asAt < 0) { o.Add(x); continue; }
+                        // VARCHAR(n) cuts the text to n characters
+                        bool cut = asAt + 4 < close && (t[asAt + 1].Is("VARCHAR") || t[asAt + 1].Is("NVARCHAR") || t[asAt + 1].Is("CHAR") || t[asAt + 1].Is("NCHAR"))
+                                   && t[asAt + 2].Is("(") && t[asAt + 3].Kind == K.Num;
                         o.Add(new Tok(K.Word, "CAST", x.Sp)); o.Add(new Tok(K.Sym, "(", false));
+                        if (cut) { o.Add(new Tok(K.Word, "CAST", false)); o.Add(new Tok(K.Sym, "(", false)); }
                         o.AddRange(Sub(t.GetRange(i + 2, asAt - i - 2)));
+                        if (cut) { o.Add(new Tok(K.Word, "AS varchar")); o.Add(new Tok(K.Sym, "(", false)); o.Add(new Tok(K.Num, t[asAt + 3].Text, false)); o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, ")", false)); }
                         o.Add(new Tok(K.Word, "AS"));
                         var type = new List<Tok>(); MapType(t.GetRange(asAt + 1, close - asAt - 1), 0, type);
                         o.AddRange(type);
                         o.Add(new Tok(K.Sym, ")", false));
+                        i = close; continue;
+                    }
+                case "iif":
+                    {
+                        var a = A();
+                        if (a.Count != 3) { o.Add(x); continue; }
+                        o.Add(new Tok(K.Word, "CASE WHEN", x.Sp)); o.AddRange(Sub(a[0]));
+                        o.Add(new Tok(K.Word, "THEN")); o.AddRange(Sub(a[1]));
+                        o.Add(new Tok(K.Word, "ELSE")); o.AddRange(Sub(a[2])); o.Add(new Tok(K.Word, "END"));
                         i = close; continue;
                     }
                 case "identity" when ddl:
@@ -555,6 +592,8 @@ public static class Translator
     {
         var o = new List<Tok>();
         bool createTable = ddl && t.Count > 2 && t[1].Is("TABLE");
+        bool alterTable = t.Count > 3 && t[0].Is("ALTER") && t[1].Is("TABLE") && t.Any(z => z.Is("ADD"));
+        int depth = 0;
         for (int i = 0; i < t.Count; i++)
         {
             var x = t[i];
@@ -589,9 +628,12 @@ public static class Translator
                     {
                         int asAt = inner.FindLastIndex(forAt, z => z.Is("AS"));
                         var expr = inner.GetRange(1, (asAt > 0 ? asAt : forAt) - 1);
-                        o.Add(new Tok(K.Word, (x.Is("CROSS") ? "CROSS" : "LEFT") + " JOIN LATERAL (SELECT translate(encode(", x.Sp));
+                        o.Add(new Tok(K.Word, (x.Is("CROSS") ? "CROSS" : "LEFT") + " JOIN LATERAL", x.Sp)); o.Add(new Tok(K.Sym, "("));
+                        o.Add(new Tok(K.Word, "SELECT translate", false)); o.Add(new Tok(K.Sym, "(", false)); o.Add(new Tok(K.Word, "encode", false)); o.Add(new Tok(K.Sym, "(", false));
                         o.AddRange(Misc(expr, vars, false));
-                        o.Add(new Tok(K.Word, ", 'base64'), E'\\n\\r', '')) AS b64)", false));
+                        o.Add(new Tok(K.Sym, ",", false)); o.Add(new Tok(K.Str, "'base64'")); o.Add(new Tok(K.Sym, ")", false));
+                        o.Add(new Tok(K.Sym, ",", false)); o.Add(new Tok(K.Str, "E'\\n\\r'")); o.Add(new Tok(K.Sym, ",", false)); o.Add(new Tok(K.Str, "''"));
+                        o.Add(new Tok(K.Sym, ")", false)); o.Add(new Tok(K.Sym, ")", false));
                         i = close;
                         // the alias T(b64) follows
                         if (i + 1 < t.Count && IsAliasTok(t[i + 1]))
@@ -613,7 +655,7 @@ public static class Translator
                 while (j + 1 < t.Count && t[j + 1].Is(".")) j += 2;
                 int end = j;
                 if (j + 1 < t.Count && t[j + 1].Is("(")) end = Close(t, j + 1);
-                o.Add(new Tok(K.Word, "ts_bitnot(", x.Sp));
+                o.Add(new Tok(K.Word, "ts_bitnot", x.Sp)); o.Add(new Tok(K.Sym, "(", false));
                 o.AddRange(Misc(t.GetRange(i + 1, end - i), vars, false));
                 o.Add(new Tok(K.Sym, ")", false));
                 i = end; continue;
@@ -622,7 +664,9 @@ public static class Translator
             if (x.Is("DELETE") && i + 1 < t.Count && !t[i + 1].Is("FROM")) { o.Add(x); o.Add(new Tok(K.Word, "FROM")); continue; }
             if (ddl && (x.Is("CLUSTERED") || x.Is("NONCLUSTERED"))) continue;
             if (ddl && x.Is("ON") && i + 1 < t.Count && (t[i + 1].Text.Equals("PRIMARY", StringComparison.OrdinalIgnoreCase) || t[i + 1].Text.Equals("\"primary\"", StringComparison.OrdinalIgnoreCase))) { i++; continue; }
-            if (createTable && x.Kind != K.Sym && i > 0 && (t[i - 1].Is("(") || t[i - 1].Is(",")) && i + 1 < t.Count && typeMap.ContainsKey(t[i + 1].Text))
+            if (x.Is("(")) depth++; else if (x.Is(")")) depth--;
+            if (alterTable && depth == 0 && x.Is(",")) { o.Add(x); o.Add(new Tok(K.Word, "ADD")); continue; }
+            if ((createTable || alterTable) && x.Kind != K.Sym && i > 0 && (t[i - 1].Is("(") || t[i - 1].Is(",") || t[i - 1].Is("ADD")) && i + 1 < t.Count && typeMap.ContainsKey(t[i + 1].Text))
             {
                 // column definition: name type
                 o.Add(x);
@@ -647,6 +691,13 @@ public static class Translator
             if (!(t[i].Is("ORDER") && i + 1 < t.Count && t[i + 1].Is("BY"))) continue;
             o.Add(t[++i]);
             int d = 0;
+            bool union = false; int dd = 0;
+            for (int k = i - 2; k >= 0; k--)
+            {
+                if (t[k].Is(")")) dd++;
+                else if (t[k].Is("(")) { if (dd == 0) break; dd--; }
+                else if (dd == 0 && t[k].Is("UNION")) { union = true; break; }
+            }
             bool hasNulls = false; string dir = null;
             void EndItem()
             {
@@ -662,6 +713,7 @@ public static class Translator
                 else if (d == 0 && x.Kind == K.Word && orderStop.Contains(x.Text)) { EndItem(); i--; break; }
                 else if (d == 0 && x.Is("DESC")) dir = "desc";
                 else if (d == 0 && x.Is("NULLS")) hasNulls = true;
+                if (union && d == 0 && x.Kind == K.QIdent && x.Text.Contains('.')) x = new Tok(K.QIdent, x.Text.Substring(x.Text.LastIndexOf('.') + 1), x.Sp);
                 o.Add(x);
                 if (i == t.Count - 1) EndItem();
             }
