@@ -107,6 +107,24 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub PreviousEmployerAnswersTheSafetyHistoryRequest()
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, MiddleName, Suffix, SSN, Terminated) VALUES ('Lee', @p0, '', '', '123456789', 0); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("Driver")))
+        Dim historyId = CInt(Scalar("INSERT INTO DriverEmploymentHistory (DriverID, CompanyName, EmployedFrom, EmployedTo, ResultReceived) VALUES (@p0, 'Gulf Haulers', '2019-01-01', '2023-06-30', 0); SELECT CAST(SCOPE_IDENTITY() AS int)", driverId))
+        Dim page = $"/SPHSubmittal.aspx?did={driverId}&pid={historyId}"
+        Dim web As New Site()
+        web.Get(page)
+        Assert.Contains("XXX-XX-6789", web.Html)
+
+        Dim r = web.PostBack(page, "btnSave", {"yn1", "on"}, {"yn2", "on"}, {"yn3", "on"}, {"ddlReasonLeft", "Resigned"}, {"ddl9", "N/A"},
+                             {"txtByName", "Morgan Safety"}, {"txtByTitle", "Safety Director"})
+
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.Contains("SPHSubmittalComplete.aspx", r.Headers.Location.ToString())
+        Assert.Equal("Resigned", Scalar("SELECT ResultReasonLeaving FROM DriverEmploymentHistory WHERE ID=@p0 AND ResultReceived=1", historyId))
+        Assert.Equal("Morgan Safety", Scalar("SELECT SubmitBy FROM DriverEmploymentHistoryWebLinkLog WHERE DriverEmploymentHistoryID=@p0", historyId))
+    End Sub
+
+    <Fact>
     Public Sub LiveServiceAnswersHelloWorld()
         Assert.Equal("<?xml version=""1.0"" encoding=""UTF-8""?><HelloWorld>Hello, Tester.</HelloWorld>", LiveService().HelloWorld("Tester"))
     End Sub
