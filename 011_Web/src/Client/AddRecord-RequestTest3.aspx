@@ -4,8 +4,8 @@
     <asp:PlaceHolder ID="phSubmitted" runat="server" Visible="false"><p>The test has been requested.</p></asp:PlaceHolder>
     <asp:Literal ID="txttest" runat="server" />
     <asp:PlaceHolder ID="phForm" runat="server">
-    <div><label>Test Type Drug</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server" /></div>
-    <div><label>Test Type Alcohol</label> <asp:DropDownList ID="ddlTestTypeAlcohol" runat="server" /></div>
+    <div><label>Test Type Drug</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server" AutoPostBack="true"><asp:ListItem Value="None">(no drug test)</asp:ListItem><asp:ListItem Value="TCDOTU">DOT drug test (urine)</asp:ListItem><asp:ListItem Value="TCDOTBAT">DOT breath alcohol test</asp:ListItem><asp:ListItem Value="TCDOTUBAT">DOT drug and breath alcohol tests</asp:ListItem><asp:ListItem Value="TC5UDOTLIKE">Non-DOT 5 panel (urine)</asp:ListItem><asp:ListItem Value="TC10UOXYMDMA">Non-DOT 10 panel (urine)</asp:ListItem><asp:ListItem Value="TCSALC">Alcohol test (non-DOT)</asp:ListItem></asp:DropDownList></div>
+    <div><label>Test Type Alcohol</label> <asp:DropDownList ID="ddlTestTypeAlcohol" runat="server" AutoPostBack="true"><asp:ListItem Value="None">(no alcohol test)</asp:ListItem><asp:ListItem Value="TCDOTBAT">DOT breath alcohol test</asp:ListItem><asp:ListItem Value="TCNDOTBAT">Non-DOT breath alcohol test</asp:ListItem></asp:DropDownList></div>
     <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" /></div>
     <div><label>Name First</label> <asp:TextBox ID="txtNameFirst" runat="server" /></div>
     <div><label>Name Middle</label> <asp:TextBox ID="txtNameMiddle" runat="server" /></div>
@@ -18,8 +18,8 @@
     <div><label>Email</label> <asp:TextBox ID="txtEmail" runat="server" /></div>
     <div><label>Email CC</label> <asp:TextBox ID="txtEmailCC" runat="server" /></div>
     <div><label>Order Expires</label> <asp:TextBox ID="txtOrderExpires" runat="server" /></div>
-    <div><label>Federal Agency</label> <asp:DropDownList ID="ddlFederalAgency" runat="server" /></div>
-    <div><label>Observed Collection Required</label> <asp:DropDownList ID="ddlObservedCollectionRequired" runat="server" /></div>
+    <div><label>Federal Agency</label> <asp:DropDownList ID="ddlFederalAgency" runat="server"><asp:ListItem>FMCSA</asp:ListItem><asp:ListItem>FAA</asp:ListItem><asp:ListItem>FRA</asp:ListItem><asp:ListItem>FTA</asp:ListItem><asp:ListItem>PHMSA</asp:ListItem><asp:ListItem>USCG</asp:ListItem></asp:DropDownList></div>
+    <div><label>Observed Collection Required</label> <asp:DropDownList ID="ddlObservedCollectionRequired" runat="server"><asp:ListItem Value="0">No</asp:ListItem><asp:ListItem Value="1">Yes</asp:ListItem></asp:DropDownList></div>
     <div><label>Address</label> <asp:TextBox ID="txtAddress" runat="server" /></div>
     <div><label>City</label> <asp:TextBox ID="txtCity" runat="server" /></div>
     <div><label>State</label> <web:StatePicker ID="ddlState" runat="server" /></div>
@@ -33,8 +33,19 @@
     <asp:CheckBox ID="chkOutOfNetworkAlcohol" runat="server" Text="OutOfNetworkAlcohol" />
     <asp:CheckBox ID="chkDOTPhysicalExam" runat="server" Text="DOTPhysicalExam" />
     <asp:Button ID="btnSearch" runat="server" Text="Search" />
-    <asp:GridView ID="gvClinics" runat="server" AutoGenerateColumns="true" EmptyDataText="No records." />
-    <asp:SqlDataSource ID="dsClinics" runat="server" SelectCommand="" CancelSelectOnNullParameter="false">
+    <asp:GridView ID="gvClinics" runat="server" AutoGenerateColumns="false" EmptyDataText="No collection sites found.">
+        <Columns>
+            <asp:BoundField DataField="Name" HeaderText="Collection site" />
+            <asp:BoundField DataField="Address1" HeaderText="Address" />
+            <asp:BoundField DataField="CityStateZip" HeaderText="City" />
+            <asp:BoundField DataField="Phone1" HeaderText="Phone" />
+            <asp:BoundField DataField="miDelta" HeaderText="Miles" />
+            <asp:TemplateField><ItemTemplate>
+                <asp:Button ID="btnSelect" runat="server" Text="Select" CommandName="SelectVendor" CommandArgument='<%# Eval("CommandData") %>' CausesValidation="false" />
+            </ItemTemplate></asp:TemplateField>
+        </Columns>
+    </asp:GridView>
+    <asp:SqlDataSource ID="dsClinics" runat="server" ConnectionString="<%$ ConnectionStrings:CSLive %>" SelectCommand="" CancelSelectOnNullParameter="false">
       <SelectParameters>
         <asp:Parameter Name="afterHoursTesting" />
         <asp:Parameter Name="breathAlcoholTesting" />

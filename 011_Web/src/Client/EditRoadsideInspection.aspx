@@ -6,7 +6,7 @@
     <asp:DropDownList ID="ddlVehicle1" runat="server" />
     <asp:DropDownList ID="ddlVehicle2" runat="server" />
     <asp:DropDownList ID="ddlVehicle3" runat="server" />
-    <asp:DropDownList ID="ddlLevel" runat="server" />
+    <asp:DropDownList ID="ddlLevel" runat="server"><asp:ListItem></asp:ListItem><asp:ListItem>I</asp:ListItem><asp:ListItem>II</asp:ListItem><asp:ListItem>III</asp:ListItem><asp:ListItem>IV</asp:ListItem><asp:ListItem>V</asp:ListItem><asp:ListItem>VI</asp:ListItem></asp:DropDownList>
     <asp:TextBox ID="txtJurisdiction" runat="server" />
     <asp:CheckBox ID="chkInspection" runat="server" Text="Inspection" />
     <asp:CheckBox ID="chkViolation" runat="server" Text="Violation" />

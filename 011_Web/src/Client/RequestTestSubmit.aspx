@@ -4,10 +4,10 @@
     <asp:PlaceHolder ID="phSubmitted" runat="server" Visible="false"><p>The test has been requested.</p></asp:PlaceHolder>
     <asp:Literal ID="txttest" runat="server" />
     <asp:PlaceHolder ID="phForm" runat="server">
-    <div><label>Test Type Drug</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server" /></div>
+    <div><label>Test Type Drug</label> <asp:DropDownList ID="ddlTestTypeDrug" runat="server"><asp:ListItem Value="None">(no drug test)</asp:ListItem><asp:ListItem Value="TCDOTU">DOT drug test (urine)</asp:ListItem><asp:ListItem Value="TCDOTBAT">DOT breath alcohol test</asp:ListItem><asp:ListItem Value="TCDOTUBAT">DOT drug and breath alcohol tests</asp:ListItem><asp:ListItem Value="TC5UDOTLIKE">Non-DOT 5 panel (urine)</asp:ListItem><asp:ListItem Value="TC10UOXYMDMA">Non-DOT 10 panel (urine)</asp:ListItem><asp:ListItem Value="TCSALC">Alcohol test (non-DOT)</asp:ListItem></asp:DropDownList></div>
     <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" /></div>
-    <div><label>Federal Agency</label> <asp:DropDownList ID="ddlFederalAgency" runat="server" /></div>
-    <div><label>Observed Collection Required</label> <asp:DropDownList ID="ddlObservedCollectionRequired" runat="server" /></div>
+    <div><label>Federal Agency</label> <asp:DropDownList ID="ddlFederalAgency" runat="server"><asp:ListItem>FMCSA</asp:ListItem><asp:ListItem>FAA</asp:ListItem><asp:ListItem>FRA</asp:ListItem><asp:ListItem>FTA</asp:ListItem><asp:ListItem>PHMSA</asp:ListItem><asp:ListItem>USCG</asp:ListItem></asp:DropDownList></div>
+    <div><label>Observed Collection Required</label> <asp:DropDownList ID="ddlObservedCollectionRequired" runat="server"><asp:ListItem Value="0">No</asp:ListItem><asp:ListItem Value="1">Yes</asp:ListItem></asp:DropDownList></div>
     <div><label>Name First</label> <asp:TextBox ID="txtNameFirst" runat="server" /></div>
     <div><label>Name Middle</label> <asp:TextBox ID="txtNameMiddle" runat="server" /></div>
     <div><label>Name Last</label> <asp:TextBox ID="txtNameLast" runat="server" /></div>

@@ -22,7 +22,7 @@
     <asp:PlaceHolder ID="phAddApplicanttoDriverList" runat="server"></asp:PlaceHolder>
     <asp:CheckBox ID="chkAddApplicantToDriverListAck" runat="server" Text="AddApplicantToDriverListAck" />
     <div><label>Hire Date</label> <asp:TextBox ID="txtHireDate" runat="server" /></div>
-    <div><label>CDL</label> <asp:DropDownList ID="cmbCDL" runat="server" /></div>
+    <div><label>CDL</label> <asp:DropDownList ID="cmbCDL" runat="server"><asp:ListItem Value="True">Yes</asp:ListItem><asp:ListItem Value="False">No</asp:ListItem></asp:DropDownList></div>
     <div><label>Applicant Notes</label> <asp:TextBox ID="txtApplicantNotes" runat="server" TextMode="MultiLine" /></div>
     <div><label>Requestor Name</label> <asp:TextBox ID="txtRequestorName" runat="server" /></div>
     <div><label>Requestor Title</label> <asp:TextBox ID="txtRequestorTitle" runat="server" /></div>

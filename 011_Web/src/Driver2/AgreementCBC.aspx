@@ -7,7 +7,7 @@
     <asp:LinkButton ID="btnAddName" runat="server" CausesValidation="false">AddName</asp:LinkButton>
     <div><label>Social</label> <web:SocialBox ID="txtSocial" runat="server" /></div>
     <div><label>Birth</label> <asp:TextBox ID="dtBirth" runat="server" /></div>
-    <div><label>Gender</label> <asp:DropDownList ID="ddlGender" runat="server" /></div>
+    <div><label>Gender</label> <asp:DropDownList ID="ddlGender" runat="server"><asp:ListItem></asp:ListItem><asp:ListItem>Male</asp:ListItem><asp:ListItem>Female</asp:ListItem></asp:DropDownList></div>
     <div><label>License Number</label> <asp:TextBox ID="txtLicenseNumber" runat="server" /></div>
     <div><label>License State</label> <web:StatePicker ID="ddlLicenseState" runat="server" /></div>
     <asp:Repeater ID="rptAddresses" runat="server"><ItemTemplate><div><%# Container.DataItem %></div></ItemTemplate></asp:Repeater>
