@@ -1,7 +1,7 @@
 <%@ Page Language="C#" AutoEventWireup="false" Inherits="Web.DocumentsUploads" MasterPageFile="~/ClientMaster.Master" Title="DocumentsUploads" %>
 <%-- pretty --%>
 <asp:Content ContentPlaceHolderID="phContent" runat="server">
-    <div><label>Category</label> <asp:DropDownList ID="ddlCategory" runat="server" /></div>
+    <div><label>Category</label> <asp:DropDownList ID="ddlCategory" runat="server" AutoPostBack="true" /></div>
     <div><label>Extra</label> <asp:DropDownList ID="ddlExtra" runat="server" /></div>
     <div><label>Sub Category</label> <asp:DropDownList ID="ddlSubCategory" runat="server" /></div>
     <div><label>Notes</label> <asp:TextBox ID="txtNotes" runat="server" TextMode="MultiLine" /></div>

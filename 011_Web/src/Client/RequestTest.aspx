@@ -5,7 +5,7 @@
     <asp:Literal ID="txttest" runat="server" />
     <asp:PlaceHolder ID="phForm" runat="server">
     <div><label>Test Type</label> <asp:DropDownList ID="ddlTestType" runat="server" AutoPostBack="true"><asp:ListItem Value="None">(no drug test)</asp:ListItem><asp:ListItem Value="TCDOTU">DOT drug test (urine)</asp:ListItem><asp:ListItem Value="TCDOTBAT">DOT breath alcohol test</asp:ListItem><asp:ListItem Value="TCDOTUBAT">DOT drug and breath alcohol tests</asp:ListItem><asp:ListItem Value="TC5UDOTLIKE">Non-DOT 5 panel (urine)</asp:ListItem><asp:ListItem Value="TC10UOXYMDMA">Non-DOT 10 panel (urine)</asp:ListItem><asp:ListItem Value="TCSALC">Alcohol test (non-DOT)</asp:ListItem></asp:DropDownList></div>
-    <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" /></div>
+    <div><label>Reason</label> <asp:DropDownList ID="ddlReason" runat="server" AutoPostBack="true" /></div>
     <div><label>Name First</label> <asp:TextBox ID="txtNameFirst" runat="server" /></div>
     <div><label>Name Middle</label> <asp:TextBox ID="txtNameMiddle" runat="server" /></div>
     <div><label>Name Last</label> <asp:TextBox ID="txtNameLast" runat="server" /></div>

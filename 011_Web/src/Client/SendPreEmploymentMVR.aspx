@@ -18,7 +18,7 @@
     <asp:CheckBox ID="chkPSP" runat="server" Text="PSP" />
     <asp:CheckBox ID="chkCriminalBackgroundDatabase" runat="server" Text="CriminalBackgroundDatabase" />
     <asp:CheckBox ID="chkDACH" runat="server" Text="DACH" />
-    <asp:CheckBox ID="chkAddApplicantToDriverList" runat="server" Text="AddApplicantToDriverList" />
+    <asp:CheckBox ID="chkAddApplicantToDriverList" runat="server" Text="Add the applicant to the driver list" AutoPostBack="true" />
     <asp:PlaceHolder ID="phAddApplicanttoDriverList" runat="server"></asp:PlaceHolder>
     <asp:CheckBox ID="chkAddApplicantToDriverListAck" runat="server" Text="AddApplicantToDriverListAck" />
     <div><label>Hire Date</label> <asp:TextBox ID="txtHireDate" runat="server" /></div>
