@@ -34,6 +34,23 @@ Public Class Site
         Return r
     End Function
 
+    ''' <summary>Posts one file as a browser's file uploader does.</summary>
+    Public Function Upload(url As String, fileName As String, data As Byte()) As HttpResponseMessage
+        Dim content As New MultipartFormDataContent()
+        content.Add(New ByteArrayContent(data), "file0", fileName)
+        Return _client.PostAsync(url, content).Result
+    End Function
+
+    Public Function GetBytes(url As String) As Byte()
+        Return _client.GetByteArrayAsync(url).Result
+    End Function
+
+    ''' <summary>Posts the current page's form back as a list that posts back on change does.</summary>
+    Public Function PostChange(url As String, list As String, value As String) As HttpResponseMessage
+        Dim name = FieldName(list)
+        Return PostBack(url, "__EVENTTARGET", {"__EVENTTARGET", name}, {list, value})
+    End Function
+
     ''' <summary>Signs in at the client portal.</summary>
     Public Sub SignInClient(username As String, password As String)
         [Get]("/Client/Login.aspx")

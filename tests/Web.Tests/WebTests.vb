@@ -125,6 +125,24 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub ClientUploadsAndDownloadsADocument()
+        Dim fileName = Unique("inspection") & ".pdf"
+        Dim data = Text.Encoding.ASCII.GetBytes("%PDF-1.4 " & fileName)
+        Dim category = CStr(Scalar("SELECT ID FROM DocumentCatagoriesNew WHERE Name='Other'"))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Const page As String = "/Client/DocumentsUploads.aspx?cid=1"
+        web.Get(page)
+        Assert.True(web.Upload("/Client/hn_SimpleFileUploader.ashx", fileName, data).IsSuccessStatusCode)
+
+        web.PostChange(page, "ddlCategory", category)
+        web.PostBack(page, "btnSave", {"ddlCategory", category}, {"txtNotes", "uploaded by a test"})
+
+        Dim docId = CInt(Scalar("SELECT MAX(ID) FROM DocumentsNew WHERE DocName LIKE @p0 AND ContractId=1", IO.Path.GetFileNameWithoutExtension(fileName) & "%"))
+        Assert.Equal(data, web.GetBytes("/Document.aspx?context=DocumentNew&id=" & docId))
+    End Sub
+
+    <Fact>
     Public Sub LiveServiceAnswersHelloWorld()
         Assert.Equal("<?xml version=""1.0"" encoding=""UTF-8""?><HelloWorld>Hello, Tester.</HelloWorld>", LiveService().HelloWorld("Tester"))
     End Sub
