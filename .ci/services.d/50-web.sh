@@ -40,5 +40,11 @@ http {
 CONF
   nginx -c /tmp/web-nginx/nginx.conf
 fi
-for i in $(seq 1 60); do ok && exit 0; sleep 1; done
+warm() {  # Mono compiles a folder's pages on their first request: do it now rather than inside the tests
+  for u in /Client/Login.aspx /Client/Vehicles.aspx /Driver/Login.aspx /Driver2/Login2.aspx /SPHSubmittal.aspx \
+           /transfer/TransferApplication.aspx /obviVio_Live.asmx /obviVio.asmx; do
+    curl -s -o /dev/null -m 300 "http://127.0.0.1:8081$u"
+  done
+}
+for i in $(seq 1 60); do ok && { warm; exit 0; }; sleep 1; done
 echo "Web site did not answer on 127.0.0.1:8081 (see /tmp/web-fastcgi.log)" >&2; exit 1
