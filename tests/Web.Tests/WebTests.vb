@@ -90,7 +90,7 @@ Public Class WebTests
     End Sub
 
     <Fact>
-    Public Sub ForgottenClientPasswordMailsAResetLink()
+    Public Sub ForgottenClientPasswordIsResetThroughTheMailedLink()
         Dim email = Unique("reset") & "@example.test"
         Dim account As New Logic.ClientAccount With {.username = Unique("client"), .email = email, .nameFirst = "Robin", .nameLast = "Client"}
         account.Create()
@@ -104,6 +104,12 @@ Public Class WebTests
         Dim code = CStr(Scalar("SELECT code FROM web_PasswordReset WHERE accountType='client' AND accountId=@p0", account.id))
         Dim mail = IO.Directory.GetFiles(sink).Select(Function(f) IO.File.ReadAllText(f)).Single(Function(m) m.Contains("To: " & email))
         Assert.Contains("Client/ResetPassword.aspx?code=" & code, mail.Replace("=" & vbCrLf, ""))
+
+        Dim link = "/Client/ResetPassword.aspx?code=" & Uri.EscapeDataString(code)
+        web.Get(link)
+        web.PostBack(link, "btnSave", {"txtPassword", "Fresh#7"}, {"txtPassword2", "Fresh#7"})
+        Assert.Contains("Your password has been changed.", web.Html)
+        web.SignInClient(account.username, "Fresh#7")
     End Sub
 
     <Fact>
