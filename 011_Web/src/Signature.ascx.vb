@@ -124,7 +124,7 @@ Public Class Signature
                 .AddWithValue("data", If(txtData.Text.Length = 0, DBNull.Value, txtData.Text))
                 .AddWithValue("context", txtContext.Text)
             End With
-            _signatureId = cm.ExecuteScalar
+            _signatureId = CInt(cm.ExecuteScalar)
         End Using
     End Sub
 End Class

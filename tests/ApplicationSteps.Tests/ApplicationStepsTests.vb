@@ -1,0 +1,87 @@
+Imports System.Net
+Imports Xunit
+
+Public Class ApplicationStepsTests
+    Private Const Portal As String = "http://localhost:8082"
+    Private Const Web As String = "http://localhost:8081"
+
+    <Fact>
+    Public Sub PortalApplicationIsFilledStepByStepAndSubmitted()
+        Dim appId = Db.NewApplication()
+        Dim driver As New Wizard(Portal)
+        driver.Get("/Instructions.aspx?appId=" & appId)
+        driver.SignIn("/Login2.aspx")
+        ' The employment summary asks for ten years without gaps: one employer since 2000.
+        driver.Get("/EmploymentHistoryAdd.aspx?id=0&appid=" & appId)
+        driver.PostBack("/EmploymentHistoryAdd.aspx?id=0&appid=" & appId, "btnAdd", New Dictionary(Of String, String) From {
+            {"txtCompanyNameRow", "Haulers"}, {"dtEmployedFromRow", "2000-01-01"}, {"dtEmployedToRow", Date.Today.ToString("yyyy-MM-dd")}})
+
+        Dim passed = driver.WalkToSubmit("/Instructions.aspx?appId=" & appId)
+
+        Assert.Contains("/EmploymentSummary2.aspx?appId=" & appId, passed)
+        Assert.Equal("/Submit.aspx?appId=" & appId, passed.Last())
+        Assert.Contains("has been submitted", driver.Html)
+        Assert.Equal("in review", Db.Column(appId, "status"))
+        Assert.False(IsDBNull(Db.Column(appId, "dateSubmitted")))
+        Assert.Equal(New Date(2020, 1, 15), Db.Column(appId, "license1Expiration"))
+        Assert.Equal(1, Convert.ToInt32(Db.Column(appId, "Agreement_DrivingRecord")))
+    End Sub
+
+    <Fact>
+    Public Sub Driver2ApplicationIsFilledStepByStepAndSubmitted()
+        Dim appId = Db.NewApplication()
+        Dim driver As New Wizard(Web)
+        driver.Get("/Driver2/Instructions.aspx?appId=" & appId)
+        driver.SignIn("/Driver2/Login2.aspx")
+
+        Dim passed = driver.WalkToSubmit("/Driver2/Instructions.aspx?appId=" & appId)
+
+        Assert.Contains("/Driver2/TrafficViolations.aspx?appId=" & appId, passed)
+        Assert.Equal("/Driver2/Submit.aspx?appId=" & appId, passed.Last())
+        Assert.Equal("in review", Db.Column(appId, "status"))
+        Assert.Equal("A" & "txtApplicantNameFirst".Length, Db.Column(appId, "applicantNameFirst"))
+    End Sub
+
+    <Fact>
+    Public Sub DriverApplicationIsSignedStepByStepAndSubmitted()
+        Dim appId = Db.NewApplication()
+        Dim driver As New Wizard(Web)
+        driver.Get("/Driver/GeneralQuestions.aspx?appId=" & appId)
+        driver.SignIn("/Driver/Login.aspx")
+
+        Dim passed = driver.WalkToSubmit("/Driver/GeneralQuestions.aspx?appId=" & appId)
+
+        Assert.Equal("/Driver/Submit.aspx?appId=" & appId, passed.Last())
+        Assert.Equal("in review", Db.Column(appId, "status"))
+        Dim signatureId = Db.Column(appId, "CheckDrivingRecordSignatureId")
+        Assert.Equal("image/svg+xml;base64,PHN2Zy8+", Db.Scalar("SELECT data FROM web_Signature WHERE id=@p0", signatureId))
+    End Sub
+
+    <Fact>
+    Public Sub StepRefusesAnEmptyRequiredAnswerAndKeepsTheDriverThere()
+        Dim appId = Db.NewApplication()
+        Dim driver As New Wizard(Portal)
+        driver.Get("/Instructions.aspx?appId=" & appId)
+        driver.SignIn("/Login2.aspx")
+        driver.Get("/Instructions.aspx?appId=" & appId)
+        driver.PostBack("/Instructions.aspx?appId=" & appId, "btnNext", New Dictionary(Of String, String))
+        Const page As String = "/PersonalInformation.aspx?appId="
+        driver.Get(page & appId)
+        Dim answers = driver.GoodAnswers()
+        answers("txtApplicantNameFirst") = ""
+
+        Dim r = driver.PostBack(page & appId, "btnNext", answers)
+
+        Assert.Equal(HttpStatusCode.OK, r.StatusCode)
+        Assert.Contains("First name is required.", driver.Html)
+        Assert.True(IsDBNull(Db.Column(appId, "applicantNameLast")))
+        Assert.Equal("PersonalInformation.aspx", Db.Column(appId, "currentFile"))
+
+        answers("txtApplicantNameFirst") = "Dale"
+        r = driver.PostBack(page & appId, "btnNext", answers)
+
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("AddressInfo.aspx?appId=" & appId, r.Headers.Location.ToString())
+        Assert.Equal("Dale", Db.Column(appId, "applicantNameFirst"))
+    End Sub
+End Class
