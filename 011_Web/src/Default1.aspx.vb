@@ -1,13 +1,13 @@
 ''' <summary>
-''' Where a transfer starts (TransferApplication) and where Transfer.Master sends a page not reached yet:
-''' it goes on to the transfer's current page.
+''' Where TransferApplication starts a transfer (its currentPage is then "Default.aspx", no step of
+''' Transfer.Master): it goes on to the wizard's first step.
 ''' </summary>
 Public Class Default1
     Inherits System.Web.UI.Page
 
     Private Sub Page_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Dim transfer = CObj(Master).transfer
-        Response.Redirect(transfer.currentPage & "?xferId=" & transfer.id)
+        Dim wizard = CObj(Master)
+        Response.Redirect(wizard.GetFirstPage().target & "?xferId=" & wizard.transfer.id)
     End Sub
 
 End Class
