@@ -61,6 +61,88 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub DrugTestIsOrderedAndScheduledThroughRequestTest4()
+        Scalar("UPDATE ServiceContract SET obviVioOrgId='ORG1001', obviVioLocationCode='LOC1', LabAccountNumber='DOT 4455' WHERE ID=1")
+        Scalar("IF NOT EXISTS (SELECT 1 FROM Vendor WHERE obviVioId='5125550101') INSERT INTO Vendor (Name, Address1, City, State, Zip, Phone1,
+            Latitude, Longitude, DOTDrugTest, ECCF, obviVioId, TimeOpen, TimeClosed, ExcludeFromSearch) VALUES ('Capitol Occupational Health',
+            '500 Congress Ave', 'Austin', 'TX', '78701', '5125550101', 30.2711, -97.7437, 1, 1, '5125550101', '1900-01-01 08:00', '1900-01-01 17:00', 0)")
+        Dim last = Unique("Driver")
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Const page As String = "/Client/RequestTest4.aspx?cid=1"
+        web.Get(page)
+        web.PostBack(page, "btnSearch", {"ddlTestTypeDrug", "TCDOTU"}, {"ddlReason", "1"}, {"txtNameFirst", "Pat"}, {"txtNameLast", last},
+                     {"txtDLNumber", "D1234567"}, {"ddlDLState$ddlState", "TX"}, {"txtDateBirth", "1980-01-02"}, {"txtPhone", "5125550199"},
+                     {"txtOrderExpires", Today.AddDays(7).ToString("yyyy-MM-dd")}, {"txtAddress", "1 Main St"}, {"txtCity", "Austin"},
+                     {"ddlState$ddlState", "TX"}, {"txtZip", "78701"}, {"txtMiles", "25"}, {"chkECCF", "on"})
+        Assert.Contains("Capitol Occupational Health", web.Html)
+
+        Dim r = web.PostBack(page, web.FieldName("gvClinics$ctl02$btnSelect"))
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Dim submit = r.Headers.Location.ToString()
+        web.Get(submit)
+        web.PostBack(submit, "btnSubmit")
+        Assert.Contains("The test has been requested.", web.Html)
+
+        Dim requestId = CInt(Text.RegularExpressions.Regex.Match(submit, "id=(\d+)").Groups(1).Value)
+        Assert.Equal("Success", Scalar("SELECT Result FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId))
+        Assert.Matches("^\d+$", CStr(Scalar("SELECT i3TestIDProvider FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId)))
+    End Sub
+
+    <Fact>
+    Public Sub ForgottenClientPasswordMailsAResetLink()
+        Dim email = Unique("reset") & "@example.test"
+        Dim account As New Logic.ClientAccount With {.username = Unique("client"), .email = email, .nameFirst = "Robin", .nameLast = "Client"}
+        account.Create()
+        Dim sink = If(Environment.GetEnvironmentVariable("SMTP_SINK_DIR"), "/tmp/smtp-sink")
+        Dim web As New Site()
+        web.Get("/Client/ForgotPassword.aspx")
+
+        Dim r = web.PostBack("/Client/ForgotPassword.aspx", "btnSubmit", {"txtEmail", email})
+
+        Assert.EndsWith("ForgotPassword_Success.aspx", r.Headers.Location.ToString())
+        Dim code = CStr(Scalar("SELECT code FROM web_PasswordReset WHERE accountType='client' AND accountId=@p0", account.id))
+        Dim mail = IO.Directory.GetFiles(sink).Select(Function(f) IO.File.ReadAllText(f)).Single(Function(m) m.Contains("To: " & email))
+        Assert.Contains("Client/ResetPassword.aspx?code=" & code, mail.Replace("=" & vbCrLf, ""))
+    End Sub
+
+    <Fact>
+    Public Sub PreviousEmployerAnswersTheSafetyHistoryRequest()
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, MiddleName, Suffix, SSN, Terminated) VALUES ('Lee', @p0, '', '', '123456789', 0); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("Driver")))
+        Dim historyId = CInt(Scalar("INSERT INTO DriverEmploymentHistory (DriverID, CompanyName, EmployedFrom, EmployedTo, ResultReceived) VALUES (@p0, 'Gulf Haulers', '2019-01-01', '2023-06-30', 0); SELECT CAST(SCOPE_IDENTITY() AS int)", driverId))
+        Dim page = $"/SPHSubmittal.aspx?did={driverId}&pid={historyId}"
+        Dim web As New Site()
+        web.Get(page)
+        Assert.Contains("XXX-XX-6789", web.Html)
+
+        Dim r = web.PostBack(page, "btnSave", {"yn1", "on"}, {"yn2", "on"}, {"yn3", "on"}, {"ddlReasonLeft", "Resigned"}, {"ddl9", "N/A"},
+                             {"txtByName", "Morgan Safety"}, {"txtByTitle", "Safety Director"})
+
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.Contains("SPHSubmittalComplete.aspx", r.Headers.Location.ToString())
+        Assert.Equal("Resigned", Scalar("SELECT ResultReasonLeaving FROM DriverEmploymentHistory WHERE ID=@p0 AND ResultReceived=1", historyId))
+        Assert.Equal("Morgan Safety", Scalar("SELECT SubmitBy FROM DriverEmploymentHistoryWebLinkLog WHERE DriverEmploymentHistoryID=@p0", historyId))
+    End Sub
+
+    <Fact>
+    Public Sub ClientUploadsAndDownloadsADocument()
+        Dim fileName = Unique("inspection") & ".pdf"
+        Dim data = Text.Encoding.ASCII.GetBytes("%PDF-1.4 " & fileName)
+        Dim category = CStr(Scalar("SELECT ID FROM DocumentCatagoriesNew WHERE Name='Other'"))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Const page As String = "/Client/DocumentsUploads.aspx?cid=1"
+        web.Get(page)
+        Assert.True(web.Upload("/Client/hn_SimpleFileUploader.ashx", fileName, data).IsSuccessStatusCode)
+
+        web.PostChange(page, "ddlCategory", category)
+        web.PostBack(page, "btnSave", {"ddlCategory", category}, {"txtNotes", "uploaded by a test"})
+
+        Dim docId = CInt(Scalar("SELECT MAX(ID) FROM DocumentsNew WHERE DocName LIKE @p0 AND ContractId=1", IO.Path.GetFileNameWithoutExtension(fileName) & "%"))
+        Assert.Equal(data, web.GetBytes("/Document.aspx?context=DocumentNew&id=" & docId))
+    End Sub
+
+    <Fact>
     Public Sub LiveServiceAnswersHelloWorld()
         Assert.Equal("<?xml version=""1.0"" encoding=""UTF-8""?><HelloWorld>Hello, Tester.</HelloWorld>", LiveService().HelloWorld("Tester"))
     End Sub

@@ -18,11 +18,11 @@
     <asp:CheckBox ID="chkPSP" runat="server" Text="PSP" />
     <asp:CheckBox ID="chkCriminalBackgroundDatabase" runat="server" Text="CriminalBackgroundDatabase" />
     <asp:CheckBox ID="chkDACH" runat="server" Text="DACH" />
-    <asp:CheckBox ID="chkAddApplicantToDriverList" runat="server" Text="AddApplicantToDriverList" />
+    <asp:CheckBox ID="chkAddApplicantToDriverList" runat="server" Text="Add the applicant to the driver list" AutoPostBack="true" />
     <asp:PlaceHolder ID="phAddApplicanttoDriverList" runat="server"></asp:PlaceHolder>
     <asp:CheckBox ID="chkAddApplicantToDriverListAck" runat="server" Text="AddApplicantToDriverListAck" />
     <div><label>Hire Date</label> <asp:TextBox ID="txtHireDate" runat="server" /></div>
-    <div><label>CDL</label> <asp:DropDownList ID="cmbCDL" runat="server" /></div>
+    <div><label>CDL</label> <asp:DropDownList ID="cmbCDL" runat="server"><asp:ListItem Value="True">Yes</asp:ListItem><asp:ListItem Value="False">No</asp:ListItem></asp:DropDownList></div>
     <div><label>Applicant Notes</label> <asp:TextBox ID="txtApplicantNotes" runat="server" TextMode="MultiLine" /></div>
     <div><label>Requestor Name</label> <asp:TextBox ID="txtRequestorName" runat="server" /></div>
     <div><label>Requestor Title</label> <asp:TextBox ID="txtRequestorTitle" runat="server" /></div>
