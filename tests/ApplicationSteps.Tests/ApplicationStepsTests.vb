@@ -58,6 +58,25 @@ Public Class ApplicationStepsTests
     End Sub
 
     <Fact>
+    Public Sub TransferOfTheApplicationToAnotherContractCompletes()
+        Dim appId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, applicantNameFirst, applicantNameLast) VALUES (1, 3, 'transfer pending', 1, 'Dale', 'Driver'); SELECT CAST(SCOPE_IDENTITY() AS int);"))
+        Dim xferId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverMoveApplication (appId, driverId, previousContractId, previousStatus, transferStartDate) VALUES (@p0, 1, 1, 'in review', GETDATE()); SELECT CAST(SCOPE_IDENTITY() AS int);", appId))
+        Dim driver As New Wizard(Web)
+        driver.Get("/transfer/TransferApplication.aspx?xferId=" & xferId)
+        driver.SignIn("/Driver/Login.aspx")
+        driver.Get("/transfer/TransferApplication.aspx?xferId=" & xferId)
+        Dim started = driver.PostBack("/transfer/TransferApplication.aspx?xferId=" & xferId, "btnStart", New Dictionary(Of String, String))
+        Dim first = driver.Get(started.Headers.Location.ToString()).Headers.Location.ToString()
+
+        Dim passed = driver.WalkToSubmit(first)
+
+        Assert.Equal("/transfer/transfer/SafetyHistory.aspx?xferId=" & xferId, passed.First())
+        Assert.Equal("/transfer/transfer/Submit.aspx?xferId=" & xferId, passed.Last())
+        Assert.False(IsDBNull(Db.Scalar("SELECT transferCompleteDate FROM web_DriverMoveApplication WHERE id=@p0", xferId)))
+        Assert.Equal("in review", Db.Column(appId, "status"))
+    End Sub
+
+    <Fact>
     Public Sub StepRefusesAnEmptyRequiredAnswerAndKeepsTheDriverThere()
         Dim appId = Db.NewApplication()
         Dim driver As New Wizard(Portal)

@@ -15,8 +15,13 @@ Public Class Wizard
             .BaseAddress = New Uri(baseUrl), .Timeout = TimeSpan.FromMinutes(3)}
     End Sub
 
+    ''' <summary>GET; a 502 of the FastCGI proxy (the Mono server now and then answers a record out of turn) is asked again.</summary>
     Public Function [Get](url As String) As HttpResponseMessage
-        Dim r = _client.GetAsync(url).Result
+        Dim r As HttpResponseMessage = Nothing
+        For attempt = 1 To 3
+            r = _client.GetAsync(url).Result
+            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
+        Next
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
