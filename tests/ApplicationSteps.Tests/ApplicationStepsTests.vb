@@ -55,6 +55,15 @@ Public Class ApplicationStepsTests
         Assert.Equal("in review", Db.Column(appId, "status"))
         Dim signatureId = Db.Column(appId, "CheckDrivingRecordSignatureId")
         Assert.Equal("image/svg+xml;base64,PHN2Zy8+", Db.Scalar("SELECT data FROM web_Signature WHERE id=@p0", signatureId))
+
+        ' The client of contract 1 gets the application as one PDF of the steps' pages.
+        Dim client As New Wizard(Web)
+        client.Get("/Client/Login.aspx")
+        client.PostBack("/Client/Login.aspx", "btnLogin", New Dictionary(Of String, String) From {{"txtUsername", "client"}, {"txtPassword", "Secret#1"}})
+        Dim pdf = client.Get("/Document.aspx?context=FullApplication&id=" & appId)
+        Assert.Equal(HttpStatusCode.OK, pdf.StatusCode)
+        Assert.StartsWith("%PDF", client.Html)
+        Assert.Equal(9, Convert.ToInt32(Db.Scalar("SELECT COUNT(*) FROM web_DriverApplicationPdf WHERE appId=@p0", appId)))
     End Sub
 
     <Fact>
