@@ -1,5 +1,9 @@
+Imports System.Data.SqlClient
+Imports ReportingClass
+
 ''' <summary>
 ''' Application step "Employment History": the employers of the applicant.
+''' Next also stores its page of the application PDF (web_DriverApplicationPdf).
 ''' </summary>
 Public Class EmploymentHistory2
     Inherits ApplicationStep
@@ -22,4 +26,15 @@ Public Class EmploymentHistory2
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
         AddRow()
     End Sub
+
+    Protected Overrides Function PdfPage(connection As SqlConnection, transaction As SqlTransaction) As Byte()
+        Using doc = New crptAppEmploymentHistory()
+            Dim dataSet = New dsAppEmploymentHistory()
+            Dim transactional = New TransactionalAppEmploymentHistoryTableAdapter()
+            transactional.SetConnection(connection, transaction)
+            transactional.Fill(dataSet.AppEmploymentHistoryDataTable, App.id)
+            doc.SetDataSource(dataSet)
+            Return Reporting.StreamToByteArray(doc)
+        End Using
+    End Function
 End Class

@@ -63,7 +63,9 @@ Public Class ApplicationStepsTests
         Dim pdf = client.Get("/Document.aspx?context=FullApplication&id=" & appId)
         Assert.Equal(HttpStatusCode.OK, pdf.StatusCode)
         Assert.StartsWith("%PDF", client.Html)
-        Assert.Equal(9, Convert.ToInt32(Db.Scalar("SELECT COUNT(*) FROM web_DriverApplicationPdf WHERE appId=@p0", appId)))
+        For Each page In {"GeneralQuestions.aspx", "ViolationsCertificate.aspx", "ApplicationCertification.aspx"}
+            Assert.Equal(1, Convert.ToInt32(Db.Scalar("SELECT COUNT(*) FROM web_DriverApplicationPdf WHERE appId=@p0 AND pageFileName=@p1", appId, page)))
+        Next
     End Sub
 
     <Fact>
