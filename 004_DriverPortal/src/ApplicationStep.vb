@@ -54,6 +54,7 @@ Public MustInherit Class ApplicationStep
                 Validate("")
                 If IsValid Then
                     _SaveForm()
+                    _SaveDocument()
                     Saved()
                 End If
             End If
@@ -63,6 +64,11 @@ Public MustInherit Class ApplicationStep
             Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
     End Sub
+
+    ''' <summary>The step's page of the application PDF (crptApp* report), or Nothing when it has none.</summary>
+    Protected Overridable Function PdfPage(connection As SqlConnection, transaction As SqlTransaction) As Byte()
+        Return Nothing
+    End Function
 
     ''' <summary>After a valid save: the master enables the next step.</summary>
     Protected Overridable Sub Saved()
@@ -127,6 +133,31 @@ Public MustInherit Class ApplicationStep
                 cm.Parameters.Add("p" & i, _fields(i).Item3).Value = _Value(_fields(i).Item2, _fields(i).Item3)
             Next
             cm.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>Keeps one PDF page per application and page file, named as EmploymentSummary2 names its page.</summary>
+    Private Sub _SaveDocument()
+        Using cn As New SqlConnection(Database.ConnectionString)
+            cn.Open()
+            Using tx = cn.BeginTransaction
+                Dim pdfData = PdfPage(cn, tx)
+                If pdfData Is Nothing Then Return
+                Dim cm As New SqlCommand("
+                    UPDATE OBDAVIO_DriverPortal.dbo.web_DriverApplicationPdf SET pageTitle=@pageTitle, pdfData=@pdfData, pdfDataSize=@pdfDataSize
+                    WHERE appId=@appId AND pageFileName=@pageFileName;
+                    IF @@ROWCOUNT = 0 BEGIN
+                        INSERT INTO OBDAVIO_DriverPortal.dbo.web_DriverApplicationPdf (appId, pageTitle, pageFileName, pdfData, pdfDataSize, pageOrder)
+                        VALUES (@appId, @pageTitle, @pageFileName, @pdfData, @pdfDataSize, 0);
+                    END", cn, tx)
+                cm.Parameters.AddWithValue("appId", App.id)
+                cm.Parameters.AddWithValue("pageTitle", Title)
+                cm.Parameters.AddWithValue("pageFileName", IO.Path.GetFileNameWithoutExtension(Request.Path).ToLower)
+                cm.Parameters.AddWithValue("pdfData", pdfData)
+                cm.Parameters.AddWithValue("pdfDataSize", pdfData.Length)
+                cm.ExecuteNonQuery()
+                tx.Commit()
+            End Using
         End Using
     End Sub
 

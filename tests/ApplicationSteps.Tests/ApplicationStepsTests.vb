@@ -25,6 +25,9 @@ Public Class ApplicationStepsTests
         Assert.False(IsDBNull(Db.Column(appId, "dateSubmitted")))
         Assert.Equal(New Date(2020, 1, 15), Db.Column(appId, "license1Expiration"))
         Assert.Equal(1, Convert.ToInt32(Db.Column(appId, "Agreement_DrivingRecord")))
+        For Each page In {"generalquestions", "employmenthistory", "applicationcertification"}
+            Assert.Equal(1, Convert.ToInt32(Db.Scalar("SELECT COUNT(*) FROM web_DriverApplicationPdf WHERE appId=@p0 AND pageFileName=@p1", appId, page)))
+        Next
     End Sub
 
     <Fact>
