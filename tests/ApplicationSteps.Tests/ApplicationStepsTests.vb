@@ -73,7 +73,8 @@ Public Class ApplicationStepsTests
 
     <Fact>
     Public Sub TransferOfTheApplicationToAnotherContractCompletes()
-        Dim appId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, applicantNameFirst, applicantNameLast) VALUES (1, 3, 'transfer pending', 1, 'Dale', 'Driver'); SELECT CAST(SCOPE_IDENTITY() AS int);"))
+        Dim contractId = Convert.ToInt32(Db.Scalar("INSERT INTO ServiceContract (CustomerID, Status, DbaName) VALUES (1, 'Active', 'Second yard'); SELECT CAST(SCOPE_IDENTITY() AS int);"))
+        Dim appId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, applicantNameFirst, applicantNameLast) VALUES (1, @p0, 'transfer pending', 1, 'Dale', 'Driver'); SELECT CAST(SCOPE_IDENTITY() AS int);", contractId))
         Dim xferId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverMoveApplication (appId, driverId, previousContractId, previousStatus, transferStartDate) VALUES (@p0, 1, 1, 'in review', GETDATE()); SELECT CAST(SCOPE_IDENTITY() AS int);", appId))
         Dim driver As New Wizard(Web)
         driver.Get("/transfer/TransferApplication.aspx?xferId=" & xferId)
