@@ -77,6 +77,7 @@ Public Class ApplicationStepsTests
         Dim appId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, applicantNameFirst, applicantNameLast) VALUES (1, @p0, 'transfer pending', 1, 'Dale', 'Driver'); SELECT CAST(SCOPE_IDENTITY() AS int);", contractId))
         Dim xferId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverMoveApplication (appId, driverId, previousContractId, previousStatus, transferStartDate) VALUES (@p0, 1, 1, 'in review', GETDATE()); SELECT CAST(SCOPE_IDENTITY() AS int);", appId))
         Dim driver As New Wizard(Web)
+        driver.Get("/transfer/transfer/Default.aspx?xferId=" & xferId)
         driver.Get("/transfer/TransferApplication.aspx?xferId=" & xferId)
         driver.SignIn("/Driver/Login.aspx")
         driver.Get("/transfer/TransferApplication.aspx?xferId=" & xferId)
