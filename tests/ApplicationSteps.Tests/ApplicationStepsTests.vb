@@ -1,6 +1,10 @@
 Imports System.Net
 Imports Xunit
 
+''' <summary>
+''' Each wizard is opened once before the driver signs in: that first request compiles the folder's pages, which
+''' Mono's ASP.NET may follow with a restart of the site (and a new session).
+''' </summary>
 Public Class ApplicationStepsTests
     Private Const Portal As String = "http://localhost:8082"
     Private Const Web As String = "http://localhost:8081"
