@@ -1,0 +1,33 @@
+'My.Forms' default instances of the entry windows that GUI.Controls holds (the C# screens use them as types, so they
+'sit below GUI.CSharp); the compiler makes these properties only for the forms of this assembly.
+Namespace My
+    Partial Friend Module MyProject
+        Partial Friend NotInheritable Class MyForms
+            Public m_AccidentEntry As AccidentEntry
+            Public Property AccidentEntry As AccidentEntry
+                Get
+                    m_AccidentEntry = Create__Instance__(m_AccidentEntry)
+                    Return m_AccidentEntry
+                End Get
+                Set(value As AccidentEntry)
+                    If value Is m_AccidentEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_AccidentEntry)
+                End Set
+            End Property
+
+            Public m_RoadsideInspectionEntry As RoadsideInspectionEntry
+            Public Property RoadsideInspectionEntry As RoadsideInspectionEntry
+                Get
+                    m_RoadsideInspectionEntry = Create__Instance__(m_RoadsideInspectionEntry)
+                    Return m_RoadsideInspectionEntry
+                End Get
+                Set(value As RoadsideInspectionEntry)
+                    If value Is m_RoadsideInspectionEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_RoadsideInspectionEntry)
+                End Set
+            End Property
+        End Class
+    End Module
+End Namespace
