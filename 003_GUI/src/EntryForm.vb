@@ -10,6 +10,13 @@ Public Class EntryForm
     Friend WithEvents btnClose As New Button With {.Text = "Close", .Size = New Size(80, 26)}
     Friend validator As New Validator
     Private _top As Integer = 12
+    Private _host As Control
+
+    ''' <summary>Where AddField puts the next fields (the window itself unless a page is given).</summary>
+    Protected Sub FieldsOn(host As Control)
+        _host = host
+        _top = 12
+    End Sub
 
     Public Sub New()
         Me.FormBorderStyle = FormBorderStyle.FixedDialog
@@ -20,11 +27,12 @@ Public Class EntryForm
 
     ''' <summary>Puts the control under the previous one, labelled on its left, and returns it.</summary>
     Protected Function AddField(Of T As Control)(label As String, ctl As T, Optional height As Integer = 0) As T
-        Me.Controls.Add(New Label With {.Text = label, .Location = New Point(12, _top + 3), .Size = New Size(130, 20)})
+        Dim host = If(_host, CType(Me, Control))
+        host.Controls.Add(New Label With {.Text = label, .Location = New Point(12, _top + 3), .Size = New Size(130, 20)})
         ctl.Location = New Point(145, _top)
         If TypeOf ctl IsNot CheckBox Then ctl.Width = 260
         If height > 0 Then ctl.Height = height
-        Me.Controls.Add(ctl)
+        host.Controls.Add(ctl)
         _top += ctl.Height + 6
         Return ctl
     End Function

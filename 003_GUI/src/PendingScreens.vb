@@ -170,10 +170,6 @@ Public Class ServiceContractChildEntryEdit
     Inherits PendingScreen
 End Class
 
-Public Class ServiceContractEntry_OBDAVIO
-    Inherits PendingScreen
-End Class
-
 Public Class SupervisionInvoiceProcess
     Inherits PendingScreen
 End Class

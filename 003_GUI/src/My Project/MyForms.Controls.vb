@@ -28,6 +28,19 @@ Namespace My
                     Dispose__Instance__(m_RoadsideInspectionEntry)
                 End Set
             End Property
+
+            Public m_ServiceContractEntry_OBDAVIO As ServiceContractEntry_OBDAVIO
+            Public Property ServiceContractEntry_OBDAVIO As ServiceContractEntry_OBDAVIO
+                Get
+                    m_ServiceContractEntry_OBDAVIO = Create__Instance__(m_ServiceContractEntry_OBDAVIO)
+                    Return m_ServiceContractEntry_OBDAVIO
+                End Get
+                Set(value As ServiceContractEntry_OBDAVIO)
+                    If value Is m_ServiceContractEntry_OBDAVIO Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ServiceContractEntry_OBDAVIO)
+                End Set
+            End Property
         End Class
     End Module
 End Namespace
