@@ -1,0 +1,53 @@
+Imports Xunit
+
+'The contract's tabs that save on their own: the new client setup checklist and the client cancellation.
+Public Class ContractTabTests
+
+    Public Sub New()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+    End Sub
+
+    Private Shared Function _NewContract() As Integer
+        Dim customer As New Logic.Customer With {.name = "Tab Test Freight"}
+        customer.Save("test")
+        Dim contract As New Logic.ServiceContract With {.customerID = customer.id}
+        contract.Save("test")
+        Return contract.id
+    End Function
+
+    <Fact>
+    Public Sub ChecklistLineCheckedByHandIsSignedAndSaved()
+        Dim id = _NewContract()
+        Dim tab As New GUI.ServiceContractEntry_NewClientSetup_OBDAVIO()
+        tab.Initialize(Nothing)
+        tab.SetValues(New Logic.ServiceContract(id))
+        tab.chkMcs150.Checked = True
+        Assert.Equal("admin", tab.txtMCS150.Text)
+        tab.SaveChecklist()
+
+        Dim saved = New Logic.ServiceContract(id).checklistNewClientSetup
+        Assert.True(saved.isMCS150_OnFile)
+        Assert.Equal("admin", saved.byMCS150_OnFile)
+        Assert.Equal(Date.Today, saved.dateMCS150_OnFile.Date)
+        Assert.False(saved.isMCS90_OnFile)
+    End Sub
+
+    <Fact>
+    Public Sub CancellationNeedsAReasonAndEndsTheContract()
+        Dim id = _NewContract()
+        Dim tab As New GUI.ServiceContractEntry_ClientCancellation()
+        tab.Initialize(Nothing)
+        tab.SetValues(New Logic.ServiceContract(id))
+        tab.dtEndDate.Checked = True
+        tab.dtEndDate.Value = New Date(2026, 6, 30)
+        Assert.False(tab.SaveCancellation())
+        Assert.True(New Logic.ServiceContract(id).isActive)
+
+        tab.ddlReason.SelectedIndex = tab.ddlReason.Items.Count - 1
+        Assert.True(tab.SaveCancellation())
+        Dim saved As New Logic.ServiceContract(id)
+        Assert.False(saved.isActive)
+        Assert.Equal(New Date(2026, 6, 30), saved.contractEndDate.Date)
+        Assert.Equal(CType(tab.ddlReason.SelectedItem, GUI.ListItem).Value, saved.contractEndReasonID)
+    End Sub
+End Class
