@@ -5,7 +5,7 @@
 Public Class ClientStaffEntry
     Inherits EntryForm
 
-    Private _staff As Logic.ClientStaff
+    Private _staff As Object 'Logic.ClientStaff here, Logic.ProspectStaff in ProspectClientStaffEntry
     Private _monitor As SaveMonitor
 
     Public Property onChange As OnChangeCallback
@@ -36,13 +36,22 @@ Public Class ClientStaffEntry
     End Sub
 
     Public Sub LoadById(staffId As Integer)
-        _staff = New Logic.ClientStaff(staffId)
+        _staff = NewStaff(staffId)
         _FillData()
     End Sub
 
-    Public Sub LoadNew(contractId As Integer)
-        _staff = New Logic.ClientStaff With {.contractID = contractId}
+    Public Sub LoadNew(ownerId As Integer)
+        _staff = NewStaff(0)
+        SetOwner(_staff, ownerId)
         _FillData()
+    End Sub
+
+    Protected Overridable Function NewStaff(id As Integer) As Object
+        Return If(id = 0, New Logic.ClientStaff, New Logic.ClientStaff(id))
+    End Function
+
+    Protected Overridable Sub SetOwner(staff As Object, ownerId As Integer)
+        staff.contractID = ownerId
     End Sub
 
     Private Sub _FillData()
