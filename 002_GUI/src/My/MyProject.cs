@@ -23,7 +23,7 @@ namespace GUI.My
             public static dynamic MessageError => FormRegistry.Get("MessageError");
             public static dynamic ProspectContactEntry => FormRegistry.Get("ProspectContactEntry");
             public static dynamic ServiceItemEntry => FormRegistry.Get("ServiceItemEntry");  // typed once ServiceItemEntry.cs compiles
-            public static dynamic MaintenanceScheduleEntry => FormRegistry.Get("MaintenanceScheduleEntry");
+            public static MaintenanceScheduleEntry MaintenanceScheduleEntry => (MaintenanceScheduleEntry)FormRegistry.Get("MaintenanceScheduleEntry");
             public static dynamic VendorEntry => FormRegistry.Get("VendorEntry");
             public static dynamic ServiceContractEntry_OBDAVIO => FormRegistry.Get("ServiceContractEntry_OBDAVIO");
             public static dynamic MessageSuccess => FormRegistry.Get("MessageSuccess");

@@ -41,6 +41,18 @@ Namespace My
                     Dispose__Instance__(m_ServiceContractEntry_OBDAVIO)
                 End Set
             End Property
+            Public m_MaintenanceScheduleEntry As MaintenanceScheduleEntry
+            Public Property MaintenanceScheduleEntry As MaintenanceScheduleEntry
+                Get
+                    m_MaintenanceScheduleEntry = Create__Instance__(m_MaintenanceScheduleEntry)
+                    Return m_MaintenanceScheduleEntry
+                End Get
+                Set(value As MaintenanceScheduleEntry)
+                    If value Is m_MaintenanceScheduleEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_MaintenanceScheduleEntry)
+                End Set
+            End Property
         End Class
     End Module
 End Namespace
