@@ -53,6 +53,18 @@ Namespace My
                     Dispose__Instance__(m_MaintenanceScheduleEntry)
                 End Set
             End Property
+            Public m_VehicleEntry As VehicleEntry
+            Public Property VehicleEntry As VehicleEntry
+                Get
+                    m_VehicleEntry = Create__Instance__(m_VehicleEntry)
+                    Return m_VehicleEntry
+                End Get
+                Set(value As VehicleEntry)
+                    If value Is m_VehicleEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_VehicleEntry)
+                End Set
+            End Property
         End Class
     End Module
 End Namespace
