@@ -65,6 +65,18 @@ Namespace My
                     Dispose__Instance__(m_VehicleEntry)
                 End Set
             End Property
+            Public m_DrugAndAlcoholTestEntry_OBDAVIO As DrugAndAlcoholTestEntry_OBDAVIO
+            Public Property DrugAndAlcoholTestEntry_OBDAVIO As DrugAndAlcoholTestEntry_OBDAVIO
+                Get
+                    m_DrugAndAlcoholTestEntry_OBDAVIO = Create__Instance__(m_DrugAndAlcoholTestEntry_OBDAVIO)
+                    Return m_DrugAndAlcoholTestEntry_OBDAVIO
+                End Get
+                Set(value As DrugAndAlcoholTestEntry_OBDAVIO)
+                    If value Is m_DrugAndAlcoholTestEntry_OBDAVIO Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DrugAndAlcoholTestEntry_OBDAVIO)
+                End Set
+            End Property
         End Class
     End Module
 End Namespace
