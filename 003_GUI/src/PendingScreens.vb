@@ -22,10 +22,6 @@ Public Class AutoServerTest
     Inherits PendingScreen
 End Class
 
-Public Class CalendarEventEntry
-    Inherits PendingScreen
-End Class
-
 Public Class CalendarReportScreen
     Inherits PendingScreen
 End Class
@@ -71,10 +67,6 @@ Public Class DrugRandomizerSelection
 End Class
 
 Public Class ELDEntryEdit
-    Inherits PendingScreen
-End Class
-
-Public Class EmployeeTimeEntry
     Inherits PendingScreen
 End Class
 
