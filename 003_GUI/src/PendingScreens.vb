@@ -142,10 +142,6 @@ Public Class ProspectActionEntry
     Inherits PendingScreen
 End Class
 
-Public Class ProspectEntry
-    Inherits PendingScreen
-End Class
-
 Public Class ProspectSourceEntry
     Inherits PendingScreen
 End Class
