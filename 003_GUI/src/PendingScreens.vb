@@ -215,3 +215,11 @@ End Class
 Public Class CompanySettings_OBDAVIO
     Inherits PendingScreen
 End Class
+
+Public Class DrugAndAlcoholTestTypeEntry
+    Inherits PendingScreen
+End Class
+
+Public Class DrugRandomizerProfileEntry
+    Inherits PendingScreen
+End Class
