@@ -429,8 +429,8 @@ Partial Public Class MDI
     End Sub
 
     Private Sub optServiceContracts_Entry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optServiceContracts_Entry.Click
-        ServiceContractEntry_OBDAVIO.ShowDefault()
-        ServiceContractEntry_OBDAVIO.LoadNew()
+        My.Forms.ServiceContractEntry_OBDAVIO.ShowDefault()
+        My.Forms.ServiceContractEntry_OBDAVIO.LoadNew()
     End Sub
 
     Private Sub optServiceContracts_HoursOfService_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles optServiceContracts_HoursOfService.Click

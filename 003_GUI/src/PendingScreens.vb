@@ -27,10 +27,6 @@ Public Class AutoServerTest
     Inherits PendingScreen
 End Class
 
-Public Class CalendarEventEntry
-    Inherits PendingScreen
-End Class
-
 Public Class CalendarReportScreen
     Inherits PendingScreen
 End Class
@@ -76,10 +72,6 @@ Public Class DrugRandomizerSelection
 End Class
 
 Public Class ELDEntryEdit
-    Inherits PendingScreen
-End Class
-
-Public Class EmployeeTimeEntry
     Inherits PendingScreen
 End Class
 
@@ -155,10 +147,6 @@ Public Class ProspectActionEntry
     Inherits PendingScreen
 End Class
 
-Public Class ProspectEntry
-    Inherits PendingScreen
-End Class
-
 Public Class ProspectSourceEntry
     Inherits PendingScreen
 End Class
@@ -172,10 +160,6 @@ Public Class ServiceAgreementTemplateEntryNew
 End Class
 
 Public Class ServiceContractChildEntryEdit
-    Inherits PendingScreen
-End Class
-
-Public Class ServiceContractEntry_OBDAVIO
     Inherits PendingScreen
 End Class
 
@@ -229,10 +213,6 @@ Public Class ServiceAgreementTemplateEntry
 End Class
 
 Public Class CompanySettings_OBDAVIO
-    Inherits PendingScreen
-End Class
-
-Public Class ClientWebMessagesEntry
     Inherits PendingScreen
 End Class
 
