@@ -50,14 +50,6 @@ Public Class ClientManagementReportScreen
     Inherits PendingScreen
 End Class
 
-Public Class ClientTypeEntry
-    Inherits PendingScreen
-End Class
-
-Public Class DocumentManagerSubCatagoryEntryEdit
-    Inherits PendingScreen
-End Class
-
 Public Class DPQNavigator
     Inherits PendingScreen
 End Class
@@ -70,23 +62,11 @@ Public Class DrugRandomizerSelection
     Inherits PendingScreen
 End Class
 
-Public Class ELDEntryEdit
-    Inherits PendingScreen
-End Class
-
 Public Class EmployeeTimeEntry
     Inherits PendingScreen
 End Class
 
 Public Class EmployeeTimeNavigator
-    Inherits PendingScreen
-End Class
-
-Public Class EmployeeTimeTypeEntry
-    Inherits PendingScreen
-End Class
-
-Public Class EmployerEntry
     Inherits PendingScreen
 End Class
 
@@ -122,10 +102,6 @@ Public Class IncidentCodePointByClient
     Inherits PendingScreen
 End Class
 
-Public Class IncidentCodePointEntryEdit
-    Inherits PendingScreen
-End Class
-
 Public Class MapBuilder
     Inherits PendingScreen
 End Class
@@ -134,31 +110,11 @@ Public Class NewClientChecklistReportScreen
     Inherits PendingScreen
 End Class
 
-Public Class OperationClassificationEntry
-    Inherits PendingScreen
-End Class
-
-Public Class PartnerAgreementEntry
-    Inherits PendingScreen
-End Class
-
 Public Class PartnerAgreementReportScreen
     Inherits PendingScreen
 End Class
 
-Public Class ProspectActionEntry
-    Inherits PendingScreen
-End Class
-
 Public Class ProspectEntry
-    Inherits PendingScreen
-End Class
-
-Public Class ProspectSourceEntry
-    Inherits PendingScreen
-End Class
-
-Public Class RegistrationDocumentTypeEntry
     Inherits PendingScreen
 End Class
 
@@ -186,10 +142,6 @@ Public Class TaskAssignmentsEntry
     Inherits PendingScreen
 End Class
 
-Public Class TrainingTopicEntry
-    Inherits PendingScreen
-End Class
-
 Public Class UnmatchedMVRList
     Inherits PendingScreen
 End Class
@@ -199,21 +151,5 @@ Public Class UserEntry_OBDAVIO
 End Class
 
 Public Class UserPermissionTemplateEntry
-    Inherits PendingScreen
-End Class
-
-Public Class VehicleFuelTypeEntry
-    Inherits PendingScreen
-End Class
-
-Public Class VehicleMakeEntry
-    Inherits PendingScreen
-End Class
-
-Public Class VehicleTireSizeEntry
-    Inherits PendingScreen
-End Class
-
-Public Class VehicleTypeEntry
     Inherits PendingScreen
 End Class
