@@ -26,10 +26,6 @@ Public Class CalendarEventEntry
     Inherits PendingScreen
 End Class
 
-Public Class CalendarReportScreen
-    Inherits PendingScreen
-End Class
-
 Public Class ChangeLogEntry
     Inherits PendingScreen
 End Class
@@ -38,23 +34,7 @@ Public Class ChangeLogView
     Inherits PendingScreen
 End Class
 
-Public Class ClientAttritionReportScreen
-    Inherits PendingScreen
-End Class
-
-Public Class ClientContactExportReportScreen
-    Inherits PendingScreen
-End Class
-
-Public Class ClientManagementReportScreen
-    Inherits PendingScreen
-End Class
-
 Public Class DPQNavigator
-    Inherits PendingScreen
-End Class
-
-Public Class DrugRandomizerProgramComplianceReportScreen
     Inherits PendingScreen
 End Class
 
@@ -71,10 +51,6 @@ Public Class EmployeeTimeNavigator
 End Class
 
 Public Class ErrorLookup
-    Inherits PendingScreen
-End Class
-
-Public Class GARVINEXVendorAuditReportScreen
     Inherits PendingScreen
 End Class
 
@@ -103,14 +79,6 @@ Public Class IncidentCodePointByClient
 End Class
 
 Public Class MapBuilder
-    Inherits PendingScreen
-End Class
-
-Public Class NewClientChecklistReportScreen
-    Inherits PendingScreen
-End Class
-
-Public Class PartnerAgreementReportScreen
     Inherits PendingScreen
 End Class
 

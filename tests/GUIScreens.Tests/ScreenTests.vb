@@ -66,4 +66,37 @@ Public Class ScreenTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub ReportScreenProducesItsReportThroughTheQueue()
+        'what the MDI sets at sign-in (JR is the program's Friend module)
+        Type.GetType("GUI.JR, GUI.Controls", True).GetField("CAMSReportingSetup").SetValue(Nothing, New ReportingClass.SetupClass(Logic.Database.ConnectionString, "Co", "Addr", "City", ""))
+        Dim visit = "Visit " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim id As Object
+        Using cn As New SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("INSERT INTO CustomerContact (ContractID, EmployeeID, StartTime, EndTime, ShortDescription) VALUES (1, @emp, @start, @start, @desc); SELECT SCOPE_IDENTITY()", cn)
+            cmd.Parameters.AddWithValue("emp", Logic.User.current.id)
+            cmd.Parameters.AddWithValue("start", New Date(2026, 3, 10, 9, 0, 0))
+            cmd.Parameters.AddWithValue("desc", visit)
+            id = cmd.ExecuteScalar()
+        End Using
+        Try
+            Using frm As New GUI.CalendarReportScreen()
+                frm.SetDateRange(New Date(2026, 3, 1), New Date(2026, 3, 31))
+                frm.Show()
+                Assert.Null(Answering(Sub() frm.btnPrint.PerformClick()))
+                Dim pdf = ReportingClass.Reporting.StreamToByteArray(frm.LastReport.ReportResult)
+                Assert.Contains(visit, System.Text.Encoding.GetEncoding(1252).GetString(pdf))
+                frm.LastReport.Close()
+            End Using
+        Finally
+            Using cn As New SqlConnection(Logic.Database.ConnectionString)
+                cn.Open()
+                Dim cmd As New SqlCommand("DELETE FROM CustomerContact WHERE ID=@id", cn)
+                cmd.Parameters.AddWithValue("id", id)
+                cmd.ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
+
 End Class
