@@ -16,3 +16,14 @@ CREATE TABLE dbo.[ELD] (
     [Name] varchar(255) NULL
 );
 GO
+CREATE TABLE dbo.[ChangeLog] (
+    [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    [ChangeDate] datetime NULL,
+    [Version] varchar(255) NULL,
+    [Description] varchar(max) NULL,
+    [EnteredBy] varchar(255) NULL,
+    [EnteredDate] datetime NULL,
+    [EditedBy] varchar(255) NULL,
+    [EditedDate] datetime NULL
+);
+GO

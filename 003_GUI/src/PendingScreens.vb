@@ -14,23 +14,11 @@ Public Class PendingScreen
     End Sub
 End Class
 
-Public Class AutoServerEmailsSent
-    Inherits PendingScreen
-End Class
-
 Public Class AutoServerTest
     Inherits PendingScreen
 End Class
 
 Public Class CalendarEventEntry
-    Inherits PendingScreen
-End Class
-
-Public Class ChangeLogEntry
-    Inherits PendingScreen
-End Class
-
-Public Class ChangeLogView
     Inherits PendingScreen
 End Class
 
@@ -47,10 +35,6 @@ Public Class EmployeeTimeEntry
 End Class
 
 Public Class EmployeeTimeNavigator
-    Inherits PendingScreen
-End Class
-
-Public Class ErrorLookup
     Inherits PendingScreen
 End Class
 
@@ -74,10 +58,6 @@ Public Class ImportVehicles
     Inherits PendingScreen
 End Class
 
-Public Class IncidentCodePointByClient
-    Inherits PendingScreen
-End Class
-
 Public Class MapBuilder
     Inherits PendingScreen
 End Class
@@ -90,10 +70,6 @@ Public Class ServiceAgreementTemplateEntryNew
     Inherits PendingScreen
 End Class
 
-Public Class ServiceContractChildEntryEdit
-    Inherits PendingScreen
-End Class
-
 Public Class ServiceContractEntry_OBDAVIO
     Inherits PendingScreen
 End Class
@@ -102,15 +78,7 @@ Public Class SupervisionInvoiceProcess
     Inherits PendingScreen
 End Class
 
-Public Class SuperVisionStateMVRTypes
-    Inherits PendingScreen
-End Class
-
 Public Class TaskAssignmentsEntry
-    Inherits PendingScreen
-End Class
-
-Public Class UnmatchedMVRList
     Inherits PendingScreen
 End Class
 
