@@ -5,6 +5,7 @@ Public Class ScreenTests
 
     Public Sub New()
         Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
     End Sub
 
     'Answers the modal dialog the action opens: Yes to a question; any other dialog (an error) is closed and kept.
@@ -96,6 +97,42 @@ Public Class ScreenTests
                 cmd.Parameters.AddWithValue("id", id)
                 cmd.ExecuteNonQuery()
             End Using
+        End Try
+    End Sub
+
+    Private Shared Function Scalar(sql As String, ParamArray values As Object()) As Object
+        Using cn As New SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand(sql, cn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub QBSyncSendsANewInvoiceWithItsLinesToQuickBooks()
+        Dim contractId = CInt(Scalar("SELECT MIN(ID) FROM ServiceContract"))
+        Dim invoiceId = CInt(Scalar("INSERT INTO Invoice (ContractID, CustomerID, InvoiceDate, DueDate, Subtotal, Tax, Total) VALUES (@p0, (SELECT CustomerID FROM ServiceContract WHERE ID=@p0), @p1, @p1, 120, 0, 120); SELECT SCOPE_IDENTITY()", contractId, Today))
+        Scalar("INSERT INTO InvoiceItems (InvoiceID, Row, Qty, Description, PriceEach, PriceExt, ItemType, QBItemName) VALUES (@p0, 1, 2, 'Site visit', 60, 120, 'Item', 'Consulting')", invoiceId)
+        Try
+            Using frm As New GUI.QBSync()
+                Assert.Null(Answering(Sub() frm.Show()))
+                Dim row = frm.gvInvoices1.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(frm.Column19.Index).Value) = invoiceId)
+                row.Cells(frm.Column17.Index).Value = True
+                Assert.Contains("Created in QB", Answering(Sub() frm.btnSend1.PerformClick()))
+
+                Dim qbid = CStr(Scalar("SELECT QBID FROM Invoice WHERE ID=@p0", invoiceId))
+                Dim qb As New nsoftware.InQB.Invoice()
+                qb.Get(qbid)
+                Assert.Equal(CStr(invoiceId), qb.RefNumber)
+                Assert.Equal(1, qb.ItemCount)
+                Assert.Equal("Consulting", qb.ItemName(0))
+                Assert.Equal("60.00", qb.ItemRate(0))
+            End Using
+        Finally
+            Scalar("DELETE FROM InvoiceItems WHERE InvoiceID=@p0; DELETE FROM Invoice WHERE ID=@p0", invoiceId)
         End Try
     End Sub
 
