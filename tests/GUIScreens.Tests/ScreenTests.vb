@@ -136,4 +136,18 @@ Public Class ScreenTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub GoogleSignInWindowGetsTheCodeTheWrapperTradesForATokenOfThatAccount()
+        Dim wrapper As New Logic.OauthDesktopWrapper(Logic.OauthProvider.CreateGoogleSmtpProvider())
+        Using frm As New GUI.FormOauth With {.OauthWrapper = wrapper}
+            frm.Show()
+            frm.txtEmail.Text = "dispatch@fleet.example"
+            frm.btnSignIn.PerformClick()
+            Assert.Equal(DialogResult.OK, frm.DialogResult)
+        End Using
+        wrapper.RequestAccessTokenAndUserEmail()
+        Assert.NotEqual("", wrapper.Provider.AccessToken)
+        Assert.Equal("dispatch@fleet.example", wrapper.Provider.UserEmail)
+    End Sub
+
 End Class
