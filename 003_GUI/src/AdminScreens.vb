@@ -229,3 +229,40 @@ Public Class ServiceContractChildEntryEdit
         Me.Close()
     End Sub
 End Class
+
+Public Class EmployeeTimeNavigator
+    Inherits GridScreen
+    Private ReadOnly ddlEmployee As ComboBox = AddToBar("Employee:", New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 200})
+    Private ReadOnly dtStart As DateTimePicker = AddToBar("From:", New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100, .Value = Today.AddDays(-14)})
+    Private ReadOnly dtEnd As DateTimePicker = AddToBar("To:", New DateTimePicker With {.Format = DateTimePickerFormat.Short, .Width = 100, .Value = Today})
+
+    Public Sub New()
+        Text = "Employee Time Navigator"
+        ddlEmployee.Items.Add(New ListItem("(all)", 0))
+        ddlEmployee.Items.AddRange(Employee.ListActive().Select(Function(e) New ListItem(e.Value, e.Key)).ToArray())
+        ddlEmployee.SelectedIndex = 0
+        AddButton("Refresh", Sub() _Refresh())
+        AddButton("New", Sub() _Open(0))
+        _Refresh()
+    End Sub
+
+    'The time entered in the range, per employee and day.
+    Private Sub _Refresh()
+        Fill("SELECT EmployeeTime.ID, EmployeeTime.TranDate AS [Date], ISNULL(Employee.LastName,'') + ', ' + ISNULL(Employee.FirstName,'') AS Employee," &
+             " EmployeeTimeType.Name AS [Type], EmployeeTime.Hours, EmployeeTime.Description FROM EmployeeTime" &
+             " LEFT JOIN Employee ON EmployeeTime.EmployeeID=Employee.ID LEFT JOIN EmployeeTimeType ON EmployeeTime.TypeID=EmployeeTimeType.ID" &
+             " WHERE EmployeeTime.TranDate>=@start AND EmployeeTime.TranDate<@end AND (@employee=0 OR EmployeeTime.EmployeeID=@employee)" &
+             " ORDER BY EmployeeTime.TranDate, Employee", New SqlParameter("start", dtStart.Value.Date), New SqlParameter("end", dtEnd.Value.Date.AddDays(1)),
+             New SqlParameter("employee", ddlEmployee.SelectedId()))
+    End Sub
+
+    Private Sub grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid.CellDoubleClick
+        If e.RowIndex >= 0 Then _Open(Conversion.ToInteger(Selected("ID")))
+    End Sub
+
+    Private Sub _Open(id As Integer)
+        EmployeeTimeEntry.ShowNormal()
+        Dim entry As Object = EmployeeTimeEntry
+        If id = 0 Then entry.LoadNew() Else entry.LoadById(id)
+    End Sub
+End Class

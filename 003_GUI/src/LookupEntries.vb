@@ -1,3 +1,5 @@
+Imports Logic
+
 'The lookup tables' entry/edit screens that the Administrative menu opens (LookupEntry does the work).
 Public Class ClientTypeEntry
     Inherits LookupEntry
@@ -116,4 +118,21 @@ Public Class PartnerAgreementEntry
     Public Sub New()
         MyBase.New("PartnerAgreement", "partner", {New Field("Name", "Name:"), New Field("DiscPercent", "Discount %:"), New Field("DiscPercentEnable", "Discount On (1 = yes):")})
     End Sub
+End Class
+
+Public Class UserEntry_OBDAVIO
+    Inherits LookupEntry
+    Public Sub New()
+        MyBase.New("Employee", "user", {New Field("UserName", "User Name:"), New Field("Password", "Password:"), New Field("FirstName", "First Name:"),
+                   New Field("LastName", "Last Name:"), New Field("Email", "Email:"), New Field("JobTitle", "Job Title:"), New Field("Phone1", "Phone:"),
+                   New Field("UserTypeID", "User Type:", "SELECT ID, Name FROM EmployeeType ORDER BY Name"), New Field("ContractManager", "Contract Manager:"),
+                   New Field("ContractSpecialist", "Contract Specialist:"), New Field("Inactive", "Inactive:")})
+        CType(GroupBox1.Controls("txtPassword"), TextBox).UseSystemPasswordChar = True
+    End Sub
+
+    'The password is stored as its hash (what sign-in compares); a stored hash stays as it is.
+    Protected Overrides Function Transform(column As String, text As String) As Object
+        If column <> "Password" OrElse text = "" OrElse text.Length = 64 AndAlso text.All(Function(c) Uri.IsHexDigit(c)) Then Return text
+        Return User.PasswordHash(text)
+    End Function
 End Class

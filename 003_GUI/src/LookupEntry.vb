@@ -75,6 +75,8 @@ Public Class LookupEntry
                             ddl.Items.Add(New ListItem(Conversion.ToString(item(1)), Conversion.ToInteger(item(0))))
                         Next
                         input = ddl
+                    ElseIf _columns(row.Column) Is GetType(Boolean) Then
+                        input = New CheckBox
                     Else
                         input = New TextBox
                     End If
@@ -225,10 +227,16 @@ Public Class LookupEntry
             Dim id = CType(input, ComboBox).SelectedId()
             Return If(id = 0, DBNull.Value, CObj(id))
         End If
+        If TypeOf input Is CheckBox Then Return CType(input, CheckBox).Checked
         Dim type = _columns(column)
-        If type Is GetType(String) Then Return input.Text
+        If type Is GetType(String) Then Return Transform(column, input.Text)
         If input.Text.Trim = "" Then Return DBNull.Value
         Return Convert.ChangeType(input.Text.Trim, type)
+    End Function
+
+    'A text column's value as it is stored (a screen changes it for its special columns).
+    Protected Overridable Function Transform(column As String, text As String) As Object
+        Return text
     End Function
 
     Private Sub ddlSelect_SelectedIndexChanged(sender As Object, e As EventArgs)
@@ -288,6 +296,8 @@ Public Class LookupEntry
             Dim v = value(ctl.Name.Substring(3))
             If TypeOf ctl Is ComboBox Then
                 CType(ctl, ComboBox).SelectId(Conversion.ToInteger(v), True)
+            ElseIf TypeOf ctl Is CheckBox Then
+                CType(ctl, CheckBox).Checked = Conversion.ToBoolean(v)
             Else
                 ctl.Text = Conversion.ToString(v)
             End If

@@ -34,10 +34,6 @@ Public Class EmployeeTimeEntry
     Inherits PendingScreen
 End Class
 
-Public Class EmployeeTimeNavigator
-    Inherits PendingScreen
-End Class
-
 Public Class GmapTest
     Inherits PendingScreen
 End Class
@@ -79,10 +75,6 @@ Public Class SupervisionInvoiceProcess
 End Class
 
 Public Class TaskAssignmentsEntry
-    Inherits PendingScreen
-End Class
-
-Public Class UserEntry_OBDAVIO
     Inherits PendingScreen
 End Class
 
