@@ -26,10 +26,6 @@ Public Class DPQNavigator
     Inherits PendingScreen
 End Class
 
-Public Class DrugRandomizerSelection
-    Inherits PendingScreen
-End Class
-
 Public Class EmployeeTimeEntry
     Inherits PendingScreen
 End Class
