@@ -42,14 +42,6 @@ Public Class i3InvoiceProcess
     Inherits PendingScreen
 End Class
 
-Public Class ImportDrivers
-    Inherits PendingScreen
-End Class
-
-Public Class ImportVehicles
-    Inherits PendingScreen
-End Class
-
 Public Class MapBuilder
     Inherits PendingScreen
 End Class

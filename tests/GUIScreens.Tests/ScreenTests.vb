@@ -150,4 +150,45 @@ Public Class ScreenTests
         Assert.Equal("dispatch@fleet.example", wrapper.Provider.UserEmail)
     End Sub
 
+    'A one-sheet workbook whose cells are the given texts (row by row).
+    Private Shared Sub WriteXlsx(path As String, rows As String()())
+        Dim cols = "ABCDEFGHIJ"
+        Dim sheet = String.Concat(rows.Select(Function(r, i) "<row r=""" & (i + 1) & """>" & String.Concat(r.Select(Function(v, j) "<c r=""" & cols(j) & (i + 1) &
+            """ t=""inlineStr""><is><t>" & System.Security.SecurityElement.Escape(v) & "</t></is></c>")) & "</row>"))
+        Dim parts As New Dictionary(Of String, String) From {
+            {"[Content_Types].xml", "<?xml version=""1.0""?><Types xmlns=""http://schemas.openxmlformats.org/package/2006/content-types""><Default Extension=""rels"" ContentType=""application/vnd.openxmlformats-package.relationships+xml""/><Default Extension=""xml"" ContentType=""application/xml""/><Override PartName=""/xl/workbook.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.sheet.main+xml""/><Override PartName=""/xl/worksheets/sheet1.xml"" ContentType=""application/vnd.openxmlformats-officedocument.spreadsheetml.worksheet+xml""/></Types>"},
+            {"_rels/.rels", "<?xml version=""1.0""?><Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""http://schemas.openxmlformats.org/officeDocument/2006/relationships/officeDocument"" Target=""xl/workbook.xml""/></Relationships>"},
+            {"xl/workbook.xml", "<?xml version=""1.0""?><workbook xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main"" xmlns:r=""http://schemas.openxmlformats.org/officeDocument/2006/relationships""><sheets><sheet name=""Sheet1"" sheetId=""1"" r:id=""rId1""/></sheets></workbook>"},
+            {"xl/_rels/workbook.xml.rels", "<?xml version=""1.0""?><Relationships xmlns=""http://schemas.openxmlformats.org/package/2006/relationships""><Relationship Id=""rId1"" Type=""http://schemas.openxmlformats.org/officeDocument/2006/relationships/worksheet"" Target=""worksheets/sheet1.xml""/></Relationships>"},
+            {"xl/worksheets/sheet1.xml", "<?xml version=""1.0""?><worksheet xmlns=""http://schemas.openxmlformats.org/spreadsheetml/2006/main""><sheetData>" & sheet & "</sheetData></worksheet>"}}
+        Using zip = System.IO.Compression.ZipFile.Open(path, System.IO.Compression.ZipArchiveMode.Create)
+            For Each part In parts
+                Using w As New IO.StreamWriter(zip.CreateEntry(part.Key).Open())
+                    w.Write(part.Value)
+                End Using
+            Next
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportDriversTakesTheSheetsDriverColumnsForTheContract()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xlsx")
+        Dim dl = "X" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        WriteXlsx(file, {New String() {"FirstName", "LastName", "DLNumber", "Shoe Size"}, New String() {"Ima", "Importee", dl, "11"}})
+        Dim contractId = CInt(Scalar("SELECT MIN(ID) FROM ServiceContract"))
+        Try
+            Using frm As New GUI.ImportDrivers()
+                frm.Show()
+                frm.ddlContract.SelectedItem = frm.ddlContract.Items.Cast(Of GUI.ListItem).First(Function(i) i.Value = contractId)
+                frm.LoadFile(file)
+                Assert.Contains("Shoe Size", frm.lblResult.Text)
+                frm.Import()
+            End Using
+            Assert.Equal("Importee", Scalar("SELECT LastName FROM Driver WHERE DLNumber=@p0 AND ContractID=@p1", dl, contractId))
+        Finally
+            Scalar("DELETE FROM Driver WHERE DLNumber=@p0", dl)
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
 End Class
