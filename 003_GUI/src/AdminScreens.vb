@@ -266,3 +266,32 @@ Public Class EmployeeTimeNavigator
         If id = 0 Then entry.LoadNew() Else entry.LoadById(id)
     End Sub
 End Class
+
+Public Class DPQNavigator
+    Inherits GridScreen
+    Private ReadOnly chkAll As CheckBox = AddToBar("", New CheckBox With {.Text = "Show completed", .AutoSize = True})
+
+    Public Sub New()
+        Text = "DPQ Navigator"
+        AddButton("Refresh", Sub() _Refresh())
+        _Refresh()
+    End Sub
+
+    'The drivers in pre-qualification with the state of each DPQ step; open ones only unless completed are asked for.
+    Private Sub _Refresh()
+        Fill("SELECT Driver.ID, ISNULL(Customer.Name,'') AS Client, Driver.ContractID, ISNULL(Driver.LastName,'') + ', ' + ISNULL(Driver.FirstName,'') AS Driver," &
+             " Driver.DPQRequestMade AS Requested, Driver.DPQInitialReviewStatus AS [Initial Review], Driver.DPQMVRStatus AS MVR, Driver.DPQPSPStatus AS PSP," &
+             " Driver.DPQDACHStatus AS DACH, Driver.DPQDrugTestStatus AS [Drug Test], Driver.DPQCBCStatus AS CBC, Driver.DPQSPHStatus3 AS SPH," &
+             " Driver.DPQCompleteStatus AS Complete, Driver.DPQCompleteDate AS [Completed On] FROM Driver" &
+             " LEFT JOIN ServiceContract ON Driver.ContractID=ServiceContract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID" &
+             " WHERE ISNULL(Driver.PreQual,0)=1 AND ISNULL(Driver.Terminated,0)=0 AND (@all=1 OR ISNULL(Driver.DPQComplete,0)=0)" &
+             " ORDER BY Driver.DPQRequestMade, Client, Driver", New SqlParameter("all", If(chkAll.Checked, 1, 0)))
+    End Sub
+
+    Private Sub grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid.CellDoubleClick
+        If e.RowIndex < 0 Then Return
+        Dim entry As Object = FormRegistry.Get("DriverEntry")
+        CType(entry, Form).ShowNormal()
+        entry.LoadById(Conversion.ToInteger(Selected("ID")))
+    End Sub
+End Class

@@ -84,7 +84,7 @@ Public Class GoogleMap
     ''' <summary>The address's position; NaN for both when Google finds no match.</summary>
     Public Shared Function GetLocation(address As String, city As String, state As String, zip As String, apiKey As String) As GeoPosition
         Dim result As New GeoPosition With {.Latitude = Double.NaN, .Longitude = Double.NaN}
-        Dim baseUrl = If(ConfigurationManager.AppSettings("GoogleApiBaseUrl"), "http://127.0.0.1:8093/")
+        Dim baseUrl = If(ConfigurationManager.AppSettings("GoogleApiBaseUrl"), "http://127.0.0.1:8094/")
         Dim url = baseUrl.TrimEnd("/"c) & "/maps/api/geocode/json?address=" & Uri.EscapeDataString(address & ", " & city & ", " & state & " " & zip) &
             If(String.IsNullOrEmpty(apiKey), "", "&key=" & Uri.EscapeDataString(apiKey))
         Using client As New WebClient()

@@ -27,15 +27,7 @@ Public Class CalendarEventEntry
     Inherits PendingScreen
 End Class
 
-Public Class DPQNavigator
-    Inherits PendingScreen
-End Class
-
 Public Class EmployeeTimeEntry
-    Inherits PendingScreen
-End Class
-
-Public Class GmapTest
     Inherits PendingScreen
 End Class
 
@@ -44,10 +36,6 @@ Public Class GoogleAPIConnectionSetup
 End Class
 
 Public Class i3InvoiceProcess
-    Inherits PendingScreen
-End Class
-
-Public Class MapBuilder
     Inherits PendingScreen
 End Class
 

@@ -191,4 +191,16 @@ Public Class ScreenTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub UpdateVendorLatLongPlacesAVendorByItsAddress()
+        Dim id = CInt(Scalar("INSERT INTO Vendor (Name, Address1, City, State, Zip) VALUES ('Geo Test Clinic', '100 Main St', 'Baton Rouge', 'LA', '70801'); SELECT SCOPE_IDENTITY()"))
+        Try
+            Assert.Null(Answering(Sub() Type.GetType("GUI.JR, GUI.Controls", True).GetMethod("UpdateVendorLatLong").Invoke(Nothing, Nothing)))
+            Assert.Equal(30.4492, CDbl(Scalar("SELECT Latitude FROM Vendor WHERE ID=@p0", id)), 3)
+            Assert.Equal(-91.1856, CDbl(Scalar("SELECT Longitude FROM Vendor WHERE ID=@p0", id)), 3)
+        Finally
+            Scalar("DELETE FROM Vendor WHERE ID=@p0", id)
+        End Try
+    End Sub
+
 End Class
