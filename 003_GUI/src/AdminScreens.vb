@@ -295,3 +295,122 @@ Public Class DPQNavigator
         entry.LoadById(Conversion.ToInteger(Selected("ID")))
     End Sub
 End Class
+
+Public Class UserPermissionTemplateEntry
+    Inherits Form
+    Friend WithEvents ddlUser As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(110, 12), .Width = 300}
+    Friend ddlTemplate As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(110, 42), .Width = 219}
+    Friend WithEvents btnCopy As New Button With {.Text = "Copy", .Location = New Point(335, 41)}
+    Friend lstPermissions As New CheckedListBox With {.Location = New Point(110, 72), .Size = New Size(300, 320), .CheckOnClick = True}
+    Friend WithEvents btnSave As New Button With {.Text = "Save", .Location = New Point(254, 402)}
+    Friend WithEvents btnExit As New Button With {.Text = "Exit", .Location = New Point(335, 402)}
+
+    Public Sub New()
+        Text = "User Permission Template"
+        FormBorderStyle = FormBorderStyle.FixedSingle
+        ClientSize = New Size(424, 437)
+        Controls.Add(New Label With {.Text = "User:", .AutoSize = True, .Location = New Point(12, 15)})
+        Controls.Add(New Label With {.Text = "Template user:", .AutoSize = True, .Location = New Point(12, 45)})
+        Controls.Add(New Label With {.Text = "Permissions:", .AutoSize = True, .Location = New Point(12, 75)})
+        Controls.AddRange({ddlUser, ddlTemplate, btnCopy, lstPermissions, btnSave, btnExit})
+        For Each user In Employee.ListActive()
+            ddlUser.Items.Add(New ListItem(user.Value, user.Key))
+            ddlTemplate.Items.Add(New ListItem(user.Value, user.Key))
+        Next
+        For Each row As DataRow In GridScreen.Query("SELECT ID, Name FROM Permission ORDER BY Name").Rows
+            lstPermissions.Items.Add(New ListItem(Conversion.ToString(row("Name")), Conversion.ToInteger(row("ID"))))
+        Next
+    End Sub
+
+    Private Sub _Check(userId As Integer)
+        Dim granted = GridScreen.Query("SELECT PermissionID FROM UserPermission WHERE UserID=@user", New SqlParameter("user", userId)).
+            Rows.Cast(Of DataRow).Select(Function(r) Conversion.ToInteger(r(0))).ToList()
+        For i = 0 To lstPermissions.Items.Count - 1
+            lstPermissions.SetItemChecked(i, granted.Contains(CType(lstPermissions.Items(i), ListItem).Value))
+        Next
+    End Sub
+
+    Private Sub ddlUser_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ddlUser.SelectedIndexChanged
+        _Check(ddlUser.SelectedId())
+    End Sub
+
+    'Takes the template user's permissions as the user's (saved with Save).
+    Private Sub btnCopy_Click(sender As Object, e As EventArgs) Handles btnCopy.Click
+        If ddlTemplate.SelectedId() <> 0 Then _Check(ddlTemplate.SelectedId())
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        Try
+            If ddlUser.SelectedId() = 0 Then Return
+            Using cn As New SqlConnection(Database.ConnectionString)
+                cn.Open()
+                Using tr = cn.BeginTransaction()
+                    Using cmd As New SqlCommand("DELETE FROM UserPermission WHERE UserID=@user", cn, tr)
+                        cmd.Parameters.AddWithValue("user", ddlUser.SelectedId())
+                        cmd.ExecuteNonQuery()
+                    End Using
+                    For Each item As ListItem In lstPermissions.CheckedItems
+                        Using cmd As New SqlCommand("INSERT INTO UserPermission (UserID, PermissionID) VALUES (@user, @permission)", cn, tr)
+                            cmd.Parameters.AddWithValue("user", ddlUser.SelectedId())
+                            cmd.Parameters.AddWithValue("permission", item.Value)
+                            cmd.ExecuteNonQuery()
+                        End Using
+                    Next
+                    tr.Commit()
+                End Using
+            End Using
+            MessageSuccess.ShowDialog("Saved", "The user's permissions have been saved.")
+        Catch ex As Exception
+            Me.HandleException("Error saving the permissions.", ex)
+        End Try
+    End Sub
+
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+End Class
+
+Public Class GoogleAPIConnectionSetup
+    Inherits Form
+    Friend WithEvents ddlUser As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(110, 12), .Width = 300}
+    Friend txtCredentials As New TextBox With {.Location = New Point(110, 42), .Size = New Size(460, 260), .Multiline = True, .ScrollBars = ScrollBars.Vertical}
+    Friend WithEvents btnLoad As New Button With {.Text = "Load File...", .Location = New Point(110, 312), .AutoSize = True}
+    Friend WithEvents btnSave As New Button With {.Text = "Save", .Location = New Point(414, 312)}
+    Friend WithEvents btnExit As New Button With {.Text = "Exit", .Location = New Point(495, 312)}
+
+    Public Sub New()
+        Text = "Google API Setup"
+        FormBorderStyle = FormBorderStyle.FixedSingle
+        ClientSize = New Size(584, 347)
+        Controls.Add(New Label With {.Text = "Employee:", .AutoSize = True, .Location = New Point(12, 15)})
+        Controls.Add(New Label With {.Text = "Credentials" & vbCrLf & "(client secret" & vbCrLf & "JSON):", .AutoSize = True, .Location = New Point(12, 45)})
+        Controls.AddRange({ddlUser, txtCredentials, btnLoad, btnSave, btnExit})
+        ddlUser.Items.AddRange(Employee.ListOBDAVIOEmployees().Select(Function(e) New ListItem(e.Value, e.Key)).ToArray())
+    End Sub
+
+    'The employee's Google API credentials, which the Google API sync signs in with.
+    Private Sub ddlUser_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ddlUser.SelectedIndexChanged
+        txtCredentials.Text = Conversion.ToString(GridScreen.Query("SELECT ISNULL(GoogleAPICredentials,'') FROM Employee WHERE ID=@id", New SqlParameter("id", ddlUser.SelectedId())).Rows(0)(0))
+    End Sub
+
+    Private Sub btnLoad_Click(sender As Object, e As EventArgs) Handles btnLoad.Click
+        Using dlg As New OpenFileDialog With {.Filter = "JSON files (*.json)|*.json|All files (*.*)|*.*"}
+            If dlg.ShowDialog() = DialogResult.OK Then txtCredentials.Text = IO.File.ReadAllText(dlg.FileName)
+        End Using
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        Try
+            If ddlUser.SelectedId() = 0 Then Return
+            GridScreen.Query("UPDATE Employee SET GoogleAPICredentials=@credentials WHERE ID=@id",
+                             New SqlParameter("credentials", txtCredentials.Text.Trim()), New SqlParameter("id", ddlUser.SelectedId()))
+            MessageSuccess.ShowDialog("Saved", "The Google API credentials have been saved.")
+        Catch ex As Exception
+            Me.HandleException("Error saving the credentials.", ex)
+        End Try
+    End Sub
+
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+End Class

@@ -31,10 +31,6 @@ Public Class EmployeeTimeEntry
     Inherits PendingScreen
 End Class
 
-Public Class GoogleAPIConnectionSetup
-    Inherits PendingScreen
-End Class
-
 Public Class i3InvoiceProcess
     Inherits PendingScreen
 End Class
@@ -56,10 +52,6 @@ Public Class SupervisionInvoiceProcess
 End Class
 
 Public Class TaskAssignmentsEntry
-    Inherits PendingScreen
-End Class
-
-Public Class UserPermissionTemplateEntry
     Inherits PendingScreen
 End Class
 
