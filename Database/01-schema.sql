@@ -2803,7 +2803,7 @@ GO
 CREATE TABLE dbo.[web_DriverApplicationConvictions] (
     [id] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [AppId] bigint NULL,
-    [Charge] money NULL,
+    [Charge] varchar(255) NULL,
     [Date] datetime NULL,
     [Penalty] varchar(255) NULL,
     [State] varchar(255) NULL
