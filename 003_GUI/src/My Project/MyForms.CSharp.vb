@@ -145,6 +145,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_FMCSAAutoProcess As Global.GUI.FMCSAAutoProcess
+            Public Property FMCSAAutoProcess As Global.GUI.FMCSAAutoProcess
+                Get
+                    m_FMCSAAutoProcess = Create__Instance__(m_FMCSAAutoProcess)
+                    Return m_FMCSAAutoProcess
+                End Get
+                Set(value As Global.GUI.FMCSAAutoProcess)
+                    If value Is m_FMCSAAutoProcess Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_FMCSAAutoProcess)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_FollowUpTestNavigator As Global.GUI.FollowUpTestNavigator
             Public Property FollowUpTestNavigator As Global.GUI.FollowUpTestNavigator
                 Get
@@ -257,6 +271,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_SafetyScoreEntry As Global.GUI.SafetyScoreEntry
+            Public Property SafetyScoreEntry As Global.GUI.SafetyScoreEntry
+                Get
+                    m_SafetyScoreEntry = Create__Instance__(m_SafetyScoreEntry)
+                    Return m_SafetyScoreEntry
+                End Get
+                Set(value As Global.GUI.SafetyScoreEntry)
+                    If value Is m_SafetyScoreEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_SafetyScoreEntry)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_DriverAnnualReviewForm As Global.GUI.DriverAnnualReviewForm
             Public Property DriverAnnualReviewForm As Global.GUI.DriverAnnualReviewForm
                 Get
@@ -291,14 +319,6 @@ Namespace My
                 Get
                     If m_DACHQueryFileImport Is Nothing OrElse m_DACHQueryFileImport.IsDisposed Then m_DACHQueryFileImport = New PendingScreen("DACHQueryFileImport")
                     Return m_DACHQueryFileImport
-                End Get
-            End Property
-
-            Private m_FMCSAAutoProcess As PendingScreen
-            Public ReadOnly Property FMCSAAutoProcess As PendingScreen
-                Get
-                    If m_FMCSAAutoProcess Is Nothing OrElse m_FMCSAAutoProcess.IsDisposed Then m_FMCSAAutoProcess = New PendingScreen("FMCSAAutoProcess")
-                    Return m_FMCSAAutoProcess
                 End Get
             End Property
 
@@ -347,14 +367,6 @@ Namespace My
                 Get
                     If m_DriverFollowUpTestingEntry Is Nothing OrElse m_DriverFollowUpTestingEntry.IsDisposed Then m_DriverFollowUpTestingEntry = New PendingScreen("DriverFollowUpTestingEntry")
                     Return m_DriverFollowUpTestingEntry
-                End Get
-            End Property
-
-            Private m_SafetyScoreEntry As PendingScreen
-            Public ReadOnly Property SafetyScoreEntry As PendingScreen
-                Get
-                    If m_SafetyScoreEntry Is Nothing OrElse m_SafetyScoreEntry.IsDisposed Then m_SafetyScoreEntry = New PendingScreen("SafetyScoreEntry")
-                    Return m_SafetyScoreEntry
                 End Get
             End Property
         End Class
