@@ -7,7 +7,11 @@ Public Module Db
     End Function
 
     Public Function Scalar(sql As String, ParamArray values As Object()) As Object
-        Using cn As New SqlConnection(Logic.Database.ConnectionString)
+        Return ScalarIn(Logic.Database.ConnectionString, sql, values)
+    End Function
+
+    Public Function ScalarIn(connectionString As String, sql As String, ParamArray values As Object()) As Object
+        Using cn As New SqlConnection(connectionString)
             cn.Open()
             Using cmd As New SqlCommand(sql, cn)
                 For i = 0 To values.Length - 1

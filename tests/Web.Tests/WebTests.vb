@@ -135,6 +135,9 @@ Public Class WebTests
         Dim fileName = Unique("inspection") & ".pdf"
         Dim data = Text.Encoding.ASCII.GetBytes("%PDF-1.4 " & fileName)
         Dim category = CStr(Scalar("SELECT ID FROM DocumentCatagoriesNew WHERE Name='Other'"))
+        ' The document stores outlive a reload of the main database: clear blobs left under ids DocumentsNew will reuse.
+        ScalarIn(Logic.Database.DocumentMannagerConnectionString("Other"), "DELETE FROM Documents WHERE DocumentID>@p0",
+                 CLng(If(TypeOf Scalar("SELECT MAX(ID) FROM DocumentsNew") Is DBNull, 0, Scalar("SELECT MAX(ID) FROM DocumentsNew"))))
         Dim web As New Site()
         web.SignInClient("client", "Secret#1")
         Const page As String = "/Client/DocumentsUploads.aspx?cid=1"
