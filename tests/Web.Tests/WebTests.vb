@@ -27,7 +27,7 @@ Public Class WebTests
     End Sub
 
     <Fact>
-    Public Sub DriverCreatesAnAccountAndSignsIn()
+    Public Sub DriverCreatesAnAccountSignsInAndStartsAnApplication()
         Dim email = Unique("driver") & "@example.test"
         Dim web As New Site()
         web.Get("/Driver/CreateAccount.aspx")
@@ -42,6 +42,11 @@ Public Class WebTests
         Assert.Contains("Invalid e-mail or password.", other.Html)
         r = other.PostBack("/Driver/Login.aspx", "btnLogin", {"txtEmail", email}, {"txtPassword", "Secret#2"})
         Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+
+        r = other.Get("/Driver/StartApplication.aspx?clientId=1")
+        Assert.EndsWith("Default.aspx", r.Headers.Location.ToString())
+        Assert.Equal("incomplete", Scalar("SELECT app.status FROM web_DriverApplication app INNER JOIN web_DriverAccount a ON a.id=app.driverAccountId
+            WHERE a.email=@p0 AND app.clientId=1", email))
     End Sub
 
     <Fact>
