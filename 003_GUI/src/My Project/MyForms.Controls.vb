@@ -1,0 +1,82 @@
+'My.Forms' default instances of the entry windows that GUI.Controls holds (the C# screens use them as types, so they
+'sit below GUI.CSharp); the compiler makes these properties only for the forms of this assembly.
+Namespace My
+    Partial Friend Module MyProject
+        Partial Friend NotInheritable Class MyForms
+            Public m_AccidentEntry As AccidentEntry
+            Public Property AccidentEntry As AccidentEntry
+                Get
+                    m_AccidentEntry = Create__Instance__(m_AccidentEntry)
+                    Return m_AccidentEntry
+                End Get
+                Set(value As AccidentEntry)
+                    If value Is m_AccidentEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_AccidentEntry)
+                End Set
+            End Property
+
+            Public m_RoadsideInspectionEntry As RoadsideInspectionEntry
+            Public Property RoadsideInspectionEntry As RoadsideInspectionEntry
+                Get
+                    m_RoadsideInspectionEntry = Create__Instance__(m_RoadsideInspectionEntry)
+                    Return m_RoadsideInspectionEntry
+                End Get
+                Set(value As RoadsideInspectionEntry)
+                    If value Is m_RoadsideInspectionEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_RoadsideInspectionEntry)
+                End Set
+            End Property
+
+            Public m_ServiceContractEntry_OBDAVIO As ServiceContractEntry_OBDAVIO
+            Public Property ServiceContractEntry_OBDAVIO As ServiceContractEntry_OBDAVIO
+                Get
+                    m_ServiceContractEntry_OBDAVIO = Create__Instance__(m_ServiceContractEntry_OBDAVIO)
+                    Return m_ServiceContractEntry_OBDAVIO
+                End Get
+                Set(value As ServiceContractEntry_OBDAVIO)
+                    If value Is m_ServiceContractEntry_OBDAVIO Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ServiceContractEntry_OBDAVIO)
+                End Set
+            End Property
+            Public m_MaintenanceScheduleEntry As MaintenanceScheduleEntry
+            Public Property MaintenanceScheduleEntry As MaintenanceScheduleEntry
+                Get
+                    m_MaintenanceScheduleEntry = Create__Instance__(m_MaintenanceScheduleEntry)
+                    Return m_MaintenanceScheduleEntry
+                End Get
+                Set(value As MaintenanceScheduleEntry)
+                    If value Is m_MaintenanceScheduleEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_MaintenanceScheduleEntry)
+                End Set
+            End Property
+            Public m_VehicleEntry As VehicleEntry
+            Public Property VehicleEntry As VehicleEntry
+                Get
+                    m_VehicleEntry = Create__Instance__(m_VehicleEntry)
+                    Return m_VehicleEntry
+                End Get
+                Set(value As VehicleEntry)
+                    If value Is m_VehicleEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_VehicleEntry)
+                End Set
+            End Property
+            Public m_DrugAndAlcoholTestEntry_OBDAVIO As DrugAndAlcoholTestEntry_OBDAVIO
+            Public Property DrugAndAlcoholTestEntry_OBDAVIO As DrugAndAlcoholTestEntry_OBDAVIO
+                Get
+                    m_DrugAndAlcoholTestEntry_OBDAVIO = Create__Instance__(m_DrugAndAlcoholTestEntry_OBDAVIO)
+                    Return m_DrugAndAlcoholTestEntry_OBDAVIO
+                End Get
+                Set(value As DrugAndAlcoholTestEntry_OBDAVIO)
+                    If value Is m_DrugAndAlcoholTestEntry_OBDAVIO Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DrugAndAlcoholTestEntry_OBDAVIO)
+                End Set
+            End Property
+        End Class
+    End Module
+End Namespace
