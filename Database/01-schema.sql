@@ -1080,7 +1080,27 @@ CREATE TABLE dbo.[DrugAlcoholTest] (
     [TestReasonID] bigint NULL,
     [TestResultID] bigint NULL,
     [TestStatusID] bigint NULL,
-    [TestTypeID] bigint NULL
+    [TestTypeID] bigint NULL,
+    [Test1] varchar(255) NULL,
+    [Test2] varchar(255) NULL,
+    [Test3] varchar(255) NULL,
+    [Test4] varchar(255) NULL,
+    [Test5] varchar(255) NULL,
+    [Test6] varchar(255) NULL,
+    [Laboratory] varchar(255) NULL,
+    [LabID] bigint NULL,
+    [MROID] bigint NULL,
+    [CCFDate] datetime NULL,
+    [ResultsDate] datetime NULL,
+    [CCFDateBy] varchar(255) NULL,
+    [CompletedDateBy] varchar(255) NULL,
+    [ResultsDateBy] varchar(255) NULL,
+    [IsDOT] bit NULL,
+    [AdministeredBy] varchar(255) NULL,
+    [OverageFeeNote] varchar(max) NULL,
+    [obviVioingOrderStatus] varchar(255) NULL,
+    [TestTypeFromI3] varchar(255) NULL,
+    [PackageCodeFromI3] varchar(255) NULL
 );
 GO
 
@@ -2543,7 +2563,8 @@ CREATE TABLE dbo.[VehicleServiceItems] (
     [miles] int NULL,
     [nextServiceDate] datetime NULL,
     [serviceDate] datetime NULL,
-    [vehicleId] bigint NULL
+    [vehicleId] bigint NULL,
+    [scheduleId] bigint NULL
 );
 GO
 
@@ -2946,7 +2967,26 @@ CREATE TABLE dbo.[web_SupportServicesRequest] (
     [applicationId] bigint NULL,
     [ClientAccountId] bigint NULL,
     [RequestorName] varchar(255) NULL,
-    [RequestorTitle] varchar(255) NULL
+    [RequestorTitle] varchar(255) NULL,
+    [requestorSignatureId] bigint NULL,
+    [optionBundle1] bit NULL,
+    [optionBundle2] bit NULL,
+    [optionBundle3] bit NULL,
+    [optionBundle4] bit NULL,
+    [optionBundle5] bit NULL,
+    [optionBundle6] bit NULL,
+    [optionAppReview] bit NULL,
+    [optionSPH] bit NULL,
+    [optionMVR] bit NULL,
+    [optionSubstanceTest] bit NULL,
+    [optionPSP] bit NULL,
+    [optionCriminalBackgroundDatabase] bit NULL,
+    [optionDACH] bit NULL,
+    [optionNoServices] bit NULL,
+    [PreEmploymentMVR] bit NULL,
+    [ApplicantCDL] bit NULL,
+    [ApplicantNote] varchar(max) NULL,
+    [ApplicantHireDate] datetime NULL
 );
 GO
 
