@@ -371,7 +371,13 @@ CREATE TABLE dbo.[Company] (
     [zip] varchar(255) NULL,
     [automationServerPoll] int NULL,
     [automationServerEmailPassword] varchar(255) NULL,
-    [automationServerEmailUseSSLTLS] bit NULL DEFAULT 0
+    [automationServerEmailUseSSLTLS] bit NULL DEFAULT 0,
+    [keypressDelay] int NULL,
+    [filePreviewMaxSize] int NULL,
+    [taxRate] float NULL,
+    [QBConnectionStringURL] varchar(255) NULL,
+    [QBConnectionStringUser] varchar(255) NULL,
+    [QBConnectionStringPW] varchar(255) NULL
 );
 GO
 
@@ -441,7 +447,13 @@ CREATE TABLE dbo.[ContractServiceItems] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CategoryId] bigint NULL,
     [InternalCode] varchar(255) NULL,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [Description] varchar(max) NULL,
+    [FrequencyInDays] int NULL,
+    [OrderBy] int NULL,
+    [BillableMileageItem] bit NULL DEFAULT 0,
+    [HideOnReport] bit NULL DEFAULT 0,
+    [CustomerContactTypeId] bigint NULL
 );
 GO
 
@@ -449,7 +461,9 @@ CREATE TABLE dbo.[ContractServiceMap] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [Checked] bit NULL DEFAULT 0,
     [ServiceContractID] bigint NULL,
-    [ServiceItemID] bigint NULL
+    [ServiceItemID] bigint NULL,
+    [EditedBy] varchar(255) NULL,
+    [EditedDate] datetime NULL
 );
 GO
 
@@ -497,13 +511,16 @@ CREATE TABLE dbo.[Customer] (
     [Tanker] bit NULL DEFAULT 0,
     [TypeID] bigint NULL,
     [Website] varchar(200) NULL,
-    [Zip] varchar(50) NULL
+    [Zip] varchar(50) NULL,
+    [Notification] varchar(max) NULL,
+    [NotificationActive] bit NULL DEFAULT 0
 );
 GO
 
 CREATE TABLE dbo.[CustomerClientType] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [MinTermExpire] varchar(255) NULL
 );
 GO
 
@@ -562,7 +579,13 @@ GO
 CREATE TABLE dbo.[CustomerContactType] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [MgmtReport] int NULL,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [Description] varchar(max) NULL,
+    [MileageTaskTypeId] bigint NULL,
+    [QuickEmailTask] bit NULL DEFAULT 0,
+    [QuickPhoneTask] bit NULL DEFAULT 0,
+    [QuickMvrTask] bit NULL DEFAULT 0,
+    [QuickComplianceCheckTask] bit NULL DEFAULT 0
 );
 GO
 
@@ -1148,7 +1171,12 @@ CREATE TABLE dbo.[DrugAlcoholTestType] (
     [i3Name] varchar(255) NULL,
     [IsDrugTest] bit NULL DEFAULT 0,
     [IsTestDOT] bit NULL DEFAULT 0,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [Description] varchar(max) NULL,
+    [EnteredBy] varchar(255) NULL,
+    [EnteredDate] datetime NULL,
+    [EditedBy] varchar(255) NULL,
+    [EditedDate] datetime NULL
 );
 GO
 
@@ -1558,7 +1586,8 @@ CREATE TABLE dbo.[PartnerAgreement] (
     [ID] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [DiscPercent] int NULL,
     [DiscPercentEnable] int NULL,
-    [Name] varchar(255) NULL
+    [Name] varchar(255) NULL,
+    [MinTerm] varchar(255) NULL
 );
 GO
 
@@ -1589,7 +1618,26 @@ CREATE TABLE dbo.[Prospect] (
     [Trucks] int NULL,
     [TrucksNonCDL] bit NULL DEFAULT 0,
     [Zip] varchar(255) NULL,
-    [TypeID] bigint NULL
+    [TypeID] bigint NULL,
+    [ClientTypeID] bigint NULL,
+    [SourceID] bigint NULL,
+    [PartnerAgreementID] bigint NULL,
+    [SoldByID] bigint NULL,
+    [BillPeriodID] bigint NULL,
+    [BmsFee] float NULL,
+    [HourlyRate] float NULL,
+    [PaidAmountAtSigning] float NULL,
+    [ProjectedMilesPerVisit] float NULL,
+    [BillingStartDate] datetime NULL,
+    [MinTermExpire] datetime NULL,
+    [CreditCardAuth] varchar(255) NULL,
+    [MileageBillFrom] varchar(255) NULL,
+    [SplitMileageWith] varchar(255) NULL,
+    [BillingPOC] varchar(255) NULL,
+    [DerName] varchar(255) NULL,
+    [DerEmail] varchar(255) NULL,
+    [DerTitle] varchar(255) NULL,
+    [DerPhone] varchar(255) NULL
 );
 GO
 
@@ -1685,7 +1733,11 @@ CREATE TABLE dbo.[RegistrationDoc] (
     [ContractID] bigint NULL,
     [ExpDate] datetime NULL,
     [Notes] varchar(max) NULL,
-    [TypeID] bigint NULL
+    [TypeID] bigint NULL,
+    [EnteredBy] varchar(255) NULL,
+    [EditedBy] varchar(255) NULL,
+    [EnteredDate] datetime NULL,
+    [EditedDate] datetime NULL
 );
 GO
 
@@ -1829,7 +1881,43 @@ CREATE TABLE dbo.[SafetyScoreSetup] (
     [Score9] float NULL,
     [Score9Hazmat] float NULL,
     [Score9Name] varchar(255) NULL,
-    [Score9Passenger] float NULL
+    [Score9Passenger] float NULL,
+    [Score1Warning] float NULL,
+    [Score1WarningHazmat] float NULL,
+    [Score1WarningPassenger] float NULL,
+    [Score2Warning] float NULL,
+    [Score2WarningHazmat] float NULL,
+    [Score2WarningPassenger] float NULL,
+    [Score3Warning] float NULL,
+    [Score3WarningHazmat] float NULL,
+    [Score3WarningPassenger] float NULL,
+    [Score4Warning] float NULL,
+    [Score4WarningHazmat] float NULL,
+    [Score4WarningPassenger] float NULL,
+    [Score5Warning] float NULL,
+    [Score5WarningHazmat] float NULL,
+    [Score5WarningPassenger] float NULL,
+    [Score6Warning] float NULL,
+    [Score6WarningHazmat] float NULL,
+    [Score6WarningPassenger] float NULL,
+    [Score7Warning] float NULL,
+    [Score7WarningHazmat] float NULL,
+    [Score7WarningPassenger] float NULL,
+    [Score8Warning] float NULL,
+    [Score8WarningHazmat] float NULL,
+    [Score8WarningPassenger] float NULL,
+    [Score9Warning] float NULL,
+    [Score9WarningHazmat] float NULL,
+    [Score9WarningPassenger] float NULL,
+    [Score10Warning] float NULL,
+    [Score10WarningHazmat] float NULL,
+    [Score10WarningPassenger] float NULL,
+    [Score11Warning] float NULL,
+    [Score11WarningHazmat] float NULL,
+    [Score11WarningPassenger] float NULL,
+    [Score12Warning] float NULL,
+    [Score12WarningHazmat] float NULL,
+    [Score12WarningPassenger] float NULL
 );
 GO
 
@@ -1838,7 +1926,7 @@ CREATE TABLE dbo.[ServiceContract] (
     [Address1] varchar(100) NULL,
     [Address2] varchar(100) NULL,
     [ApplicationSubmissionEmail] varchar(255) NULL,
-    [BillAmount] int NULL,
+    [BillAmount] money NULL,
     [BillPeriodID] bigint NULL,
     [BillTo] varchar(255) NULL,
     [BillToContractID] bigint NULL,
@@ -1935,7 +2023,33 @@ CREATE TABLE dbo.[ServiceContract] (
     [TCSFMCSAPassword] varchar(255) NULL,
     [TCSFMCSAUserName] varchar(255) NULL,
     [UsesDPQ] bit NULL DEFAULT 0,
-    [Zip] varchar(50) NULL
+    [Zip] varchar(50) NULL,
+    [TabNotification_Accidents] varchar(max) NULL,
+    [TabNotification_Billing] varchar(max) NULL,
+    [TabNotification_ClientContacts] varchar(max) NULL,
+    [TabNotification_ClientInfo] varchar(max) NULL,
+    [TabNotification_Drivers] varchar(max) NULL,
+    [TabNotification_DrugAlcohol] varchar(max) NULL,
+    [TabNotification_Issues] varchar(max) NULL,
+    [TabNotification_Notes] varchar(max) NULL,
+    [TabNotification_Notifications] varchar(max) NULL,
+    [TabNotification_RegistrationDocs] varchar(max) NULL,
+    [TabNotification_Reports] varchar(max) NULL,
+    [TabNotification_RoadsideInspections] varchar(max) NULL,
+    [TabNotification_SafetyScores] varchar(max) NULL,
+    [TabNotification_ServiceItems] varchar(max) NULL,
+    [TabNotification_Training] varchar(max) NULL,
+    [TabNotification_Vehicles] varchar(max) NULL,
+    [OvernightNeeded] varchar(255) NULL,
+    [OvernightBillable] varchar(255) NULL,
+    [OnboardingLink] varchar(255) NULL,
+    [ContractEndReason] varchar(255) NULL,
+    [UsesCBC] bit NULL DEFAULT 0,
+    [AppIncludePSP] bit NULL DEFAULT 0,
+    [OnboardingLinkEnabled] bit NULL DEFAULT 0,
+    [ContractEndReasonID] bigint NULL,
+    [ContractEndDate] datetime NULL,
+    [ProjectedMileage] float NULL
 );
 GO
 
@@ -2644,6 +2758,7 @@ CREATE TABLE dbo.[web_DriverApplication] (
     [CurrentLicenseBack] varchar(255) NULL,
     [CurrentLicenseFront] varchar(255) NULL,
     [CurrentTWIC] bit NULL DEFAULT 0,
+    [currentFile] varchar(255) NULL,
     [DachConsentSignatureId] bigint NULL,
     [dateSubmitted] datetime NULL,
     [defaultSignatureId] bigint NULL,

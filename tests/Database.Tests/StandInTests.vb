@@ -239,4 +239,38 @@ SELECT vsi.id, ISNULL(CONVERT(VARCHAR(MAX), v.Unit), '(All)') vehicleId,
         Assert.Equal("", table.Rows(1)("Label"))
         Assert.Equal(GetType(Date), table.Columns("serviceDate").DataType)
     End Sub
+
+    ' CreateAutoIssues: open auto issues older than 30 days (DATEADD, GETDATE, LIKE without regard to case).
+    <Fact>
+    Public Sub OldSafetyScoreIssuesFound()
+        Dim sql = "INSERT INTO Issues (ContractID, Category, Status, EnteredBy, EnteredDate, AUTO_Item) VALUES (1, 'Safety Score', 'Open', 'AUTO SERVER', DATEADD(day, @age, GETDATE()), 'safety score: Unsafe Driving'); SELECT SCOPE_IDENTITY()"
+        Dim oldId = CLng(Scalar(sql, "age", -40))
+        Dim newId = CLng(Scalar(sql, "age", -10))
+        Dim found As New List(Of Long)
+        Using conn As New SqlConnection(Main)
+            conn.Open()
+            Dim SqlText = "SELECT ID FROM Issues WHERE Status='Open' AND EnteredBy = 'AUTO SERVER' AND AUTO_Item LIKE 'Safety Score: %' AND (DATEADD(day,30,Issues.EnteredDate)<GETDATE())"
+            Using dr = New SqlCommand(SqlText, conn).ExecuteReader()
+                While dr.Read()
+                    found.Add(dr.GetInt64(0))
+                End While
+            End Using
+        End Using
+        Assert.Contains(oldId, found)
+        Assert.DoesNotContain(newId, found)
+    End Sub
+
+    ' TrainingQuiz: the n-th question of a topic by ROW_NUMBER() OVER (PARTITION BY ... ORDER BY OrderBy, ID).
+    <Fact>
+    Public Sub QuizQuestionByRowNumber()
+        Dim topic = New Random().Next(100000, 900000)
+        For Each q In {"Second", "First", "Third"}
+            Scalar("INSERT INTO TrainingQuestion (TrainingID, QuestionText, OrderBy) VALUES (@t, @q, @o)", "t", topic, "q", q, "o", Array.IndexOf({"First", "Second", "Third"}, q))
+        Next
+        Dim mySQL = "SELECT * FROM 
+                                    (SELECT TrainingQuestion.QuestionText,TrainingQuestion.ID,ROW_NUMBER() OVER(PARTITION BY TrainingID ORDER BY OrderBy,ID) AS RowNo
+                                    FROM TrainingQuestion WHERE TrainingQuestion.TrainingID=@TopicID) Q WHERE RowNo=@QuestionNo"
+        Assert.Equal("Second", Scalar(mySQL, "TopicID", topic, "QuestionNo", 2))
+        Assert.Null(Scalar(mySQL, "TopicID", topic, "QuestionNo", 4))
+    End Sub
 End Class
