@@ -135,7 +135,7 @@ End Class
 Public Class IncidentCodePointByClient
     Inherits GridScreen
     Friend Const ContractsSql = "SELECT ServiceContract.ID, ISNULL(Customer.Name,'') + ' (' + CAST(ServiceContract.ID AS VARCHAR) + ')' FROM ServiceContract LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID ORDER BY 2"
-    Private WithEvents ddlContract As ComboBox = AddToBar("Contract:", New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 300})
+    Friend WithEvents ddlContract As ComboBox = AddToBar("Contract:", New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 300})
 
     Public Sub New()
         Text = "Incident Code Points By Contract"
@@ -143,8 +143,10 @@ Public Class IncidentCodePointByClient
             ddlContract.Items.Add(New ListItem(Conversion.ToString(row(1)), Conversion.ToInteger(row(0))))
         Next
         grid.ReadOnly = False
-        AddButton("Save", Sub() _Save())
+        btnSave = AddButton("Save", Sub() _Save())
     End Sub
+
+    Friend btnSave As Button
 
     'Each incident code with its default points and the points the contract assigns (empty: the default counts).
     Private Sub ddlContract_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ddlContract.SelectedIndexChanged

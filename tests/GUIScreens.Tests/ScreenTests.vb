@@ -203,4 +203,25 @@ Public Class ScreenTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub IncidentPointsByContractKeepOnlyThePointsTheContractAssigns()
+        Dim code = "Code " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim assigned = CInt(Scalar("INSERT INTO IncidentCodePoint (CodeName, DefaultPoints) VALUES (@p0, 3); SELECT SCOPE_IDENTITY()", code))
+        Dim unassigned = CInt(Scalar("INSERT INTO IncidentCodePoint (CodeName, DefaultPoints) VALUES (@p0, 4); SELECT SCOPE_IDENTITY()", code & "b"))
+        Dim contractId = CInt(Scalar("SELECT MIN(ID) FROM ServiceContract"))
+        Try
+            Using frm As New GUI.IncidentCodePointByClient()
+                frm.Show()
+                frm.ddlContract.SelectedItem = frm.ddlContract.Items.Cast(Of GUI.ListItem).First(Function(i) i.Value = contractId)
+                Dim row = frm.grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID").Value) = assigned)
+                row.Cells("AssignedPoints").Value = 7
+                Assert.Contains("saved", Answering(Sub() frm.btnSave.PerformClick()))
+            End Using
+            Assert.Equal(7, CInt(Scalar("SELECT AssignedPoints FROM IncidentCodePointByContract WHERE ContractID=@p0 AND IncidentID=@p1", contractId, assigned)))
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM IncidentCodePointByContract WHERE IncidentID=@p0", unassigned)))
+        Finally
+            Scalar("DELETE FROM IncidentCodePointByContract WHERE IncidentID IN (@p0, @p1); DELETE FROM IncidentCodePoint WHERE ID IN (@p0, @p1)", assigned, unassigned)
+        End Try
+    End Sub
+
 End Class
