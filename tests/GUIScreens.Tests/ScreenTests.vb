@@ -33,7 +33,7 @@ Public Class ScreenTests
     Private Shared Function MakeName(id As Integer) As Object
         Using cn As New SqlConnection(Logic.Database.ConnectionString)
             cn.Open()
-            Using cmd As New SqlCommand("SELECT Name FROM VehicleMake WHERE ID=@id", cn)
+            Using cmd As New SqlCommand("SELECT Name FROM ProspectAction WHERE ID=@id", cn)
                 cmd.Parameters.AddWithValue("id", id)
                 Return cmd.ExecuteScalar()
             End Using
@@ -42,13 +42,13 @@ Public Class ScreenTests
 
     <Fact>
     Public Sub LookupEntryAddsEditsDeletesAndRefusesAnEmptyName()
-        Using frm As New GUI.VehicleMakeEntry()
+        Using frm As New GUI.ProspectActionEntry()
             frm.Show()
             frm.LoadNew()
             Dim txtName = frm.GroupBox1.Controls("txtName")
             Assert.False(frm.btnSave.Enabled)
 
-            txtName.Text = "Kenworth " & Guid.NewGuid().ToString("N").Substring(0, 6)
+            txtName.Text = "Cold Call " & Guid.NewGuid().ToString("N").Substring(0, 6)
             Assert.True(frm.btnSave.Enabled)
             Assert.Null(Answering(Sub() frm.btnSave.PerformClick()))
             Dim id = CInt(frm.txtId.Text)
@@ -57,9 +57,9 @@ Public Class ScreenTests
 
             txtName.Text = ""
             Assert.False(frm.btnSave.Enabled)
-            txtName.Text = "Peterbilt"
+            txtName.Text = "Proposal Sent"
             Assert.Null(Answering(Sub() frm.btnSave.PerformClick()))
-            Assert.Equal("Peterbilt", MakeName(id))
+            Assert.Equal("Proposal Sent", MakeName(id))
 
             Assert.Null(Answering(Sub() frm.btnDelete.PerformClick()))
             Assert.Null(MakeName(id))
