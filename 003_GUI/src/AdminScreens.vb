@@ -416,3 +416,35 @@ Public Class GoogleAPIConnectionSetup
         Me.Close()
     End Sub
 End Class
+
+Public Class ServiceAgreementTemplateEntryNew
+    Inherits Form
+    Friend doc As New RichTextBox With {.Dock = DockStyle.Fill}
+    Private ReadOnly bar As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 34, .FlowDirection = FlowDirection.RightToLeft}
+    Friend WithEvents btnClose As New Button With {.Text = "Close"}
+    Friend WithEvents btnSave As New Button With {.Text = "Save"}
+
+    'The company's service agreement template (Company.ServiceAgreementTemplate, rich text), as the older screen keeps it.
+    Public Sub New()
+        Text = "Service Agreement Template Entry/Edit"
+        Size = New Size(800, 600)
+        bar.Controls.AddRange({btnClose, btnSave})
+        Controls.Add(doc)
+        Controls.Add(bar)
+        Dim template = Conversion.ToString(GridScreen.Query("SELECT ServiceAgreementTemplate FROM Company").Rows(0)(0))
+        If template.StartsWith("{\rtf") Then doc.Rtf = template Else doc.Text = template
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        Try
+            GridScreen.Query("UPDATE Company SET ServiceAgreementTemplate=@template", New SqlParameter("template", doc.Rtf))
+            MessageSuccess.ShowDialog("Saved", "The service agreement template has been saved.")
+        Catch ex As Exception
+            Me.HandleException("Unable to save the Service Agreement template.", ex)
+        End Try
+    End Sub
+
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+End Class

@@ -39,10 +39,6 @@ Public Class ProspectEntry
     Inherits PendingScreen
 End Class
 
-Public Class ServiceAgreementTemplateEntryNew
-    Inherits PendingScreen
-End Class
-
 Public Class ServiceContractEntry_OBDAVIO
     Inherits PendingScreen
 End Class
