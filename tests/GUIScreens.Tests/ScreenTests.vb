@@ -33,7 +33,7 @@ Public Class ScreenTests
     Private Shared Function MakeName(id As Integer) As Object
         Using cn As New SqlConnection(Logic.Database.ConnectionString)
             cn.Open()
-            Using cmd As New SqlCommand("SELECT Name FROM VehicleMake WHERE ID=@id", cn)
+            Using cmd As New SqlCommand("SELECT Name FROM ProspectAction WHERE ID=@id", cn)
                 cmd.Parameters.AddWithValue("id", id)
                 Return cmd.ExecuteScalar()
             End Using
@@ -42,13 +42,13 @@ Public Class ScreenTests
 
     <Fact>
     Public Sub LookupEntryAddsEditsDeletesAndRefusesAnEmptyName()
-        Using frm As New GUI.VehicleMakeEntry()
+        Using frm As New GUI.ProspectActionEntry()
             frm.Show()
             frm.LoadNew()
             Dim txtName = frm.GroupBox1.Controls("txtName")
             Assert.False(frm.btnSave.Enabled)
 
-            txtName.Text = "Kenworth " & Guid.NewGuid().ToString("N").Substring(0, 6)
+            txtName.Text = "Cold Call " & Guid.NewGuid().ToString("N").Substring(0, 6)
             Assert.True(frm.btnSave.Enabled)
             Assert.Null(Answering(Sub() frm.btnSave.PerformClick()))
             Dim id = CInt(frm.txtId.Text)
@@ -57,9 +57,9 @@ Public Class ScreenTests
 
             txtName.Text = ""
             Assert.False(frm.btnSave.Enabled)
-            txtName.Text = "Peterbilt"
+            txtName.Text = "Proposal Sent"
             Assert.Null(Answering(Sub() frm.btnSave.PerformClick()))
-            Assert.Equal("Peterbilt", MakeName(id))
+            Assert.Equal("Proposal Sent", MakeName(id))
 
             Assert.Null(Answering(Sub() frm.btnDelete.PerformClick()))
             Assert.Null(MakeName(id))
@@ -200,6 +200,27 @@ Public Class ScreenTests
             Assert.Equal(-91.1856, CDbl(Scalar("SELECT Longitude FROM Vendor WHERE ID=@p0", id)), 3)
         Finally
             Scalar("DELETE FROM Vendor WHERE ID=@p0", id)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub IncidentPointsByContractKeepOnlyThePointsTheContractAssigns()
+        Dim code = "Code " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim assigned = CInt(Scalar("INSERT INTO IncidentCodePoint (CodeName, DefaultPoints) VALUES (@p0, 3); SELECT SCOPE_IDENTITY()", code))
+        Dim unassigned = CInt(Scalar("INSERT INTO IncidentCodePoint (CodeName, DefaultPoints) VALUES (@p0, 4); SELECT SCOPE_IDENTITY()", code & "b"))
+        Dim contractId = CInt(Scalar("SELECT MIN(ID) FROM ServiceContract"))
+        Try
+            Using frm As New GUI.IncidentCodePointByClient()
+                frm.Show()
+                frm.ddlContract.SelectedItem = frm.ddlContract.Items.Cast(Of GUI.ListItem).First(Function(i) i.Value = contractId)
+                Dim row = frm.grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID").Value) = assigned)
+                row.Cells("AssignedPoints").Value = 7
+                Assert.Contains("saved", Answering(Sub() frm.btnSave.PerformClick()))
+            End Using
+            Assert.Equal(7, CInt(Scalar("SELECT AssignedPoints FROM IncidentCodePointByContract WHERE ContractID=@p0 AND IncidentID=@p1", contractId, assigned)))
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM IncidentCodePointByContract WHERE IncidentID=@p0", unassigned)))
+        Finally
+            Scalar("DELETE FROM IncidentCodePointByContract WHERE IncidentID IN (@p0, @p1); DELETE FROM IncidentCodePoint WHERE ID IN (@p0, @p1)", assigned, unassigned)
         End Try
     End Sub
 
