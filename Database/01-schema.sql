@@ -346,7 +346,7 @@ CREATE TABLE dbo.[Company] (
     [name] varchar(255) NULL,
     [phone] varchar(255) NULL,
     [serverTimeDifference] varchar(255) NULL,
-    [ServiceAgreementTemplate] varchar(255) NULL,
+    [ServiceAgreementTemplate] varchar(max) NULL,
     [state] varchar(255) NULL,
     [SupervisionAccountNumber] varchar(255) NULL,
     [SuperVisionHost] varchar(255) NULL,

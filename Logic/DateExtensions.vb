@@ -35,6 +35,13 @@ Public Module DateExtensions
         Return value.ToString(formatString)
     End Function
 
+    ''' <summary>Anything else (a number, text, a late-bound value) is formatted by Visual Basic's own Format, so the
+    ''' unqualified Format(...) calls of files that import Logic keep working.</summary>
+    Public Function Format(Expression As Object, Optional Style As String = "") As String
+        If TypeOf Expression Is Date Then Return Format(CDate(Expression), Style)
+        Return Microsoft.VisualBasic.Strings.Format(Expression, Style)
+    End Function
+
     ''' <summary>Start of the day, or with epoch True its last moment (for inclusive range ends).</summary>
     <Extension>
     Public Function RoundToDay(value As Date, Optional epoch As Boolean = False) As Date
