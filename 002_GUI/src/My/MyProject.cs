@@ -27,7 +27,7 @@ namespace GUI.My
             public static dynamic DocumentManagerMain_OBDAVIO => FormRegistry.Get("DocumentManagerMain_OBDAVIO");
             public static dynamic YesNoPrompt => FormRegistry.Get("YesNoPrompt");
             public static dynamic MessageError => FormRegistry.Get("MessageError");
-            public static dynamic ProspectContactEntry => FormRegistry.Get("ProspectContactEntry");
+            public static ProspectContactEntry ProspectContactEntry => (ProspectContactEntry)FormRegistry.Get("ProspectContactEntry");
             public static dynamic ServiceItemEntry => FormRegistry.Get("ServiceItemEntry");  // typed once ServiceItemEntry.cs compiles
             public static MaintenanceScheduleEntry MaintenanceScheduleEntry => (MaintenanceScheduleEntry)FormRegistry.Get("MaintenanceScheduleEntry");
             public static dynamic VendorEntry => FormRegistry.Get("VendorEntry");

@@ -77,6 +77,18 @@ Namespace My
                     Dispose__Instance__(m_DrugAndAlcoholTestEntry_OBDAVIO)
                 End Set
             End Property
+            Public m_ProspectContactEntry As ProspectContactEntry
+            Public Property ProspectContactEntry As ProspectContactEntry
+                Get
+                    m_ProspectContactEntry = Create__Instance__(m_ProspectContactEntry)
+                    Return m_ProspectContactEntry
+                End Get
+                Set(value As ProspectContactEntry)
+                    If value Is m_ProspectContactEntry Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ProspectContactEntry)
+                End Set
+            End Property
         End Class
     End Module
 End Namespace
