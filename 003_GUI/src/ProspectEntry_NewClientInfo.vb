@@ -162,7 +162,7 @@ Public Class ProspectEntry_NewClientInfo
         validator.Clear()
 
         If Not onValidation Is Nothing Then
-            onValidation(Not validator.HasErrors)
+            onValidation.Invoke(Not validator.HasErrors)
         End If
 
 

@@ -54,7 +54,7 @@ Public Class ServiceContractEntry_OBDAVIO
 
         _threadPool = New Logic.ThreadPool(Me)
         For Each hosted In {
-            ({"Billing", "ServiceContractEntry_Billing_OBDAVIO"}), ({"Client Staff", "ServiceContractEntry_ClientStaff"}),
+            ({"Client Staff", "ServiceContractEntry_ClientStaff"}),
             ({"Service Items", "ServiceContractEntry_ServiceItems_OBDAVIO"}), ({"Qualified Drivers", "ServiceContractEntry_QualifiedDrivers"}),
             ({"Notifications", "ServiceContractEntry_Notifications"}), ({"Tab Notifications", "ServiceContractEntry_TabNotifications"}),
             ({"Maintenance Schedules", "ServiceContractEntry_MaintenanceSchedules"}), ({"Maintenance Records", "ServiceContractEntry_VehicleMaintenanceRecords"}),
