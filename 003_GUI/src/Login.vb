@@ -2,7 +2,7 @@ Imports Logic
 
 ''' <summary>
 ''' Sign-in at start (the MDI shows it when it loads): the employee's user name and password are checked by
-''' Logic.User; on success the MDI's menus are set per the user's permissions. Cancel closes the program.
+''' Logic.User; on success the MDI's menus are set per the user's permissions and shown. Cancel closes the program.
 ''' </summary>
 Public Class Login
 
@@ -10,6 +10,7 @@ Public Class Login
         Try
             If User.Login(txtUsername.Text, txtPassword.Text) Then
                 MDI.UpdatePerPermissions(User.current.GeneratePermissionFunc())
+                MDI.mainMenu.Visible = True 'the designer hides the menu until someone has signed in
                 Me.Close()
             Else
                 MessageBox.Show("The user name or password is not correct.", "Sign In", MessageBoxButtons.OK, MessageBoxIcon.Warning)
