@@ -9,8 +9,8 @@ Public Class Login
     Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click
         Try
             If User.Login(txtUsername.Text, txtPassword.Text) Then
-                MDI.UpdatePerPermissions(User.current.GeneratePermissionFunc())
                 MDI.mainMenu.Visible = True 'the designer hides the menu until someone has signed in
+                MDI.UpdatePerPermissions(User.current.GeneratePermissionFunc())
                 Me.Close()
             Else
                 MessageBox.Show("The user name or password is not correct.", "Sign In", MessageBoxButtons.OK, MessageBoxIcon.Warning)
