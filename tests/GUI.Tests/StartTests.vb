@@ -20,6 +20,7 @@ Public Class StartTests
 
         Assert.Equal("admin", Logic.User.current.username)
         Assert.False(login.Visible)
+        Assert.True(mdi.mainMenu.Visible)
         Assert.True(mdi.optAdministrative_ClientEntry.Enabled)
         Assert.False(mdi.optDev.Available)
         Assert.True(mdi.clkTimeUpdate.Enabled)
