@@ -116,10 +116,19 @@ End Class
 
 Public Class TransactionalAppSendApplicationTableAdapter
     Inherits ReportTableAdapter
+    ' Both callers pass the web_SupportServicesRequest id they just saved; the request names the driver
+    ' application (SendApplication) or the pre-employment MVR (SendPreEmploymentMVR) and holds the requestor's signature.
+    Private Const SqlByApplication As String = "SELECT req.*, cust.Name AS ClientName, app.applicantNameLast + ', ' + app.applicantNameFirst + ISNULL(' ' + app.applicantNameMiddle, '') AS applicantName, app.dateSubmitted, sig.dateSigned FROM web_SupportServicesRequest req LEFT JOIN OBDAVIO_DriverPortal.dbo.web_DriverApplication app ON app.id = req.applicationId LEFT JOIN ServiceContract contract ON contract.ID = app.clientId LEFT JOIN Customer cust ON cust.ID = contract.CustomerID LEFT JOIN OBDAVIO_DriverPortal.dbo.web_Signature sig ON sig.id = req.requestorSignatureId WHERE req.id = @requestId"
+    Private Const SqlByPreEmpMVR As String = "SELECT req.*, c.Name AS ClientName, m.FirstName + ' ' + m.LastName AS applicantName, sig.dateSigned FROM web_SupportServicesRequest req LEFT JOIN DriverPreEmploymentMVR m ON m.id = req.applicationId LEFT JOIN ServiceContract sc ON sc.ID = m.ContractID LEFT JOIN Customer c ON c.ID = sc.CustomerID LEFT JOIN OBDAVIO_DriverPortal.dbo.web_Signature sig ON sig.id = req.requestorSignatureId WHERE req.id = @requestId"
     Public Sub New()
-        MyBase.New("SELECT m.*, c.Name AS ClientName, CAST(NULL AS bigint) AS requestorSignatureId FROM DriverPreEmploymentMVR m LEFT JOIN ServiceContract sc ON sc.ID = m.ContractID LEFT JOIN Customer c ON c.ID = sc.CustomerID WHERE m.id = @requestId", "requestId")
+        MyBase.New(SqlByApplication, "requestId")
     End Sub
+    Public Function Fill(dataTable As dsAppSendApplication.AppSendApplicationDataTable, requestId As Object) As Integer
+        Adapter.SelectCommand.CommandText = SqlByApplication
+        Return FillTable(dataTable, requestId)
+    End Function
     Public Function FillByPreEmpMVR(dataTable As dsAppSendApplication.AppSendApplicationDataTable, requestId As Object) As Integer
+        Adapter.SelectCommand.CommandText = SqlByPreEmpMVR
         Return FillTable(dataTable, requestId)
     End Function
 End Class
