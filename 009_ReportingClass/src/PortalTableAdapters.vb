@@ -1,16 +1,21 @@
 ' The Web's and DriverPortal's transactional adapters (no source in the repository): each fills its table for one driver
 ' application inside the caller's connection and transaction (SetConnection). The ones whose generated adapter exists
-' join it; the rest read the application, its client and its signature (web_DriverApplication.defaultSignatureId, the
-' only signature column the schema has for these sections).
+' join it; the rest read the application, its client and its signature: the section's own column where the code names
+' one (ApplicationCertification-, TestingConsent-, TestingPolicyReceivedSignatureId), else or while it is empty
+' web_DriverApplication.defaultSignatureId.
 Imports System.Data.SqlClient
 
 Public Class TransactionalAppApplicationCertificationTableAdapter
     Inherits ReportTableAdapter
     Public Sub New()
-        MyBase.New("SELECT cust.Name, cust.Address1, cust.City, cust.State, cust.Zip, cust.DOTNumber, app.applicantNameLast + ', ' + app.applicantNameFirst + ISNULL(' ' + app.applicantNameMiddle, '') AS applicantName, app.applicantNameFirst, app.applicantNameLast, dbo.MaskSocial(app.applicantSocial) AS applicantSocial, app.*, app.defaultSignatureId AS ApplicationCertificationSignatureId, sig.dateSigned FROM OBDAVIO_DriverPortal.dbo.web_DriverApplication app LEFT JOIN ServiceContract contract ON contract.ID = app.clientId LEFT JOIN Customer cust ON cust.ID = contract.CustomerID LEFT JOIN OBDAVIO_DriverPortal.dbo.web_Signature sig ON sig.id = app.defaultSignatureId WHERE app.id = @appId", "appId")
+        MyBase.New("SELECT cust.Name, cust.Address1, cust.City, cust.State, cust.Zip, cust.DOTNumber, app.applicantNameLast + ', ' + app.applicantNameFirst + ISNULL(' ' + app.applicantNameMiddle, '') AS applicantName, app.applicantNameFirst, app.applicantNameLast, dbo.MaskSocial(app.applicantSocial) AS applicantSocial, app.*, sig.dateSigned FROM OBDAVIO_DriverPortal.dbo.web_DriverApplication app LEFT JOIN ServiceContract contract ON contract.ID = app.clientId LEFT JOIN Customer cust ON cust.ID = contract.CustomerID LEFT JOIN OBDAVIO_DriverPortal.dbo.web_Signature sig ON sig.id = ISNULL(app.ApplicationCertificationSignatureId, app.defaultSignatureId) WHERE app.id = @appId", "appId")
     End Sub
     Public Function Fill(dataTable As dsAppApplicationCertification.ApplicationCertificationDataTable, appId As Object) As Integer
-        Return FillTable(dataTable, appId)
+        Dim count = FillTable(dataTable, appId)
+        For Each row As DataRow In dataTable.Rows
+            If IsDBNull(row("ApplicationCertificationSignatureId")) Then row("ApplicationCertificationSignatureId") = row("defaultSignatureId")
+        Next
+        Return count
     End Function
 End Class
 
@@ -107,7 +112,7 @@ End Class
 Public Class TransactionalControlledSubstancesTestConsentTableAdapter
     Inherits ReportTableAdapter
     Public Sub New()
-        MyBase.New("SELECT cust.Name, cust.Address1, cust.City, cust.State, cust.Zip, cust.DOTNumber, app.applicantNameLast + ', ' + app.applicantNameFirst + ISNULL(' ' + app.applicantNameMiddle, '') AS applicantName, app.applicantNameFirst, app.applicantNameLast, dbo.MaskSocial(app.applicantSocial) AS applicantSocial, app.defaultSignatureId AS TestingConsentSignatureId, app.defaultSignatureId AS TestingPolicyReceivedSignatureId, sig.dateSigned FROM OBDAVIO_DriverPortal.dbo.web_DriverApplication app LEFT JOIN ServiceContract contract ON contract.ID = app.clientId LEFT JOIN Customer cust ON cust.ID = contract.CustomerID LEFT JOIN OBDAVIO_DriverPortal.dbo.web_Signature sig ON sig.id = app.defaultSignatureId WHERE app.id = @appId", "appId")
+        MyBase.New("SELECT cust.Name, cust.Address1, cust.City, cust.State, cust.Zip, cust.DOTNumber, app.applicantNameLast + ', ' + app.applicantNameFirst + ISNULL(' ' + app.applicantNameMiddle, '') AS applicantName, app.applicantNameFirst, app.applicantNameLast, dbo.MaskSocial(app.applicantSocial) AS applicantSocial, ISNULL(app.TestingConsentSignatureId, app.defaultSignatureId) AS TestingConsentSignatureId, ISNULL(app.TestingPolicyReceivedSignatureId, app.defaultSignatureId) AS TestingPolicyReceivedSignatureId, sig.dateSigned FROM OBDAVIO_DriverPortal.dbo.web_DriverApplication app LEFT JOIN ServiceContract contract ON contract.ID = app.clientId LEFT JOIN Customer cust ON cust.ID = contract.CustomerID LEFT JOIN OBDAVIO_DriverPortal.dbo.web_Signature sig ON sig.id = ISNULL(app.TestingConsentSignatureId, app.defaultSignatureId) WHERE app.id = @appId", "appId")
     End Sub
     Public Function Fill(dataTable As dsAppControlledSubstancesTestConsent.ControlledSubstancesTestConsentDataTable, appId As Object) As Integer
         Return FillTable(dataTable, appId)
