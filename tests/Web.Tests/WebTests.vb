@@ -136,6 +136,26 @@ Public Class WebTests
     End Sub
 
     <Fact>
+    Public Sub SendApplicationQueuesTheRequestPdfForStatusUpdates()
+        Dim last = Unique("Applicant")
+        Dim appId = CInt(Scalar("INSERT INTO web_DriverApplication (clientId, applicantNameFirst, applicantNameLast, status, dateSubmitted) VALUES (1, 'Lee', @p0, 'submitted', GETDATE()); SELECT CAST(SCOPE_IDENTITY() AS int)", last))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Dim page = $"/Client/SendApplication.aspx?id={appId}&cid=1"
+        web.Get(page)
+        Assert.Contains(last, web.Html)
+
+        Dim r = web.PostBack(page, "btnSubmit", {"chkMVR", "on"}, {"txtRequestorTitle", "Safety Director"}, {"chkChanged", "on"},
+                             {"txtData", "image/svg+xml;base64,PHN2ZyB4bWxucz0iaHR0cDovL3d3dy53My5vcmcvMjAwMC9zdmciIHdpZHRoPSIxMCIgaGVpZ2h0PSIxMCIvPg=="})
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("Recruiting.aspx?cid=1", r.Headers.Location.ToString())
+        Assert.Equal("in review", Scalar("SELECT status FROM web_DriverApplication WHERE id=@p0", appId))
+        Dim pdf = CType(Scalar("SELECT AttachmentData FROM AutomationServer_EmailsSent WHERE EmailSubject='Application Received from Client' AND AttachmentName='SupportServicesRequest.pdf' AND EmailBody LIKE @p0", $"%#{appId} - Lee  {last}%"), Byte())
+        Assert.Equal("%PDF", Text.Encoding.ASCII.GetString(pdf, 0, 4))
+        Assert.Equal(pdf, CType(Scalar("SELECT pdfData FROM web_DriverApplicationPdf WHERE appId=@p0 AND pageTitle='Support Services Request'", appId), Byte()))
+    End Sub
+
+    <Fact>
     Public Sub ClientUploadsAndDownloadsADocument()
         Dim fileName = Unique("inspection") & ".pdf"
         Dim data = Text.Encoding.ASCII.GetBytes("%PDF-1.4 " & fileName)
