@@ -7,7 +7,7 @@ Imports System.Data.SqlClient
 ''' Without config every string points at the SQL Server stand-in on this machine.
 ''' </summary>
 Public Module Database
-    Private Const DefaultConnectionString As String = "Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet"
+    Private Const DefaultConnectionString As String = "Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet;Enlist=false"
     Private Const DefaultEncryptionKey As String = "OBDAVIO-local-key"
 
     Private _connectionString As String = Nothing

@@ -36,7 +36,12 @@ Public Class Wizard
         For Each f In fields
             values(FieldName(f.Key)) = f.Value
         Next
-        Dim r = _client.PostAsync(url, New FormUrlEncodedContent(values)).Result
+        ' a 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): ask again
+        Dim r As HttpResponseMessage = Nothing
+        For attempt = 1 To 3
+            r = _client.PostAsync(url, New FormUrlEncodedContent(values)).Result
+            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
+        Next
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function

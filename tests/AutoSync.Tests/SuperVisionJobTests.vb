@@ -74,8 +74,8 @@ Public Class SuperVisionJobTests
         Dim log = Run("SuperVisionSyncRosterTo")
 
         Assert.DoesNotContain(log, Function(l) l.Contains("Failed"))
-        Dim roster = CStr(Scalar("SELECT TOP 1 RosterData FROM SuperVision_RosterLog ORDER BY RosterDate DESC"))
-        Assert.Contains($"""{clientId}"",""TX"",""DL{clientId}"",""Ann"",,""Lee"",""03/04/1980""", roster)
+        Dim line = $"""{clientId}"",""TX"",""DL{clientId}"",""Ann"",,""Lee"",""03/04/1980"""
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM SuperVision_RosterLog WHERE RosterData LIKE @p0", "%" & line & "%")))
     End Sub
 
     <Fact>

@@ -14,7 +14,11 @@ Public Class Site
     End Sub
 
     Public Function [Get](url As String) As HttpResponseMessage
-        Dim r = _client.GetAsync(url).Result
+        Dim r As HttpResponseMessage = Nothing
+        For attempt = 1 To 3
+            r = _client.GetAsync(url).Result
+            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
+        Next
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
@@ -29,7 +33,12 @@ Public Class Site
         For Each f In fields
             values(FieldName(f(0))) = f(1)
         Next
-        Dim r = _client.PostAsync(url, New FormUrlEncodedContent(values)).Result
+        ' a 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): ask again
+        Dim r As HttpResponseMessage = Nothing
+        For attempt = 1 To 3
+            r = _client.PostAsync(url, New FormUrlEncodedContent(values)).Result
+            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
+        Next
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
