@@ -271,6 +271,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_ServiceItemEntry As Global.GUI.ServiceItemEntry
+            Public Property ServiceItemEntry As Global.GUI.ServiceItemEntry
+                Get
+                    m_ServiceItemEntry = Create__Instance__(m_ServiceItemEntry)
+                    Return m_ServiceItemEntry
+                End Get
+                Set(value As Global.GUI.ServiceItemEntry)
+                    If value Is m_ServiceItemEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ServiceItemEntry)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_SafetyScoreEntry As Global.GUI.SafetyScoreEntry
             Public Property SafetyScoreEntry As Global.GUI.SafetyScoreEntry
                 Get
@@ -351,14 +365,6 @@ Namespace My
                 Get
                     If m_WebAppEntry Is Nothing OrElse m_WebAppEntry.IsDisposed Then m_WebAppEntry = New PendingScreen("WebAppEntry")
                     Return m_WebAppEntry
-                End Get
-            End Property
-
-            Private m_ServiceItemEntry As PendingScreen
-            Public ReadOnly Property ServiceItemEntry As PendingScreen
-                Get
-                    If m_ServiceItemEntry Is Nothing OrElse m_ServiceItemEntry.IsDisposed Then m_ServiceItemEntry = New PendingScreen("ServiceItemEntry")
-                    Return m_ServiceItemEntry
                 End Get
             End Property
 
