@@ -67,6 +67,8 @@ namespace GUI
                 .ToList();
         }
 
+        public static void SelectIds(this CheckedListBox @this, params int[] ids) => SelectIds(@this, (IEnumerable<int>)ids);
+
         /// <summary>
         /// Each row is unchecked first and then checked if any id matches, so ids not in the list
         /// are ignored and rows not in ids end up unchecked.

@@ -187,6 +187,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_HOSMassUpdate As Global.GUI.HOSMassUpdate
+            Public Property HOSMassUpdate As Global.GUI.HOSMassUpdate
+                Get
+                    m_HOSMassUpdate = Create__Instance__(m_HOSMassUpdate)
+                    Return m_HOSMassUpdate
+                End Get
+                Set(value As Global.GUI.HOSMassUpdate)
+                    If value Is m_HOSMassUpdate Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_HOSMassUpdate)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_HoursOfService As Global.GUI.HoursOfService
             Public Property HoursOfService As Global.GUI.HoursOfService
                 Get
@@ -341,14 +355,6 @@ Namespace My
                 Get
                     If m_GoogleCalendarSetup Is Nothing OrElse m_GoogleCalendarSetup.IsDisposed Then m_GoogleCalendarSetup = New PendingScreen("GoogleCalendarSetup")
                     Return m_GoogleCalendarSetup
-                End Get
-            End Property
-
-            Private m_HOSMassUpdate As PendingScreen
-            Public ReadOnly Property HOSMassUpdate As PendingScreen
-                Get
-                    If m_HOSMassUpdate Is Nothing OrElse m_HOSMassUpdate.IsDisposed Then m_HOSMassUpdate = New PendingScreen("HOSMassUpdate")
-                    Return m_HOSMassUpdate
                 End Get
             End Property
 
