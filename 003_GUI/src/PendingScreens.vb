@@ -47,11 +47,3 @@ End Class
 Public Class CompanySettings_OBDAVIO
     Inherits PendingScreen
 End Class
-
-Public Class DrugAndAlcoholTestTypeEntry
-    Inherits PendingScreen
-End Class
-
-Public Class DrugRandomizerProfileEntry
-    Inherits PendingScreen
-End Class
