@@ -44,4 +44,31 @@ Partial Public Class VendorEntry
 
 
     End Sub
+    ''' <summary>
+    ''' Shows the vendor of the given ID (the vendor search and the contract's vendor list call it): the vendor is chosen
+    ''' in the vendor list and its row's columns fill the boxes named after them (txt/chk/cmb/ddl + column).
+    ''' </summary>
+    Public Sub LoadVendor(ByVal vendorId As String)
+        If ddlVendor.Items.Count = 0 Then LoadVendors()
+        _vendor = New Logic.Vendor(CInt(vendorId))
+        For Each item As ListItem In ddlVendor.Items
+            If item.Value = _vendor.id Then ddlVendor.SelectedItem = item
+        Next
+        Using conn As New SqlConnection(Database.ConnectionString), cmd As New SqlCommand("SELECT * FROM Vendor WHERE ID=@ID", conn)
+            cmd.Parameters.AddWithValue("@ID", _vendor.id)
+            conn.Open()
+            Using reader = cmd.ExecuteReader()
+                If reader.Read() Then
+                    For i = 0 To reader.FieldCount - 1
+                        For Each prefix In {"txt", "chk", "cmb", "ddl"}
+                            Dim found = Controls.Find(prefix & reader.GetName(i), True)
+                            If found.Length = 0 OrElse IsDBNull(reader(i)) Then Continue For
+                            If TypeOf found(0) Is CheckBox Then DirectCast(found(0), CheckBox).Checked = CBool(reader(i)) Else found(0).Text = CStr(reader(i))
+                        Next
+                    Next
+                End If
+            End Using
+        End Using
+        NotSaved = False
+    End Sub
 End Class
