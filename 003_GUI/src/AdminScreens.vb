@@ -135,7 +135,7 @@ End Class
 Public Class IncidentCodePointByClient
     Inherits GridScreen
     Friend Const ContractsSql = "SELECT ServiceContract.ID, ISNULL(Customer.Name,'') + ' (' + CAST(ServiceContract.ID AS VARCHAR) + ')' FROM ServiceContract LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID ORDER BY 2"
-    Private WithEvents ddlContract As ComboBox = AddToBar("Contract:", New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 300})
+    Friend WithEvents ddlContract As ComboBox = AddToBar("Contract:", New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 300})
 
     Public Sub New()
         Text = "Incident Code Points By Contract"
@@ -143,8 +143,10 @@ Public Class IncidentCodePointByClient
             ddlContract.Items.Add(New ListItem(Conversion.ToString(row(1)), Conversion.ToInteger(row(0))))
         Next
         grid.ReadOnly = False
-        AddButton("Save", Sub() _Save())
+        btnSave = AddButton("Save", Sub() _Save())
     End Sub
+
+    Friend btnSave As Button
 
     'Each incident code with its default points and the points the contract assigns (empty: the default counts).
     Private Sub ddlContract_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ddlContract.SelectedIndexChanged
@@ -411,6 +413,38 @@ Public Class GoogleAPIConnectionSetup
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+End Class
+
+Public Class ServiceAgreementTemplateEntryNew
+    Inherits Form
+    Friend doc As New RichTextBox With {.Dock = DockStyle.Fill}
+    Private ReadOnly bar As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .Height = 34, .FlowDirection = FlowDirection.RightToLeft}
+    Friend WithEvents btnClose As New Button With {.Text = "Close"}
+    Friend WithEvents btnSave As New Button With {.Text = "Save"}
+
+    'The company's service agreement template (Company.ServiceAgreementTemplate, rich text), as the older screen keeps it.
+    Public Sub New()
+        Text = "Service Agreement Template Entry/Edit"
+        Size = New Size(800, 600)
+        bar.Controls.AddRange({btnClose, btnSave})
+        Controls.Add(doc)
+        Controls.Add(bar)
+        Dim template = Conversion.ToString(GridScreen.Query("SELECT ServiceAgreementTemplate FROM Company").Rows(0)(0))
+        If template.StartsWith("{\rtf") Then doc.Rtf = template Else doc.Text = template
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        Try
+            GridScreen.Query("UPDATE Company SET ServiceAgreementTemplate=@template", New SqlParameter("template", doc.Rtf))
+            MessageSuccess.ShowDialog("Saved", "The service agreement template has been saved.")
+        Catch ex As Exception
+            Me.HandleException("Unable to save the Service Agreement template.", ex)
+        End Try
+    End Sub
+
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Me.Close()
     End Sub
 End Class

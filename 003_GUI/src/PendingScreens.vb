@@ -27,10 +27,6 @@ Public Class i3InvoiceProcess
     Inherits PendingScreen
 End Class
 
-Public Class ServiceAgreementTemplateEntryNew
-    Inherits PendingScreen
-End Class
-
 Public Class SupervisionInvoiceProcess
     Inherits PendingScreen
 End Class
