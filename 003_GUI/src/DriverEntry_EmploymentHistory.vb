@@ -95,7 +95,7 @@ Public Class DriverEntry_EmploymentHistory
             DriverEmploymentHistory.LoadEmploymentHistory(_id)
 
         Catch ex As Exception
-            HandleException(Me, "Error opening driver employment history.", ex)
+            Me.HandleException("Error opening driver employment history.", ex)
         End Try
     End Sub
 
