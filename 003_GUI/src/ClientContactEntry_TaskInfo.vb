@@ -65,11 +65,11 @@ Public Class ClientContactEntry_TaskInfo
         Dim id = CInt(row.Cells("colId").Value)
 
         If Not String.IsNullOrEmpty(invoiceId) Then
-            MessageInformation.ShowDialog("Unable to Delete", "This task has been billed and so cannot be deleted.")
+            FormRegistry.Get("MessageInformation").ShowDialog("Unable to Delete", "This task has been billed and so cannot be deleted.")
         Else
-            YesNoPrompt.ShowDialog("Confirm Deletion", "Are you sure you want to delete the selected Task?", Nothing)
+            FormRegistry.Get("YesNoPrompt").ShowDialog("Confirm Deletion", "Are you sure you want to delete the selected Task?", Nothing)
 
-            If Not YesNoPrompt.choice Then Return
+            If Not FormRegistry.Get("YesNoPrompt").choice Then Return
 
             _taskDeletions.Add(id)
 
@@ -293,7 +293,7 @@ Public Class ClientContactEntry_TaskInfo
             dtPaiDue.Enabled = True
 
             chkPai.Checked = _itemChecks.Item(index)
-            dtPaiDue.Value = _itemDates.Item(0).Item(index)
+            dtPaiDue.Value = _itemDates(0).Item(index)
 
             _chkDocPAI2 = chkPai.Checked
             _dtPAI2 = dtPaiDue.Value
@@ -539,14 +539,14 @@ Public Class ClientContactEntry_TaskInfo
         If ddlTasks.SelectedIndex > 0 Then
             If txtPriceOverride.Text.Length Then
                 If JR.GetValue(txtPriceOverride.Text) = 0 Then
-                    MessageInformation.ShowDialog("You have entered a $0 Price Override.", "You have entered a $0 Price Override.")
+                    FormRegistry.Get("MessageInformation").ShowDialog("You have entered a $0 Price Override.", "You have entered a $0 Price Override.")
                 End If
             End If
 
             Dim task As ContactTaskType = New ContactTaskType(ddlTasks.SelectedId)
 
             If JR.GetValue(CStr(task.billableAmount)) <= 0 And JR.GetValue(txtPriceOverride.Text) = 0 Then
-                MessageInformation.ShowDialog("$0 Default Item", "You have selected an item with a $0 Default Price.")
+                FormRegistry.Get("MessageInformation").ShowDialog("$0 Default Item", "You have selected an item with a $0 Default Price.")
             End If
 
             task = Nothing
@@ -633,7 +633,7 @@ Public Class ClientContactEntry_TaskInfo
             hasChanged = True
 
         Else
-            MessageInformation.ShowDialog("Unable to Update", "You must select an Invoice Task.")
+            FormRegistry.Get("MessageInformation").ShowDialog("Unable to Update", "You must select an Invoice Task.")
         End If
 
     End Sub
