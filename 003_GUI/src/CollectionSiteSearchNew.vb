@@ -198,7 +198,7 @@ Public Class CollectionSiteSearchNew
             ddlState.SelectedIndex = 0
             WebView21.EnsureCoreWebView2Async()
         Catch ex As Exception
-            HandleException(Me, "Unable to load Collection Site Search", ex)
+            Me.HandleException("Unable to load Collection Site Search", ex)
         End Try
     End Sub
 
@@ -235,10 +235,10 @@ Handles txtAddress.TextChanged, txtCity.TextChanged, ddlState.SelectedIndexChang
                 End If
             End If
         Catch expQuotaExceeded As GoogleMap.QuotaExceededException
-            HandleException(Me, "Quota limit reached on Google services.", expQuotaExceeded)
+            Me.HandleException("Quota limit reached on Google services.", expQuotaExceeded)
             Exit Sub
         Catch ex As Exception
-            HandleException(Me, "Unable to load search results.", ex)
+            Me.HandleException("Unable to load search results.", ex)
             Exit Sub
         End Try
         ' Perform search for collection centers within the given radius
@@ -251,7 +251,7 @@ Handles txtAddress.TextChanged, txtCity.TextChanged, ddlState.SelectedIndexChang
         Try
             _RefreshGridview()
         Catch ex As Exception
-            HandleException(Me, "Unable to load search results.", ex)
+            Me.HandleException("Unable to load search results.", ex)
             Exit Sub
         End Try
 
@@ -260,7 +260,7 @@ Handles txtAddress.TextChanged, txtCity.TextChanged, ddlState.SelectedIndexChang
             _LoadMarkers()
             ZoomToRadius(Convert.ToDouble(valRadius.Value))
         Catch ex As Exception
-            HandleException(Me, "Error while setting markers.", ex)
+            Me.HandleException("Error while setting markers.", ex)
         End Try
     End Sub
 
@@ -306,7 +306,7 @@ Handles txtAddress.TextChanged, txtCity.TextChanged, ddlState.SelectedIndexChang
             ' Center marker on map
             CenterMarker(id)
         Catch ex As Exception
-            HandleException(Me, "Unable to center location on map.", ex)
+            Me.HandleException("Unable to center location on map.", ex)
         End Try
     End Sub
 
@@ -322,7 +322,7 @@ Handles txtAddress.TextChanged, txtCity.TextChanged, ddlState.SelectedIndexChang
             VendorEntry.ShowModal(Me)
             VendorEntry.LoadVendor(CStr(id))
         Catch ex As Exception
-            HandleException(Me, "Error opening Vendor.", ex)
+            Me.HandleException("Error opening Vendor.", ex)
         End Try
     End Sub
 
