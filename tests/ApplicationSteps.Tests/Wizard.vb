@@ -17,11 +17,7 @@ Public Class Wizard
 
     ''' <summary>GET; a 502 of the FastCGI proxy (the Mono server now and then answers a record out of turn) is asked again.</summary>
     Public Function [Get](url As String) As HttpResponseMessage
-        Dim r As HttpResponseMessage = Nothing
-        For attempt = 1 To 3
-            r = _client.GetAsync(url).Result
-            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
-        Next
+        Dim r = Send(Function() _client.GetAsync(url))
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
@@ -36,12 +32,7 @@ Public Class Wizard
         For Each f In fields
             values(FieldName(f.Key)) = f.Value
         Next
-        ' a 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): ask again
-        Dim r As HttpResponseMessage = Nothing
-        For attempt = 1 To 3
-            r = _client.PostAsync(url, New FormUrlEncodedContent(values)).Result
-            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
-        Next
+        Dim r = Send(Function() _client.PostAsync(url, New FormUrlEncodedContent(values)))
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
@@ -93,5 +84,16 @@ Public Class Wizard
             url = If(target.StartsWith("/"), target, url.Substring(0, url.LastIndexOf("/"c) + 1) & target)
             r = [Get](url)
         Loop
+    End Function
+
+    ' A 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): the request is
+    ' sent again, up to three times in all.
+    Private Function Send(request As Func(Of Threading.Tasks.Task(Of HttpResponseMessage))) As HttpResponseMessage
+        Dim r As HttpResponseMessage = Nothing
+        For attempt = 1 To 3
+            r = request().Result
+            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
+        Next
+        Return r
     End Function
 End Class

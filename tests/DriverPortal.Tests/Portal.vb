@@ -15,11 +15,7 @@ Public Class Portal
 
     ''' <summary>GET; answers the status and keeps the page.</summary>
     Public Function [Get](url As String) As HttpResponseMessage
-        Dim r As HttpResponseMessage = Nothing
-        For attempt = 1 To 3
-            r = _client.GetAsync(url).Result
-            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
-        Next
+        Dim r = Send(Function() _client.GetAsync(url))
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
@@ -34,12 +30,7 @@ Public Class Portal
         For Each f In fields
             values(FieldName(f(0))) = f(1)
         Next
-        ' a 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): ask again
-        Dim r As HttpResponseMessage = Nothing
-        For attempt = 1 To 3
-            r = _client.PostAsync(url, New FormUrlEncodedContent(values)).Result
-            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
-        Next
+        Dim r = Send(Function() _client.PostAsync(url, New FormUrlEncodedContent(values)))
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
@@ -61,4 +52,15 @@ Public Class Portal
         Dim r = PostBack("/Login2.aspx", "btnLogin", {"txtEmail", email}, {"txtPassword", password})
         If r.StatusCode <> HttpStatusCode.Found Then Throw New InvalidOperationException("sign-in failed: " & Html)
     End Sub
+
+    ' A 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): the request is
+    ' sent again, up to three times in all.
+    Private Function Send(request As Func(Of Threading.Tasks.Task(Of HttpResponseMessage))) As HttpResponseMessage
+        Dim r As HttpResponseMessage = Nothing
+        For attempt = 1 To 3
+            r = request().Result
+            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
+        Next
+        Return r
+    End Function
 End Class

@@ -14,11 +14,7 @@ Public Class Site
     End Sub
 
     Public Function [Get](url As String) As HttpResponseMessage
-        Dim r As HttpResponseMessage = Nothing
-        For attempt = 1 To 3
-            r = _client.GetAsync(url).Result
-            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
-        Next
+        Dim r = Send(Function() _client.GetAsync(url))
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
@@ -33,12 +29,7 @@ Public Class Site
         For Each f In fields
             values(FieldName(f(0))) = f(1)
         Next
-        ' a 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): ask again
-        Dim r As HttpResponseMessage = Nothing
-        For attempt = 1 To 3
-            r = _client.PostAsync(url, New FormUrlEncodedContent(values)).Result
-            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
-        Next
+        Dim r = Send(Function() _client.PostAsync(url, New FormUrlEncodedContent(values)))
         Html = r.Content.ReadAsStringAsync().Result
         Return r
     End Function
@@ -71,5 +62,16 @@ Public Class Site
     Public Function FieldName(id As String) As String
         Dim m = Regex.Match(Html, "name=""([^""]*\$)?" & Regex.Escape(id) & """")
         Return If(m.Success, m.Groups(1).Value & id, id)
+    End Function
+
+    ' A 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): the request is
+    ' sent again, up to three times in all.
+    Private Function Send(request As Func(Of Threading.Tasks.Task(Of HttpResponseMessage))) As HttpResponseMessage
+        Dim r As HttpResponseMessage = Nothing
+        For attempt = 1 To 3
+            r = request().Result
+            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
+        Next
+        Return r
     End Function
 End Class
