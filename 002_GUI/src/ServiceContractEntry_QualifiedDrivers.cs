@@ -96,11 +96,11 @@ namespace GUI
                 Forms.MoveDriverPrompt.LoadDriver(Conversions.ToInteger(gvDrivers.SelectedCells[0].OwningRow.Cells[0].Value), _contract.id);
                 // After a move, both this list and the contract's driver tab are reloaded, keeping
                 // the current filter.
-                Forms.MoveDriverPrompt.OnMoveComplete = () =>
+                Forms.MoveDriverPrompt.OnMoveComplete = (MoveDriverPrompt.OnMoveCompleteDelegate)(() =>
                 {
                     _RefreshDrivers(ddlAgencies.SelectedId());
                     Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData();
-                };
+                });
             }
             catch(Exception ex)
             {

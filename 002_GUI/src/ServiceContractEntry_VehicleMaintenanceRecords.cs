@@ -103,7 +103,7 @@ namespace GUI
             {
                 // OnChange is replaced on each open so the shared entry form refreshes this panel
                 // after a save.
-                My.MyProject.Forms.ServiceItemEntry.OnChange = delegate
+                My.MyProject.Forms.ServiceItemEntry.OnChange = (ServiceItemEntry.OnChangeDelegate)delegate
                 {
                     _RefreshGridview();
                 };
@@ -148,7 +148,7 @@ namespace GUI
             {
                 var selectedRow = gvServiceItems.SelectedCells[0].OwningRow;
 
-                My.MyProject.Forms.ServiceItemEntry.OnChange = delegate
+                My.MyProject.Forms.ServiceItemEntry.OnChange = (ServiceItemEntry.OnChangeDelegate)delegate
                 {
                     _RefreshGridview();
                 };
@@ -172,7 +172,7 @@ namespace GUI
             {
                 var selectedRow = gvServiceItems.Rows[e.RowIndex];
 
-                My.MyProject.Forms.ServiceItemEntry.OnChange = delegate
+                My.MyProject.Forms.ServiceItemEntry.OnChange = (ServiceItemEntry.OnChangeDelegate)delegate
                 {
                     _RefreshGridview();
                 };

@@ -372,7 +372,7 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 	{
 		try
 		{
-			My.MyProject.Forms.VendorSelection.OnOkay = delegate(int vendorId)
+			My.MyProject.Forms.VendorSelection.OnOkay = (VendorSelection.OnOkayDelegate)delegate(int vendorId)
 			{
 				_Add(vendorId);
 				_RefreshGridView();
@@ -398,7 +398,7 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 			int vendorId = Conversions.ToInteger(owningRow.Cells["colId"].Value);
 			if (vendorId != 0)
 			{
-				My.MyProject.Forms.VendorEntry.onChange = delegate
+				My.MyProject.Forms.VendorEntry.onChange = (OnChangeCallback)delegate
 				{
 					_RefreshGridView();
 					_threadPool.StartAll();
@@ -449,7 +449,7 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 			{
 				return;
 			}
-			My.MyProject.Forms.VendorEntry.onChange = delegate
+			My.MyProject.Forms.VendorEntry.onChange = (OnChangeCallback)delegate
 			{
 				_RefreshGridView();
 				_threadPool.StartAll();

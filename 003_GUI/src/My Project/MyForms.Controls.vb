@@ -16,6 +16,19 @@ Namespace My
                 End Set
             End Property
 
+            Public m_VendorSelection As VendorSelection
+            Public Property VendorSelection As VendorSelection
+                Get
+                    m_VendorSelection = Create__Instance__(m_VendorSelection)
+                    Return m_VendorSelection
+                End Get
+                Set(value As VendorSelection)
+                    If value Is m_VendorSelection Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_VendorSelection)
+                End Set
+            End Property
+
             Public m_RoadsideInspectionEntry As RoadsideInspectionEntry
             Public Property RoadsideInspectionEntry As RoadsideInspectionEntry
                 Get
