@@ -293,7 +293,7 @@ namespace GUI
                 cm.Connection = cnSPR;
                 wbDoc.Hide();
                 wbDoc.Navigate("about:blank");
-                while (wbDoc.ReadyState != WebBrowserReadyState.Complete)
+                while (wbDoc.ReadyState != WebBrowserReadyState.Complete && wbDoc.ReadyState != WebBrowserReadyState.Uninitialized)  // Mono's browser, without an engine, stays Uninitialized
                 {
                     Application.DoEvents();
                     System.Threading.Thread.Sleep(100);
@@ -357,7 +357,7 @@ namespace GUI
             {
                 wbDoc.Hide();
                 wbDoc.Navigate("about:blank");
-                while (wbDoc.ReadyState != WebBrowserReadyState.Complete)
+                while (wbDoc.ReadyState != WebBrowserReadyState.Complete && wbDoc.ReadyState != WebBrowserReadyState.Uninitialized)  // Mono's browser, without an engine, stays Uninitialized
                 {
                     Application.DoEvents();
                     System.Threading.Thread.Sleep(100);

@@ -8,23 +8,28 @@ Public Class EntryFormTests
     End Sub
 
     <Fact>
-    Public Sub ContractIsCreatedAndReopenedAndRefusedWithoutClientName()
+    Public Sub ContractIsCreatedAndReopenedAndRefusedWithoutClient()
+        Dim client As New Logic.Customer With {.name = "Forms Test Haulers " & Guid.NewGuid.ToString("N").Substring(0, 6)}
+        client.Save("test")
+        GUI.FormsRegistration.Register()
         Dim frm As New GUI.ServiceContractEntry_OBDAVIO()
         frm.LoadNew()
         Assert.False(frm.Save())
         Assert.Equal(0L, GUI.ServiceContractEntry_OBDAVIO._ContractId)
 
-        frm.txtClientName.Text = "Forms Test Haulers"
-        frm.txtCity.Text = "Baton Rouge"
+        Dim info = CType(frm.tabClientInfo_Contents, GUI.ServiceContractEntry_ClientInfo_OBDAVIO)
+        info.ddlClient.SelectedItem = info.ddlClient.Items.Cast(Of GUI.ListItem).First(Function(item) item.Value = client.id)
+        info.txtCity.Text = "Baton Rouge"
         Assert.True(frm.Save())
         Dim id = CInt(GUI.ServiceContractEntry_OBDAVIO._ContractId)
         Assert.True(id > 0)
 
         Dim reopened As New GUI.ServiceContractEntry_OBDAVIO()
         reopened.LoadById(id)
-        Assert.Equal("Forms Test Haulers", reopened.txtClientName.Text)
-        Assert.Equal("Baton Rouge", reopened.txtCity.Text)
-        Assert.Equal("Service Contract - Forms Test Haulers - " & id, reopened.Text)
+        Dim reopenedInfo = CType(reopened.tabClientInfo_Contents, GUI.ServiceContractEntry_ClientInfo_OBDAVIO)
+        Assert.Equal(client.name, reopenedInfo.ddlClient.Text)
+        Assert.Equal("Baton Rouge", reopenedInfo.txtCity.Text)
+        Assert.Equal("Service Contract - " & client.name & " - " & id, reopened.Text)
     End Sub
 
     <Fact>

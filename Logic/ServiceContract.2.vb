@@ -1,0 +1,29 @@
+''' <summary>The contract's columns the client info tab shows beside those of ServiceContract.vb.</summary>
+Partial Public Class ServiceContract
+    Public Property dbaName As String = ""
+    Public Property safetyRating As String = ""
+    Public Property isEmploymentAgency As Boolean
+    Public Property FMCSAAutoEnabled As Boolean
+    Public Property FMCSAStartDate As Date = DateExtensions.NullDate
+    Public Property TCSFMCSAUserName As String = ""
+    Public Property TCSFMCSAPassword As String = ""
+    Public Property phone1Type As String = ""
+    Public Property phone2Type As String = ""
+    Public Property phone3Type As String = ""
+    Public Property primaryContactTitle As String = ""
+    Public Property primaryContactEmail As String = ""
+    Public Property primaryContactPhone1 As String = ""
+    Public Property primaryContactPhone2 As String = ""
+    Public Property primaryContactPhone1Type As String = ""
+    Public Property primaryContactPhone2Type As String = ""
+    Public Property secondaryContactTitle As String = ""
+    Public Property secondaryContactEmail As String = ""
+    Public Property secondaryContactAddress As String = ""
+    Public Property secondaryContactCity As String = ""
+    Public Property secondaryContactState As String = ""
+    Public Property secondaryContactZip As String = ""
+    Public Property secondaryContactPhone1 As String = ""
+    Public Property secondaryContactPhone2 As String = ""
+    Public Property secondaryContactPhone1Type As String = ""
+    Public Property secondaryContactPhone2Type As String = ""
+End Class
