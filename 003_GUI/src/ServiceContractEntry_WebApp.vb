@@ -225,23 +225,23 @@ Partial Public Class ServiceContractEntry_WebApp
 #Region "File Transfer"
 
 
-    Private Sub btnEdit_Click(sender As Object, e As EventArgs)
+    Private Sub btnEdit_Click(sender As Object, e As EventArgs) Handles btnEdit.Click
         Try
             Dim row = gvApps.SelectedCells(0).OwningRow
             Dim appId As Integer = row.Cells("colId").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             My.Forms.WebAppEntry.LoadById(appId)
-            My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+            My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
         End Try
     End Sub
 
-    Private Sub ddlStatus_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ddlStatus_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ddlStatus.SelectedIndexChanged
         Try
             _RefreshGridviewAsync()
             _threadPool.StartAll()
@@ -259,15 +259,15 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim driverId As Long = row.Cells("DriverID").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
+                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
-                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -283,15 +283,15 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim driverId As Long = row.Cells("DriverID1").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
+                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
-                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -307,15 +307,15 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim driverId As Long = row.Cells("DriverID2").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
+                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
-                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -331,15 +331,15 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim driverId As Long = row.Cells("DriverID3").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
+                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
-                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -355,15 +355,15 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim driverId As Long = row.Cells("DriverID4").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
+                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
-                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -379,15 +379,15 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim driverId As Long = row.Cells("DriverID5").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
+                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
-                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -403,15 +403,15 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim driverId As Long = row.Cells("DriverID6").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
+                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
-                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)
@@ -427,15 +427,15 @@ Partial Public Class ServiceContractEntry_WebApp
             Dim driverId As Long = row.Cells("DriverID7").Value
             My.Forms.WebAppEntry.onChange = Sub()
                                        _RefreshGridviewAsync()
-                                       ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
-                                       ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabDrivers_Contents.RefreshData()
+                                       My.Forms.ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
+                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
-                My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
+                My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
             End If
         Catch ex As Exception
             Me.HandleException("Error opening application.", ex)

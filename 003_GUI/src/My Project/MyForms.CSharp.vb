@@ -285,6 +285,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_WebAppEntry As Global.GUI.WebAppEntry
+            Public Property WebAppEntry As Global.GUI.WebAppEntry
+                Get
+                    m_WebAppEntry = Create__Instance__(m_WebAppEntry)
+                    Return m_WebAppEntry
+                End Get
+                Set(value As Global.GUI.WebAppEntry)
+                    If value Is m_WebAppEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_WebAppEntry)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_ServiceItemEntry As Global.GUI.ServiceItemEntry
             Public Property ServiceItemEntry As Global.GUI.ServiceItemEntry
                 Get
@@ -363,14 +377,6 @@ Namespace My
                 Get
                     If m_OnsiteContractReportTemplateEntry Is Nothing OrElse m_OnsiteContractReportTemplateEntry.IsDisposed Then m_OnsiteContractReportTemplateEntry = New PendingScreen("OnsiteContractReportTemplateEntry")
                     Return m_OnsiteContractReportTemplateEntry
-                End Get
-            End Property
-
-            Private m_WebAppEntry As PendingScreen
-            Public ReadOnly Property WebAppEntry As PendingScreen
-                Get
-                    If m_WebAppEntry Is Nothing OrElse m_WebAppEntry.IsDisposed Then m_WebAppEntry = New PendingScreen("WebAppEntry")
-                    Return m_WebAppEntry
                 End Get
             End Property
 
