@@ -43,7 +43,8 @@ Public Class ServiceContractEntry_OBDAVIO
         _threadPool = New Logic.ThreadPool(Me)
         For Each hosted In {
             ({"Client Info", "ServiceContractEntry_ClientInfo_OBDAVIO"}), ({"Billing", "ServiceContractEntry_Billing_OBDAVIO"}),
-            ({"Client Staff", "ServiceContractEntry_ClientStaff"}),
+            ({"Client Staff", "ServiceContractEntry_ClientStaff"}), ({"Client Contacts", "ServiceContractEntry_ClientContacts"}),
+            ({"Drivers", "ServiceContractEntry_Drivers"}),
             ({"Service Items", "ServiceContractEntry_ServiceItems_OBDAVIO"}), ({"Qualified Drivers", "ServiceContractEntry_QualifiedDrivers"}),
             ({"Vendors", "ServiceContractEntry_Vendors_OBDAVIO"}),
             ({"Notifications", "ServiceContractEntry_Notifications"}), ({"Tab Notifications", "ServiceContractEntry_TabNotifications"}),
@@ -61,6 +62,8 @@ Public Class ServiceContractEntry_OBDAVIO
                 tabClientInfo_Contents.onValidation = New OnValidationDelegate(AddressOf _ClientInfoValidated)
             End If
             If hosted(1) = "ServiceContractEntry_WebApp" Then tabWebApps_Contents = contents
+            If hosted(1) = "ServiceContractEntry_ClientContacts" Then tabClientContacts_Contents = contents
+            If hosted(1) = "ServiceContractEntry_Drivers" Then tabDrivers_Contents = contents
             _Call(contents, "Initialize", _threadPool)
             If Logic.User.current IsNot Nothing Then _Call(contents, "UpdatePerPermissions", Logic.User.current.GeneratePermissionFunc)
         Next

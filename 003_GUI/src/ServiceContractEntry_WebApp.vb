@@ -264,7 +264,7 @@ Partial Public Class ServiceContractEntry_WebApp
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
                 FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
-                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
+                CType(FormRegistry.Get("DriverEntry"), Form).ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
@@ -288,7 +288,7 @@ Partial Public Class ServiceContractEntry_WebApp
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
                 FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
-                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
+                CType(FormRegistry.Get("DriverEntry"), Form).ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
@@ -312,7 +312,7 @@ Partial Public Class ServiceContractEntry_WebApp
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
                 FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
-                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
+                CType(FormRegistry.Get("DriverEntry"), Form).ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
@@ -336,7 +336,7 @@ Partial Public Class ServiceContractEntry_WebApp
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
                 FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
-                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
+                CType(FormRegistry.Get("DriverEntry"), Form).ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
@@ -360,7 +360,7 @@ Partial Public Class ServiceContractEntry_WebApp
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
                 FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
-                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
+                CType(FormRegistry.Get("DriverEntry"), Form).ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
@@ -384,7 +384,7 @@ Partial Public Class ServiceContractEntry_WebApp
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
                 FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
-                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
+                CType(FormRegistry.Get("DriverEntry"), Form).ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
@@ -408,7 +408,7 @@ Partial Public Class ServiceContractEntry_WebApp
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
                 FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
-                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
+                CType(FormRegistry.Get("DriverEntry"), Form).ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)
@@ -432,7 +432,7 @@ Partial Public Class ServiceContractEntry_WebApp
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
                 FormRegistry.Get("DriverEntry").LoadById(CInt(driverId))
-                FormRegistry.Get("DriverEntry").ShowModal(Me.ParentForm)
+                CType(FormRegistry.Get("DriverEntry"), Form).ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(My.Forms.ServiceContractEntry_OBDAVIO)

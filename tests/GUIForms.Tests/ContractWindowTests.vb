@@ -9,12 +9,14 @@ Public Class ContractWindowTests
     End Sub
 
     <Fact>
-    Public Sub ReopenedContractShowsItsClientInfoLoadAndBilling()
+    Public Sub ReopenedContractShowsItsClientInfoLoadBillingAndDrivers()
         Dim client As New Logic.Customer With {.name = "Window Test Freight " & Guid.NewGuid.ToString("N").Substring(0, 6), .DOTNumber = "778899"}
         client.Save("test")
         Dim contract As New Logic.ServiceContract With {.customerID = client.id, .billPeriodID = 2, .dbaName = "WTF Lines"}
         contract.Save("test")
         Logic.ContractLoad.SaveFor(contract.id, {New Logic.ContractLoad With {.specialistId = 1, .load = 2.5}})
+        Dim driver As New Logic.Driver With {.contractID = contract.id, .firstName = "Wanda", .lastName = "Wheeler"}
+        driver.Save("test", 1)
 
         Dim frm As New GUI.ServiceContractEntry_OBDAVIO()
         frm.LoadById(contract.id)
@@ -27,5 +29,7 @@ Public Class ContractWindowTests
 
         Dim billing = frm.tabs.TabPages.Cast(Of TabPage).First(Function(page) page.Text = "Billing").Controls.OfType(Of GUI.ServiceContractEntry_Billing_OBDAVIO).Single()
         Assert.Equal("Quarterly", billing.tabBillingInformation_Contents.ddlBillPeriod.Text)
+        Dim drivers = CType(frm.tabDrivers_Contents, GUI.ServiceContractEntry_Drivers)
+        Assert.Equal("Wheeler, Wanda", drivers.gvDrivers.Rows.Cast(Of DataGridViewRow).Single().Cells(1).Value)
     End Sub
 End Class
