@@ -1,5 +1,4 @@
 Imports System.Net
-Imports System.Net.Http
 Imports System.Text.RegularExpressions
 
 ''' <summary>
@@ -7,40 +6,11 @@ Imports System.Text.RegularExpressions
 ''' with what it takes to go through an application: sign in, fill a step with good answers, press Next.
 ''' </summary>
 Public Class Wizard
-    Private ReadOnly _client As HttpClient
-    Public Property Html As String = ""
+    Inherits Browser
 
     Public Sub New(baseUrl As String)
-        _client = New HttpClient(New HttpClientHandler With {.CookieContainer = New CookieContainer(), .AllowAutoRedirect = False}) With {
-            .BaseAddress = New Uri(baseUrl), .Timeout = TimeSpan.FromMinutes(3)}
+        MyBase.New(baseUrl)
     End Sub
-
-    ''' <summary>GET; a 502 of the FastCGI proxy (the Mono server now and then answers a record out of turn) is asked again.</summary>
-    Public Function [Get](url As String) As HttpResponseMessage
-        Dim r = Send(Function() _client.GetAsync(url))
-        Html = r.Content.ReadAsStringAsync().Result
-        Return r
-    End Function
-
-    ''' <summary>Posts the current page back, pressing button, with the given fields (by control ID).</summary>
-    Public Function PostBack(url As String, button As String, fields As IDictionary(Of String, String)) As HttpResponseMessage
-        Dim values As New Dictionary(Of String, String)
-        For Each m As Match In Regex.Matches(Html, "<input type=""hidden"" name=""([^""]+)"" id=""[^""]*"" value=""([^""]*)""")
-            values(m.Groups(1).Value) = WebUtility.HtmlDecode(m.Groups(2).Value)
-        Next
-        values(FieldName(button)) = button
-        For Each f In fields
-            values(FieldName(f.Key)) = f.Value
-        Next
-        Dim r = Send(Function() _client.PostAsync(url, New FormUrlEncodedContent(values)))
-        Html = r.Content.ReadAsStringAsync().Result
-        Return r
-    End Function
-
-    Public Function FieldName(id As String) As String
-        Dim m = Regex.Match(Html, "name=""([^""]*\$)?" & Regex.Escape(id) & """")
-        Return If(m.Success, m.Groups(1).Value & id, id)
-    End Function
 
     Public Sub SignIn(loginUrl As String)
         [Get](loginUrl)
@@ -84,16 +54,5 @@ Public Class Wizard
             url = If(target.StartsWith("/"), target, url.Substring(0, url.LastIndexOf("/"c) + 1) & target)
             r = [Get](url)
         Loop
-    End Function
-
-    ' A 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): the request is
-    ' sent again, up to three times in all.
-    Private Function Send(request As Func(Of Threading.Tasks.Task(Of HttpResponseMessage))) As HttpResponseMessage
-        Dim r As HttpResponseMessage = Nothing
-        For attempt = 1 To 3
-            r = request().Result
-            If r.StatusCode <> HttpStatusCode.BadGateway Then Exit For
-        Next
-        Return r
     End Function
 End Class
