@@ -1,4 +1,3 @@
-Imports EnvocAPI
 Imports Newtonsoft.Json
 Imports System.IO
 Imports System.Net
@@ -51,13 +50,13 @@ Public Class Envoc
     End Sub
 
     Private Function GetWebhooks(page As Integer) As String
-        Dim api As New Api(My.MySettings.Default.EnvocApiKey)
+        Dim api As New EnvocApi
         Return api.getWebhooks(page)
     End Function
 
     Private Function AddWebhook(name As String, ByVal [event] As String) As String
-        Dim api As New Api(My.MySettings.Default.EnvocApiKey)
-        Return api.addWebhook(New Api.AddWebhookRequest() With {
+        Dim api As New EnvocApi
+        Return api.addWebhook(New EnvocApi.AddWebhookRequest() With {
             .name = name,
             .targetUrl = My.MySettings.Default.baseUrl & "Services/Envoc.aspx",
             .contentType = "application/json",
@@ -66,13 +65,13 @@ Public Class Envoc
     End Function
 
     Private Function DeleteWebhook(webhookId As Integer) As String
-        Dim api As New Api(My.MySettings.Default.EnvocApiKey)
+        Dim api As New EnvocApi
         Return api.deleteWebhook(webhookId)
     End Function
 
     Private Function ParseNotification() As String
         Dim ReqBody As String
-        Dim Notification As Api.WebhookNotification
+        Dim Notification As EnvocApi.GetWebhookRequestsResponse.Data_.WebhookRequest.Payload_
 
         Using inStream As Stream = Request.InputStream
             Using reader As StreamReader = New StreamReader(inStream)
@@ -87,7 +86,7 @@ Public Class Envoc
             Call cmd.ExecuteNonQuery()
         End Using
 
-        Notification = JsonConvert.DeserializeObject(Of Api.WebhookNotification)(ReqBody)
+        Notification = JsonConvert.DeserializeObject(Of EnvocApi.GetWebhookRequestsResponse.Data_.WebhookRequest.Payload_)(ReqBody)
 
         Dim EmailBody As New StringBuilder
 

@@ -79,7 +79,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("<API_KEY>")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("local-envoc-key")>  _
         Public ReadOnly Property EnvocApiKey() As String
             Get
                 Return CType(Me("EnvocApiKey"),String)
