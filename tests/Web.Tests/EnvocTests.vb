@@ -22,7 +22,7 @@ Public Class EnvocTests
         web.PostJson("/Services/Envoc.aspx", "{""companyDriverId"": 7, ""driversLicenseNumber"": """ & licence & """, ""description"": ""Licence suspended""}")
 
         Assert.True(CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject = 'Envoc Driver Flagged' AND EmailBody LIKE @p0",
-                                "%License Number: " & licence & "%Decription: Licence suspended%")) > 0)
+                                "%License Number: " & licence & "%Decription: Licence suspended%")) > 0, web.Html)
     End Sub
 
 End Class
