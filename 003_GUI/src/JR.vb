@@ -254,4 +254,9 @@ Module JR
         End Try
     End Sub
 
+    'What report screens hand to ReportProcessQueue.SetReport_ReturnObjectType: the report shown in its window.
+    Public Enum ReportReturnTypes
+        ToScreen = 3
+        Form = 3
+    End Enum
 End Module
