@@ -117,7 +117,7 @@ namespace GUI
 
             var _with2 = new ReportProcessQueue();
             _with2.SetReport_Name("HOSReport");
-            _with2.SetReport_Setup(JR.DALMETOReportingSetup);
+            _with2.SetReport_Setup(JR.CAMSReportingSetup);
             _with2.SetReport_StartDate(Conversions.ToString(dtStart.Value));
             _with2.SetReport_EndDate(Conversions.ToString(dtEnd.Value));
             _with2.SetReport_ExtraParams(new Dictionary<string, object> { { "HOS", HOS } });
