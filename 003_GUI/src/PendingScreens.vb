@@ -19,22 +19,6 @@ Public Class PendingScreen
     End Sub
 End Class
 
-Public Class AutoServerTest
-    Inherits PendingScreen
-End Class
-
-Public Class i3InvoiceProcess
-    Inherits PendingScreen
-End Class
-
-Public Class SupervisionInvoiceProcess
-    Inherits PendingScreen
-End Class
-
-Public Class TaskAssignmentsEntry
-    Inherits PendingScreen
-End Class
-
 'Screens whose files are still out of the build (the project's NotYetCompiling list says which and the README why).
 Public Class ServiceAgreementTemplateEntry
     Inherits PendingScreen
