@@ -34,6 +34,7 @@ Public Class ProspectEntry
         _AddPage("Prospect Info").Controls.Add(tabProspectInfo_Contents)
 
         _threadPool = New Logic.ThreadPool(Me)
+        tabProspectInfo_Contents.Initialize(_threadPool)
         For Each hosted In {({"New Client Info", "ProspectEntry_NewClientInfo"}), ({"Staff", "ProspectEntry_ProspectStaff"}), ({"Contacts && Notes", "ProspectEntry_ContactsNotes"})}
             Dim contents = _NewTab(hosted(1))
             If contents Is Nothing Then Continue For
@@ -88,6 +89,7 @@ Public Class ProspectEntry
         FillList(ddlSource, Logic.ProspectSource.List(), _prospect.sourceID)
         FillList(ddlSoldBy, Logic.Employee.ListActive(), _prospect.soldByID)
         txtReference.Text = _prospect.reference
+        tabProspectInfo_Contents.SetValues(_prospect)
         If _prospect.id > 0 Then
             For Each contents In _tabs
                 _Call(contents, "SetValues", _prospect)
@@ -104,11 +106,13 @@ Public Class ProspectEntry
             Return False
         End If
         Try
+            If _prospect.id > 0 Then _tabs.Where(Function(t) t.GetType().GetMethod("GetUserEdits") IsNot Nothing).ToList().ForEach(Sub(t) CallByName(t, "GetUserEdits", CallType.Method))
             _prospect.name = txtName.Text.Trim
             _prospect.sourceID = ddlSource.SelectedId
             _prospect.soldByID = ddlSoldBy.SelectedId
             _prospect.reference = txtReference.Text
             _prospect.Save(Logic.User.current.username)
+            tabProspectInfo_Contents.Save(_prospect.id)
             _monitor.SignalSave(btnSave)
             LoadById(_prospect.id)
             Return True

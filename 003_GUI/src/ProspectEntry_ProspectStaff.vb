@@ -26,7 +26,7 @@ Public Class ProspectEntry_ProspectStaff
                                                     _threadPool.StartAll()
                                                 End Sub
         Catch ex As Exception
-            HandleException(Me, "Error opening Prospect Staff.", ex)
+            Me.HandleException("Error opening Prospect Staff.", ex)
         End Try
     End Sub
 
@@ -43,7 +43,7 @@ Public Class ProspectEntry_ProspectStaff
             _RefreshGridView()
             _threadPool.StartAll()
         Catch ex As Exception
-            HandleException(Me, "Error deleting Prospect Staff.", ex)
+            Me.HandleException("Error deleting Prospect Staff.", ex)
         End Try
     End Sub
 
@@ -59,7 +59,7 @@ Public Class ProspectEntry_ProspectStaff
                                                     _threadPool.StartAll()
                                                 End Sub
         Catch ex As Exception
-            HandleException(Me, "Error opening Prospect Staff.", ex)
+            Me.HandleException("Error opening Prospect Staff.", ex)
         End Try
     End Sub
 
@@ -343,7 +343,7 @@ Public Class ProspectEntry_ProspectStaff
                                                 End Sub
 
         Catch ex As Exception
-            HandleException(Me, "Error opening Prospect Staff.", ex)
+            Me.HandleException("Error opening Prospect Staff.", ex)
         End Try
     End Sub
 
