@@ -211,7 +211,7 @@ Partial Public Class MDI
         ChangeLogView.ShowNormal()
     End Sub
 
-    Private Sub ChangeLogEntryToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub ChangeLogEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ChangeLogEntryToolStripMenuItem.Click
         ChangeLogEntry.ShowNormal()
     End Sub
 

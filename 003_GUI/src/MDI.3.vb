@@ -43,11 +43,11 @@ Partial Public Class MDI
         CalendarNavigator.ShowNormal()
     End Sub
 
-    Private Sub optDev_PathGetTempPath_Click(sender As Object, e As EventArgs)
+    Private Sub optDev_PathGetTempPath_Click(sender As Object, e As EventArgs) Handles optDev_PathGetTempPath.Click
         MessageBox.Show(System.IO.Path.GetTempPath(), "Path.GetTempPath()")
     End Sub
 
-    Private Sub DrugSelectionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub DrugSelectionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DrugSelectionToolStripMenuItem.Click
         My.Forms.DrugSelectionTest.ShowNormal()
     End Sub
 

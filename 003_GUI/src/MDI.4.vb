@@ -239,7 +239,7 @@ End Sub
         DocumentManagerSubCatagoryEntryEdit.ShowNormal()
     End Sub
 
-    Private Sub DocMigrationToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub DocMigrationToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles DocMigrationToolStripMenuItem.Click
         My.Forms.DocumentsMoveFromOldTableToNew.ShowNormal()
     End Sub
 
