@@ -187,6 +187,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_GoogleCalendarSetup As Global.GUI.GoogleCalendarSetup
+            Public Property GoogleCalendarSetup As Global.GUI.GoogleCalendarSetup
+                Get
+                    m_GoogleCalendarSetup = Create__Instance__(m_GoogleCalendarSetup)
+                    Return m_GoogleCalendarSetup
+                End Get
+                Set(value As Global.GUI.GoogleCalendarSetup)
+                    If value Is m_GoogleCalendarSetup Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_GoogleCalendarSetup)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_HOSMassUpdate As Global.GUI.HOSMassUpdate
             Public Property HOSMassUpdate As Global.GUI.HOSMassUpdate
                 Get
@@ -347,14 +361,6 @@ Namespace My
                 Get
                     If m_DACHQueryFileImport Is Nothing OrElse m_DACHQueryFileImport.IsDisposed Then m_DACHQueryFileImport = New PendingScreen("DACHQueryFileImport")
                     Return m_DACHQueryFileImport
-                End Get
-            End Property
-
-            Private m_GoogleCalendarSetup As PendingScreen
-            Public ReadOnly Property GoogleCalendarSetup As PendingScreen
-                Get
-                    If m_GoogleCalendarSetup Is Nothing OrElse m_GoogleCalendarSetup.IsDisposed Then m_GoogleCalendarSetup = New PendingScreen("GoogleCalendarSetup")
-                    Return m_GoogleCalendarSetup
                 End Get
             End Property
 
