@@ -1,11 +1,20 @@
 Imports Xunit
 
-'Task assignment, the obviVio and SuperVision bill checks and the automation server test, as the signed-in admin.
+'Task assignment, the obviVio and SuperVision bill checks and the automation server test, opened from the MDI's menu
+'as the signed-in admin.
 Public Class ProcessScreenTests
 
     Public Sub New()
         Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
     End Sub
+
+    Private Shared Function Open(Of T As Form)(item As Func(Of GUI.MDI, ToolStripMenuItem)) As T
+        Dim mdi = GUI.My.MyProject.Forms.MDI
+        mdi.Show()
+        item(mdi).PerformClick()
+        Return Application.OpenForms.OfType(Of T).Single()
+    End Function
 
     Private Shared Function Scalar(sql As String, ParamArray values As Object()) As Object
         Using cn As New SqlConnection(Logic.Database.ConnectionString)
@@ -29,8 +38,7 @@ Public Class ProcessScreenTests
         Dim contactId = CInt(Scalar("INSERT INTO CustomerContact (ContractID, EmployeeID, StartTime, EndTime) VALUES (1, 0, @p0, @p0); SELECT SCOPE_IDENTITY()", Now))
         Dim taskId = CInt(Scalar("INSERT INTO CustomerContactTask (ContactID, Qty, Price, ItemDesc) VALUES (@p0, 1, 25, 'Audit'); SELECT SCOPE_IDENTITY()", contactId))
         Try
-            Using frm As New GUI.TaskAssignmentsEntry()
-                frm.Show()
+            Using frm = Open(Of GUI.TaskAssignmentsEntry)(Function(m) m.optAdmin_TaskAssignment)
                 frm.ddlEmployee.SelectedItem = frm.ddlEmployee.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = Logic.User.current.id)
                 Dim row = frm.grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells("ID").Value) = taskId)
                 frm.grid.ClearSelection()
@@ -49,8 +57,7 @@ Public Class ProcessScreenTests
         Dim testId = CInt(Scalar("INSERT INTO DrugAlcoholTest (obviVioId, Billable) VALUES (@p0, 1); SELECT SCOPE_IDENTITY()", orderId))
         Dim path = BillFile("""" & orderId & """,Drug screen,45.00", """" & (orderId + 1) & """,Drug screen,45.00")
         Try
-            Using frm As New GUI.i3InvoiceProcess()
-                frm.Show()
+            Using frm = Open(Of GUI.i3InvoiceProcess)(Function(m) m.optVendorNetwork_ProcessI3Bill)
                 frm.txtFileName.Text = path
                 frm.btnProcess.PerformClick()
                 Dim results = CType(frm.grid.DataSource, DataTable)
@@ -70,8 +77,7 @@ Public Class ProcessScreenTests
         Dim id = CInt(Scalar("INSERT INTO SuperVision_MVRReport (reportId, DoNotBill) VALUES (@p0, 1); SELECT SCOPE_IDENTITY()", reportId))
         Dim path = BillFile("MVR," & reportId)
         Try
-            Using frm As New GUI.SupervisionInvoiceProcess()
-                frm.Show()
+            Using frm = Open(Of GUI.SupervisionInvoiceProcess)(Function(m) m.optVendorNetwork_ProcessSuperVision)
                 frm.txtFileName.Text = path
                 frm.cmbColumn.SelectedIndex = 1
                 frm.btnProcess.PerformClick()
@@ -87,8 +93,7 @@ Public Class ProcessScreenTests
     Public Sub AutoServerTestQueuesATestEmailForTheAutomationServer()
         Dim address = Guid.NewGuid().ToString("N").Substring(0, 8) & "@fleet.example"
         Try
-            Using frm As New GUI.AutoServerTest()
-                frm.Show()
+            Using frm = Open(Of GUI.AutoServerTest)(Function(m) m.AutoServerTestToolStripMenuItem)
                 frm.txtEmailTo.Text = address
                 frm.btnQueue.PerformClick()
                 Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailTo=@p0 AND EmailSent=0", address)))
