@@ -2,6 +2,7 @@ Imports Logic
 Imports System.Data.SqlClient
 Imports PdfSharp
 Imports PdfSharp.Pdf
+Imports IO = System.IO
 
 Partial Public Class DocumentManagerMain_OBDAVIO
     Inherits System.Windows.Forms.Form
@@ -177,7 +178,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
 
     End Function
 
-    Private Sub btnExportBrowse_Click(sender As Object, e As EventArgs)
+    Private Sub btnExportBrowse_Click(sender As Object, e As EventArgs) Handles btnExportBrowse.Click
         Dim dialog1 As FolderBrowserDialog = New FolderBrowserDialog()
         dialog1.ShowNewFolderButton = True
         If dialog1.ShowDialog() = DialogResult.OK Then
@@ -188,11 +189,11 @@ Partial Public Class DocumentManagerMain_OBDAVIO
         End If
     End Sub
 
-    Private Sub btnDownloadFile_Click(sender As Object, e As EventArgs)
+    Private Sub btnDownloadFile_Click(sender As Object, e As EventArgs) Handles btnDownloadFile.Click
         wbDoc.ShowSaveAsDialog()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnRotate.Click
         Dim cmd As New SqlCommand
         Dim cmd_blob As New SqlCommand
         Dim rdr As SqlDataReader

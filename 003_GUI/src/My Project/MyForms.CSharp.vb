@@ -243,6 +243,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_OnsiteContractReportTemplateEntry As Global.GUI.OnsiteContractReportTemplateEntry
+            Public Property OnsiteContractReportTemplateEntry As Global.GUI.OnsiteContractReportTemplateEntry
+                Get
+                    m_OnsiteContractReportTemplateEntry = Create__Instance__(m_OnsiteContractReportTemplateEntry)
+                    Return m_OnsiteContractReportTemplateEntry
+                End Get
+                Set(value As Global.GUI.OnsiteContractReportTemplateEntry)
+                    If value Is m_OnsiteContractReportTemplateEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_OnsiteContractReportTemplateEntry)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_SearchNavigator As Global.GUI.SearchNavigator
             Public Property SearchNavigator As Global.GUI.SearchNavigator
                 Get
@@ -355,14 +369,6 @@ Namespace My
                 Get
                     If m_GoogleCalendarSetup Is Nothing OrElse m_GoogleCalendarSetup.IsDisposed Then m_GoogleCalendarSetup = New PendingScreen("GoogleCalendarSetup")
                     Return m_GoogleCalendarSetup
-                End Get
-            End Property
-
-            Private m_OnsiteContractReportTemplateEntry As PendingScreen
-            Public ReadOnly Property OnsiteContractReportTemplateEntry As PendingScreen
-                Get
-                    If m_OnsiteContractReportTemplateEntry Is Nothing OrElse m_OnsiteContractReportTemplateEntry.IsDisposed Then m_OnsiteContractReportTemplateEntry = New PendingScreen("OnsiteContractReportTemplateEntry")
-                    Return m_OnsiteContractReportTemplateEntry
                 End Get
             End Property
 
