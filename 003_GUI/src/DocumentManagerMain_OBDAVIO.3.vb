@@ -9,6 +9,8 @@ Partial Public Class DocumentManagerMain_OBDAVIO
     Private _filterCategoryId As Long
     Private _filterItemId As Long
     Private _filling As Boolean
+    Private _hasItems As Boolean
+    Friend validator As New Validator
 
     ' The item each category's documents belong to (id -> description), as ExportFiles describes them.
     Private Shared ReadOnly _itemSql As New Dictionary(Of Long, String) From {
@@ -54,7 +56,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
                 cmd.Parameters.Add(New SqlParameter("@CategoryID", SqlDbType.BigInt)).Value = id
                 Using rdr = cmd.ExecuteReader
                     While rdr.Read
-                        items.Add(New ListItem(JR.GetValue(rdr(1)) & "", CInt(rdr(0))))
+                        items.Add(New ListItem(rdr(1) & "", CInt(rdr(0))))
                     End While
                 End Using
             End Using
@@ -143,8 +145,8 @@ Partial Public Class DocumentManagerMain_OBDAVIO
                     txtReviewedBy.Text = rdr("DocReviewedBy") & ""
                     txtEntered.Text = rdr("EnteredBy") & " - " & rdr("EnteredDate")
                     OrigCategory = rdr("Cat") & ""
-                    OrigSubCategory = ddlSubCategory.Text
-                    OrigItem = ddlExtraID.Text
+                    OrigSubCategory = _Chosen(ddlSubCategory)
+                    OrigItem = _Chosen(ddlExtraID)
                     OrigNotes = txtNotes.Text
                     OrigDocName = txtFileName.Text
                     OrigDeleted = chkDeleted.Checked.ToString
@@ -158,6 +160,11 @@ Partial Public Class DocumentManagerMain_OBDAVIO
             _Show(tmpFile)
         End If
         Return tmpFile
+    End Function
+
+    ' The chosen entry's name (a list's Text is empty while the window has not been shown).
+    Private Shared Function _Chosen(ddl As ComboBox) As String
+        Return If(ddl.SelectedItem Is Nothing, "", ddl.SelectedItem.ToString)
     End Function
 
     Private Shared Function _ReadBlob(category As String, docId As Long) As Byte()
@@ -205,14 +212,11 @@ Partial Public Class DocumentManagerMain_OBDAVIO
     ''' <summary>Saves the document: a new one (row and file) or the edits of the shown one; False (nothing saved) when the
     ''' contract, the category or the file is missing.</summary>
     Public Function SaveDocument() As Boolean
-        If ddlServiceContract.SelectedId <= 0 OrElse ddlCategory.SelectedId <= 0 Then
-            MessageBox.Show("Please choose the service contract and the category.", "Save")
-            Return False
-        End If
-        If txtDocID.Text = "" AndAlso Not IO.File.Exists(txtFullFileName.Text) Then
-            MessageBox.Show("Please browse for the file to upload.", "Save")
-            Return False
-        End If
+        validator.Clear()
+        If ddlServiceContract.SelectedId <= 0 Then validator.SetError(ddlServiceContract, "required")
+        If ddlCategory.SelectedId <= 0 Then validator.SetError(ddlCategory, "required")
+        If txtDocID.Text = "" AndAlso Not IO.File.Exists(txtFullFileName.Text) Then validator.SetError(btnUpload, "browse for the file to upload")
+        If validator.HasErrors() Then Return False
         Dim blob As Byte() = If(IO.File.Exists(txtFullFileName.Text), IO.File.ReadAllBytes(txtFullFileName.Text), Nothing)
         Dim docId As Long
         Using cn As New SqlConnection(Database.ConnectionString)
@@ -221,7 +225,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
             cmd.Parameters.Add(New SqlParameter("@ContractID", SqlDbType.BigInt)).Value = ddlServiceContract.SelectedId
             cmd.Parameters.Add(New SqlParameter("@CategoryID", SqlDbType.BigInt)).Value = ddlCategory.SelectedId
             cmd.Parameters.Add(New SqlParameter("@SubCategoryID", SqlDbType.BigInt)).Value = ddlSubCategory.SelectedId
-            cmd.Parameters.Add(New SqlParameter("@ItemID", SqlDbType.BigInt)).Value = If(ddlExtraID.Visible, ddlExtraID.SelectedId, 0)
+            cmd.Parameters.Add(New SqlParameter("@ItemID", SqlDbType.BigInt)).Value = If(_hasItems, ddlExtraID.SelectedId, 0)
             cmd.Parameters.Add(New SqlParameter("@DocName", SqlDbType.VarChar)).Value = txtFileName.Text
             cmd.Parameters.Add(New SqlParameter("@FileType", SqlDbType.VarChar)).Value = txtFileType.Text
             cmd.Parameters.Add(New SqlParameter("@UploadNotes", SqlDbType.VarChar)).Value = txtNotes.Text
@@ -251,7 +255,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
             cmd.ExecuteNonQuery()
         End Using
         ' The file lives in the store of its category: a changed category whose store differs takes its file along.
-        Dim storeNow = Database.DocumentMannagerConnectionString(ddlCategory.Text)
+        Dim storeNow = Database.DocumentMannagerConnectionString(_Chosen(ddlCategory))
         If blob Is Nothing AndAlso OrigCategory <> "" AndAlso Database.DocumentMannagerConnectionString(OrigCategory) <> storeNow Then
             blob = _ReadBlob(OrigCategory, docId)
             _WriteBlob(Database.DocumentMannagerConnectionString(OrigCategory), docId, Nothing)
@@ -300,6 +304,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
         Dim catId As Long = ddlCategory.SelectedId
         If catId = 16 OrElse catId = 17 Then catId = 3
         Dim hasItems = _itemSql.ContainsKey(catId)
+        _hasItems = hasItems
         ddlExtraID.Items.Clear()
         ddlExtraID.Items.Add(New ListItem("", 0))
         If hasItems AndAlso ddlServiceContract.SelectedId > 0 Then ddlExtraID.Items.AddRange(_List(_itemSql(catId), ddlServiceContract.SelectedId).ToArray)
