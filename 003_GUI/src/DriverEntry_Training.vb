@@ -105,8 +105,8 @@ Public Class DriverEntry_Training
   Private Sub btnDocs_Click(sender As Object, e As EventArgs) Handles btnDocs.Click
     Try
       Dim trainingId As Integer = txtId.Text
-      DocumentManager.ShowNormal()
-      DocumentManager.LoadFor("Training", trainingId)
+      FormRegistry.Get("DocumentManager").ShowNormal()
+      FormRegistry.Get("DocumentManager").LoadFor("Training", trainingId)
     Catch ex As Exception
       Me.HandleException("Error opening docs", ex)
     End Try
