@@ -3,6 +3,19 @@
 Namespace My
     Partial Friend Module MyProject
         Partial Friend NotInheritable Class MyForms
+            Public m_DocumentManager As DocumentManager
+            Public Property DocumentManager As DocumentManager
+                Get
+                    m_DocumentManager = Create__Instance__(m_DocumentManager)
+                    Return m_DocumentManager
+                End Get
+                Set(value As DocumentManager)
+                    If value Is m_DocumentManager Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DocumentManager)
+                End Set
+            End Property
+
             Public m_AccidentEntry As AccidentEntry
             Public Property AccidentEntry As AccidentEntry
                 Get
@@ -87,19 +100,6 @@ Namespace My
                     If value Is m_ProspectContactEntry Then Return
                     If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
                     Dispose__Instance__(m_ProspectContactEntry)
-                End Set
-            End Property
-
-            Public m_DocumentManager As DocumentManager
-            Public Property DocumentManager As DocumentManager
-                Get
-                    m_DocumentManager = Create__Instance__(m_DocumentManager)
-                    Return m_DocumentManager
-                End Get
-                Set(value As DocumentManager)
-                    If value Is m_DocumentManager Then Return
-                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
-                    Dispose__Instance__(m_DocumentManager)
                 End Set
             End Property
         End Class
