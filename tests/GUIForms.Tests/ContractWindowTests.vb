@@ -32,4 +32,29 @@ Public Class ContractWindowTests
         Dim drivers = CType(frm.tabDrivers_Contents, GUI.ServiceContractEntry_Drivers)
         Assert.Equal("Wheeler, Wanda", drivers.gvDrivers.Rows.Cast(Of DataGridViewRow).Single().Cells(1).Value)
     End Sub
+
+    <Fact>
+    Public Sub WebAppsTabListsTheContractsApplicationsOfTheShownStatus()
+        Dim contract As New Logic.ServiceContract With {.customerID = 1}
+        contract.Save("test")
+        Using cn As New SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New SqlClient.SqlCommand(
+            "INSERT INTO web_DriverApplication (clientId, status, applicantNameFirst, applicantNameLast) VALUES (@id, 'in review', 'Sam', 'Reviewed'), (@id, 'hired', 'Hal', 'Hired')", cn)
+            cmd.Parameters.AddWithValue("id", contract.id)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+
+        Using frm As New GUI.ServiceContractEntry_OBDAVIO()
+            frm.Show()
+            frm.LoadById(contract.id)
+            Dim webApps = CType(frm.tabWebApps_Contents, GUI.ServiceContractEntry_WebApp)
+            Dim started = Now
+            While (webApps.gvHired.Rows.Count = 0 OrElse webApps.gvApps.Rows.Count = 0) AndAlso (Now - started).TotalSeconds < 10
+                Application.DoEvents()
+            End While
+            Assert.Equal("OBDAVIO Processing", webApps.ddlStatus.Text)
+            Assert.Equal("Reviewed, Sam", webApps.gvApps.Rows.Cast(Of DataGridViewRow).Single().Cells(3).Value)
+            Assert.Equal("Hired, Hal", webApps.gvHired.Rows.Cast(Of DataGridViewRow).Single().Cells(3).Value)
+        End Using
+    End Sub
 End Class
