@@ -26,4 +26,20 @@ Partial Public Class ServiceContract
     Public Property secondaryContactPhone2 As String = ""
     Public Property secondaryContactPhone1Type As String = ""
     Public Property secondaryContactPhone2Type As String = ""
+    Public Property MCNumber As String = ""
+    Public Property EIN As String = ""
+    Public Property USDOTPIN As String = ""
+    Public Property FMCSAUserName As String = ""
+    Public Property FMCSAPassword As String = ""
+    Public Property activeDrivers As Integer
+    Public Property activeVehiclesTrucks As Integer
+    Public Property activeVehiclesTrailers As Integer
+    Public Property grossRevenue As Double
+    Public Property grossRevenueDate As Date = DateExtensions.NullDate
+    Public Property annualMileage As Double
+    Public Property annualMileageDate As Date = DateExtensions.NullDate
+    Public Property mileageBillFrom As String = ""
+    Public Property splitMileageWith As String = ""
+    Public Property carrierOperation As String = ""
+    Public Property householdGoods As Boolean
 End Class

@@ -86,6 +86,24 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
         If dtFMCSAStartDate.Checked Then dtFMCSAStartDate.Value = contract.FMCSAStartDate
         txtTCSFMCSAUserName.Text = contract.TCSFMCSAUserName
         txtTCSFMCSAPassword.Text = contract.TCSFMCSAPassword
+        txtMcNumber.Text = contract.MCNumber
+        txtEin.Text = contract.EIN
+        txtUSDOTPIN.Text = contract.USDOTPIN
+        txtFMCSAUsername.Text = contract.FMCSAUserName
+        txtFMCSAPassword.Text = contract.FMCSAPassword
+        txtActiveDrivers.Text = contract.activeDrivers.ToString
+        txtActiveVehicles_Trucks.Text = contract.activeVehiclesTrucks.ToString
+        txtActiveVehicles_Trailers.Text = contract.activeVehiclesTrailers.ToString
+        txtGrossRevenue.Text = contract.grossRevenue.ToString
+        dtGrossRevenue.Checked = contract.grossRevenueDate.Year > 1900
+        If dtGrossRevenue.Checked Then dtGrossRevenue.Value = contract.grossRevenueDate
+        txtAnnualMileage.Text = contract.annualMileage.ToString
+        dtAnnualMileage.Checked = contract.annualMileageDate.Year > 1900
+        If dtAnnualMileage.Checked Then dtAnnualMileage.Value = contract.annualMileageDate
+        txtMileageBillFrom.Text = contract.mileageBillFrom
+        txtSplitMileageWith.Text = contract.splitMileageWith
+        ddlCarrierOperation.Text = contract.carrierOperation
+        chkHouseholdGoods.Checked = contract.householdGoods
         txtEntered.Text = If(contract.id = 0, "", contract.enteredBy & " " & contract.enteredDate.ToShortDateString)
         txtEdited.Text = If(contract.id = 0, "", contract.editedBy & " " & contract.editedDate.ToShortDateString)
         _ShowClient(client)
@@ -144,6 +162,22 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
         _contract.FMCSAStartDate = If(dtFMCSAStartDate.Checked, dtFMCSAStartDate.Value.Date, Logic.DateExtensions.NullDate)
         _contract.TCSFMCSAUserName = txtTCSFMCSAUserName.Text
         _contract.TCSFMCSAPassword = txtTCSFMCSAPassword.Text
+        _contract.MCNumber = txtMcNumber.Text
+        _contract.EIN = txtEin.Text
+        _contract.USDOTPIN = txtUSDOTPIN.Text
+        _contract.FMCSAUserName = txtFMCSAUsername.Text
+        _contract.FMCSAPassword = txtFMCSAPassword.Text
+        _contract.activeDrivers = Logic.Conversion.ToInteger(txtActiveDrivers.Text)
+        _contract.activeVehiclesTrucks = Logic.Conversion.ToInteger(txtActiveVehicles_Trucks.Text)
+        _contract.activeVehiclesTrailers = Logic.Conversion.ToInteger(txtActiveVehicles_Trailers.Text)
+        _contract.grossRevenue = Logic.Conversion.ToDouble(txtGrossRevenue.Text)
+        _contract.grossRevenueDate = If(dtGrossRevenue.Checked, dtGrossRevenue.Value.Date, Logic.DateExtensions.NullDate)
+        _contract.annualMileage = Logic.Conversion.ToDouble(txtAnnualMileage.Text)
+        _contract.annualMileageDate = If(dtAnnualMileage.Checked, dtAnnualMileage.Value.Date, Logic.DateExtensions.NullDate)
+        _contract.mileageBillFrom = txtMileageBillFrom.Text
+        _contract.splitMileageWith = txtSplitMileageWith.Text
+        _contract.carrierOperation = ddlCarrierOperation.Text
+        _contract.householdGoods = chkHouseholdGoods.Checked
         _contract.specialistIds = _loads.Select(Function(item) item.specialistId).ToList()
         Dim client = _contract.customer
         client.DOTNumber = txtDot.Text

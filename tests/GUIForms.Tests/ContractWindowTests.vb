@@ -12,7 +12,7 @@ Public Class ContractWindowTests
     Public Sub ReopenedContractShowsItsClientInfoLoadBillingAndDrivers()
         Dim client As New Logic.Customer With {.name = "Window Test Freight " & Guid.NewGuid.ToString("N").Substring(0, 6), .DOTNumber = "778899"}
         client.Save("test")
-        Dim contract As New Logic.ServiceContract With {.customerID = client.id, .billPeriodID = 2, .dbaName = "WTF Lines"}
+        Dim contract As New Logic.ServiceContract With {.customerID = client.id, .billPeriodID = 2, .dbaName = "WTF Lines", .MCNumber = "MC-4455"}
         contract.Save("test")
         Logic.ContractLoad.SaveFor(contract.id, {New Logic.ContractLoad With {.specialistId = 1, .load = 2.5}})
         Dim driver As New Logic.Driver With {.contractID = contract.id, .firstName = "Wanda", .lastName = "Wheeler"}
@@ -24,6 +24,7 @@ Public Class ContractWindowTests
         Assert.Equal(client.name, info.ddlClient.Text)
         Assert.Equal("778899", info.txtDot.Text)
         Assert.Equal("WTF Lines", info.txtDbaName.Text)
+        Assert.Equal("MC-4455", info.txtMcNumber.Text)
         Assert.Equal(1, info.gvLoad.Rows.Count)
         Assert.Equal("2.5", info.txtLoadtotal.Text)
 
