@@ -178,7 +178,6 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
         _contract.splitMileageWith = txtSplitMileageWith.Text
         _contract.carrierOperation = ddlCarrierOperation.Text
         _contract.householdGoods = chkHouseholdGoods.Checked
-        _contract.specialistIds = _loads.Select(Function(item) item.specialistId).ToList()
         Dim client = _contract.customer
         client.DOTNumber = txtDot.Text
         client.hasmat = chkHazmat.Checked

@@ -132,8 +132,28 @@ Public Class ServiceContractEntry_OBDAVIO
         End If
         Try
             tabClientInfo_Contents.GetUserEdits()
+            ' the other tabs' edits, gathered as each tab gives them, are saved after the contract's row so that they win
+            Dim edits As Object() = {New Logic.ServiceContractNotifications, New Logic.ServiceContractDriverApplication,
+                                     New Logic.ServiceContractSpecialistIds, New Logic.ServiceContractDriverQualifiedDrivers}
+            For Each contents In _tabs
+                For Each item In edits
+                    If contents.GetType().GetMethod("GetUserEdits", {item.GetType()}) IsNot Nothing Then _Call(contents, "GetUserEdits", item)
+                Next
+            Next
             _contract.Save(Logic.User.current.username)
             tabClientInfo_Contents.SaveExtra()
+            Using connection As New SqlClient.SqlConnection(Logic.Database.ConnectionString)
+                connection.Open()
+                Using transaction = connection.BeginTransaction()
+                    Dim by = Logic.User.current.username
+                    edits(0)._SaveEmailNotificationsNew(_contract.id, by, connection, transaction)
+                    edits(0)._SaveTabNotifications(_contract.id, by, connection, transaction)
+                    edits(1)._Save(_contract.id, by, connection, transaction)
+                    edits(2)._Save(_contract.id, by, connection, transaction)
+                    edits(3)._SaveDriverQualfiedDrivers(_contract.id, by, connection, transaction)
+                    transaction.Commit()
+                End Using
+            End Using
             _monitor.SignalSave(btnSave)
             LoadById(_contract.id)
             Return True

@@ -58,4 +58,21 @@ Public Class ContractWindowTests
             Assert.Equal("Hired, Hal", webApps.gvHired.Rows.Cast(Of DataGridViewRow).Single().Cells(3).Value)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub WindowSaveStoresTheOtherTabsEditsOverTheLoadedRow()
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .TabNotification_Drivers = "old note"}
+        contract.Save("test")
+
+        Dim frm As New GUI.ServiceContractEntry_OBDAVIO()
+        frm.LoadById(contract.id)
+        Dim notes = frm.tabs.TabPages.Cast(Of TabPage).First(Function(page) page.Text = "Tab Notifications").Controls.OfType(Of GUI.ServiceContractEntry_TabNotifications).Single()
+        notes.txtDrivers.Text = "Call before hiring"
+        CType(frm.tabWebApps_Contents, GUI.ServiceContractEntry_WebApp).chkUseDPQ.Checked = True
+        Assert.True(frm.Save())
+
+        Dim saved As New Logic.ServiceContract(contract.id)
+        Assert.Equal("Call before hiring", saved.TabNotification_Drivers)
+        Assert.True(saved.UsesDPQ)
+    End Sub
 End Class
