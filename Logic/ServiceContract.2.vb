@@ -42,4 +42,6 @@ Partial Public Class ServiceContract
     Public Property splitMileageWith As String = ""
     Public Property carrierOperation As String = ""
     Public Property householdGoods As Boolean
+    Public Property commoditiesHauledOther As String = ""
+    Public Property operationClassificationOther As String = ""
 End Class

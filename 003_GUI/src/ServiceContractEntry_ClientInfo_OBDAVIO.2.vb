@@ -7,6 +7,11 @@
 Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
 
     Private _loads As New List(Of Logic.ContractLoad)
+    Private _commodities As New Logic.ServiceContractCommodities
+
+    Private Shared Function _Others(text As String) As List(Of String)
+        Return text.Split(","c).Select(Function(item) item.Trim).Where(Function(item) item <> "").ToList()
+    End Function
 
     Public Property onValidation As OnValidationDelegate
         Get
@@ -104,6 +109,11 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
         txtSplitMileageWith.Text = contract.splitMileageWith
         ddlCarrierOperation.Text = contract.carrierOperation
         chkHouseholdGoods.Checked = contract.householdGoods
+        _commodities = If(contract.id = 0, New Logic.ServiceContractCommodities, New Logic.ServiceContractCommodities(contract.id))
+        ctlCommodityHauled.SelectedIds = _commodities.commodityHauledIds
+        ctlCommodityHauled.SelectedOthers = _Others(contract.commoditiesHauledOther)
+        ctlOperationClassification.SelectedIds = _commodities.operationClassificationIds
+        ctlOperationClassification.SelectedOthers = _Others(contract.operationClassificationOther)
         txtEntered.Text = If(contract.id = 0, "", contract.enteredBy & " " & contract.enteredDate.ToShortDateString)
         txtEdited.Text = If(contract.id = 0, "", contract.editedBy & " " & contract.editedDate.ToShortDateString)
         _ShowClient(client)
@@ -178,6 +188,10 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
         _contract.splitMileageWith = txtSplitMileageWith.Text
         _contract.carrierOperation = ddlCarrierOperation.Text
         _contract.householdGoods = chkHouseholdGoods.Checked
+        _contract.commoditiesHauledOther = String.Join(", ", ctlCommodityHauled.SelectedOthers)
+        _contract.operationClassificationOther = String.Join(", ", ctlOperationClassification.SelectedOthers)
+        _commodities.commodityHauledIds = ctlCommodityHauled.SelectedIds
+        _commodities.operationClassificationIds = ctlOperationClassification.SelectedIds
         Dim client = _contract.customer
         client.DOTNumber = txtDot.Text
         client.hasmat = chkHazmat.Checked
@@ -190,6 +204,7 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
     Public Sub SaveExtra()
         _contract.customer.Save(Logic.User.current.username)
         Logic.ContractLoad.SaveFor(_contract.id, _loads)
+        _commodities.Save(_contract.id)
     End Sub
 
     Private Function _Validate() As Boolean

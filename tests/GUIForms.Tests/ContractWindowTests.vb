@@ -17,6 +17,10 @@ Public Class ContractWindowTests
         Logic.ContractLoad.SaveFor(contract.id, {New Logic.ContractLoad With {.specialistId = 1, .load = 2.5}})
         Dim driver As New Logic.Driver With {.contractID = contract.id, .firstName = "Wanda", .lastName = "Wheeler"}
         driver.Save("test", 1)
+        Dim commodity As New Logic.CommodityHauled With {.name = "Frozen Fish"}
+        commodity.Save("test")
+        Dim commodities As New Logic.ServiceContractCommodities With {.commodityHauledIds = {commodity.id}.ToList()}
+        commodities.Save(contract.id)
 
         Dim frm As New GUI.ServiceContractEntry_OBDAVIO()
         frm.LoadById(contract.id)
@@ -25,6 +29,7 @@ Public Class ContractWindowTests
         Assert.Equal("778899", info.txtDot.Text)
         Assert.Equal("WTF Lines", info.txtDbaName.Text)
         Assert.Equal("MC-4455", info.txtMcNumber.Text)
+        Assert.Equal({commodity.id}, info.ctlCommodityHauled.SelectedIds)
         Assert.Equal(1, info.gvLoad.Rows.Count)
         Assert.Equal("2.5", info.txtLoadtotal.Text)
 
