@@ -5,7 +5,7 @@ ALTER TABLE dbo.[ServiceContract] ADD [MCNumber] varchar(50) NULL, [EIN] varchar
     [FMCSAUserName] varchar(255) NULL, [FMCSAPassword] varchar(255) NULL, [ActiveDrivers] int NULL,
     [ActiveVehiclesTrucks] int NULL, [ActiveVehiclesTrailers] int NULL, [GrossRevenue] float NULL, [GrossRevenueDate] datetime NULL,
     [AnnualMileage] float NULL, [AnnualMileageDate] datetime NULL, [MileageBillFrom] varchar(255) NULL,
-    [SplitMileageWith] varchar(255) NULL, [CarrierOperation] varchar(50) NULL, [HouseholdGoods] bit NULL DEFAULT 0;
+    [SplitMileageWith] varchar(255) NULL, [CarrierOperation] varchar(50) NULL, [HouseholdGoods] bit NULL DEFAULT 0, [ReviewPortalDocs] bit NULL DEFAULT 0;
 GO
 
 -- The commodities a contract's client hauls and its operation classifications (ids of the lists 05-logic made; others typed in).

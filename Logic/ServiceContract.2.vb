@@ -1,4 +1,6 @@
-''' <summary>The contract's columns the client info tab shows beside those of ServiceContract.vb.</summary>
+Imports System.Data.SqlClient
+
+''' <summary>The contract's columns the client info tab shows beside those of ServiceContract.vb, and its documents' review.</summary>
 Partial Public Class ServiceContract
     Public Property dbaName As String = ""
     Public Property safetyRating As String = ""
@@ -44,4 +46,26 @@ Partial Public Class ServiceContract
     Public Property householdGoods As Boolean
     Public Property commoditiesHauledOther As String = ""
     Public Property operationClassificationOther As String = ""
+    Public Property reviewPortalDocs As Boolean
+
+    Private Function _Execute(sql As String, by As String) As Integer
+        Using connection As New SqlConnection(Database.ConnectionString)
+            connection.Open()
+            Using command As New SqlCommand(sql, connection)
+                command.Parameters.AddWithValue("id", id)
+                command.Parameters.AddWithValue("by", by)
+                Return Conversion.ToInteger(command.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>How many of the contract's documents (DocumentsNew) nobody has reviewed yet.</summary>
+    Public Function CountDocsToReview() As Integer
+        Return _Execute("SELECT COUNT(*) FROM DocumentsNew WHERE ContractID=@id AND ISNULL(DocReviewed,0)=0 AND ISNULL(Deleted,0)=0", "")
+    End Function
+
+    ''' <summary>Marks the contract's unreviewed documents reviewed by the given user, now.</summary>
+    Public Sub MarkAllDocsReviewed(by As String)
+        _Execute("UPDATE DocumentsNew SET DocReviewed=1, DocReviewedBy=@by, DocReviewedDate=GETDATE() WHERE ContractID=@id AND ISNULL(DocReviewed,0)=0", by)
+    End Sub
 End Class

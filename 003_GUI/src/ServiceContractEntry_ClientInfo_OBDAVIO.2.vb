@@ -109,6 +109,8 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
         txtSplitMileageWith.Text = contract.splitMileageWith
         ddlCarrierOperation.Text = contract.carrierOperation
         chkHouseholdGoods.Checked = contract.householdGoods
+        chkReviewPortalDocs.Checked = contract.reviewPortalDocs
+        lblDocsToBeSorted.Text = If(contract.id = 0, "", contract.CountDocsToReview() & " document(s) to be reviewed")
         _commodities = If(contract.id = 0, New Logic.ServiceContractCommodities, New Logic.ServiceContractCommodities(contract.id))
         ctlCommodityHauled.SelectedIds = _commodities.commodityHauledIds
         ctlCommodityHauled.SelectedOthers = _Others(contract.commoditiesHauledOther)
@@ -188,6 +190,7 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
         _contract.splitMileageWith = txtSplitMileageWith.Text
         _contract.carrierOperation = ddlCarrierOperation.Text
         _contract.householdGoods = chkHouseholdGoods.Checked
+        _contract.reviewPortalDocs = chkReviewPortalDocs.Checked
         _contract.commoditiesHauledOther = String.Join(", ", ctlCommodityHauled.SelectedOthers)
         _contract.operationClassificationOther = String.Join(", ", ctlOperationClassification.SelectedOthers)
         _commodities.commodityHauledIds = ctlCommodityHauled.SelectedIds
@@ -289,6 +292,13 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
     End Sub
 
     Private Sub btnMarkAllDocsReviewed_Click(sender As Object, e As EventArgs) Handles btnMarkAllDocsReviewed.Click
+        If _contract Is Nothing OrElse _contract.id = 0 Then Return
+        Try
+            _contract.MarkAllDocsReviewed(Logic.User.current.username)
+            lblDocsToBeSorted.Text = _contract.CountDocsToReview() & " document(s) to be reviewed"
+        Catch ex As Exception
+            Me.HandleException("Error marking the documents reviewed.", ex)
+        End Try
     End Sub
 
     Private Sub ctlCommodityHauled_Load(sender As Object, e As EventArgs) Handles ctlCommodityHauled.Load

@@ -80,4 +80,27 @@ Public Class ContractWindowTests
         Assert.Equal("Call before hiring", saved.TabNotification_Drivers)
         Assert.True(saved.UsesDPQ)
     End Sub
+
+    <Fact>
+    Public Sub MarkAllDocsReviewedMarksOnlyThisContractsDocuments()
+        Dim contract As New Logic.ServiceContract With {.customerID = 1}
+        contract.Save("test")
+        Using cn As New SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New SqlClient.SqlCommand(
+            "INSERT INTO DocumentsNew (ContractID, DocName, DocReviewed) VALUES (@id, 'a.pdf', 0), (@id, 'b.pdf', 0), (1, 'other.pdf', 0)", cn)
+            cmd.Parameters.AddWithValue("id", contract.id)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim before = New Logic.ServiceContract(1).CountDocsToReview()
+
+        Using frm As New GUI.ServiceContractEntry_OBDAVIO()
+            frm.Show()
+            frm.LoadById(contract.id)
+            Dim info = CType(frm.tabClientInfo_Contents, GUI.ServiceContractEntry_ClientInfo_OBDAVIO)
+            Assert.Equal("2 document(s) to be reviewed", info.lblDocsToBeSorted.Text)
+            info.btnMarkAllDocsReviewed.PerformClick()
+            Assert.Equal("0 document(s) to be reviewed", info.lblDocsToBeSorted.Text)
+        End Using
+        Assert.Equal(before, New Logic.ServiceContract(1).CountDocsToReview())
+    End Sub
 End Class
