@@ -326,6 +326,20 @@ Namespace My
                 End Set
             End Property
 
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_ClientContactEntry As Global.GUI.ClientContactEntry
+            Public Property ClientContactEntry As Global.GUI.ClientContactEntry
+                Get
+                    m_ClientContactEntry = Create__Instance__(m_ClientContactEntry)
+                    Return m_ClientContactEntry
+                End Get
+                Set(value As Global.GUI.ClientContactEntry)
+                    If value Is m_ClientContactEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ClientContactEntry)
+                End Set
+            End Property
+
             Private m_BillingNavigator_LiveMVR As PendingScreen
             Public ReadOnly Property BillingNavigator_LiveMVR As PendingScreen
                 Get
