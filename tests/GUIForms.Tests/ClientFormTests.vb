@@ -1,6 +1,7 @@
 Imports Xunit
 
-'The client contact window (C#) with its contact page, opened through My.Forms as the Search Navigator does.
+'The client contact window (C#) with its contact page, opened through My.Forms as the Search Navigator does; the client
+'window (C#) with its client and prices-by-state pages, opened as the MDI's menu does.
 Public Class ClientFormTests
 
     Public Sub New()
@@ -11,6 +12,43 @@ Public Class ClientFormTests
     Private Shared Function _Find(Of T As Control)(frm As Form, name As String) As T
         Return CType(frm.Controls.Find(name, True)(0), T)
     End Function
+
+    'Lets the window's thread pool finish and hand its results to the window.
+    Private Shared Sub _WaitFor(done As Func(Of Boolean))
+        Dim until = Date.Now.AddSeconds(20)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop Until done() OrElse Date.Now > until
+    End Sub
+
+    <Fact>
+    Public Sub ClientIsRefusedWithoutNameThenSavedWithItsPricesByState()
+        Dim entry As Object = GUI.FormRegistry.Get("ClientEntry_OBDAVIO")
+        Dim frm = CType(entry, Form)
+        frm.Show()
+        entry.LoadNew()
+        Dim info = _Find(Of GUI.ClientEntry_ContractInfo_OBDAVIO)(frm, "tabContractInfo_Contents")
+        Dim btnSave = _Find(Of Button)(frm, "btnSave")
+        _WaitFor(Function() info.ddlClientType.Items.Count > 0 AndAlso Not btnSave.Enabled)
+        Assert.False(btnSave.Enabled)
+
+        Dim name = "Client Tab Lines " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        info.txtName.Text = name
+        info.txtCity.Text = "Lafayette"
+        Assert.True(btnSave.Enabled)
+        btnSave.PerformClick()
+        Dim byState = _Find(Of GUI.ClientEntry_PricingByState)(frm, "tabPricingByState_Contents")
+        _WaitFor(Function() byState.btnSavePrices.Enabled)
+        Dim client = Logic.Customer.ListAll().First(Function(c) c.Value = name).Key
+        Assert.Equal("Lafayette", New Logic.Customer(client).city)
+
+        byState.gvPrices.Rows.Add(byState.colTask.Items(0), "TX", "", "12")
+        Assert.True(byState.SavePrices())
+        Dim saved = Logic.CustomerPricingByState.List(client).Single()
+        Assert.Equal(Tuple.Create("TX", 12.0), Tuple.Create(saved.state, saved.price))
+        frm.Dispose()
+    End Sub
 
     <Fact>
     Public Sub ClientContactIsRefusedWithoutShortDescriptionThenSavedAndReopened()
@@ -32,13 +70,17 @@ Public Class ClientFormTests
         Assert.True(id > 0)
         frm.Dispose()
 
+        Dim contractWindow As New Form
+        contractWindow.Show()
         Dim reopened As Object = GUI.FormRegistry.Get("ClientContactEntry")
         reopened.LoadById(id)
+        reopened.ShowModal(contractWindow)
         Dim shown = _Find(Of GUI.ClientContactEntry_ContactInfo)(CType(reopened, Form), "tabContactInfo_Contents")
         Assert.Equal("Quarterly file review", shown.txtShortDescription.Text)
         Assert.Equal("Client office", shown.txtLocation.Text)
         Assert.Equal(1.5, shown.txtTravelTime.Value)
         Assert.Equal(1L, GUI.ClientContactEntry._ContractId)
         CType(reopened, Form).Dispose()
+        contractWindow.Dispose()
     End Sub
 End Class

@@ -5,6 +5,20 @@ Namespace My
         Partial Friend NotInheritable Class MyForms
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_ClientEntry_OBDAVIO As Global.GUI.ClientEntry_OBDAVIO
+            Public Property ClientEntry_OBDAVIO As Global.GUI.ClientEntry_OBDAVIO
+                Get
+                    m_ClientEntry_OBDAVIO = Create__Instance__(m_ClientEntry_OBDAVIO)
+                    Return m_ClientEntry_OBDAVIO
+                End Get
+                Set(value As Global.GUI.ClientEntry_OBDAVIO)
+                    If value Is m_ClientEntry_OBDAVIO Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ClientEntry_OBDAVIO)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_ClientLossReportScreen As Global.GUI.ClientLossReportScreen
             Public Property ClientLossReportScreen As Global.GUI.ClientLossReportScreen
                 Get
@@ -359,14 +373,6 @@ Namespace My
                 Get
                     If m_BillingNavigator_LiveMVR Is Nothing OrElse m_BillingNavigator_LiveMVR.IsDisposed Then m_BillingNavigator_LiveMVR = New PendingScreen("BillingNavigator_LiveMVR")
                     Return m_BillingNavigator_LiveMVR
-                End Get
-            End Property
-
-            Private m_ClientEntry_OBDAVIO As PendingScreen
-            Public ReadOnly Property ClientEntry_OBDAVIO As PendingScreen
-                Get
-                    If m_ClientEntry_OBDAVIO Is Nothing OrElse m_ClientEntry_OBDAVIO.IsDisposed Then m_ClientEntry_OBDAVIO = New PendingScreen("ClientEntry_OBDAVIO")
-                    Return m_ClientEntry_OBDAVIO
                 End Get
             End Property
 
