@@ -83,4 +83,29 @@ Public Class ClientFormTests
         CType(reopened, Form).Dispose()
         contractWindow.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub ScheduledComplianceCheckIsSavedOnItsDayAtTheContactsTimes()
+        Dim entry As Object = GUI.FormRegistry.Get("ClientContactEntry")
+        Dim frm = CType(entry, Form)
+        frm.Show()
+        entry.LoadNew(1)
+        Dim info = _Find(Of GUI.ClientContactEntry_ContactInfo)(frm, "tabContactInfo_Contents")
+        info.txtShortDescription.Text = "Visit with a check to follow"
+        info.dtStart.Value = New Date(2026, 5, 4, 14, 30, 0)
+        info.dtEnd.Value = New Date(2026, 5, 4, 15, 0, 0)
+        info.chkComplianceScheduled.Checked = True
+        info.dtComplianceCheck.Value = New Date(2026, 6, 9, 8, 15, 0)
+        _Find(Of Button)(frm, "btnSave").PerformClick()
+        frm.Dispose()
+
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("SELECT MAX(ID) FROM CustomerContact WHERE ShortDescription='SCHEDULED' AND ContractID=1", cn)
+            Dim check As New Logic.CustomerContact(CInt(cmd.ExecuteScalar()))
+            Assert.Equal(New Date(2026, 6, 9, 14, 30, 0), check.startTime)
+            Assert.Equal(New Date(2026, 6, 9, 15, 0, 0), check.endTime)
+            Assert.Equal(7, check.contactTypeID)
+        End Using
+    End Sub
 End Class
