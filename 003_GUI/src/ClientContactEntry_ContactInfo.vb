@@ -54,7 +54,7 @@ Public Class ClientContactEntry_ContactInfo
 
     Public Sub SetValues(contact As Logic.CustomerContact)
         _contact = contact
-        _FillList(ddlEmployee, Logic.Employee.ListActive(), If(contact.id = 0 AndAlso contact.employeeID = 0, Logic.User.current.id, contact.employeeID))
+        _FillList(ddlEmployee, Logic.Employee.ListActive(), contact.employeeID)
         _FillList(ddlType, Logic.CustomerContactType.List(), contact.contactTypeID)
         ddlStatus.Text = If(contact.id = 0 AndAlso contact.status = "", "Open", contact.status)
         If contact.startTime <> Logic.DateExtensions.NullDate Then dtStart.Value = contact.startTime
