@@ -45,9 +45,12 @@ Public Class ClientFormTests
 
         byState.gvPrices.Rows.Add(byState.colTask.Items(0), "TX", "", "12")
         Assert.True(byState.SavePrices())
-        Dim saved = Logic.CustomerPricingByState.List(client).Single()
-        Assert.Equal(Tuple.Create("TX", 12.0), Tuple.Create(saved.state, saved.price))
-        frm.Dispose()
+        byState.gvPrices.Rows.Clear()
+        entry.LoadById(client)
+        _WaitFor(Function() byState.gvPrices.Rows.Count = 2)
+        Dim shown = byState.gvPrices.Rows(0)
+        Assert.Equal(Tuple.Create(Of Object, Object)("TX", 12.0), Tuple.Create(shown.Cells("colState").Value, shown.Cells("colPrice").Value))
+        frm.Close()
     End Sub
 
     <Fact>
@@ -68,7 +71,7 @@ Public Class ClientFormTests
         btnSave.PerformClick()
         Dim id = CInt(GUI.ClientContactEntry._ContactId)
         Assert.True(id > 0)
-        frm.Dispose()
+        frm.Close()
 
         Dim contractWindow As New Form
         contractWindow.Show()
@@ -80,8 +83,8 @@ Public Class ClientFormTests
         Assert.Equal("Client office", shown.txtLocation.Text)
         Assert.Equal(1.5, shown.txtTravelTime.Value)
         Assert.Equal(1L, GUI.ClientContactEntry._ContractId)
-        CType(reopened, Form).Dispose()
-        contractWindow.Dispose()
+        CType(reopened, Form).Close()
+        contractWindow.Close()
     End Sub
 
     <Fact>
@@ -97,7 +100,7 @@ Public Class ClientFormTests
         info.chkComplianceScheduled.Checked = True
         info.dtComplianceCheck.Value = New Date(2026, 6, 9, 8, 15, 0)
         _Find(Of Button)(frm, "btnSave").PerformClick()
-        frm.Dispose()
+        frm.Close()
 
         Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
             cn.Open()
