@@ -50,6 +50,7 @@ Partial Public Class ServiceContractEntry_ClientInfo_OBDAVIO
         _contract = contract
         Dim client = contract.customer
         txtId.Text = If(contract.id = 0, "", contract.id.ToString)
+        ddlClient.ReplaceItems(Logic.Customer.ListAll())  ' clients added since the window opened
         ddlClient.SelectId(contract.customerID)
         ddlClient.Enabled = (contract.id = 0)
         ddlStatus.Text = contract.status
