@@ -314,7 +314,7 @@ namespace GUI
                         Excel.Range rng;
 
                         //Connect to Excel
-                        xlApp = (Microsoft.Office.Interop.Excel.Application)Activator.CreateInstance(Type.GetTypeFromCLSID(new Guid("00024500-0000-0000-C000-000000000046")));
+                        xlApp = new Microsoft.Office.Interop.Excel.Application();
 
                         // This stops Excel from showing modal prompts from the hidden instance
                         // while the file is opened or closed.

@@ -1205,7 +1205,7 @@ namespace GUI
         /// accumulate. Each name may be added only once, and a later statement may refer to any
         /// parameter added before it.
         /// </summary>
-        private void SaveInspData(ref string mContractID, ref string mID, ref string mLevel, ref DateTime mdate, ref string mTime, ref string mState, ref string mReportNo, ref string mCounty, ref string mLocation, ref string mHM, ref string mViolationCount, ref string mOOSCount, ref string mDriverFName, ref string mDriverMName, ref string mDriverLName, ref string mDriverLicense, ref string mDriverState, ref string mDriverDOB, ref string[] mInspUnitNo, ref string[] mInspUnitType, ref string[] mInspUnitLicense, ref string[] mInspVIN, ref string[] mInspCompany, ref string[] mInspViolUnit, ref string[] mInspViolCat, ref string[] mInspViolOOS, ref string[] mInspViolCrash, ref short mInspViolCount)
+        internal static void SaveInspData(ref string mContractID, ref string mID, ref string mLevel, ref DateTime mdate, ref string mTime, ref string mState, ref string mReportNo, ref string mCounty, ref string mLocation, ref string mHM, ref string mViolationCount, ref string mOOSCount, ref string mDriverFName, ref string mDriverMName, ref string mDriverLName, ref string mDriverLicense, ref string mDriverState, ref string mDriverDOB, ref string[] mInspUnitNo, ref string[] mInspUnitType, ref string[] mInspUnitLicense, ref string[] mInspVIN, ref string[] mInspCompany, ref string[] mInspViolUnit, ref string[] mInspViolCat, ref string[] mInspViolOOS, ref string[] mInspViolCrash, ref short mInspViolCount, bool DisableEmail = false)
         {
             var mCommand = new SqlCommand();
             var Connection = new SqlConnection(Logic.Database.ConnectionString);
@@ -1371,7 +1371,7 @@ namespace GUI
                     }
 
                     // Send Notification
-                    SendEmailRoadsideInsp(ref Connection, mInspectionID, Conversions.ToLong(mContractID));
+                    if (!DisableEmail) SendEmailRoadsideInsp(ref Connection, mInspectionID, Conversions.ToLong(mContractID));
                     // Add Issue Tracking
                     var oT = new Logic.RoadsideInspection(Convert.ToInt32(mInspectionID));
                     oT.AddIssue();
@@ -1393,7 +1393,7 @@ namespace GUI
         /// caller's open connection. It returns without queuing anything when no sender is
         /// configured or the inspection has no date.
         /// </summary>
-        private void SendEmailRoadsideInsp(ref SqlConnection connection, long InspID, long ContractID)
+        private static void SendEmailRoadsideInsp(ref SqlConnection connection, long InspID, long ContractID)
         {
             // Roadside Inspection
             var Con = new SqlConnection(Logic.Database.ConnectionString);
@@ -1483,7 +1483,7 @@ namespace GUI
         /// on the same calendar day. Only a newly inserted row gets a notification. As in
         /// SaveInspData, all parameters accumulate on one reused command.
         /// </summary>
-        private void SaveCrashData(ref string mContractID, ref string mID, ref DateTime mdate, ref string mTime, ref string mState, ref string mCity, ref string mCounty, ref string mLocation, ref string mReportNo, ref string mInjured, ref string mFatal, ref string mTowaway, ref string[] mSOE, ref string mHM, ref string mDriverFName, ref string mDriverMName, ref string mDriverLName, ref string mDriverLicense, ref string mDriverState, ref string mDriverDOB, ref string mVehicleLicense, ref string mVehicleState)
+        internal static void SaveCrashData(ref string mContractID, ref string mID, ref DateTime mdate, ref string mTime, ref string mState, ref string mCity, ref string mCounty, ref string mLocation, ref string mReportNo, ref string mInjured, ref string mFatal, ref string mTowaway, ref string[] mSOE, ref string mHM, ref string mDriverFName, ref string mDriverMName, ref string mDriverLName, ref string mDriverLicense, ref string mDriverState, ref string mDriverDOB, ref string mVehicleLicense, ref string mVehicleState, bool DisableEmail = false)
         {
             var mCommand = new SqlCommand();
             var Connection = new SqlConnection(Logic.Database.ConnectionString);
@@ -1569,7 +1569,7 @@ namespace GUI
                     mCommand.Parameters.Add(new SqlParameter("@FMCSAID", SqlDbType.VarChar)).Value = mID;
                     mAccidentID = Convert.ToInt64(Math.Round(JR.GetValue(Conversions.ToString(mCommand.ExecuteScalar()))));
                     // Send Notification
-                    SendEmailAccident(ref Connection, mAccidentID, Conversions.ToLong(mContractID));
+                    if (!DisableEmail) SendEmailAccident(ref Connection, mAccidentID, Conversions.ToLong(mContractID));
                 }
 
                 Cursor.Current = Cursors.Default;
@@ -1588,7 +1588,7 @@ namespace GUI
         /// returns without queuing anything when no sender is configured or the accident row has no
         /// crash time.
         /// </summary>
-        private void SendEmailAccident(ref SqlConnection connection, long AccID, long ContractID)
+        private static void SendEmailAccident(ref SqlConnection connection, long AccID, long ContractID)
         {
             // Accident data
             var Con = new SqlConnection(Logic.Database.ConnectionString);

@@ -102,8 +102,8 @@ Public Class BillingNavigator
     Private Sub gvBilling_CellContentDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles gvBilling.CellContentDoubleClick
         Try
             Dim id As Integer = gvBilling.Rows(e.RowIndex).Cells(5).Value
-            ServiceContractEntry_OBDAVIO.LoadById(id, "", False)
-            ServiceContractEntry_OBDAVIO.ShowDefault()
+            My.Forms.ServiceContractEntry_OBDAVIO.LoadById(id, "", False)
+            My.Forms.ServiceContractEntry_OBDAVIO.ShowDefault()
         Catch ex As Exception
             Me.HandleException("Error loading contract.", ex)
         End Try

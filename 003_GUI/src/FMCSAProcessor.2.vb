@@ -5,7 +5,7 @@ Partial Public Class FMCSAProcessor
 
 #Region "Private Events"
 
-    Private Sub btnProcessViolations_Click(sender As Object, e As EventArgs)
+    Private Sub btnProcessViolations_Click(sender As Object, e As EventArgs) Handles btnProcessViolations.Click
 
         Dim importStart As Date = Now
         Dim cmd As New SqlClient.SqlCommand
@@ -148,7 +148,7 @@ Partial Public Class FMCSAProcessor
 
     End Sub
 
-    Private Sub btnProcessAccidents_Click(sender As Object, e As EventArgs)
+    Private Sub btnProcessAccidents_Click(sender As Object, e As EventArgs) Handles btnProcessAccidents.Click
 
         Dim importStart As Date = Now
         Dim cmd As New SqlClient.SqlCommand
@@ -324,7 +324,7 @@ Partial Public Class FMCSAProcessor
         dtSMSDate.Value = Now.Date
     End Sub
 
-    Private Sub btnBrowseXML_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrowseXML_Click(sender As Object, e As EventArgs) Handles btnBrowseXML.Click
 
         OpenFileDialogXML.Title = "Please Select XML File to Process"
         OpenFileDialogXML.Filter = "XML Files|*.xml;"
@@ -332,7 +332,7 @@ Partial Public Class FMCSAProcessor
 
     End Sub
 
-    Private Sub OpenFileDialogXML_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub OpenFileDialogXML_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogXML.FileOk
         txtFileNameXML.Text = OpenFileDialogXML.FileName.ToString
     End Sub
 

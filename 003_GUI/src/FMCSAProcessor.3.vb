@@ -3,7 +3,7 @@ Imports EASendMail
 Partial Public Class FMCSAProcessor
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnProcessXML_Click(sender As Object, e As EventArgs)
+    Private Sub btnProcessXML_Click(sender As Object, e As EventArgs) Handles btnProcessXML.Click
         Dim strresults As String = ""
         If cmbContract.Text <> "" And txtISSScore.Text <> "" And txtFileNameXML.Text <> "" Then
             strresults = ProcessFMCSAXML(CType(cmbContract.SelectedItem, ListItem).Value, dtStartDate.Value.Date, chkDisableEmail.Checked)
@@ -204,7 +204,7 @@ Partial Public Class FMCSAProcessor
                     If mICount >= 49 Then Exit For
                 Next
 
-                SaveInspData(ContractID, mInsepctionID, mInspLevel, mDate, mInspTime, mInspState, mReport, mCounty, mCity, mHazMat, mTotViol, mTotalOOS, mFirstName, mMI, mLastName, mDriverLic, mDriverState, mDriverDOB,
+                FMCSAAutoProcess.SaveInspData(ContractID, mInsepctionID, mInspLevel, mDate, mInspTime, mInspState, mReport, mCounty, mCity, mHazMat, mTotViol, mTotalOOS, mFirstName, mMI, mLastName, mDriverLic, mDriverState, mDriverDOB,
                      mEquipment, mCoNumber, mVehState, mVIN, mViolNumber, mViolUnit, mViolCat, mViolOOS, mAccident, mICount, DisableEmail)
             End If '  >= firstistaption
 
@@ -239,7 +239,7 @@ Partial Public Class FMCSAProcessor
                 mVehLic = oCrash.SelectSingleNode("VEH_LIC_NUMBER").InnerText
                 mVehState2 = oCrash.SelectSingleNode("VEH_LIC_STATE").InnerText
 
-                SaveCrashData(ContractID, mCrashID, mCrashDate, mCrashTime, mCrashState, mCrashCity, mCrashCounty, mCrashLocation, mCrashReport,
+                FMCSAAutoProcess.SaveCrashData(ContractID, mCrashID, mCrashDate, mCrashTime, mCrashState, mCrashCity, mCrashCounty, mCrashLocation, mCrashReport,
                                    mInj, mFat, mHaz, mSeq, mHaz2, mDrvFirstName, mDrvMI, mDrvLastName, mDrvLicense, mDrvState, mDrvDOB, mVehLic, mVehState2, DisableEmail)
             End If 'If mCrashDate >= mFirstCrash Then 
         Next

@@ -32,38 +32,38 @@ Partial Public Class FMCSAProcessor
     End Sub
 
 
-    Private Sub btnBrowseInsepctions_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrowseInsepctions_Click(sender As Object, e As EventArgs) Handles btnBrowseInsepctions.Click
         OpenFileDialogInsptections.Title = "Please Select Inspections txt File to Import"
         OpenFileDialogInsptections.Filter = "Text Files|*.txt;"
         OpenFileDialogInsptections.ShowDialog()
     End Sub
 
-    Private Sub btnBrowseViolations_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrowseViolations_Click(sender As Object, e As EventArgs) Handles btnBrowseViolations.Click
         OpenFileDialogViolations.Title = "Please Select Violations txt File to Import"
         OpenFileDialogViolations.Filter = "Text Files|*.txt;"
         OpenFileDialogViolations.ShowDialog()
     End Sub
 
-    Private Sub btnBrowseAccidents_Click(sender As Object, e As EventArgs)
+    Private Sub btnBrowseAccidents_Click(sender As Object, e As EventArgs) Handles btnBrowseAccidents.Click
         OpenFileDialogAccidents.Title = "Please Select Accidents txt File to Import"
         OpenFileDialogAccidents.Filter = "Text Files|*.txt;"
         OpenFileDialogAccidents.ShowDialog()
     End Sub
 
 
-    Private Sub OpenFileDialogInsptections_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub OpenFileDialogInsptections_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogInsptections.FileOk
         txtFileNameInspections.Text = OpenFileDialogInsptections.FileName.ToString
     End Sub
 
-    Private Sub OpenFileDialogViolations_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub OpenFileDialogViolations_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogViolations.FileOk
         txtFileNameViolations.Text = OpenFileDialogViolations.FileName.ToString
     End Sub
 
-    Private Sub OpenFileDialogAccidents_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs)
+    Private Sub OpenFileDialogAccidents_FileOk(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialogAccidents.FileOk
         txtFileNameAccidents.Text = OpenFileDialogAccidents.FileName.ToString
     End Sub
 
-    Private Sub btnProcessInspections_Click(sender As Object, e As EventArgs)
+    Private Sub btnProcessInspections_Click(sender As Object, e As EventArgs) Handles btnProcessInspections.Click
         Dim mProcessStartTime As DateTime = Now
         Dim objInspectionIssueAdd As SqlCommand = New SqlCommand()
         Dim objInspectionIssueValidate As SqlCommand = New SqlCommand()

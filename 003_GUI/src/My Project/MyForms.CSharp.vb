@@ -5,6 +5,20 @@ Namespace My
         Partial Friend NotInheritable Class MyForms
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_BillingNavigator_LiveMVR As Global.GUI.BillingNavigator_LiveMVR
+            Public Property BillingNavigator_LiveMVR As Global.GUI.BillingNavigator_LiveMVR
+                Get
+                    m_BillingNavigator_LiveMVR = Create__Instance__(m_BillingNavigator_LiveMVR)
+                    Return m_BillingNavigator_LiveMVR
+                End Get
+                Set(value As Global.GUI.BillingNavigator_LiveMVR)
+                    If value Is m_BillingNavigator_LiveMVR Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_BillingNavigator_LiveMVR)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_ClientLossReportScreen As Global.GUI.ClientLossReportScreen
             Public Property ClientLossReportScreen As Global.GUI.ClientLossReportScreen
                 Get
@@ -43,6 +57,20 @@ Namespace My
                     If value Is m_ClientValuationReportScreen Then Return
                     If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
                     Dispose__Instance__(m_ClientValuationReportScreen)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DACHQueryFileImport As Global.GUI.DACHQueryFileImport
+            Public Property DACHQueryFileImport As Global.GUI.DACHQueryFileImport
+                Get
+                    m_DACHQueryFileImport = Create__Instance__(m_DACHQueryFileImport)
+                    Return m_DACHQueryFileImport
+                End Get
+                Set(value As Global.GUI.DACHQueryFileImport)
+                    If value Is m_DACHQueryFileImport Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DACHQueryFileImport)
                 End Set
             End Property
 
@@ -326,27 +354,11 @@ Namespace My
                 End Set
             End Property
 
-            Private m_BillingNavigator_LiveMVR As PendingScreen
-            Public ReadOnly Property BillingNavigator_LiveMVR As PendingScreen
-                Get
-                    If m_BillingNavigator_LiveMVR Is Nothing OrElse m_BillingNavigator_LiveMVR.IsDisposed Then m_BillingNavigator_LiveMVR = New PendingScreen("BillingNavigator_LiveMVR")
-                    Return m_BillingNavigator_LiveMVR
-                End Get
-            End Property
-
             Private m_ClientEntry_OBDAVIO As PendingScreen
             Public ReadOnly Property ClientEntry_OBDAVIO As PendingScreen
                 Get
                     If m_ClientEntry_OBDAVIO Is Nothing OrElse m_ClientEntry_OBDAVIO.IsDisposed Then m_ClientEntry_OBDAVIO = New PendingScreen("ClientEntry_OBDAVIO")
                     Return m_ClientEntry_OBDAVIO
-                End Get
-            End Property
-
-            Private m_DACHQueryFileImport As PendingScreen
-            Public ReadOnly Property DACHQueryFileImport As PendingScreen
-                Get
-                    If m_DACHQueryFileImport Is Nothing OrElse m_DACHQueryFileImport.IsDisposed Then m_DACHQueryFileImport = New PendingScreen("DACHQueryFileImport")
-                    Return m_DACHQueryFileImport
                 End Get
             End Property
 
