@@ -1,6 +1,6 @@
 'Stands in for Microsoft.Office.Interop.Excel (Excel's COM interop; Excel is a host program that can't run here): an
-'Application opens an .xlsx/.xls workbook read through ExcelDataReader; each sheet's UsedRange.Value gives its cells from A1
-'to the last used row and column as Excel does, a 1-based two-dimensional array (numbers Double, dates Date, text String,
+'Application opens an .xlsx/.xls workbook read through ExcelDataReader; each sheet's UsedRange.Value gives the cells from its
+'first to its last used row and column as Excel does, a 1-based two-dimensional array (numbers Double, dates Date, text String,
 'empty Nothing). Only the members the import screens use; nothing is written back to the file.
 Imports System.IO
 Imports ExcelDataReader
@@ -45,9 +45,7 @@ Namespace Microsoft.Office.Interop.Excel
                     Do
                         Dim rows As New List(Of Object())
                         While reader.Read()
-                            Dim values(reader.FieldCount - 1) As Object
-                            reader.GetValues(values)
-                            rows.Add(values.Select(Function(v) If(v Is DBNull.Value, Nothing, v)).ToArray())
+                            rows.Add(Enumerable.Range(0, reader.FieldCount).Select(Function(i) If(reader.IsDBNull(i), Nothing, reader.GetValue(i))).ToArray())
                         End While
                         book.Sheets.Add(New Worksheet(reader.Name, rows))
                     Loop While reader.NextResult()
@@ -99,22 +97,24 @@ Namespace Microsoft.Office.Interop.Excel
 
         Friend Sub New(name As String, rows As List(Of Object()))
             Me.Name = name
-            'Trailing rows and columns with no value are not part of the used range.
-            Dim lastRow = rows.FindLastIndex(Function(r) r.Any(Function(v) v IsNot Nothing AndAlso Not String.Empty.Equals(v)))
-            Dim lastCol = -1
-            For r = 0 To lastRow
-                For c = 0 To rows(r).Length - 1
-                    If rows(r)(c) IsNot Nothing AndAlso Not String.Empty.Equals(rows(r)(c)) AndAlso c > lastCol Then lastCol = c
-                Next
-            Next
-            If lastRow < 0 OrElse lastCol < 0 Then
+            'The used range runs from the first to the last row and column holding a value.
+            Dim used = Function(v As Object) v IsNot Nothing AndAlso Not String.Empty.Equals(v)
+            Dim firstRow = rows.FindIndex(Function(r) r.Any(used))
+            If firstRow < 0 Then
                 UsedRange = New Range(Nothing)
                 Return
             End If
-            Dim cells(,) = CType(Array.CreateInstance(GetType(Object), {lastRow + 1, lastCol + 1}, {1, 1}), Object(,))
-            For r = 0 To lastRow
-                For c = 0 To Math.Min(lastCol, rows(r).Length - 1)
-                    cells(r + 1, c + 1) = rows(r)(c)
+            Dim lastRow = rows.FindLastIndex(Function(r) r.Any(used))
+            Dim firstCol = Integer.MaxValue, lastCol = -1
+            For r = firstRow To lastRow
+                For c = 0 To rows(r).Length - 1
+                    If used(rows(r)(c)) Then firstCol = Math.Min(firstCol, c) : lastCol = Math.Max(lastCol, c)
+                Next
+            Next
+            Dim cells(,) = CType(Array.CreateInstance(GetType(Object), {lastRow - firstRow + 1, lastCol - firstCol + 1}, {1, 1}), Object(,))
+            For r = firstRow To lastRow
+                For c = firstCol To Math.Min(lastCol, rows(r).Length - 1)
+                    cells(r - firstRow + 1, c - firstCol + 1) = rows(r)(c)
                 Next
             Next
             UsedRange = New Range(cells)

@@ -152,7 +152,7 @@ Public Class ScreenTests
 
     'A one-sheet workbook whose cells are the given texts (row by row).
     Private Shared Sub WriteXlsx(path As String, rows As String()())
-        Dim cols = "ABCDEFGHIJ"
+        Dim cols = "ABCDEFGHIJKLMNOP"
         Dim sheet = String.Concat(rows.Select(Function(r, i) "<row r=""" & (i + 1) & """>" & String.Concat(r.Select(Function(v, j) "<c r=""" & cols(j) & (i + 1) &
             """ t=""inlineStr""><is><t>" & System.Security.SecurityElement.Escape(v) & "</t></is></c>")) & "</row>"))
         Dim parts As New Dictionary(Of String, String) From {

@@ -1,0 +1,167 @@
+Imports Xunit
+
+'The billing, sales, FMCSA and import screens of the Financial/Safety menus, as the signed-in admin uses them.
+Partial Public Class ScreenTests
+
+    'A customer with one active monthly contract, for the screens that find a contract by its customer.
+    Private Shared Function MakeContract(name As String) As Integer
+        Dim customerId = Scalar("INSERT INTO Customer (Name, InActive) VALUES (@p0, 0); SELECT SCOPE_IDENTITY()", name)
+        Return CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status, ContractDate, BillPeriodID, BillAmount) VALUES (@p0, 'Active', @p1, 1, 250); SELECT SCOPE_IDENTITY()", customerId, New Date(2025, 1, 1)))
+    End Function
+
+    Private Shared Sub DropContract(contractId As Integer)
+        Scalar("DELETE FROM InvoiceItems WHERE InvoiceID IN (SELECT ID FROM Invoice WHERE ContractID=@p0); DELETE FROM Invoice WHERE ContractID=@p0; DELETE FROM tmpBilling WHERE ContractID=@p0;
+                DELETE FROM Customer WHERE ID=(SELECT CustomerID FROM ServiceContract WHERE ID=@p0); DELETE FROM ServiceContract WHERE ID=@p0", contractId)
+    End Sub
+
+    <Fact>
+    Public Sub BillingNavigatorListsAContractsMonthAndInvoicesIt()
+        Dim contractId = MakeContract("Billing Test " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Try
+            Using frm As New GUI.BillingNavigator()
+                frm.Show()
+                frm.dtStart.Value = New Date(2026, 3, 1)
+                frm.dtEnd.Value = New Date(2026, 3, 31)
+                'the navigator fills its grid from background tasks: wait until they are done
+                Dim pool = CType(GetType(GUI.BillingNavigator).GetField("_threadPool", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(frm), Logic.ThreadPool)
+                Dim finish = Sub()
+                                 While pool.IsBusy()
+                                     Application.DoEvents()
+                                 End While
+                             End Sub
+                Assert.Null(Answering(Sub()
+                                          frm.btnRefresh.PerformClick()
+                                          finish()
+                                      End Sub))
+                Dim row = Assert.Single(frm.gvBilling.Rows.Cast(Of DataGridViewRow).Where(Function(r) CInt(r.Cells(5).Value) = contractId))
+                Assert.Equal("(March 2026) Monthly Compliance Management", row.Cells(6).Value)
+                row.Cells(0).Value = True
+                Assert.Null(Answering(Sub()
+                                          frm.btnCreateInvoices.PerformClick()
+                                          finish()
+                                      End Sub))
+            End Using
+            Assert.Equal(250.0, CDbl(Scalar("SELECT Total FROM Invoice WHERE ContractID=@p0", contractId)))
+        Finally
+            DropContract(contractId)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FMCSAProcessorSavesTheCarrierProfilesScoresInspectionsAndCrashes()
+        Dim report = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim inspId = CStr(CLng(Rnd() * 900000000) + 100000000)
+        Dim units = String.Concat(Enumerable.Range(1, 6).Select(Function(n) $"<UNIT_NUMBER{n}>{If(n = 1, "T12", "")}</UNIT_NUMBER{n}><UNIT_TYPE{n}>{If(n = 1, "TRUCK TRACTOR", "")}</UNIT_TYPE{n}><VEH_ST_LICENSE{n}></VEH_ST_LICENSE{n}><UNIT_VIN{n}></UNIT_VIN{n}><COMPANY_NUMBER{n}>{If(n = 1, "12", "")}</COMPANY_NUMBER{n}>"))
+        Dim xml = $"<RPT_REG_CARRIER_PROFILE_XML>
+  <G_RPT_REG_CP_INSP_VIOL_SUM><CS_DRIVER_OOS_PRC_TOTAL>5.1</CS_DRIVER_OOS_PRC_TOTAL><CS_VEHICLE_OOS_PRC_TOTAL>20.4</CS_VEHICLE_OOS_PRC_TOTAL><CS_HM_OOS_PRC_TOTAL>0</CS_HM_OOS_PRC_TOTAL></G_RPT_REG_CP_INSP_VIOL_SUM>
+  <LIST_G_RPT_REG_CP_BASICS><G_RPT_REG_CP_BASICS><LIST_G_BASICS_RUNDATE><G_BASICS_RUNDATE><BASICS_RUNDATE>27-FEB-26</BASICS_RUNDATE><LIST_G_BASICS_CODE>
+    <G_BASICS_CODE><BASICS_CODE>UNSAFE_DRIVING</BASICS_CODE><BASICS_PERCENTILE>41</BASICS_PERCENTILE></G_BASICS_CODE>
+    <G_BASICS_CODE><BASICS_CODE>VEHICLE_MAINT</BASICS_CODE><BASICS_PERCENTILE>77</BASICS_PERCENTILE></G_BASICS_CODE>
+  </LIST_G_BASICS_CODE></G_BASICS_RUNDATE></LIST_G_BASICS_RUNDATE></G_RPT_REG_CP_BASICS></LIST_G_RPT_REG_CP_BASICS>
+  <G_RPT_REG_CP_INSP><G_RPT_REG_CP_INSP_ID><INSP_DATE>2026-03-10</INSP_DATE><INSPECTION_ID>{inspId}</INSPECTION_ID><INSP_LEVEL_CODE>2</INSP_LEVEL_CODE><INSP_TIME>1015</INSP_TIME>
+    <REPORT_STATE>LA</REPORT_STATE><REPORT_NUMBER1>{report}</REPORT_NUMBER1><COUNTY_NAME1>EAST BATON ROUGE</COUNTY_NAME1><LOCATION1>I-10 MM 155</LOCATION1><HM>N</HM><TOTAL_VIOL>1</TOTAL_VIOL><TOTAL_OOS>0</TOTAL_OOS>
+    <DRIVER_FIRST_NAME1>PAT</DRIVER_FIRST_NAME1><DRIVER_MI1></DRIVER_MI1><DRIVER_LAST_NAME>DRIVER</DRIVER_LAST_NAME><DRIVER_LICENSE></DRIVER_LICENSE><DRIVER_LICENSE_STATE></DRIVER_LICENSE_STATE><DRIVER_DOB></DRIVER_DOB>
+    {units}
+    <LIST_G_RPT_REG_CP_INSP_VIOL_DETAIL><G_VIOL><VIOL_UNIT>1</VIOL_UNIT><VIOL_CAT>393.9</VIOL_CAT><VIOL_OOS>N</VIOL_OOS><POST_CRASH_FLAG>N</POST_CRASH_FLAG></G_VIOL></LIST_G_RPT_REG_CP_INSP_VIOL_DETAIL>
+  </G_RPT_REG_CP_INSP_ID></G_RPT_REG_CP_INSP>
+  <G_RPT_REG_CP_CRASH><G_RPT_REG_CP_CRASH_ID><REPORT_DATE>2026-03-12</REPORT_DATE><RPT_REG_CP_CRASH_ID>77</RPT_REG_CP_CRASH_ID><REPORT_TIME>0830</REPORT_TIME><STATE1>LA</STATE1><CITY1>BATON ROUGE</CITY1>
+    <COUNTY>EAST BATON ROUGE</COUNTY><LOCATION>US-61</LOCATION><REPORT_NUMBER>{report}</REPORT_NUMBER><INJURIES1>1</INJURIES1><FATALITIES1>0</FATALITIES1><TOW_AWAY>YES</TOW_AWAY>
+    <SEQ_OF_EVENTS1>COLLISION</SEQ_OF_EVENTS1><SEQ_OF_EVENTS2></SEQ_OF_EVENTS2><SEQ_OF_EVENTS3></SEQ_OF_EVENTS3><SEQ_OF_EVENTS4></SEQ_OF_EVENTS4><HAZMAT_FLAG>NO</HAZMAT_FLAG>
+    <DRIVER_FIRST_NAME>PAT</DRIVER_FIRST_NAME><DRIVER_MI></DRIVER_MI><DRIVER_LAST_NAME>DRIVER</DRIVER_LAST_NAME><DRIVER_LIC_NUMBER></DRIVER_LIC_NUMBER><DRIVER_LIC_STATE></DRIVER_LIC_STATE><DRIVER_BDAY></DRIVER_BDAY>
+    <VEH_LIC_NUMBER></VEH_LIC_NUMBER><VEH_LIC_STATE></VEH_LIC_STATE>
+  </G_RPT_REG_CP_CRASH_ID></G_RPT_REG_CP_CRASH>
+</RPT_REG_CARRIER_PROFILE_XML>"
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), report & ".xml")
+        IO.File.WriteAllText(file, xml)
+        Try
+            Using frm As New GUI.FMCSAProcessor()
+                frm.Show()
+                frm.cmbContract.SelectedItem = frm.cmbContract.Items.Cast(Of GUI.ListItem).First(Function(i) i.Value = 1)
+                frm.dtStartDate.Value = New Date(2026, 1, 1)
+                frm.txtISSScore.Text = "60"
+                frm.txtFileNameXML.Text = file
+                frm.chkDisableEmail.Checked = True
+                Answering(Sub() frm.btnProcessXML.PerformClick())
+            End Using
+            Dim inspection = CLng(Scalar("SELECT ID FROM RoadsideInspection WHERE ContractID=1 AND InspectionReportNo=@p0", report))
+            Assert.Equal("393.9", Scalar("SELECT Category FROM Violations WHERE RoadsideInspectionID=@p0", inspection))
+            Assert.Equal("BATON ROUGE LA", Scalar("SELECT CityState FROM Accident WHERE ContractID=1 AND CrashReportNo=@p0", report))
+            Assert.Equal("77", Scalar("SELECT Score5 FROM SafetyScore WHERE ContractID=1 AND ScoreDate=@p0", New Date(2026, 2, 27)))
+        Finally
+            Scalar("DELETE FROM Violations WHERE RoadsideInspectionID IN (SELECT ID FROM RoadsideInspection WHERE InspectionReportNo=@p0); DELETE FROM RoadsideInspection WHERE InspectionReportNo=@p0; DELETE FROM Accident WHERE CrashReportNo=@p0; DELETE FROM SafetyScore WHERE ContractID=1 AND ScoreDate=@p1", report, New Date(2026, 2, 27))
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    'The inspections text file names carriers by DOT number: a row goes to the active contract whose customer has that number,
+    'a row of a carrier no active contract has is left out.
+    <Fact>
+    Public Sub FMCSAInspectionsFileTakesOnlyTheRowsOfAContractsDOTNumber()
+        Dim report = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim line = Function(dot As String, no As String) String.Join(",", Enumerable.Range(0, 33).Select(Function(i) If(Choose(i + 1, "5551234", """" & no & """", "", """" & dot & """", """03/10/2026""", "2", """LA""", """1015"""), "")))
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), report & ".txt")
+        IO.File.WriteAllLines(file, {"INSPECTION_ID,REPORT_NUMBER,X,DOT_NUMBER,INSP_DATE", line("1234567", report & "A"), line("7654321", report & "B")})
+        Try
+            Using frm As New GUI.FMCSAProcessor()
+                frm.Show()
+                frm.dtStartDate.Value = New Date(2026, 1, 1)
+                frm.txtFileNameInspections.Text = file
+                Assert.Null(Answering(Sub() frm.btnProcessInspections.PerformClick()))
+            End Using
+            Assert.Equal(1L, CLng(Scalar("SELECT ContractID FROM RoadsideInspection WHERE InspectionReportNo=@p0", report & "A")))
+            Assert.Null(Scalar("SELECT ID FROM RoadsideInspection WHERE InspectionReportNo=@p0", report & "B"))
+        Finally
+            Scalar("DELETE FROM RoadsideInspection WHERE InspectionReportNo LIKE @p0", report & "%")
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CustomerCCFeesFindTheCustomersContractAndRecordTheFee()
+        Dim name = "Fee Test " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim contractId = MakeContract(name)
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xlsx")
+        WriteXlsx(file, {New String() {"Date", "Customer", "Amount"}, New String() {"03/10/2026", name, "200"}})
+        Try
+            Using frm As New GUI.ProcessCustomerCCFees()
+                frm.Show()
+                frm.txtFileName.Text = file
+                frm.txtRate.Text = "0.03"
+                Answering(Sub() frm.btnProcess.PerformClick())
+                Dim row = Assert.Single(frm.dgResults.Rows.Cast(Of DataGridViewRow))
+                Assert.Equal(contractId, CInt(row.Cells(3).Value))
+                Assert.Equal(-6.0, CDbl(row.Cells(5).Value))
+                frm.ddlType.SelectedIndex = 1
+                Assert.Null(Answering(Sub() frm.btnGenerate.PerformClick()))
+            End Using
+            Assert.Equal(-6.0, CDbl(Scalar("SELECT t.Price FROM CustomerContactTask t JOIN CustomerContact c ON t.ContactID=c.ID WHERE c.Source='Process CC Fees' AND c.StartTime=@p0", New Date(2026, 3, 10))))
+        Finally
+            Scalar("DELETE FROM CustomerContactTask WHERE ContactID IN (SELECT ID FROM CustomerContact WHERE Source='Process CC Fees' AND StartTime=@p0); DELETE FROM CustomerContact WHERE Source='Process CC Fees' AND StartTime=@p0", New Date(2026, 3, 10))
+            DropContract(contractId)
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DACHQueryImportUpdatesTheQueryAndItsDriversStatus()
+        Dim key = "Q" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim driverId = CLng(Scalar("INSERT INTO Driver (ContractID, FirstName, LastName) VALUES (1, 'Dana', 'Query'); SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO DriverDACHQuery (QueryKey, DriverID, QueryStatus) VALUES (@p0, @p1, 'Pending')", key, driverId)
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), key & ".xlsx")
+        Dim header = {"Query Key", "First", "Last", "Country", "State", "Number", "Employer", "DBA", "DOT", "Status", "Result", "Conducted By", "Type", "Submitted", "Completed"}
+        WriteXlsx(file, {New String() {"Clearinghouse queries"}, New String() {""}, New String() {""}, header,
+                  New String() {key, "Dana", "Query", "US", "LA", "D1234", "Bayou Freight LLC", "", "1234567", "Canceled", "", "admin", "Pre-Employment", "03/09/2026", ""}})
+        Try
+            Using frm As New GUI.DACHQueryFileImport()
+                frm.Show()
+                frm.txtFileName.Text = file
+                Answering(Sub() frm.btnImport.PerformClick())
+            End Using
+            Assert.Equal("Canceled", Scalar("SELECT QueryStatus FROM DriverDACHQuery WHERE QueryKey=@p0", key))
+            Assert.Equal("Cancelled", Scalar("SELECT DPQDACHStatus FROM Driver WHERE ID=@p0", driverId))
+        Finally
+            Scalar("DELETE FROM DriverDACHQuery WHERE QueryKey=@p0; DELETE FROM Driver WHERE ID=@p1", key, driverId)
+            IO.File.Delete(file)
+        End Try
+    End Sub
+End Class
