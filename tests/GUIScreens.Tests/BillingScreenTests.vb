@@ -154,8 +154,8 @@ Partial Public Class ScreenTests
         Try
             Using frm As New GUI.DACHQueryFileImport()
                 frm.Show()
-                frm.txtFileName.Text = file
-                Answering(Sub() frm.btnImport.PerformClick())
+                frm.Controls.Find("txtFileName", True)(0).Text = file
+                Answering(Sub() CType(frm.Controls.Find("btnImport", True)(0), Button).PerformClick())
             End Using
             Assert.Equal("Canceled", Scalar("SELECT QueryStatus FROM DriverDACHQuery WHERE QueryKey=@p0", key))
             Assert.Equal("Cancelled", Scalar("SELECT DPQDACHStatus FROM Driver WHERE ID=@p0", driverId))
