@@ -19,6 +19,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_ClientEntry_OBDAVIO As Global.GUI.ClientEntry_OBDAVIO
+            Public Property ClientEntry_OBDAVIO As Global.GUI.ClientEntry_OBDAVIO
+                Get
+                    m_ClientEntry_OBDAVIO = Create__Instance__(m_ClientEntry_OBDAVIO)
+                    Return m_ClientEntry_OBDAVIO
+                End Get
+                Set(value As Global.GUI.ClientEntry_OBDAVIO)
+                    If value Is m_ClientEntry_OBDAVIO Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ClientEntry_OBDAVIO)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_ClientLossReportScreen As Global.GUI.ClientLossReportScreen
             Public Property ClientLossReportScreen As Global.GUI.ClientLossReportScreen
                 Get
@@ -215,6 +229,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_GoogleCalendarSetup As Global.GUI.GoogleCalendarSetup
+            Public Property GoogleCalendarSetup As Global.GUI.GoogleCalendarSetup
+                Get
+                    m_GoogleCalendarSetup = Create__Instance__(m_GoogleCalendarSetup)
+                    Return m_GoogleCalendarSetup
+                End Get
+                Set(value As Global.GUI.GoogleCalendarSetup)
+                    If value Is m_GoogleCalendarSetup Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_GoogleCalendarSetup)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_HOSMassUpdate As Global.GUI.HOSMassUpdate
             Public Property HOSMassUpdate As Global.GUI.HOSMassUpdate
                 Get
@@ -267,6 +295,20 @@ Namespace My
                     If value Is m_MoveDriverPrompt Then Return
                     If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
                     Dispose__Instance__(m_MoveDriverPrompt)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_OnsiteContractReportTemplateEntry As Global.GUI.OnsiteContractReportTemplateEntry
+            Public Property OnsiteContractReportTemplateEntry As Global.GUI.OnsiteContractReportTemplateEntry
+                Get
+                    m_OnsiteContractReportTemplateEntry = Create__Instance__(m_OnsiteContractReportTemplateEntry)
+                    Return m_OnsiteContractReportTemplateEntry
+                End Get
+                Set(value As Global.GUI.OnsiteContractReportTemplateEntry)
+                    If value Is m_OnsiteContractReportTemplateEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_OnsiteContractReportTemplateEntry)
                 End Set
             End Property
 
@@ -354,28 +396,18 @@ Namespace My
                 End Set
             End Property
 
-            Private m_ClientEntry_OBDAVIO As PendingScreen
-            Public ReadOnly Property ClientEntry_OBDAVIO As PendingScreen
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_ClientContactEntry As Global.GUI.ClientContactEntry
+            Public Property ClientContactEntry As Global.GUI.ClientContactEntry
                 Get
-                    If m_ClientEntry_OBDAVIO Is Nothing OrElse m_ClientEntry_OBDAVIO.IsDisposed Then m_ClientEntry_OBDAVIO = New PendingScreen("ClientEntry_OBDAVIO")
-                    Return m_ClientEntry_OBDAVIO
+                    m_ClientContactEntry = Create__Instance__(m_ClientContactEntry)
+                    Return m_ClientContactEntry
                 End Get
-            End Property
-
-            Private m_GoogleCalendarSetup As PendingScreen
-            Public ReadOnly Property GoogleCalendarSetup As PendingScreen
-                Get
-                    If m_GoogleCalendarSetup Is Nothing OrElse m_GoogleCalendarSetup.IsDisposed Then m_GoogleCalendarSetup = New PendingScreen("GoogleCalendarSetup")
-                    Return m_GoogleCalendarSetup
-                End Get
-            End Property
-
-            Private m_OnsiteContractReportTemplateEntry As PendingScreen
-            Public ReadOnly Property OnsiteContractReportTemplateEntry As PendingScreen
-                Get
-                    If m_OnsiteContractReportTemplateEntry Is Nothing OrElse m_OnsiteContractReportTemplateEntry.IsDisposed Then m_OnsiteContractReportTemplateEntry = New PendingScreen("OnsiteContractReportTemplateEntry")
-                    Return m_OnsiteContractReportTemplateEntry
-                End Get
+                Set(value As Global.GUI.ClientContactEntry)
+                    If value Is m_ClientContactEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ClientContactEntry)
+                End Set
             End Property
 
             Private m_WebAppEntry As PendingScreen
