@@ -14,12 +14,19 @@ Partial Public Class ScreenTests
                 DELETE FROM Customer WHERE ID=(SELECT CustomerID FROM ServiceContract WHERE ID=@p0); DELETE FROM ServiceContract WHERE ID=@p0", contractId)
     End Sub
 
+    'The screen the MDI's menu item opens, as the signed-in admin.
+    Private Shared Function FromMenu(Of T As Form)(item As Func(Of GUI.MDI, ToolStripMenuItem)) As T
+        Dim mdi = GUI.My.MyProject.Forms.MDI
+        mdi.Show()
+        item(mdi).PerformClick()
+        Return Application.OpenForms.OfType(Of T).Single()
+    End Function
+
     <Fact>
     Public Sub BillingNavigatorListsAContractsMonthAndInvoicesIt()
         Dim contractId = MakeContract("Billing Test " & Guid.NewGuid().ToString("N").Substring(0, 6))
         Try
-            Using frm As New GUI.BillingNavigator()
-                frm.Show()
+            Using frm = FromMenu(Of GUI.BillingNavigator)(Function(m) m.optFinancial_BillingNavigator)
                 frm.dtStart.Value = New Date(2026, 3, 1)
                 frm.dtEnd.Value = New Date(2026, 3, 31)
                 'the navigator fills its grid from background tasks: wait until they are done
@@ -74,8 +81,7 @@ Partial Public Class ScreenTests
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), report & ".xml")
         IO.File.WriteAllText(file, xml)
         Try
-            Using frm As New GUI.FMCSAProcessor()
-                frm.Show()
+            Using frm = FromMenu(Of GUI.FMCSAProcessor)(Function(m) m.optFMCSAImportManual)
                 frm.cmbContract.SelectedItem = frm.cmbContract.Items.Cast(Of GUI.ListItem).First(Function(i) i.Value = 1)
                 frm.dtStartDate.Value = New Date(2026, 1, 1)
                 frm.txtISSScore.Text = "60"
@@ -123,8 +129,7 @@ Partial Public Class ScreenTests
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xlsx")
         WriteXlsx(file, {New String() {"Date", "Customer", "Amount"}, New String() {"03/10/2026", name, "200"}})
         Try
-            Using frm As New GUI.ProcessCustomerCCFees()
-                frm.Show()
+            Using frm = FromMenu(Of GUI.ProcessCustomerCCFees)(Function(m) m.optFinancial_ProcessCustomerCCFees)
                 frm.txtFileName.Text = file
                 frm.txtRate.Text = "0.03"
                 Answering(Sub() frm.btnProcess.PerformClick())
@@ -152,8 +157,7 @@ Partial Public Class ScreenTests
         WriteXlsx(file, {New String() {"Clearinghouse queries"}, New String() {""}, New String() {""}, header,
                   New String() {key, "Dana", "Query", "US", "LA", "D1234", "Bayou Freight LLC", "", "1234567", "Canceled", "", "admin", "Pre-Employment", "03/09/2026", ""}})
         Try
-            Using frm As New GUI.DACHQueryFileImport()
-                frm.Show()
+            Using frm = FromMenu(Of GUI.DACHQueryFileImport)(Function(m) m.optSC_DACHQueryFileImport)
                 frm.Controls.Find("txtFileName", True)(0).Text = file
                 Answering(Sub() CType(frm.Controls.Find("btnImport", True)(0), Button).PerformClick())
             End Using
