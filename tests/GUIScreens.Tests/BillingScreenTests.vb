@@ -55,6 +55,51 @@ Partial Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub SalesNavigatorListsAProspectAndOpensIt()
+        Dim name = "Sales Test " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim prospectId = CInt(Scalar("INSERT INTO Prospect (Name, Status, City, State) VALUES (@p0, 'Active', 'Baton Rouge', 'LA'); SELECT SCOPE_IDENTITY()", name))
+        Try
+            Using frm = FromMenu(Of GUI.SalesNavigator)(Function(m) m.optSalesNavigator)
+                frm.ddlStatus.SelectedItem = "Active"
+                Assert.Null(Answering(Sub() frm.btnSearch.PerformClick()))
+                Dim row = Assert.Single(frm.gvSales.Rows.Cast(Of DataGridViewRow).Where(Function(r) CInt(r.Cells(0).Value) = prospectId))
+                Assert.Equal(name, row.Cells(1).Value)
+                GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.gvSales, {New DataGridViewCellEventArgs(1, row.Index)})
+                Dim entry = Application.OpenForms.OfType(Of GUI.ProspectEntry).Single()
+                Assert.Equal(name, entry.txtName.Text)
+                entry.Close()
+            End Using
+        Finally
+            Scalar("DELETE FROM Prospect WHERE ID=@p0", prospectId)
+        End Try
+    End Sub
+
+    'The LiveMVR navigator bills each contract's enrolled drivers on one contact, a line a driver.
+    <Fact>
+    Public Sub LiveMVRNavigatorBillsAContractsEnrolledDriversOnOneContact()
+        Dim contractId = MakeContract("LiveMVR Test " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Scalar("INSERT INTO ContractServiceMap (ServiceContractID, ServiceItemID, Checked) VALUES (@p0, 30, 1);
+                INSERT INTO Driver (ContractID, FirstName, LastName, DLNumber, DLState, LiveMVR) VALUES (@p0, 'Ann', 'Able', 'A1', 'LA', 1), (@p0, 'Bo', 'Baker', 'B2', 'TX', 1)", contractId)
+        Try
+            Using frm = FromMenu(Of GUI.BillingNavigator_LiveMVR)(Function(m) m.optFinancial_BillingNavigatorLiveMVR)
+                Dim find = Function(name As String) frm.Controls.Find(name, True)(0)
+                Assert.Null(Answering(Sub() CType(find("btnRefresh"), Button).PerformClick()))
+                Dim grid = CType(find("dgItems"), DataGridView)
+                Assert.Equal(2, grid.Rows.Cast(Of DataGridViewRow).Count(Function(r) CInt(r.Cells(1).Value) = contractId AndAlso CBool(r.Cells(0).Value)))
+                grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) CInt(r.Cells(1).Value) <> contractId).ToList().ForEach(Sub(r) r.Cells(0).Value = False)
+                CType(find("dtInvoice"), DateTimePicker).Value = New Date(2026, 3, 31)
+                Assert.Null(Answering(Sub() CType(find("btnCreateContacts"), Button).PerformClick()))
+            End Using
+            Assert.Equal("LA TX", Scalar("SELECT MIN(t.MVRState) + ' ' + MAX(t.MVRState) FROM CustomerContactTask t JOIN CustomerContact c ON t.ContactID=c.ID WHERE c.ContractID=@p0 AND c.Source='LiveMVR Billing' AND t.TaskID=51", contractId))
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM CustomerContact WHERE ContractID=@p0", contractId)))
+        Finally
+            Scalar("DELETE FROM CustomerContactTask WHERE ContactID IN (SELECT ID FROM CustomerContact WHERE ContractID=@p0); DELETE FROM CustomerContact WHERE ContractID=@p0;
+                    DELETE FROM Driver WHERE ContractID=@p0; DELETE FROM ContractServiceMap WHERE ServiceContractID=@p0", contractId)
+            DropContract(contractId)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FMCSAProcessorSavesTheCarrierProfilesScoresInspectionsAndCrashes()
         Dim report = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
         Dim inspId = CStr(CLng(Rnd() * 900000000) + 100000000)
