@@ -8,8 +8,6 @@ Imports ExcelDataReader
 Namespace Microsoft.Office.Interop.Excel
     Public Enum XlRangeValueDataType
         xlRangeValueDefault = 10
-        xlRangeValueXMLSpreadsheet = 11
-        xlRangeValueMSPersistXML = 12
     End Enum
 
     Public Class Application
@@ -47,7 +45,7 @@ Namespace Microsoft.Office.Interop.Excel
                         While reader.Read()
                             rows.Add(Enumerable.Range(0, reader.FieldCount).Select(Function(i) If(reader.IsDBNull(i), Nothing, reader.GetValue(i))).ToArray())
                         End While
-                        book.Sheets.Add(New Worksheet(reader.Name, rows))
+                        book.Sheets.Add(New Worksheet(rows))
                     Loop While reader.NextResult()
                 End Using
             End Using
@@ -76,27 +74,18 @@ Namespace Microsoft.Office.Interop.Excel
             _list.Add(sheet)
         End Sub
 
-        'By position (from 1) or by name, as Excel's Sheets.Item.
+        'By position, from 1.
         Default Public ReadOnly Property Item(Index As Object) As Object
             Get
-                If TypeOf Index Is String Then Return _list.First(Function(s) String.Equals(s.Name, CStr(Index), StringComparison.OrdinalIgnoreCase))
                 Return _list(CInt(Index) - 1)
-            End Get
-        End Property
-
-        Public ReadOnly Property Count As Integer
-            Get
-                Return _list.Count
             End Get
         End Property
     End Class
 
     Public Class Worksheet
-        Public ReadOnly Property Name As String
         Public ReadOnly Property UsedRange As Range
 
-        Friend Sub New(name As String, rows As List(Of Object()))
-            Me.Name = name
+        Friend Sub New(rows As List(Of Object()))
             'The used range runs from the first to the last row and column holding a value.
             Dim used = Function(v As Object) v IsNot Nothing AndAlso Not String.Empty.Equals(v)
             Dim firstRow = rows.FindIndex(Function(r) r.Any(used))
