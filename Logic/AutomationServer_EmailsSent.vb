@@ -44,8 +44,8 @@ Public Class AutomationServer_EmailsSent
             End Using
         End If
         Using command As New SqlCommand(
-            "INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, KeepSubject, isHTML, AttachmentName, AttachmentData, AttachmentLength) " &
-            "VALUES (@EmailFrom, @EmailFromName, @EmailTo, @EmailSubject, @EmailBody, 0, @KeepSubject, @isHTML, @AttachmentName, @AttachmentData, @AttachmentLength); " &
+            "INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, KeepSubject, isHTML, AttachmentName, AttachmentData, AttachmentLength" & _moreAttachmentColumns & ") " &
+            "VALUES (@EmailFrom, @EmailFromName, @EmailTo, @EmailSubject, @EmailBody, 0, @KeepSubject, @isHTML, @AttachmentName, @AttachmentData, @AttachmentLength" & _moreAttachmentColumns.Replace(", ", ", @") & "); " &
             "SELECT CAST(SCOPE_IDENTITY() AS BIGINT)", connection, transaction)
             With command.Parameters
                 .AddWithValue("EmailFrom", If(EmailFrom, ""))
@@ -58,6 +58,7 @@ Public Class AutomationServer_EmailsSent
                 .AddWithValue("AttachmentName", If(CObj(EmailAttachmentName), DBNull.Value))
                 .Add("AttachmentData", SqlDbType.VarBinary, -1).Value = If(CObj(EmailAttachmentData), DBNull.Value)
                 .AddWithValue("AttachmentLength", If(EmailAttachmentData Is Nothing, CObj(DBNull.Value), EmailAttachmentLength))
+                _AddMoreAttachments(command.Parameters)
             End With
             id = CLng(Conversion.ToDouble(command.ExecuteScalar()))
         End Using

@@ -744,7 +744,7 @@ namespace GUI
         {
             InitializeComponent();
 
-            this.ddlFontFace.Items.AddRange(System.Windows.Media.Fonts.SystemFontFamilies.Select(f => f.Source).OrderBy(Source => Source).ToArray());
+            this.ddlFontFace.Items.AddRange(System.Drawing.FontFamily.Families.Select(f => f.Name).OrderBy(Source => Source).ToArray());
 
             using (var graphics = this.CreateGraphics())
             {

@@ -4,7 +4,7 @@ Imports Logic
 
 Public Class EASendMailTest
     Private _oauthWrapper As OauthDesktopWrapper = Nothing
-    Private ServerHost As String = "smtp.gmail.com"
+    Private ServerHost As String = If(Configuration.ConfigurationManager.AppSettings("GmailSmtpServer"), "127.0.0.1")
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
         Try
@@ -68,7 +68,7 @@ Public Class EASendMailTest
             oServer.Server = ServerHost
         End If
 
-        oServer.Port = 587
+        oServer.Port = CInt(If(Configuration.ConfigurationManager.AppSettings("GmailSmtpPort"), "2525"))
         oServer.ConnectType = EASendMail.SmtpConnectType.ConnectSSLAuto
         oServer.AuthType = EASendMail.SmtpAuthType.AuthXOAUTH2
         oServer.Protocol = EASendMail.ServerProtocol.Smtp

@@ -36,10 +36,3 @@ Public Class TaskAssignmentsEntry
 End Class
 
 'Screens whose files are still out of the build (the project's NotYetCompiling list says which and the README why).
-Public Class ServiceAgreementTemplateEntry
-    Inherits PendingScreen
-End Class
-
-Public Class CompanySettings_OBDAVIO
-    Inherits PendingScreen
-End Class

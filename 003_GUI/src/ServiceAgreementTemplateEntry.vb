@@ -33,7 +33,7 @@ Public Class ServiceAgreementTemplateEntry
                 End Using
             End Using
         Catch ex As Exception
-            HandleException(Me, "Unable to load Service Agreement template.", ex)
+            Me.HandleException("Unable to load Service Agreement template.", ex)
         End Try
     End Sub
 
@@ -68,7 +68,7 @@ Public Class ServiceAgreementTemplateEntry
 
             _saveMonitor.SignalSave(btnSave)
         Catch ex As Exception
-            HandleException(Me, "Unable to save Service Agreement template.", ex)
+            Me.HandleException("Unable to save Service Agreement template.", ex)
         End Try
     End Sub
 

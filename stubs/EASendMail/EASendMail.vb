@@ -111,7 +111,11 @@ Namespace EASendMail
     End Class
 
     Public Class SmtpClient
+        ' the server of the last SendMail
+        Public ReadOnly Property CurrentSmtpServer As SmtpServer
+
         Public Sub SendMail(server As SmtpServer, mail As SmtpMail)
+            _CurrentSmtpServer = server
             If server.Protocol <> ServerProtocol.Smtp Then Throw New NotSupportedException("Only SMTP is supported.")
             Using message As New Mail.MailMessage()
                 message.From = New Mail.MailAddress(mail.From.Address, mail.From.Name)

@@ -1,0 +1,69 @@
+Imports Xunit
+
+'The company settings window (its company info and logo tabs) and the service agreement template, against the SQL stand-in.
+Public Class CompanySettingsTests
+
+    Public Sub New()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+    End Sub
+
+    'Closes each modal window the action opens (the "saved" message) and returns their titles.
+    Friend Shared Function Closing(action As Action) As String
+        Dim titles = ""
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each frm As Form In Application.OpenForms
+                                       If frm.Modal Then titles &= frm.Text & ";" : frm.DialogResult = DialogResult.Cancel : Exit For
+                                   Next
+                               End Sub
+        timer.Start()
+        action()
+        timer.Stop()
+        Return titles
+    End Function
+
+    <Fact>
+    Public Sub CompanyInfoAndLogoAreSavedAndAnEmptyNameIsRefused()
+        Dim before As New Logic.CompanySettings
+        Dim logoFile = IO.Path.GetTempFileName()
+        Using bmp As New Drawing.Bitmap(40, 20)
+            bmp.Save(logoFile, Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Using frm As New GUI.CompanySettings_OBDAVIO()
+            frm.Show()
+            Dim info = frm.tabContents_CompanyInfo
+            Assert.Equal(before.name, info.txtName.Text)
+
+            info.txtName.Text = ""
+            Assert.False(frm.btnSave.Enabled)
+            info.txtName.Text = before.name & " Test"
+            info.txtCity.Text = "Lafayette"
+            frm.tabContents_Logo.LoadLogo(logoFile)
+            Assert.True(frm.btnSave.Enabled)
+            Assert.Equal("Saved;", Closing(Sub() frm.btnSave.PerformClick()))
+        End Using
+        Dim saved As New Logic.CompanySettings
+        Assert.Equal(before.name & " Test", saved.name)
+        Assert.Equal("Lafayette", saved.city)
+        Assert.Equal(40, saved.logo.Width)
+        saved.name = before.name
+        saved.city = before.city
+        saved.Save()
+    End Sub
+
+    <Fact>
+    Public Sub ServiceAgreementTemplateLoadsAndSavesTheTemplateAndEmailProgram()
+        Using frm As New GUI.ServiceAgreementTemplateEntry()
+            Assert.Equal("", Closing(Sub() frm.Show()))
+            Assert.Contains("Service Agreement", frm.doc.Rtf)
+            frm.doc.Rtf = frm.doc.Rtf.Replace("Service Agreement", "Service Agreement Terms")
+            frm.txtEmailProgram.Text = "/usr/bin/mail"
+            Assert.Equal("", Closing(Sub() frm.btnSave.PerformClick()))
+        End Using
+        Using frm As New GUI.ServiceAgreementTemplateEntry()
+            frm.Show()
+            Assert.Contains("Service Agreement Terms", frm.doc.Rtf)
+            Assert.Equal("/usr/bin/mail", frm.txtEmailProgram.Text)
+        End Using
+    End Sub
+End Class
