@@ -29,8 +29,12 @@ Public Class CompanySettingsTests
         Using bmp As New Drawing.Bitmap(40, 20)
             bmp.Save(logoFile, Drawing.Imaging.ImageFormat.Png)
         End Using
-        Using frm As New GUI.CompanySettings_OBDAVIO()
-            frm.Show()
+        GUI.FormsRegistration.Register()
+        Dim mdi = CType(GUI.FormRegistry.Get("MDI"), GUI.MDI)
+        mdi.Show()
+        mdi.optFile_CompanySettings.PerformClick()
+        Using frm = CType(GUI.FormRegistry.Get("CompanySettings_OBDAVIO"), GUI.CompanySettings_OBDAVIO)
+            Assert.Same(mdi, frm.MdiParent)
             Dim info = frm.tabContents_CompanyInfo
             Assert.Equal(before.name, info.txtName.Text)
 
@@ -53,8 +57,11 @@ Public Class CompanySettingsTests
 
     <Fact>
     Public Sub ServiceAgreementTemplateLoadsAndSavesTheTemplateAndEmailProgram()
-        Using frm As New GUI.ServiceAgreementTemplateEntry()
-            Assert.Equal("", Closing(Sub() frm.Show()))
+        GUI.FormsRegistration.Register()
+        Dim mdi = CType(GUI.FormRegistry.Get("MDI"), GUI.MDI)
+        mdi.Show()
+        Assert.Equal("", Closing(Sub() mdi.ServiceAgreementTemplateEntryEditToolStripMenuItem.PerformClick()))
+        Using frm = CType(GUI.FormRegistry.Get("ServiceAgreementTemplateEntry"), GUI.ServiceAgreementTemplateEntry)
             Assert.Contains("Service Agreement", frm.doc.Rtf)
             frm.doc.Rtf = frm.doc.Rtf.Replace("Service Agreement", "Service Agreement Terms")
             frm.txtEmailProgram.Text = "/usr/bin/mail"

@@ -1,0 +1,73 @@
+Imports System.Data.SqlClient
+Imports Xunit
+
+'The e-mail screens: the DPQ status e-mail (queued for the automation server with its attachments) and the EASendMail
+'test (Google sign-in at the stand-in, sent to the local SMTP sink).
+Public Class EmailScreensTests
+
+    Public Sub New()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+    End Sub
+
+    Private Shared Function Scalar(sql As String, ParamArray values As Object()) As Object
+        Using cn As New SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Using cmd As New SqlCommand(sql, cn)
+                For i = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("p" & i, values(i))
+                Next
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub DpqStatusEmailFillsTheNoticeAndQueuesItWithItsAttachments()
+        Dim staffEmail = "dpq" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@example.test"
+        Scalar("INSERT INTO ClientStaff (ContractID, Name, Email, ENDriverApp) VALUES (1, 'Pat Safety', @p0, 1)", staffEmail)
+        Dim driverId = CLng(Scalar("INSERT INTO Driver (ContractID, FirstName, MiddleName, LastName, Suffix, DPQMVRStatus, DPQMVRNote, DPQPSPStatus, DPQPSPNote, DPQCBCStatus, DPQCBCNote," &
+            " DPQDrugTestStatus, DPQDrugTestNote, DPQInitialReviewStatus, DPQInitialReviewNote, DPQSPHStatus3, DPQSPHNote3, DPQDACHStatus, DPQDACHNote)" &
+            " VALUES (1, 'Dee', '', 'Status', '', 'Clear', '', 'Clear', '', 'Pending', '', 'Negative', '', 'Done', '', 'Sent', '', 'Clear', ''); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)"))
+        Dim attachment = IO.Path.Combine(IO.Path.GetTempPath(), "dpq-notes.txt")
+        IO.File.WriteAllText(attachment, "road test passed")
+
+        Using frm As New GUI.DriverDPQStatusEmail()
+            frm.Show()
+            frm.FillData(driverId)
+            Assert.Equal("DPQStatus notice", frm.txtSubject.Text)
+            Dim row = frm.dgClientStaff.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(4).Value) = staffEmail)
+            Assert.Equal("YES", row.Cells(6).Value)
+
+            Assert.NotEqual("", CompanySettingsTests.Closing(Sub() frm.btnSend.PerformClick()))
+            Assert.Null(Scalar("SELECT ID FROM AutomationServer_EmailsSent WHERE EmailTo=@p0", staffEmail & ";"))
+
+            row.Cells(0).Value = True
+            frm.OpenFileDialog3.FileName = attachment
+            frm.txtAttachment3.Text = attachment
+            Assert.NotEqual("", CompanySettingsTests.Closing(Sub() frm.btnSend.PerformClick()))
+        End Using
+        Assert.Equal("road test passed", Text.Encoding.ASCII.GetString(CType(Scalar("SELECT AttachmentData3 FROM AutomationServer_EmailsSent WHERE EmailTo=@p0", staffEmail & ";"), Byte())))
+        Assert.Equal(16L, CLng(Scalar("SELECT AttachmentLength3 FROM AutomationServer_EmailsSent WHERE EmailTo=@p0", staffEmail & ";")))
+    End Sub
+
+    <Fact>
+    Public Sub EASendMailTestSignsInAtGoogleAndSendsThroughTheSmtpSink()
+        Dim sink = If(Environment.GetEnvironmentVariable("SMTP_SINK_DIR"), "/tmp/smtp-sink")
+        Dim before = IO.Directory.GetFiles(sink)
+        Using frm As New GUI.EASendMailTest()
+            frm.Show()
+            frm.Button1.PerformClick()
+            Dim timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each modal In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                                           If TypeOf modal Is GUI.FormOauth Then CType(modal, GUI.FormOauth).btnSignIn.PerformClick() Else modal.DialogResult = DialogResult.OK
+                                       Next
+                                   End Sub
+            timer.Start()
+            frm.Button6.PerformClick()
+            timer.Stop()
+        End Using
+        Dim sent = IO.Directory.GetFiles(sink).Except(before).Select(Function(f) IO.File.ReadAllText(f))
+        Assert.Contains(sent, Function(m) m.Contains("support@company.example") AndAlso m.Contains("recipient@sample.example"))
+    End Sub
+End Class
