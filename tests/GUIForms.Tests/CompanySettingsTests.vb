@@ -61,15 +61,17 @@ Public Class CompanySettingsTests
         Dim mdi = CType(GUI.FormRegistry.Get("MDI"), GUI.MDI)
         mdi.Show()
         Assert.Equal("", Closing(Sub() mdi.ServiceAgreementTemplateEntryEditToolStripMenuItem.PerformClick()))
+        Dim terms As String
         Using frm = CType(GUI.FormRegistry.Get("ServiceAgreementTemplateEntry"), GUI.ServiceAgreementTemplateEntry)
             Assert.Contains("Service Agreement", frm.doc.Rtf)
-            frm.doc.Rtf = frm.doc.Rtf.Replace("Service Agreement", "Service Agreement Terms")
+            terms = "Terms " & Guid.NewGuid().ToString("N").Substring(0, 6)
+            frm.doc.Rtf = "{\rtf1\ansi Service Agreement " & terms & "\par}"
             frm.txtEmailProgram.Text = "/usr/bin/mail"
             Assert.Equal("", Closing(Sub() frm.btnSave.PerformClick()))
         End Using
         Using frm As New GUI.ServiceAgreementTemplateEntry()
             frm.Show()
-            Assert.Contains("Service Agreement Terms", frm.doc.Rtf)
+            Assert.Contains("Service Agreement " & terms, frm.doc.Rtf)
             Assert.Equal("/usr/bin/mail", frm.txtEmailProgram.Text)
         End Using
     End Sub
