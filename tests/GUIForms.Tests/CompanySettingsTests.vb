@@ -50,8 +50,11 @@ Public Class CompanySettingsTests
         Assert.Equal(before.name & " Test", saved.name)
         Assert.Equal("Lafayette", saved.city)
         Assert.Equal(40, saved.logo.Width)
+        Assert.Equal(logoFile, saved.logoFilePath)
         saved.name = before.name
         saved.city = before.city
+        saved.logo = before.logo
+        saved.logoFilePath = before.logoFilePath
         saved.Save()
     End Sub
 

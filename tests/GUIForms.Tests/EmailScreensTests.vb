@@ -24,10 +24,12 @@ Public Class EmailScreensTests
     <Fact>
     Public Sub DpqStatusEmailFillsTheNoticeAndQueuesItWithItsAttachments()
         Dim staffEmail = "dpq" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@example.test"
-        Scalar("INSERT INTO ClientStaff (ContractID, Name, Email, ENDriverApp) VALUES (1, 'Pat Safety', @p0, 1)", staffEmail)
+        Dim customerId = CLng(Scalar("INSERT INTO Customer (Name) VALUES ('DPQ Test Freight'); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)"))
+        Dim contractId = CLng(Scalar("INSERT INTO ServiceContract (CustomerID) VALUES (@p0); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)", customerId))
+        Scalar("INSERT INTO ClientStaff (ContractID, Name, Email, ENDriverApp) VALUES (@p0, 'Pat Safety', @p1, 1)", contractId, staffEmail)
         Dim driverId = CLng(Scalar("INSERT INTO Driver (ContractID, FirstName, MiddleName, LastName, Suffix, DPQMVRStatus, DPQMVRNote, DPQPSPStatus, DPQPSPNote, DPQCBCStatus, DPQCBCNote," &
             " DPQDrugTestStatus, DPQDrugTestNote, DPQInitialReviewStatus, DPQInitialReviewNote, DPQSPHStatus3, DPQSPHNote3, DPQDACHStatus, DPQDACHNote)" &
-            " VALUES (1, 'Dee', '', 'Status', '', 'Clear', '', 'Clear', '', 'Pending', '', 'Negative', '', 'Done', '', 'Sent', '', 'Clear', ''); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)"))
+            " VALUES (@p0, 'Dee', '', 'Status', '', 'Clear', '', 'Clear', '', 'Pending', '', 'Negative', '', 'Done', '', 'Sent', '', 'Clear', ''); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)", contractId))
         Dim attachment = IO.Path.Combine(IO.Path.GetTempPath(), "dpq-notes.txt")
         IO.File.WriteAllText(attachment, "road test passed")
 
@@ -35,6 +37,7 @@ Public Class EmailScreensTests
             frm.Show()
             frm.FillData(driverId)
             Assert.Equal("DPQStatus notice", frm.txtSubject.Text)
+            Assert.Equal(1, frm.dgClientStaff.Rows.Count)
             Dim row = frm.dgClientStaff.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(4).Value) = staffEmail)
             Assert.Equal("YES", row.Cells(6).Value)
 
