@@ -18,21 +18,3 @@ Public Class PendingScreen
     Public Sub LoadNew()
     End Sub
 End Class
-
-Public Class AutoServerTest
-    Inherits PendingScreen
-End Class
-
-Public Class i3InvoiceProcess
-    Inherits PendingScreen
-End Class
-
-Public Class SupervisionInvoiceProcess
-    Inherits PendingScreen
-End Class
-
-Public Class TaskAssignmentsEntry
-    Inherits PendingScreen
-End Class
-
-'Screens whose files are still out of the build (the project's NotYetCompiling list says which and the README why).

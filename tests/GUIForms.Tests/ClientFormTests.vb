@@ -1,0 +1,114 @@
+Imports Xunit
+
+'The client contact window (C#) with its contact page, opened through My.Forms as the Search Navigator does; the client
+'window (C#) with its client and prices-by-state pages, opened as the MDI's menu does.
+Public Class ClientFormTests
+
+    Public Sub New()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
+    End Sub
+
+    Private Shared Function _Find(Of T As Control)(frm As Form, name As String) As T
+        Return CType(frm.Controls.Find(name, True)(0), T)
+    End Function
+
+    'Lets the window's thread pool finish and hand its results to the window.
+    Private Shared Sub _WaitFor(done As Func(Of Boolean))
+        Dim until = Date.Now.AddSeconds(20)
+        Do
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop Until done() OrElse Date.Now > until
+    End Sub
+
+    <Fact>
+    Public Sub ClientIsRefusedWithoutNameThenSavedWithItsPricesByState()
+        Dim entry As Object = GUI.FormRegistry.Get("ClientEntry_OBDAVIO")
+        Dim frm = CType(entry, Form)
+        frm.Show()
+        entry.LoadNew()
+        Dim info = _Find(Of GUI.ClientEntry_ContractInfo_OBDAVIO)(frm, "tabContractInfo_Contents")
+        Dim btnSave = _Find(Of Button)(frm, "btnSave")
+        _WaitFor(Function() info.ddlClientType.Items.Count > 0 AndAlso Not btnSave.Enabled)
+        Assert.False(btnSave.Enabled)
+
+        Dim name = "Client Tab Lines " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        info.txtName.Text = name
+        info.txtCity.Text = "Lafayette"
+        Assert.True(btnSave.Enabled)
+        btnSave.PerformClick()
+        Dim byState = _Find(Of GUI.ClientEntry_PricingByState)(frm, "tabPricingByState_Contents")
+        _WaitFor(Function() byState.btnSavePrices.Enabled)
+        Dim client = Logic.Customer.ListAll().First(Function(c) c.Value = name).Key
+        Assert.Equal("Lafayette", New Logic.Customer(client).city)
+
+        byState.gvPrices.Rows.Add(byState.colTask.Items(0), "TX", "", "12")
+        Assert.True(byState.SavePrices())
+        byState.gvPrices.Rows.Clear()
+        entry.LoadById(client)
+        _WaitFor(Function() byState.gvPrices.Rows.Count = 2)
+        Dim shown = byState.gvPrices.Rows(0)
+        Assert.Equal(Tuple.Create(Of Object, Object)("TX", 12.0), Tuple.Create(shown.Cells("colState").Value, shown.Cells("colPrice").Value))
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ClientContactIsRefusedWithoutShortDescriptionThenSavedAndReopened()
+        Dim entry As Object = GUI.FormRegistry.Get("ClientContactEntry")
+        Dim frm = CType(entry, Form)
+        frm.Show()
+        entry.LoadNew(1)
+        Dim info = _Find(Of GUI.ClientContactEntry_ContactInfo)(frm, "tabContactInfo_Contents")
+        Dim btnSave = _Find(Of Button)(frm, "btnSave")
+        Assert.Equal("NO", info.txtHourly.Text)
+        Assert.False(btnSave.Enabled)
+
+        info.txtShortDescription.Text = "Quarterly file review"
+        info.txtLocation.Text = "Client office"
+        info.txtTravelTime.Value = 1.5
+        Assert.True(btnSave.Enabled)
+        btnSave.PerformClick()
+        Dim id = CInt(GUI.ClientContactEntry._ContactId)
+        Assert.True(id > 0)
+        frm.Close()
+
+        Dim contractWindow As New Form
+        contractWindow.Show()
+        Dim reopened As Object = GUI.FormRegistry.Get("ClientContactEntry")
+        reopened.LoadById(id)
+        reopened.ShowModal(contractWindow)
+        Dim shown = _Find(Of GUI.ClientContactEntry_ContactInfo)(CType(reopened, Form), "tabContactInfo_Contents")
+        Assert.Equal("Quarterly file review", shown.txtShortDescription.Text)
+        Assert.Equal("Client office", shown.txtLocation.Text)
+        Assert.Equal(1.5, shown.txtTravelTime.Value)
+        Assert.Equal(1L, GUI.ClientContactEntry._ContractId)
+        CType(reopened, Form).Close()
+        contractWindow.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ScheduledComplianceCheckIsSavedOnItsDayAtTheContactsTimes()
+        Dim entry As Object = GUI.FormRegistry.Get("ClientContactEntry")
+        Dim frm = CType(entry, Form)
+        frm.Show()
+        entry.LoadNew(1)
+        Dim info = _Find(Of GUI.ClientContactEntry_ContactInfo)(frm, "tabContactInfo_Contents")
+        info.txtShortDescription.Text = "Visit with a check to follow"
+        info.dtStart.Value = New Date(2026, 5, 4, 14, 30, 0)
+        info.dtEnd.Value = New Date(2026, 5, 4, 15, 0, 0)
+        info.chkComplianceScheduled.Checked = True
+        info.dtComplianceCheck.Value = New Date(2026, 6, 9, 8, 15, 0)
+        _Find(Of Button)(frm, "btnSave").PerformClick()
+        frm.Close()
+
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("SELECT MAX(ID) FROM CustomerContact WHERE ShortDescription='SCHEDULED' AND ContractID=1", cn)
+            Dim check As New Logic.CustomerContact(CInt(cmd.ExecuteScalar()))
+            Assert.Equal(New Date(2026, 6, 9, 14, 30, 0), check.startTime)
+            Assert.Equal(New Date(2026, 6, 9, 15, 0, 0), check.endTime)
+            Assert.Equal(7, check.contactTypeID)
+        End Using
+    End Sub
+End Class
