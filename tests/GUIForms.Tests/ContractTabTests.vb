@@ -10,7 +10,7 @@ Public Class ContractTabTests
     Private Shared Function _NewContract() As Integer
         Dim customer As New Logic.Customer With {.name = "Tab Test Freight"}
         customer.Save("test")
-        Dim contract As New Logic.ServiceContract With {.customerID = customer.id}
+        Dim contract As New Logic.ServiceContract With {.customerID = customer.id, .contractDate = Date.Today}
         contract.Save("test")
         Return contract.id
     End Function

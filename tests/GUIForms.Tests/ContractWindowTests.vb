@@ -12,7 +12,7 @@ Public Class ContractWindowTests
     Public Sub ReopenedContractShowsItsClientInfoLoadBillingAndDrivers()
         Dim client As New Logic.Customer With {.name = "Window Test Freight " & Guid.NewGuid.ToString("N").Substring(0, 6), .DOTNumber = "778899"}
         client.Save("test")
-        Dim contract As New Logic.ServiceContract With {.customerID = client.id, .billPeriodID = 2, .dbaName = "WTF Lines", .MCNumber = "MC-4455"}
+        Dim contract As New Logic.ServiceContract With {.customerID = client.id, .contractDate = Date.Today, .billPeriodID = 2, .dbaName = "WTF Lines", .MCNumber = "MC-4455"}
         contract.Save("test")
         Logic.ContractLoad.SaveFor(contract.id, {New Logic.ContractLoad With {.specialistId = 1, .load = 2.5}})
         Dim driver As New Logic.Driver With {.contractID = contract.id, .firstName = "Wanda", .lastName = "Wheeler"}
@@ -41,7 +41,7 @@ Public Class ContractWindowTests
 
     <Fact>
     Public Sub WebAppsTabListsTheContractsApplicationsOfTheShownStatus()
-        Dim contract As New Logic.ServiceContract With {.customerID = 1}
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today}
         contract.Save("test")
         Using cn As New SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New SqlClient.SqlCommand(
             "INSERT INTO web_DriverApplication (clientId, status, applicantNameFirst, applicantNameLast) VALUES (@id, 'in review', 'Sam', 'Reviewed'), (@id, 'hired', 'Hal', 'Hired')", cn)
@@ -66,7 +66,7 @@ Public Class ContractWindowTests
 
     <Fact>
     Public Sub WindowSaveStoresTheOtherTabsEditsOverTheLoadedRow()
-        Dim contract As New Logic.ServiceContract With {.customerID = 1, .TabNotification_Drivers = "old note"}
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today, .TabNotification_Drivers = "old note"}
         contract.Save("test")
 
         Dim frm As New GUI.ServiceContractEntry_OBDAVIO()
@@ -83,7 +83,7 @@ Public Class ContractWindowTests
 
     <Fact>
     Public Sub MarkAllDocsReviewedMarksOnlyThisContractsDocuments()
-        Dim contract As New Logic.ServiceContract With {.customerID = 1}
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today}
         contract.Save("test")
         Using cn As New SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New SqlClient.SqlCommand(
             "INSERT INTO DocumentsNew (ContractID, DocName, DocReviewed) VALUES (@id, 'a.pdf', 0), (@id, 'b.pdf', 0), (1, 'other.pdf', 0)", cn)
