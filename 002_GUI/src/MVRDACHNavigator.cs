@@ -634,7 +634,7 @@ namespace GUI
             object driverId = row.Cells[1].Value;
             // The driver form is shown first and then loaded by ID, so LoadById acts on a form
             // already showing.
-            GUI.My.MyProject.Forms.DriverEntry.ShowModal(GUI.My.MyProject.Forms.ServiceContractEntry_OBDAVIO);
+            GUI.My.MyProject.Forms.DriverEntry.ShowModal((Form)GUI.My.MyProject.Forms.ServiceContractEntry_OBDAVIO);
             GUI.My.MyProject.Forms.DriverEntry.LoadById(Conversions.ToInteger(driverId));
         }
     }

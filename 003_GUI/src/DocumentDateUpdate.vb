@@ -60,7 +60,7 @@ Public Class DocumentDateUpdate
             End If
 
             If txtTableToUpdate.Text = "Driver" And DriverEntry._DriverId > 0 Then
-                DriverEntry.LoadById(DriverEntry._DriverId)
+                My.Forms.DriverEntry.LoadById(DriverEntry._DriverId)
             End If
             Me.Dispose()
         Catch ex As Exception

@@ -101,7 +101,7 @@ Partial Public Class DriverEmploymentHistory
             reportProcessQueue.SetReport_Preview(True)
             reportProcessQueue.SetReport_ReturnObjectType(2)
             reportProcessQueue.ProcessReport()
-            reportProcessQueue.MdiParent = My.Forms.MDI
+            reportProcessQueue.MdiParent = FormRegistry.Get("MDI")
             reportProcessQueue.Show()
         ElseIf num2 <= 0 Then
             MessageBox.Show("No SPH release signature found for Driver.")
@@ -226,7 +226,7 @@ Partial Public Class DriverEmploymentHistory
         reportProcessQueue.SetReport_Preview(True)
         reportProcessQueue.SetReport_ReturnObjectType(2)
         reportProcessQueue.ProcessReport()
-        reportProcessQueue.MdiParent = My.Forms.MDI
+        reportProcessQueue.MdiParent = FormRegistry.Get("MDI")
         reportProcessQueue.Show()
     End Sub
 

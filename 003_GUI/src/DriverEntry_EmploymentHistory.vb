@@ -5,6 +5,13 @@ Public Class DriverEntry_EmploymentHistory
     Private _gvEmploymentHistory_NeedsResized As Boolean = False
     Private _CanEdit As Boolean = False
 
+    'The window's default instance, the program's My.Forms (GUI.Controls has none).
+    Private Shared ReadOnly Property DriverEmploymentHistory As Global.GUI.DriverEmploymentHistory
+        Get
+            Return FormRegistry.Get("DriverEmploymentHistory")
+        End Get
+    End Property
+
     Public Sub New()
 
         ' This call is required by the designer.

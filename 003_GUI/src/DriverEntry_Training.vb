@@ -105,7 +105,8 @@ Public Class DriverEntry_Training
   Private Sub btnDocs_Click(sender As Object, e As EventArgs) Handles btnDocs.Click
     Try
       Dim trainingId As Integer = txtId.Text
-      DocumentManager.ShowNormal()
+      Dim DocumentManager As Object = FormRegistry.Get("DocumentManager")
+      CType(DocumentManager, Form).ShowNormal()
       DocumentManager.LoadFor("Training", trainingId)
     Catch ex As Exception
       Me.HandleException("Error opening docs", ex)
@@ -227,7 +228,7 @@ WHERE Training.ID=@TrainingID AND Training.DriverID=@DriverID"
       EmailSubject = EmailSubject.Replace("'", "")
       EmailBody = EmailBody.Replace("'", "")
 
-      Dim DriverPortalBaseUrl As String = My.Settings.DriverPortalBaseUrl
+      Dim DriverPortalBaseUrl As String = FormRegistry.Get("Settings").DriverPortalBaseUrl
       Dim TrainingUrl As String = DriverPortalBaseUrl & "LMS/Training.aspx?id=" & TrainingID
 
       EmailBody = Replace(EmailBody, "#TRAININGLINK#", TrainingUrl)

@@ -263,8 +263,8 @@ Partial Public Class ServiceContractEntry_WebApp
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                My.Forms.DriverEntry.LoadById(CInt(driverId))
+                My.Forms.DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
@@ -287,8 +287,8 @@ Partial Public Class ServiceContractEntry_WebApp
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                My.Forms.DriverEntry.LoadById(CInt(driverId))
+                My.Forms.DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
@@ -311,8 +311,8 @@ Partial Public Class ServiceContractEntry_WebApp
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                My.Forms.DriverEntry.LoadById(CInt(driverId))
+                My.Forms.DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
@@ -335,8 +335,8 @@ Partial Public Class ServiceContractEntry_WebApp
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                My.Forms.DriverEntry.LoadById(CInt(driverId))
+                My.Forms.DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
@@ -359,8 +359,8 @@ Partial Public Class ServiceContractEntry_WebApp
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                My.Forms.DriverEntry.LoadById(CInt(driverId))
+                My.Forms.DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
@@ -383,8 +383,8 @@ Partial Public Class ServiceContractEntry_WebApp
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                My.Forms.DriverEntry.LoadById(CInt(driverId))
+                My.Forms.DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
@@ -407,8 +407,8 @@ Partial Public Class ServiceContractEntry_WebApp
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                My.Forms.DriverEntry.LoadById(CInt(driverId))
+                My.Forms.DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)
@@ -431,8 +431,8 @@ Partial Public Class ServiceContractEntry_WebApp
                                        ServiceContractEntry_OBDAVIO.tabClientContacts_Contents.RefreshData(True)
                                    End Sub
             If driverId > 0 And optEditDriver.Checked = True Then
-                DriverEntry.LoadById(CInt(driverId))
-                DriverEntry.ShowModal(Me.ParentForm)
+                My.Forms.DriverEntry.LoadById(CInt(driverId))
+                My.Forms.DriverEntry.ShowModal(Me.ParentForm)
             ElseIf appId > 0 And optEditApp.Checked = True Then
                 My.Forms.WebAppEntry.LoadById(appId)
                 My.Forms.WebAppEntry.ShowModal(ServiceContractEntry_OBDAVIO)

@@ -33,11 +33,11 @@ namespace GUI.My
             public static dynamic VendorEntry => FormRegistry.Get("VendorEntry");
             public static dynamic ServiceContractEntry_OBDAVIO => FormRegistry.Get("ServiceContractEntry_OBDAVIO");
             public static dynamic MessageSuccess => FormRegistry.Get("MessageSuccess");
-            public static dynamic DriverEntry => FormRegistry.Get("DriverEntry");
+            public static DriverEntry DriverEntry => (DriverEntry)FormRegistry.Get("DriverEntry");
             public static dynamic ProspectEntry => FormRegistry.Get("ProspectEntry");
             public static dynamic DrugAndAlcoholTestEntry_OBDAVIO => FormRegistry.Get("DrugAndAlcoholTestEntry_OBDAVIO");
             public static dynamic DriverFollowUpTestingEntry => FormRegistry.Get("DriverFollowUpTestingEntry");
-            public static dynamic MoveDriverPrompt => FormRegistry.Get("MoveDriverPrompt");
+            public static MoveDriverPrompt MoveDriverPrompt => (MoveDriverPrompt)FormRegistry.Get("MoveDriverPrompt");
             public static dynamic MessageInformation => FormRegistry.Get("MessageInformation");
             public static dynamic VehicleEntry => FormRegistry.Get("VehicleEntry");
             public static dynamic RegistrationDocumentEntry => FormRegistry.Get("RegistrationDocumentEntry");
@@ -57,7 +57,7 @@ namespace GUI.My
             public static dynamic CalendarReportScreen => FormRegistry.Get("CalendarReportScreen");
             public static dynamic CalendarEventEntry => FormRegistry.Get("CalendarEventEntry");
             public static dynamic AccidentEntry => FormRegistry.Get("AccidentEntry");
-            public static dynamic ContractCopyPrompt => FormRegistry.Get("ContractCopyPrompt");
+            public static ContractCopyPrompt ContractCopyPrompt => (ContractCopyPrompt)FormRegistry.Get("ContractCopyPrompt");
         }
 
         internal static class DataSources

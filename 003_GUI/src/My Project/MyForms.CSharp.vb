@@ -299,6 +299,20 @@ Namespace My
             End Property
 
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DriverFollowUpTestingEntry As Global.GUI.DriverFollowUpTestingEntry
+            Public Property DriverFollowUpTestingEntry As Global.GUI.DriverFollowUpTestingEntry
+                Get
+                    m_DriverFollowUpTestingEntry = Create__Instance__(m_DriverFollowUpTestingEntry)
+                    Return m_DriverFollowUpTestingEntry
+                End Get
+                Set(value As Global.GUI.DriverFollowUpTestingEntry)
+                    If value Is m_DriverFollowUpTestingEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DriverFollowUpTestingEntry)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_SafetyScoreEntry As Global.GUI.SafetyScoreEntry
             Public Property SafetyScoreEntry As Global.GUI.SafetyScoreEntry
                 Get
@@ -323,6 +337,20 @@ Namespace My
                     If value Is m_DriverAnnualReviewForm Then Return
                     If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
                     Dispose__Instance__(m_DriverAnnualReviewForm)
+                End Set
+            End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_DriverEntry As Global.GUI.DriverEntry
+            Public Property DriverEntry As Global.GUI.DriverEntry
+                Get
+                    m_DriverEntry = Create__Instance__(m_DriverEntry)
+                    Return m_DriverEntry
+                End Get
+                Set(value As Global.GUI.DriverEntry)
+                    If value Is m_DriverEntry Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DriverEntry)
                 End Set
             End Property
 
@@ -371,14 +399,6 @@ Namespace My
                 Get
                     If m_WebAppEntry Is Nothing OrElse m_WebAppEntry.IsDisposed Then m_WebAppEntry = New PendingScreen("WebAppEntry")
                     Return m_WebAppEntry
-                End Get
-            End Property
-
-            Private m_DriverFollowUpTestingEntry As PendingScreen
-            Public ReadOnly Property DriverFollowUpTestingEntry As PendingScreen
-                Get
-                    If m_DriverFollowUpTestingEntry Is Nothing OrElse m_DriverFollowUpTestingEntry.IsDisposed Then m_DriverFollowUpTestingEntry = New PendingScreen("DriverFollowUpTestingEntry")
-                    Return m_DriverFollowUpTestingEntry
                 End Get
             End Property
         End Class

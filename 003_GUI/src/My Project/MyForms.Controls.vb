@@ -89,6 +89,32 @@ Namespace My
                     Dispose__Instance__(m_ProspectContactEntry)
                 End Set
             End Property
+
+            Public m_ContractCopyPrompt As ContractCopyPrompt
+            Public Property ContractCopyPrompt As ContractCopyPrompt
+                Get
+                    m_ContractCopyPrompt = Create__Instance__(m_ContractCopyPrompt)
+                    Return m_ContractCopyPrompt
+                End Get
+                Set(value As ContractCopyPrompt)
+                    If value Is m_ContractCopyPrompt Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_ContractCopyPrompt)
+                End Set
+            End Property
+
+            Public m_DriverEmploymentHistory As DriverEmploymentHistory
+            Public Property DriverEmploymentHistory As DriverEmploymentHistory
+                Get
+                    m_DriverEmploymentHistory = Create__Instance__(m_DriverEmploymentHistory)
+                    Return m_DriverEmploymentHistory
+                End Get
+                Set(value As DriverEmploymentHistory)
+                    If value Is m_DriverEmploymentHistory Then Return
+                    If value IsNot Nothing Then Throw New ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_DriverEmploymentHistory)
+                End Set
+            End Property
         End Class
     End Module
 End Namespace
