@@ -1,0 +1,94 @@
+Imports Xunit
+
+'The driver window (C# DriverEntry with its VB tabs), opened through My.Forms as the Search Navigator does.
+Public Class DriverEntryTests
+
+    Public Sub New()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+    End Sub
+
+    'A client's contract with its compliance specialist (the windows read both).
+    Friend Shared Function NewContract() As Integer
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO Customer (Name) VALUES ('Driver Test Freight'); " &
+                "INSERT INTO ServiceContract (CustomerID, Status) VALUES (CAST(SCOPE_IDENTITY() AS int), 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)", cn)
+            Dim contractId = CInt(cmd.ExecuteScalar())
+            cmd.CommandText = "INSERT INTO ContractLoad (ContractID, ContractSpecialistID) VALUES (@c, @s)"
+            cmd.Parameters.AddWithValue("c", contractId)
+            cmd.Parameters.AddWithValue("s", Logic.User.current.id)
+            cmd.ExecuteNonQuery()
+            Return contractId
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub DriverIsSavedAndReopenedAndRefusedWithoutLastName()
+        GUI.FormsRegistration.Register()
+        Dim lastName = "Hauler" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim entry = CType(GUI.FormRegistry.Get("DriverEntry"), GUI.DriverEntry)
+        entry.LoadNew(NewContract())
+        entry.Show()
+        Assert.False(entry.btnSave.Enabled)
+        entry.tabDriverInfo_Contents.txtFirstName.Text = "Ann"
+        entry.tabDriverInfo_Contents.txtLastName.Text = lastName
+        entry.tabDriverInfo_Contents.dtHireDate.Value = New Date(2025, 1, 2)
+        entry.tabDriverInfo_Contents.dtHireDate.Checked = True
+        entry.tabContactInfo_Contents.txtCity.Text = "Baton Rouge"
+        entry.tabNotes_Contents.txtNotes.Text = "Night shift only"
+        entry.btnSave.PerformClick()
+        Dim id = CInt(GUI.DriverEntry._DriverId)
+        Assert.True(id > 0)
+        entry.Close()
+
+        Dim reopened As New GUI.DriverEntry()
+        reopened.LoadById(id)
+        reopened.Show()
+        Assert.Equal(lastName, reopened.tabDriverInfo_Contents.txtLastName.Text)
+        Assert.Equal(New Date(2025, 1, 2), reopened.tabDriverInfo_Contents.dtHireDate.Value.Date)
+        Assert.Equal("Baton Rouge", reopened.tabContactInfo_Contents.txtCity.Text)
+        Assert.Equal("Night shift only", reopened.tabNotes_Contents.txtNotes.Text)
+
+        reopened.tabDriverInfo_Contents.txtLastName.Text = ""
+        Assert.False(reopened.btnSave.Enabled)
+        reopened.btnSave.PerformClick()
+        Assert.Equal(lastName, New Logic.Driver(id).lastName)
+        reopened.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PreQualTurnsThePreQualificationTabOn()
+        Dim entry As New GUI.DriverEntry()
+        entry.LoadNew(NewContract())
+        Assert.False(entry.tabDPQ_Contents.Enabled)
+        entry.tabDriverInfo_Contents.chkPreQual.Checked = True
+        Assert.True(entry.tabDPQ_Contents.Enabled)
+        entry.Close()
+    End Sub
+End Class
+
+'The driver's follow-up testing plan window (C#), opened through My.Forms as the GARVINEX tab and the navigator do.
+Public Class DriverFollowUpTestingEntryTests
+
+    <Fact>
+    Public Sub PlanIsSavedForTheDriver()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
+        Dim driver As New Logic.Driver With {.contractID = DriverEntryTests.NewContract(), .firstName = "Bo", .lastName = "Retest"}
+        driver.Save("admin", 1)
+        Dim entry = CType(GUI.FormRegistry.Get("DriverFollowUpTestingEntry"), GUI.DriverFollowUpTestingEntry)
+        entry.Show()
+        entry.LoadItem(0, driver.id)
+        Assert.Equal(driver.id.ToString(), entry.txtDriverID.Text)
+        entry.txtSAP.Text = "Dr. Ames"
+        entry.SaveItem()
+        Assert.NotEqual("", entry.txtID.Text)
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("SELECT SAP FROM DriverFollowUpTest WHERE DriverID=@id", cn)
+            cmd.Parameters.AddWithValue("id", driver.id)
+            Assert.Equal("Dr. Ames", cmd.ExecuteScalar())
+        End Using
+        entry.Close()
+    End Sub
+End Class
