@@ -11,11 +11,12 @@ Public Class DriverEntryTests
     Friend Shared Function NewContract() As Integer
         Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
             cn.Open()
-            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO Customer (Name) VALUES ('Driver Test Freight'); " &
-                "INSERT INTO ServiceContract (CustomerID, Status) VALUES (CAST(SCOPE_IDENTITY() AS int), 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)", cn)
+            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO Customer (Name) VALUES ('Driver Test Freight'); SELECT CAST(SCOPE_IDENTITY() AS int)", cn)
+            cmd.Parameters.AddWithValue("c", CInt(cmd.ExecuteScalar()))
+            cmd.CommandText = "INSERT INTO ServiceContract (CustomerID, Status) VALUES (@c, 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)"
             Dim contractId = CInt(cmd.ExecuteScalar())
+            cmd.Parameters("c").Value = contractId
             cmd.CommandText = "INSERT INTO ContractLoad (ContractID, ContractSpecialistID) VALUES (@c, @s)"
-            cmd.Parameters.AddWithValue("c", contractId)
             cmd.Parameters.AddWithValue("s", Logic.User.current.id)
             cmd.ExecuteNonQuery()
             Return contractId
