@@ -9,7 +9,7 @@ Public MustInherit Class DriverEntryTab
     Protected _driver As Logic.Driver
 
     Protected Sub AddField(caption As String, ctl As Control, column As Integer, row As Integer, Optional width As Integer = 200)
-        Dim x = 12 + column * 340, y = 12 + row * 28
+        Dim x = 12 + column * 400, y = 12 + row * 28
         Controls.Add(New Label With {.Text = caption, .Location = New Point(x, y + 3), .Size = New Size(115, 20)})
         ctl.Location = New Point(x + 120, y)
         ctl.Width = width
