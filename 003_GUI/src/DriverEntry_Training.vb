@@ -227,7 +227,7 @@ WHERE Training.ID=@TrainingID AND Training.DriverID=@DriverID"
       EmailSubject = EmailSubject.Replace("'", "")
       EmailBody = EmailBody.Replace("'", "")
 
-      Dim DriverPortalBaseUrl As String = My.Settings.DriverPortalBaseUrl
+      Dim DriverPortalBaseUrl As String = FormRegistry.Get("Settings").DriverPortalBaseUrl
       Dim TrainingUrl As String = DriverPortalBaseUrl & "LMS/Training.aspx?id=" & TrainingID
 
       EmailBody = Replace(EmailBody, "#TRAININGLINK#", TrainingUrl)
