@@ -31,6 +31,12 @@ SELECT public.ts_operator($op$public.= (LEFTARG = text, RIGHTARG = bigint, FUNCT
 SELECT public.ts_operator($op$public.<> (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_ne_txt_num)$op$);
 SELECT public.ts_operator($op$public.= (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_eq_num_txt)$op$);
 SELECT public.ts_operator($op$public.<> (LEFTARG = bigint, RIGHTARG = text, FUNCTION = public.ts_ne_num_txt)$op$);
+CREATE OR REPLACE FUNCTION public.ts_lt_txt_num(text, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT public.ts_txt_num($1) < $2 $$;
+CREATE OR REPLACE FUNCTION public.ts_gt_txt_num(text, bigint) RETURNS boolean LANGUAGE sql IMMUTABLE AS $$ SELECT public.ts_txt_num($1) > $2 $$;
+CREATE OR REPLACE FUNCTION public.ts_mul_txt_num(text, bigint) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$ SELECT public.ts_txt_num($1) * $2 $$;
+SELECT public.ts_operator($op$public.< (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_lt_txt_num)$op$);
+SELECT public.ts_operator($op$public.> (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_gt_txt_num)$op$);
+SELECT public.ts_operator($op$public.* (LEFTARG = text, RIGHTARG = bigint, FUNCTION = public.ts_mul_txt_num)$op$);
 
 CREATE OR REPLACE FUNCTION public.scope_identity() RETURNS numeric LANGUAGE plpgsql AS $$
 BEGIN RETURN lastval(); EXCEPTION WHEN others THEN RETURN NULL; END $$;
