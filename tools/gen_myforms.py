@@ -11,7 +11,6 @@ OnsiteContractReportTemplateEntry SearchNavigator SendEmailTest TrainingMassEntr
 ServiceItemEntry DriverFollowUpTestingEntry SafetyScoreEntry DriverAnnualReviewForm DriverEntry ClientContactEntry""".split()
 built = set(sys.argv[1:])
 names = [n for n in wanted if n in built]
-pending = [n for n in wanted if n not in built]
 props = ''.join('''
             <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
             Public m_{0} As Global.GUI.{0}
@@ -26,18 +25,10 @@ props = ''.join('''
                     Dispose__Instance__(m_{0})
                 End Set
             End Property
-'''.format(n) for n in names) + ''.join('''
-            Private m_{0} As PendingScreen
-            Public ReadOnly Property {0} As PendingScreen
-                Get
-                    If m_{0} Is Nothing OrElse m_{0}.IsDisposed Then m_{0} = New PendingScreen("{0}")
-                    Return m_{0}
-                End Get
-            End Property
-'''.format(n) for n in pending)
+'''.format(n) for n in names)
 open('003_GUI/src/My Project/MyForms.CSharp.vb', 'w').write('''Namespace My
-    'My.Forms' default instances of the C# forms (another assembly, so the compiler does not make these itself); a plain
-    'pending window for each C# form that GUI.CSharp does not build yet. Written by tools/gen_myforms.py.
+    'My.Forms' default instances of the C# forms (another assembly, so the compiler does not make these itself).
+    'Written by tools/gen_myforms.py.
     Partial Friend Module MyProject
         Partial Friend NotInheritable Class MyForms
 ''' + props + '''        End Class

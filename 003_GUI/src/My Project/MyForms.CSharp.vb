@@ -1,6 +1,6 @@
 Namespace My
-    'My.Forms' default instances of the C# forms (another assembly, so the compiler does not make these itself); a plain
-    'pending window for each C# form that GUI.CSharp does not build yet. Written by tools/gen_myforms.py.
+    'My.Forms' default instances of the C# forms (another assembly, so the compiler does not make these itself).
+    'Written by tools/gen_myforms.py.
     Partial Friend Module MyProject
         Partial Friend NotInheritable Class MyForms
 
