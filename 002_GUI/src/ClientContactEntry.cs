@@ -101,10 +101,6 @@ namespace GUI
             tabContactInfo_Contents.LoadShortDescription();
         }
 
-        // My.Forms hands this window out late-bound, which can't reach the Show extensions the callers name
-        public void ShowModal(Form parent) { FormExtensions.ShowModal(this, parent); }
-        public void ShowNormal() { FormExtensions.ShowNormal(this); }
-
         public void UpdatePerPermissions(Func<string, bool> permFunc)
         {
             if (!permFunc("Client Contact Entry/Edit"))

@@ -1,4 +1,5 @@
 Imports Xunit
+Imports GUI
 
 'The client contact window (C#) with its contact page, opened through My.Forms as the Search Navigator does; the client
 'window (C#) with its client and prices-by-state pages, opened as the MDI's menu does.
@@ -77,7 +78,7 @@ Public Class ClientFormTests
         contractWindow.Show()
         Dim reopened As Object = GUI.FormRegistry.Get("ClientContactEntry")
         reopened.LoadById(id)
-        reopened.ShowModal(contractWindow)
+        CType(reopened, Form).ShowModal(contractWindow)
         Dim shown = _Find(Of GUI.ClientContactEntry_ContactInfo)(CType(reopened, Form), "tabContactInfo_Contents")
         Assert.Equal("Quarterly file review", shown.txtShortDescription.Text)
         Assert.Equal("Client office", shown.txtLocation.Text)

@@ -43,7 +43,7 @@ namespace GUI.My
             public static dynamic RegistrationDocumentEntry => FormRegistry.Get("RegistrationDocumentEntry");
             public static dynamic IssueEntry => FormRegistry.Get("IssueEntry");
             public static dynamic DocumentManager => FormRegistry.Get("DocumentManager");
-            public static dynamic ClientContactEntry => FormRegistry.Get("ClientContactEntry");
+            public static ClientContactEntry ClientContactEntry => (ClientContactEntry)FormRegistry.Get("ClientContactEntry");
             public static dynamic VendorSelection => FormRegistry.Get("VendorSelection");
             public static dynamic ServicesChangedPrompt => FormRegistry.Get("ServicesChangedPrompt");
             public static dynamic SafetyScoreEntry => FormRegistry.Get("SafetyScoreEntry");
