@@ -570,7 +570,7 @@ INSERT INTO dbo.ContractServiceMap ([ServiceContractID], [ServiceItemID], [Check
 INSERT INTO dbo.ContractServiceMap ([ServiceContractID], [ServiceItemID], [Checked]) VALUES (1, 31, 1);
 GO
 SET IDENTITY_INSERT dbo.Driver ON;
-INSERT INTO dbo.Driver ([ID], [ContractID], [FirstName], [LastName], [Email], [DLNumber], [DLState], [DLClass], [DLExpire], [DOB], [CDL], [Terminated], [ApplicantOnly], [DriverAccountID], [EnteredBy], [EnteredDate]) VALUES (1, 1, 'Dale', 'Driver', 'driver@example.test', 'D1234567', 'LA', 'A', '6/30/2030', '3/15/1980', 1, 0, 0, 1, 'SETUP', GETDATE());
+INSERT INTO dbo.Driver ([ID], [ContractID], [FirstName], [MiddleName], [LastName], [Suffix], [SSN], [Email], [DLNumber], [DLState], [DLClass], [DLExpire], [DOB], [CDL], [Terminated], [ApplicantOnly], [DriverAccountID], [EnteredBy], [EnteredDate]) VALUES (1, 1, 'Dale', '', 'Driver', '', '', 'driver@example.test', 'D1234567', 'LA', 'A', '6/30/2030', '3/15/1980', 1, 0, 0, 1, 'SETUP', GETDATE());
 SET IDENTITY_INSERT dbo.Driver OFF;
 GO
 SET IDENTITY_INSERT dbo.web_DriverAccount ON;

@@ -212,7 +212,7 @@ Public Class DrugAlcoholTest
     ''' <summary>Column name -> how the field is read from and written to it.</summary>
     Private Shared ReadOnly _Fields As New Dictionary(Of String, Field)(StringComparer.OrdinalIgnoreCase) From {
         {"ContractID", _F(Sub(t, v) t.contractID = Conversion.ToInteger(v), Function(t) t.contractID)},
-        {"DriverID", _F(Sub(t, v) t.driverID = Conversion.ToInteger(v), Function(t) _OrNull(t.driverID))},
+        {"DriverID", _F(Sub(t, v) t.driverID = Conversion.ToInteger(v), Function(t) t.driverID)},
         {"DriverName", _F(Sub(t, v) t.driverName = Conversion.ToString(v), Function(t) t.driverName)},
         {"SSN", _F(Sub(t, v) t.ssn = Conversion.ToString(v), Function(t) t.ssn)},
         {"DLNumber", _F(Sub(t, v) t.dlNumber = Conversion.ToString(v), Function(t) t.dlNumber)},

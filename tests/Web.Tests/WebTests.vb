@@ -67,17 +67,23 @@ Public Class WebTests
 
     <Fact>
     Public Sub DrugTestIsOrderedAndScheduledThroughRequestTest4()
+        Dim requestId = OrderThroughRequestTest4("Pat", Unique("Driver"), "TX", "D1234567")
+        Assert.Equal("Success", Scalar("SELECT Result FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId))
+        Assert.Matches("^\d+$", CStr(Scalar("SELECT i3TestIDProvider FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId)))
+    End Sub
+
+    ''' <summary>Orders a drug test in the client portal (RequestTest4, a clinic, RequestTestSubmit); answers the request's id.</summary>
+    Private Function OrderThroughRequestTest4(first As String, last As String, dlState As String, dlNumber As String) As Integer
         Scalar("UPDATE ServiceContract SET obviVioOrgId='ORG1001', obviVioLocationCode='LOC1', LabAccountNumber='DOT 4455' WHERE ID=1")
         Scalar("IF NOT EXISTS (SELECT 1 FROM Vendor WHERE obviVioId='5125550101') INSERT INTO Vendor (Name, Address1, City, State, Zip, Phone1,
             Latitude, Longitude, DOTDrugTest, ECCF, obviVioId, TimeOpen, TimeClosed, ExcludeFromSearch) VALUES ('Capitol Occupational Health',
             '500 Congress Ave', 'Austin', 'TX', '78701', '5125550101', 30.2711, -97.7437, 1, 1, '5125550101', '1900-01-01 08:00', '1900-01-01 17:00', 0)")
-        Dim last = Unique("Driver")
         Dim web As New Site()
         web.SignInClient("client", "Secret#1")
         Const page As String = "/Client/RequestTest4.aspx?cid=1"
         web.Get(page)
-        web.PostBack(page, "btnSearch", {"ddlTestTypeDrug", "TCDOTU"}, {"ddlReason", "1"}, {"txtNameFirst", "Pat"}, {"txtNameLast", last},
-                     {"txtDLNumber", "D1234567"}, {"ddlDLState$ddlState", "TX"}, {"txtDateBirth", "1980-01-02"}, {"txtPhone", "5125550199"},
+        web.PostBack(page, "btnSearch", {"ddlTestTypeDrug", "TCDOTU"}, {"ddlReason", "1"}, {"txtNameFirst", first}, {"txtNameLast", last},
+                     {"txtDLNumber", dlNumber}, {"ddlDLState$ddlState", dlState}, {"txtDateBirth", "1980-01-02"}, {"txtPhone", "5125550199"},
                      {"txtOrderExpires", Today.AddDays(7).ToString("yyyy-MM-dd")}, {"txtAddress", "1 Main St"}, {"txtCity", "Austin"},
                      {"ddlState$ddlState", "TX"}, {"txtZip", "78701"}, {"txtMiles", "25"}, {"chkECCF", "on"})
         Assert.Contains("Capitol Occupational Health", web.Html)
@@ -88,10 +94,23 @@ Public Class WebTests
         web.Get(submit)
         web.PostBack(submit, "btnSubmit")
         Assert.Contains("The test has been requested.", web.Html)
+        Return CInt(Text.RegularExpressions.Regex.Match(submit, "id=(\d+)").Groups(1).Value)
+    End Function
 
-        Dim requestId = CInt(Text.RegularExpressions.Regex.Match(submit, "id=(\d+)").Groups(1).Value)
-        Assert.Equal("Success", Scalar("SELECT Result FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId))
-        Assert.Matches("^\d+$", CStr(Scalar("SELECT i3TestIDProvider FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId)))
+    <Fact>
+    Public Sub ResultsOfTestsOrderedInThePortalAreApplied()
+        For Each person In {({"Pat", Unique("Driver"), "TX", Unique("D")}), ({"Dale", "Driver", "LA", "D1234567"})} ' a new person; the seeded driver
+            Dim requestId = OrderThroughRequestTest4(person(0), person(1), person(2), person(3))
+            Dim providerId = CStr(Scalar("SELECT i3TestIDProvider FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId))
+            Dim clientReferenceId = CStr(Scalar("SELECT i3TestIDClient FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId))
+
+            Assert.Equal("<response><Status>Success</Status></response>",
+                         LiveService().BackgroundReports(LiveUser, LivePassword, ResultReport("ORG1001", "LOC1", providerId, clientReferenceId, person(2) & person(3))))
+
+            Dim testId = Scalar("SELECT ID FROM DrugAlcoholTest WHERE obviVioId=@p0 AND SpecimenID=@p1", CLng(providerId), "SPEC" & providerId)
+            Assert.True(New Logic.DrugAlcoholTest(CInt(testId)).results)
+            Assert.Equal(1, Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject='obviVio Update Received' AND EmailBody LIKE @p0", $"%Drug Test: {testId}{vbCrLf}%"))
+        Next
     End Sub
 
     <Fact>
@@ -207,17 +226,7 @@ Public Class WebTests
         Dim test As New Logic.DrugAlcoholTest With {.driverID = driverId, .driverName = "Driver, Pat", .testTypeID = typeId, .status = "Scheduled",
             .obviVioId = providerId, .testDate = Today}
         test.Save("[test]")
-        Dim report = $"<BackgroundReports account=""COMPANYORG""><ProviderReferenceId><IdValue>{providerId}</IdValue></ProviderReferenceId>
-            <BackgroundReportPackage><ClientReferenceId><IdValue name=""LocationCode"">COMPANYLOC</IdValue><IdValue name=""TRANSAFE"">{test.id}</IdValue></ClientReferenceId>
-            <Screenings><Screening><ScreeningStatus><OrderStatus>Completed</OrderStatus></ScreeningStatus>
-            <DrugAbuseReport><ApplicantInformation><PersonName><GivenName>Pat</GivenName><FamilyName>Driver</FamilyName></PersonName>
-            <DemographicDetail><GovernmentId>123456789</GovernmentId><OtherId type=""obvivioparticipantid"">P{providerId}</OtherId></DemographicDetail></ApplicantInformation>
-            <ScreeningVerificationResults><ReasonForTest>RANDOM</ReasonForTest><TestType type=""DOT"" packageCode=""TCDOTU""/>
-            <SpecimenCollectionDate><AnyDate>{Today:yyyy-MM-dd}</AnyDate></SpecimenCollectionDate><Laboratory>LabCorp</Laboratory>
-            <SpecimenIdNumber><IdValue>SPEC{providerId}</IdValue></SpecimenIdNumber>
-            <TestResults><Substance><SubstanceType>Marijuana</SubstanceType><Results>NEGATIVE</Results></Substance></TestResults>
-            <AdditionalItems qualifier=""billableTestResult"">NEGATIVE</AdditionalItems></ScreeningVerificationResults></DrugAbuseReport>
-            </Screening></Screenings></BackgroundReportPackage></BackgroundReports>"
+        Dim report = ResultReport("COMPANYORG", "COMPANYLOC", providerId, CStr(test.id), "123456789")
 
         Assert.Equal("<response><Status>Success</Status></response>", LiveService().BackgroundReports(LiveUser, LivePassword, report))
 
@@ -226,4 +235,19 @@ Public Class WebTests
         Assert.True(updated.completed)
         Assert.True(updated.results)
     End Sub
+
+    ''' <summary>A result report as obviVio posts it to BackgroundReports (a completed, negative urine test).</summary>
+    Private Shared Function ResultReport(org As String, location As String, providerId As String, clientReferenceId As String, governmentId As String) As String
+        Return $"<BackgroundReports account=""{org}""><ProviderReferenceId><IdValue>{providerId}</IdValue></ProviderReferenceId>
+            <BackgroundReportPackage><ClientReferenceId><IdValue name=""LocationCode"">{location}</IdValue><IdValue name=""TRANSAFE"">{clientReferenceId}</IdValue></ClientReferenceId>
+            <Screenings><Screening><ScreeningStatus><OrderStatus>Completed</OrderStatus></ScreeningStatus>
+            <DrugAbuseReport><ApplicantInformation><PersonName><GivenName>Pat</GivenName><FamilyName>Driver</FamilyName></PersonName>
+            <DemographicDetail><GovernmentId>{governmentId}</GovernmentId><OtherId type=""obvivioparticipantid"">P{providerId}</OtherId></DemographicDetail></ApplicantInformation>
+            <ScreeningVerificationResults><ReasonForTest>RANDOM</ReasonForTest><TestType type=""DOT"" packageCode=""TCDOTU""/>
+            <SpecimenCollectionDate><AnyDate>{Today:yyyy-MM-dd}</AnyDate></SpecimenCollectionDate><Laboratory>LabCorp</Laboratory>
+            <SpecimenIdNumber><IdValue>SPEC{providerId}</IdValue></SpecimenIdNumber>
+            <TestResults><Substance><SubstanceType>Marijuana</SubstanceType><Results>NEGATIVE</Results></Substance></TestResults>
+            <AdditionalItems qualifier=""billableTestResult"">NEGATIVE</AdditionalItems></ScreeningVerificationResults></DrugAbuseReport>
+            </Screening></Screenings></BackgroundReportPackage></BackgroundReports>"
+    End Function
 End Class
