@@ -186,9 +186,11 @@ Public Class WebTests
         web.SignInClient("client", "Secret#1")
         Const page As String = "/Client/DocumentsUploads.aspx?cid=1"
         web.Get(page)
-        Assert.True(web.Upload("/Client/hn_SimpleFileUploader.ashx", fileName, data).IsSuccessStatusCode)
-
         web.PostChange(page, "ddlCategory", category)
+        ' the page's file chooser posts the chosen files to the uploader beside it
+        Dim uploader = Text.RegularExpressions.Regex.Match(web.Html, "type=""file""[\s\S]*x\.open\('POST', '([^']+)'\)").Groups(1).Value
+        Assert.True(web.Upload("/Client/" & uploader, fileName, data).IsSuccessStatusCode)
+
         web.PostBack(page, "btnSave", {"ddlCategory", category}, {"txtNotes", "uploaded by a test"})
 
         Dim docId = CInt(Scalar("SELECT MAX(ID) FROM DocumentsNew WHERE DocName LIKE @p0 AND ContractId=1", IO.Path.GetFileNameWithoutExtension(fileName) & "%"))

@@ -5,7 +5,7 @@
     <asp:Button ID="btnAdd" runat="server" Text="Add" />
     <asp:CheckBox ID="chkActive" runat="server" Text="Active subcontracts only" Checked="true" AutoPostBack="true" />
     <asp:GridView ID="gvContracts" runat="server" AutoGenerateColumns="true" DataSourceID="dsContracts" EmptyDataText="No records." />
-    <asp:SqlDataSource ID="dsContracts" runat="server" SelectCommand="SELECT sc.ID AS id, map.ParentID AS parentId, cust.Name AS Contract, sc.Status FROM ServiceContractParentChildMap map INNER JOIN ServiceContract sc ON sc.ID=map.ChildID LEFT JOIN Customer cust ON cust.ID=sc.CustomerID WHERE map.ParentID=@contractId AND (@activeOnly=0 OR sc.Status='Active') ORDER BY cust.Name" CancelSelectOnNullParameter="false">
+    <asp:SqlDataSource ID="dsContracts" runat="server" SelectCommand="SELECT sc.ID AS id, cust.OwnerContractId AS parentId, cust.Name AS Contract, sc.Status FROM ServiceContract sc INNER JOIN Customer cust ON cust.ID=sc.CustomerID WHERE cust.OwnerContractId=@contractId AND (@activeOnly=0 OR sc.Status='Active') ORDER BY cust.Name" CancelSelectOnNullParameter="false">
       <SelectParameters>
         <asp:ControlParameter Name="activeOnly" ControlID="chkActive" PropertyName="Checked" Type="Boolean" />
         <asp:Parameter Name="contractId" />

@@ -12,5 +12,21 @@
     <asp:Button ID="btnUncategorizedDocs" runat="server" Text="Uncategorized Docs" />
     <asp:Button ID="btnOtherDocs" runat="server" Text="Other Docs" />
     <asp:Button ID="btnSave" runat="server" Text="Save" />
-    <asp:PlaceHolder ID="phDocUploader" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phDocUploader" runat="server">
+        <p>
+            <input type="file" id="fileUpload" multiple="multiple" />
+            <button type="button" onclick="uploadFiles()">Add files</button>
+            <span id="uploadStatus"></span>
+        </p>
+        <script>
+            function uploadFiles() {
+                var files = document.getElementById('fileUpload').files, data = new FormData();
+                for (var i = 0; i < files.length; i++) data.append('file' + i, files[i]);
+                var x = new XMLHttpRequest();
+                x.open('POST', 'hn_SimpleFileUploader.ashx');
+                x.onload = function () { document.getElementById('uploadStatus').textContent = files.length + ' file(s) added'; };
+                x.send(data);
+            }
+        </script>
+    </asp:PlaceHolder>
 </asp:Content>

@@ -7,7 +7,7 @@
             <asp:BoundField DataField="Applicant" HeaderText="Applicant" />
             <asp:BoundField DataField="status" HeaderText="Status" />
             <asp:BoundField DataField="dateSubmitted" HeaderText="Submitted" DataFormatString="{0:MM/dd/yyyy}" />
-            <asp:HyperLinkField Text="Pages" DataNavigateUrlFields="id,clientId" DataNavigateUrlFormatString="Documents.aspx?aid={0}&amp;cid={1}" />
+            <asp:HyperLinkField Text="Pages" DataNavigateUrlFields="id,clientId" DataNavigateUrlFormatString="Documents.aspx?aid={0}&amp;cid={1}&amp;ctx=DriverPQ" />
             <asp:HyperLinkField Text="Order services" DataNavigateUrlFields="id,clientId" DataNavigateUrlFormatString="SendApplication.aspx?id={0}&amp;cid={1}" />
             <asp:HyperLinkField Text="Delete" DataNavigateUrlFields="id,clientId" DataNavigateUrlFormatString="DeleteApplication.aspx?id={0}&amp;cid={1}" />
         </Columns>

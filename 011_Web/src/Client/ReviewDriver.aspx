@@ -10,7 +10,7 @@
     <div><label>Social</label> <web:SocialBox ID="txtSocial" runat="server" /></div>
     <div><label>Birth</label> <asp:TextBox ID="dtBirth" runat="server" /></div>
     <asp:GridView ID="gvDocs" runat="server" AutoGenerateColumns="true" DataSourceID="dsDocs" EmptyDataText="No records." />
-    <asp:SqlDataSource ID="dsDocs" runat="server" SelectCommand="" CancelSelectOnNullParameter="false">
+    <asp:SqlDataSource ID="dsDocs" runat="server" SelectCommand="SELECT pdf.id, pdf.pageFileName, pdf.pageTitle, '../Document.aspx?context=Application&amp;id=' + CAST(pdf.id AS varchar(20)) AS pageUrl FROM web_DriverApplicationPdf pdf WHERE pdf.appId=@appId ORDER BY pdf.id" CancelSelectOnNullParameter="false">
       <SelectParameters>
         <asp:Parameter Name="appId" />
       </SelectParameters>

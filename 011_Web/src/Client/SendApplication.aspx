@@ -4,7 +4,7 @@
     <asp:Literal ID="litId" runat="server" />
     <asp:Literal ID="litName" runat="server" />
     <asp:Literal ID="litSubmitted" runat="server" />
-    <asp:PlaceHolder ID="phRequired" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phRequired" runat="server" Visible="false"><p class="error">Choose at least one service.</p></asp:PlaceHolder>
     <asp:CheckBox ID="chkBundle" runat="server" Text="Bundle" />
     <asp:CheckBox ID="chkAppReview" runat="server" Text="AppReview" />
     <asp:CheckBox ID="chkSPH" runat="server" Text="SPH" />

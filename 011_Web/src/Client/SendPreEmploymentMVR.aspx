@@ -4,8 +4,8 @@
     <asp:Literal ID="litId" runat="server" />
     <asp:Literal ID="litName" runat="server" />
     <asp:Literal ID="litSubmitted" runat="server" />
-    <asp:PlaceHolder ID="phRequired" runat="server"></asp:PlaceHolder>
-    <asp:PlaceHolder ID="phRequired2" runat="server"></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phRequired" runat="server" Visible="false"><p class="error">Choose at least one service, or only add the applicant to the driver list.</p></asp:PlaceHolder>
+    <asp:PlaceHolder ID="phRequired2" runat="server" Visible="false"><p class="error">Enter the hire date to add the applicant to the driver list.</p></asp:PlaceHolder>
     <asp:CheckBox ID="chkBundle" runat="server" Text="Bundle" />
     <asp:CheckBox ID="chkBundle2" runat="server" Text="Bundle2" />
     <asp:CheckBox ID="chkBundle6" runat="server" Text="Bundle6" />
