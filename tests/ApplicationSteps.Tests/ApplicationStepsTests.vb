@@ -97,6 +97,19 @@ Public Class ApplicationStepsTests
     End Sub
 
     <Fact>
+    Public Sub TransferThatIsNotTheDriversLeadsHome()
+        Dim driver As New Wizard(Web)
+        driver.Get("/transfer/TransferApplication.aspx?xferId=0")
+        driver.SignIn("/Driver/Login.aspx")
+        Dim home = driver.Get("/transfer/TransferApplication.aspx?xferId=0").Headers.Location.ToString()
+
+        Assert.Equal(HttpStatusCode.OK, driver.Get(home).StatusCode)
+        Dim applications = Text.RegularExpressions.Regex.Match(driver.Html, "<a href=""([^""]+)"">Your applications</a>").Groups(1).Value
+        driver.Get(applications)
+        Assert.Contains("Your employment applications", driver.Html)
+    End Sub
+
+    <Fact>
     Public Sub StepRefusesAnEmptyRequiredAnswerAndKeepsTheDriverThere()
         Dim appId = Db.NewApplication()
         Dim driver As New Wizard(Portal)

@@ -95,4 +95,23 @@ Public Class PortalPagesTests
         web.PostBack(page, "btnSubmit", {"chkAddApplicantToDriverList", "on"}, {"chkMVR", "on"})
         Assert.Contains("Choose at least one service, or only add the applicant to the driver list.", web.Html)
     End Sub
+
+    <Fact>
+    Public Sub NewDriver2ApplicantCreatesAnAccountFromTheSignInPage()
+        Dim email = Unique("applicant") & "@example.test"
+        Dim web As New Site()
+        web.Get(web.Get("/Driver2/StartApplication2.aspx?Clientid=1").Headers.Location.ToString())
+        Dim page = "/Driver2/" & Regex.Match(web.Html, "<a href=""([^""]+)"">Create account</a>").Groups(1).Value
+        web.Get(page)
+        Dim fields = {({"txtEmail", email}), ({"txtPassword", "Secret#3"}), ({"txtPassword2", "Secret#4"}), ({"txtNameFirst", "Dana"}), ({"txtNameLast", "Driver"}), ({"txtPhone", "5125550100"})}
+
+        web.PostBack(page, "btnCreate", fields)
+        Assert.Contains("The passwords do not match.", web.Html)
+        Assert.Null(Scalar("SELECT id FROM web_DriverAccount WHERE email=@p0", email))
+
+        fields(2)(1) = "Secret#3"
+        web.Get(web.PostBack(page, "btnCreate", fields).Headers.Location.ToString())
+        Assert.Equal("incomplete", Scalar("SELECT app.status FROM web_DriverApplication app INNER JOIN web_DriverAccount a ON a.id=app.driverAccountId
+            WHERE a.email=@p0 AND app.clientId=1", email))
+    End Sub
 End Class

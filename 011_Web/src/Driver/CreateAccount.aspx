@@ -6,6 +6,7 @@
     <div><label>Email</label> <asp:TextBox ID="txtEmail" runat="server" /></div>
     <div><label>Password</label> <asp:TextBox ID="txtPassword" runat="server" TextMode="Password" /></div>
     <div><label>Password2</label> <asp:TextBox ID="txtPassword2" runat="server" TextMode="Password" /></div>
+    <asp:CompareValidator ID="valPassword2" runat="server" ControlToValidate="txtPassword2" ControlToCompare="txtPassword" ErrorMessage="The passwords do not match." />
     <div><label>Name First</label> <asp:TextBox ID="txtNameFirst" runat="server" /></div>
     <div><label>Name Middle</label> <asp:TextBox ID="txtNameMiddle" runat="server" /></div>
     <div><label>Name Last</label> <asp:TextBox ID="txtNameLast" runat="server" /></div>
