@@ -59,6 +59,7 @@ Public Class PortalPagesTests
         Assert.Equal(HttpStatusCode.OK, web.Get(page).StatusCode)
         Assert.Contains("General Questions", web.Html)
         Assert.EndsWith($"GetDriver.aspx?contractId=1&agencyId={agencyId}&driverId={driverId}", web.PostBack(page, "btnGet").Headers.Location.ToString())
+        Scalar("DELETE FROM ContractAgencyMap WHERE agencyId=@p0", agencyId) ' contract 1 keeps only the agencies others gave it
     End Sub
 
     ''' <summary>The subcontract's rows are written as EditContract writes them (its own save links the new contract
