@@ -47,7 +47,7 @@ Public Class Application
 
             'Get current page & driverId
             Dim pageUri = New Uri(Request.Url.AbsoluteUri)
-            CurrentPage = System.IO.Path.GetFileName(pageUri.LocalPath).ToLower
+            CurrentPage = System.IO.Path.GetFileNameWithoutExtension(pageUri.LocalPath).ToLower
             Dim driverId = SessionVars.DriverId(Session)
 
             'Load driver info
@@ -133,7 +133,7 @@ Public Class Application
 
                     nav.Add(title, target, itemStatus, False)
 
-                    If target.ToLower = CurrentPage And itemStatus = SideNavItem.ItemStatus.Disabled Then
+                    If target.ToLower = CurrentPage & ".aspx" And itemStatus = SideNavItem.ItemStatus.Disabled Then
                         Response.Redirect("Default.aspx")
                     End If
                 Next

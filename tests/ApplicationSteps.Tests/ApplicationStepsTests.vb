@@ -35,6 +35,25 @@ Public Class ApplicationStepsTests
     End Sub
 
     <Fact>
+    Public Sub PortalWizardButtonsFitTheStep()
+        Dim appId = Db.NewApplication()
+        Db.Scalar("UPDATE web_DriverApplication SET currentFile='ApplicationCertification.aspx' WHERE id=@p0", appId)
+        Dim driver As New Wizard(Portal)
+        driver.Get("/Instructions.aspx?appId=" & appId)
+        driver.SignIn("/Login2.aspx")
+
+        driver.Get("/Instructions.aspx?appId=" & appId)
+        Assert.DoesNotContain("btnBack", driver.Html)
+        driver.Get("/ApplicationCertification.aspx?appId=" & appId)
+        Assert.Contains("name=""ctl00$btnNext"" value=""Submit""", driver.Html)
+        driver.Get("/Submit.aspx?appId=" & appId)
+        Assert.DoesNotContain("btnNext", driver.Html)
+        driver.Get("/EmploymentHistoryAdd.aspx?id=0&appId=" & appId)
+        Dim r = driver.PostBack("/EmploymentHistoryAdd.aspx?id=0&appId=" & appId, "btnBack", New Dictionary(Of String, String))
+        Assert.EndsWith("/EmploymentSummary2.aspx?appId=" & appId, r.Headers.Location.ToString())
+    End Sub
+
+    <Fact>
     Public Sub Driver2ApplicationIsFilledStepByStepAndSubmitted()
         Dim appId = Db.NewApplication()
         Dim driver As New Wizard(Web)
