@@ -77,6 +77,23 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub QuizPostWithNoAnswerChosenStaysOnTheQuestionOrGoesBackToTheVideo()
+        Dim driver As New Logic.DriverAccount(DriverEmail)
+        Dim topic = Insert("INSERT INTO TrainingTopic (Name, Description, VideoName, LMS, QuizPassPercent) VALUES (@p0, 'Coupling', 'https://video.example.test/2', 1, 50)", Seed.Unique("Coupling "))
+        Dim question = Insert("INSERT INTO TrainingQuestion (TrainingID, QuestionText, OrderBy) VALUES (@p0, 'Question 1', 1)", topic)
+        Insert("INSERT INTO TrainingQuestionAnswer (QuestionID, AnswerText, Correct, OrderBy, InActive) VALUES (@p0, 'right', 1, 1, 0)", question)
+        Dim training = Insert("INSERT INTO Training (ContractID, DriverID, TopicID, TrainingStatus, TrainingAssignedDate) VALUES (@p0, @p1, @p2, 'Not Started', GETDATE())", driver.DriverContractID, driver.DriverID, topic)
+        Dim web As New Portal()
+        web.SignIn(DriverEmail, DriverPassword)
+        Dim url = "/LMS/TrainingQuiz.aspx?id=" & training
+        web.Get(url)
+
+        Assert.Equal(HttpStatusCode.OK, web.PostBack(url, "btnNext").StatusCode)
+        Assert.Contains("Question 1 of 1", web.Html)
+        Assert.EndsWith("/LMS/Training.aspx?id=" & training, web.PostBack(url, "btnBackToVideo").Headers.Location.ToString())
+    End Sub
+
+    <Fact>
     Public Sub UploadedDocumentIsStoredForTheDriver()
         Dim driver As New Logic.DriverAccount(DriverEmail)
         Dim web As New Portal()

@@ -1,4 +1,4 @@
-<%@ Page Language="C#" AutoEventWireup="false" MasterPageFile="~/SiteMaster.Master" Inherits="DriverPortal.TrainingQuiz" Title="Training quiz" %>
+<%@ Page Language="C#" AutoEventWireup="false" MasterPageFile="~/SiteMaster.Master" Inherits="DriverPortal.TrainingQuiz" EnableEventValidation="false" Title="Training quiz" %>
 <%@ MasterType VirtualPath="~/SiteMaster.Master" %>
 <asp:Content ContentPlaceHolderID="MainContent" runat="server">
     <h2><asp:Label ID="lblTopic" runat="server" /></h2>
