@@ -14,6 +14,7 @@
             ValidationExpression="\w+([-+.']\w+)*@\w+([-.]\w+)*\.\w+([-.]\w+)*" ErrorMessage="Enter a valid e-mail address." EnableClientScript="false" />
         <p><label>Password</label> <asp:TextBox ID="txtPassword" runat="server" TextMode="Password" /></p>
         <p><label>Confirm password</label> <asp:TextBox ID="txtPassword2" runat="server" TextMode="Password" /></p>
+        <asp:CompareValidator ID="cvPassword2" runat="server" ControlToValidate="txtPassword" ControlToCompare="txtPassword2" ErrorMessage="The passwords do not match." EnableClientScript="false" />
         <p><label>First name</label> <asp:TextBox ID="txtNameFirst" runat="server" /></p>
         <p><label>Middle name</label> <asp:TextBox ID="txtNameMiddle" runat="server" /></p>
         <p><label>Last name</label> <asp:TextBox ID="txtNameLast" runat="server" /></p>

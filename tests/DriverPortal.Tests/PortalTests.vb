@@ -94,6 +94,20 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub CreateAccountRefusesTwoDifferentPasswords()
+        Dim email = Seed.Unique("new") & "@example.test"
+        Dim web As New Portal()
+        web.Get("/CreateAccount.aspx")
+        Dim fields = New Dictionary(Of String, String) From {{"txtEmail", email}, {"txtPassword", "Secret#1"}, {"txtPassword2", "Secret#2"}, {"txtNameFirst", "Pat"}, {"txtNameLast", "New"}, {"txtPhone", "5550101"}}
+
+        Assert.Equal(HttpStatusCode.OK, web.PostBack("/CreateAccount.aspx", "btnCreate", fields).StatusCode)
+        Assert.Contains("The passwords do not match.", web.Html)
+        Assert.Equal(0, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM web_DriverAccount WHERE email=@p0", email)))
+        fields("txtPassword2") = "Secret#1"
+        Assert.EndsWith("CreateAccount_Success.aspx", web.PostBack("/CreateAccount.aspx", "btnCreate", fields).Headers.Location.ToString())
+    End Sub
+
+    <Fact>
     Public Sub UploadedDocumentIsStoredForTheDriver()
         Dim driver As New Logic.DriverAccount(DriverEmail)
         Dim web As New Portal()
