@@ -77,6 +77,37 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub QuizPostWithNoAnswerChosenStaysOnTheQuestionOrGoesBackToTheVideo()
+        Dim driver As New Logic.DriverAccount(DriverEmail)
+        Dim topic = Insert("INSERT INTO TrainingTopic (Name, Description, VideoName, LMS, QuizPassPercent) VALUES (@p0, 'Coupling', 'https://video.example.test/2', 1, 50)", Seed.Unique("Coupling "))
+        Dim question = Insert("INSERT INTO TrainingQuestion (TrainingID, QuestionText, OrderBy) VALUES (@p0, 'Question 1', 1)", topic)
+        Insert("INSERT INTO TrainingQuestionAnswer (QuestionID, AnswerText, Correct, OrderBy, InActive) VALUES (@p0, 'right', 1, 1, 0)", question)
+        Dim training = Insert("INSERT INTO Training (ContractID, DriverID, TopicID, TrainingStatus, TrainingAssignedDate) VALUES (@p0, @p1, @p2, 'Not Started', GETDATE())", driver.DriverContractID, driver.DriverID, topic)
+        Dim web As New Portal()
+        web.SignIn(DriverEmail, DriverPassword)
+        Dim url = "/LMS/TrainingQuiz.aspx?id=" & training
+        web.Get(url)
+
+        Assert.Equal(HttpStatusCode.OK, web.PostBack(url, "btnNext").StatusCode)
+        Assert.Contains("Question 1 of 1", web.Html)
+        Assert.EndsWith("/LMS/Training.aspx?id=" & training, web.PostBack(url, "btnBackToVideo").Headers.Location.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub CreateAccountRefusesTwoDifferentPasswords()
+        Dim email = Seed.Unique("new") & "@example.test"
+        Dim web As New Portal()
+        web.Get("/CreateAccount.aspx")
+        Dim fields = New Dictionary(Of String, String) From {{"txtEmail", email}, {"txtPassword", "Secret#1"}, {"txtPassword2", "Secret#2"}, {"txtNameFirst", "Pat"}, {"txtNameLast", "New"}, {"txtPhone", "5550101"}}
+
+        Assert.Equal(HttpStatusCode.OK, web.PostBack("/CreateAccount.aspx", "btnCreate", fields).StatusCode)
+        Assert.Contains("The passwords do not match.", web.Html)
+        Assert.Equal(0, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM web_DriverAccount WHERE email=@p0", email)))
+        fields("txtPassword2") = "Secret#1"
+        Assert.EndsWith("CreateAccount_Success.aspx", web.PostBack("/CreateAccount.aspx", "btnCreate", fields).Headers.Location.ToString())
+    End Sub
+
+    <Fact>
     Public Sub UploadedDocumentIsStoredForTheDriver()
         Dim driver As New Logic.DriverAccount(DriverEmail)
         Dim web As New Portal()
