@@ -6,3 +6,8 @@ WHERE SuperVisionSyncToTime IS NULL;
 -- AutoSync's MVR report mails go out from this address (EmailMvrReport); SendAllEmails sends as a company mail account.
 INSERT INTO dbo.CompanyEmails ([Address], [User], [Password])
 SELECT 'support@fleetdesk.example', 'support@fleetdesk.example', '' WHERE NOT EXISTS (SELECT 1 FROM dbo.CompanyEmails WHERE [User] = 'support@fleetdesk.example');
+-- The driver portal's password-reset mail names its sender by id (ForgotPassword1: EmailFromId = 5).
+SET IDENTITY_INSERT dbo.CompanyEmails ON;
+INSERT INTO dbo.CompanyEmails ([id], [Address], [User], [Password])
+SELECT 5, 'driverportal@obdavio.test', 'driverportal@obdavio.test', '' WHERE NOT EXISTS (SELECT 1 FROM dbo.CompanyEmails WHERE id = 5);
+SET IDENTITY_INSERT dbo.CompanyEmails OFF;

@@ -93,6 +93,7 @@ Public Class OauthDesktopWrapper
             Dim info = _Read(Of TokenResponse)(client.DownloadData(Provider.UserInfoUri))
             If Not String.IsNullOrEmpty(info.email) Then Provider.UserEmail = info.email
         End Using
+        _cacheKey = Provider.UserEmail ' the signed-in account's tokens, where a sender's are loaded (SendAllEmails)
         _SaveTokenCache()
     End Sub
 

@@ -39,6 +39,21 @@ Public Class MailJobTests
         Assert.Contains($"filename={id}_MVR_1.pdf", delivered(0))
     End Sub
 
+    ' The driver portal's password reset is queued from company mail account 5 (ForgotPassword1)
+    <Fact>
+    Public Sub PortalPasswordResetMailGoesOut()
+        Dim recipient = $"reset{Unique()}@example.test"
+        SignIn("driverportal@obdavio.test")
+        Dim mail As New Logic.AutomationServer_EmailsSent With {.EmailFromId = 5, .EmailTo = recipient, .EmailSubject = "OBDAVIO Driver Portal Password Reset", .EmailBody = "Reset link"}
+        mail.Create()
+        Scalar("UPDATE AutomationServer_EmailsSent SET EmailSent = 1 WHERE EmailSent = 0 AND ID <> @p0", mail.id)
+
+        Run("SendAllEmails")
+
+        Assert.True(CBool(Scalar("SELECT EmailSent FROM AutomationServer_EmailsSent WHERE ID = @p0", mail.id)))
+        Assert.Contains(Directory.GetFiles("/tmp/smtp-sink"), Function(f) File.ReadAllText(f).Contains("X-Sink-Rcpt-To: " & recipient))
+    End Sub
+
     <Fact>
     Public Sub MvrNotificationMailsReportErrorsOnce()
         Dim contractId As Long

@@ -73,4 +73,29 @@ Public Class EmailScreensTests
         Dim sent = IO.Directory.GetFiles(sink).Except(before).Select(Function(f) IO.File.ReadAllText(f))
         Assert.Contains(sent, Function(m) m.Contains("support@company.example") AndAlso m.Contains("recipient@sample.example"))
     End Sub
+
+    ' The account signed in at a test button is cached for that account: where SendAllEmails loads a sender's token.
+    <Fact>
+    Public Sub SignInAtATestButtonCachesTheSignedInSender()
+        Dim sender = "sender" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@obdavio.test"
+        Using frm As New GUI.EASendMailTest()
+            frm.Show()
+            frm.Button7.PerformClick()
+            Dim timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick, Sub()
+                                       For Each modal In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                                           Dim signIn = TryCast(modal, GUI.FormOauth)
+                                           If signIn Is Nothing Then modal.DialogResult = DialogResult.OK : Continue For
+                                           signIn.txtEmail.Text = sender
+                                           signIn.btnSignIn.PerformClick()
+                                       Next
+                                   End Sub
+            timer.Start()
+            frm.Button10.PerformClick()
+            timer.Stop()
+        End Using
+        Dim cached As New Logic.OauthDesktopWrapper(Logic.OauthProvider.CreateGoogleSmtpProvider())
+        cached.LoadTokenCache(sender)
+        Assert.NotEqual("", cached.Provider.AccessToken)
+    End Sub
 End Class
