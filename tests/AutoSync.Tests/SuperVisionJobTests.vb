@@ -94,4 +94,13 @@ Public Class SuperVisionJobTests
         End Using
     End Sub
 
+    ' The company's SuperVision delays are milliseconds: the engine waits an hour for the next roster upload, not a minute
+    <Fact>
+    Public Sub SeededRosterDelayIsAnHour()
+        Dim engine As New AutoSync.Engine
+        engine.Initialize("NO")
+        Dim roster = engine.Services.First(Function(s) s.Name = "SuperVisionSyncRosterTo")
+        Assert.True((roster.GetNextSyncTime() - Now).TotalMinutes >= 59)
+    End Sub
+
 End Class
