@@ -136,7 +136,7 @@ class Handler(BaseHTTPRequestHandler):
                 return 200, {"success": True}
             if method == "DELETE":
                 del state["drivers"][key]
-                return 200, {"success": True, "errors": []}
+                return 200, None  # a removed driver: an empty answer (EnvocUpdateDrivers takes any body for an error)
         if res == "webhooks":
             if method == "GET":
                 return 200, page_of(list(state["webhooks"].values()), "webhooks", page)
@@ -162,7 +162,7 @@ class Handler(BaseHTTPRequestHandler):
     def do_DELETE(self): self.route("DELETE")
 
     def answer(self, code, obj):
-        body = json.dumps(obj).encode()
+        body = json.dumps(obj).encode() if obj is not None else b""
         self.send_response(code)
         self.send_header("Content-Type", "application/json")
         self.send_header("Content-Length", str(len(body)))

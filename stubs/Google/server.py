@@ -24,8 +24,8 @@ def load():
         return {"codes": {}, "refresh": {}, "access": {}, "events": {}}
 
 
-def b64url(data):
-    return base64.urlsafe_b64encode(data).decode().rstrip("=")
+def b64url(data):  # padded, as GoogleAPISync decodes it (Convert.FromBase64String after mapping -_ to +/)
+    return base64.urlsafe_b64encode(data).decode()
 
 
 def mailbox(user):

@@ -16,6 +16,18 @@ Public Class EnvocJobTests
     End Sub
 
     <Fact>
+    Public Sub UpdateDriversRemovesATerminatedDriver()
+        Dim contractId As Long
+        Dim driverId = LiveMvrDriver(Unique(), "LA", contractId)
+        Run("TorvevikUpdateDrivers")
+        Scalar("UPDATE Driver SET Terminated = 1 WHERE ID = @p0", driverId)
+
+        Run("TorvevikUpdateDrivers")
+
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM EnvocRoster WHERE ourDriverId = @p0", driverId)))
+    End Sub
+
+    <Fact>
     Public Sub GetMvrsStoresTheRecordAndMarksTheRequestReceived()
         Dim clientId = Unique(), contractId As Long
         Dim driverId = LiveMvrDriver(clientId, "LA", contractId)

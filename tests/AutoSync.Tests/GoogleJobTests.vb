@@ -44,4 +44,26 @@ Public Class GoogleJobTests
         Assert.Equal("RECEIVE", Scalar("SELECT SendReceive FROM CustomerContact WHERE ContractID = @p0 AND Source = 'GMAIL' AND ShortDescription = @p1", contractId, $"Question {u}"))
     End Sub
 
+    ' Every client mail is imported, whatever its body's length (the message bodies come base64url-encoded)
+    <Fact>
+    Public Sub EveryClientMailBecomesAContact()
+        Dim u = Unique(), contractId As Long
+        LiveMvrDriver(u, "TX", contractId)
+        Dim employee = $"mail{u}@obdavio.test", staff = $"staff{u}@example.test"
+        Insert("INSERT INTO Employee (FirstName, LastName, UserName, Email, OBDAVIOEmployee, Inactive, GoogleAPICredentials) VALUES ('Sam', 'Spec', @p0, @p1, 1, 0, @p2)",
+               "mail" & u, employee, SignIn(employee))
+        Insert("INSERT INTO ClientStaff (ContractID, CategoryID, Email) VALUES (@p0, 1, @p1)", contractId, staff)
+        Using smtp As New Mail.SmtpClient("127.0.0.1", 2525)
+            For Each body In {"Audit", "Audit?", "Audit?!"}
+                smtp.Send(staff, employee, $"Mail {body.Length}", body)
+            Next
+        End Using
+
+        Dim engine As New AutoSync.Engine
+        engine.Initialize("YES")
+        engine.RunItem("GoogleAPISync")
+
+        Assert.Equal(3, CInt(Scalar("SELECT COUNT(*) FROM CustomerContact WHERE ContractID = @p0 AND Source = 'GMAIL'", contractId)))
+    End Sub
+
 End Class
