@@ -1015,7 +1015,7 @@ CREATE TABLE dbo.[DriverPreEmploymentMVR] (
     [id] bigint IDENTITY(1,1) NOT NULL PRIMARY KEY,
     [CDL] bit NULL DEFAULT 0,
     [Class] varchar(255) NULL,
-    [ConsentDocData] varchar(max) NULL,
+    [ConsentDocData] varbinary(max) NULL,
     [ConsentDocFileName] varchar(255) NULL,
     [ConsentDocFileType] varchar(255) NULL,
     [ContractID] bigint NULL,

@@ -493,6 +493,8 @@ public sealed class Session
             int b = sql.IndexOf(Translator.P1, a);
             var name = sql.Substring(a + 1, b - a - 1);
             if (name == "@@rowcount") sb.Append(lastRowCount.ToString(CultureInfo.InvariantCulture));
+            // as SQL Server: the identity made before this statement, also inside an INSERT that makes one
+            else if (name == "@@identity") using (var c = new NpgsqlCommand("SELECT scope_identity()", pg)) sb.Append("(" + (c.ExecuteScalar() is decimal d ? d.ToString(CultureInfo.InvariantCulture) : "NULL") + "::numeric)");
             else if (ps.TryGetValue(name, out var p)) sb.Append(Literal(p));
             else throw new SqlError($"Must declare the scalar variable \"@{name}\".");
             i = b + 1;

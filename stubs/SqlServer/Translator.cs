@@ -558,7 +558,7 @@ public static class Translator
                 case "db_name":
                     o.Add(new Tok(K.Str, "'OBDAVIO_Software'", x.Sp)); i = close; continue;
                 case "scope_identity": case "ident_current":
-                    o.Add(new Tok(K.Word, "scope_identity()", x.Sp)); i = close; continue;
+                    o.Add(new Tok(K.Word, P0 + "@@identity" + P1, x.Sp)); i = close; continue;
             }
             if (simpleFuncs.TryGetValue(name, out var mapped)) { Emit(mapped, A()); i = close; continue; }
             o.Add(x);
@@ -607,8 +607,7 @@ public static class Translator
             if (x.Kind == K.Var)
             {
                 var v = x.Text.ToLowerInvariant();
-                if (v == "@@identity") { o.Add(new Tok(K.Word, "scope_identity()", x.Sp)); continue; }
-                if (v == "@@rowcount") { o.Add(new Tok(K.Word, P0 + "@@rowcount" + P1, x.Sp)); continue; }
+                if (v == "@@identity" || v == "@@rowcount") { o.Add(new Tok(K.Word, P0 + v + P1, x.Sp)); continue; }
                 var n = x.Text.TrimStart('@');
                 if (vars != null && vars.TryGetValue(n, out var rep)) { o.Add(new Tok(K.Word, rep, x.Sp)); continue; }
                 o.Add(new Tok(K.Word, P0 + n.ToLowerInvariant() + P1, x.Sp));

@@ -1,0 +1,42 @@
+Imports System.Net
+Imports Xunit
+
+' Client portal pages that stood on the schema, the seed or the database stand-in (issue 19).
+Public Class ClientPageTests
+
+    ' EditContract inserts the Customer, then the ServiceContract with CustomerID = @@IDENTITY (the Customer's ID).
+    <Fact>
+    Public Sub NewSubcontractBelongsToItsOwnCustomer()
+        Dim name = Unique("Sub ")
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        web.Get("/Client/EditContract.aspx?cid=1")
+        web.PostBack("/Client/EditContract.aspx?cid=1", "btnSave", {"txtName", name}, {"chkActive", "on"})
+        Assert.Equal(name, Scalar("SELECT c.Name FROM ServiceContract sc INNER JOIN Customer c ON c.ID=sc.CustomerID WHERE c.OwnerContractId=1 AND c.Name=@p0", name))
+    End Sub
+
+    ' The request files the applicant's consent document (bytes) with the driver it adds.
+    <Fact>
+    Public Sub PreEmploymentMvrRequestFilesTheConsentDocument()
+        Dim last = Unique("Applicant")
+        Dim id = CInt(Scalar("INSERT INTO DriverPreEmploymentMVR (ContractID, FirstName, LastName, DOB, DLNumber, DLState, Class, CDL, ConsentDocData, ConsentDocFileName, ConsentDocFileType, RequestedDate)
+            VALUES (1, 'Lee', @p0, '1980-03-04', 'X1', 'TX', 'A', 1, @p1, 'consent.pdf', 'pdf', GETDATE()); SELECT CAST(SCOPE_IDENTITY() AS int)", last, Text.Encoding.ASCII.GetBytes("%PDF-1.4 consent")))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Dim page = $"/Client/SendPreEmploymentMVR.aspx?id={id}&cid=1"
+        web.Get(page)
+        Dim r = web.PostBack(page, "btnSubmit", {"chkMVR", "on"}, {"txtRequestorName", "Pat Safety"}, {"txtRequestorTitle", "Safety Director"}, {"chkChanged", "on"},
+                             {"txtData", "image/svg+xml;base64,PHN2ZyB4bWxucz0iaHR0cDovL3d3dy53My5vcmcvMjAwMC9zdmciIHdpZHRoPSIxMCIgaGVpZ2h0PSIxMCIvPg=="})
+        Assert.EndsWith("Recruiting2.aspx?cid=1", r.Headers.Location.ToString())
+        Assert.Equal("consent.pdf", Scalar("SELECT n.DocName FROM Driver d INNER JOIN DocumentsNew n ON n.ItemID=d.ID AND n.SubCategoryId=40 WHERE d.PreEmploymentMVRID=@p0", id))
+    End Sub
+
+    ' Move (Drivers page) opens for the seeded driver, named from its name parts.
+    <Fact>
+    Public Sub MovePageShowsTheSeededDriver()
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Assert.Equal(HttpStatusCode.OK, web.Get("/Client/MoveDriver.aspx?id=1&cid=1").StatusCode)
+        Assert.Contains("Driver, Dale", web.Html)
+    End Sub
+End Class
