@@ -342,7 +342,7 @@ Namespace dsDocumentsLogReportTableAdapters
             MyBase.New("SELECT d.ID, d.ContractID, c.Name, cat.Name AS Category, sub.Name AS SubCategory, d.DocName, d.EnteredBy, d.EnteredDate, d.DocReviewed, d.DocReviewedBy, d.DocReviewedDate" & vbCrLf &
                 "FROM DocumentsNew d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "LEFT JOIN DocumentCatagoriesNew cat ON cat.ID = d.CategoryID LEFT JOIN DocumentsSubCategory sub ON sub.ID = d.SubCategoryID" & vbCrLf &
-                "WHERE (@ContractID = 0 OR d.ContractID = @ContractID) AND d.EnteredDate >= @StartDate AND d.EnteredDate <= @EndDate" & vbCrLf &
+                "WHERE (@ContractID = 0 OR d.ContractID = @ContractID) AND d.EnteredDate >= @StartDate AND d.EnteredDate < DATEADD(day, 1, @EndDate)" & vbCrLf &
                 "ORDER BY d.EnteredDate", "StartDate", "EndDate", "ContractID")
         End Sub
         Public Function Fill(dataTable As dsDocumentsLogReport.DocumentsLogReportDataTableDataTable, StartDate As Object, EndDate As Object, ContractID As Object) As Integer
@@ -474,7 +474,7 @@ Namespace dsLiveMVRListingTableAdapters
     Partial Public Class LiveMVRTableAdapter
         Inherits ReportTableAdapter
         Public Sub New()
-            MyBase.New("SELECT sc.ID AS ContractID, c.Name, d.ID AS DriverID, d.DocName AS DriverName, d.DLNumber, d.DLState" & vbCrLf &
+            MyBase.New("SELECT sc.ID AS ContractID, c.Name, d.ID AS DriverID, d.LastName + ', ' + d.FirstName AS DriverName, d.DLNumber, d.DLState" & vbCrLf &
                 "FROM Driver d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "WHERE sc.Status = 'Active' AND ISNULL(d.LiveMVR, 0) = 1 AND ISNULL(d.Terminated, 0) = 0" & vbCrLf &
                 "ORDER BY c.Name, d.DocName")
