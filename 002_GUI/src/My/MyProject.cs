@@ -46,7 +46,7 @@ namespace GUI.My
             public static ClientContactEntry ClientContactEntry => (ClientContactEntry)FormRegistry.Get("ClientContactEntry");
             public static dynamic VendorSelection => FormRegistry.Get("VendorSelection");
             public static dynamic ServicesChangedPrompt => FormRegistry.Get("ServicesChangedPrompt");
-            public static dynamic SafetyScoreEntry => FormRegistry.Get("SafetyScoreEntry");
+            public static SafetyScoreEntry SafetyScoreEntry => (SafetyScoreEntry)FormRegistry.Get("SafetyScoreEntry");
             public static dynamic RoadsideInspectionEntry => FormRegistry.Get("RoadsideInspectionEntry");
             public static dynamic MVREmailClientStaff => FormRegistry.Get("MVREmailClientStaff");
             public static dynamic EmployeeTimeEntry => FormRegistry.Get("EmployeeTimeEntry");
