@@ -62,7 +62,7 @@ namespace GUI.My
 
         internal static class DataSources
         {
-            public static dynamic CAMSReportingSetup => FormRegistry.Get("CAMSReportingSetup");
+            public static SetupClass CAMSReportingSetup => JR.CAMSReportingSetup;
         }
     }
 }
