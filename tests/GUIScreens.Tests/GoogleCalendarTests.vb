@@ -1,7 +1,8 @@
 Imports System.Net
 Imports Xunit
 
-'GoogleCalendarSetup's Sync button: the signed-in employee's open visits go to their Google calendar (the Google stand-in).
+'GoogleCalendarSetup's Sync button: the signed-in employee's open visits go to their Google calendar (the Google stand-in);
+'Administrative > Google API Sync signs an employee in with the program's own client.
 Public Class GoogleCalendarTests
 
     Public Sub New()
@@ -51,6 +52,29 @@ Public Class GoogleCalendarTests
         Finally
             Scalar("DELETE FROM CustomerContact WHERE ID=@p0; DELETE FROM ContractLoad WHERE ContractID=1 AND ContractSpecialistID=@p1; UPDATE Employee SET GoogleAPICredentials=@p2 WHERE ID=@p1",
                    visitId, employee, oldCredentials)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub GoogleApiSyncConnectsWithTheProgramsClient()
+        Dim employee = Logic.User.current.id
+        Dim oldCredentials = Scalar("SELECT GoogleAPICredentials FROM Employee WHERE ID=@p0", employee)
+        Scalar("UPDATE Employee SET GoogleAPICredentials=@p0 WHERE ID=@p1", SignIn("admin@obdavio.test"), employee)
+        Dim folder = Environment.CurrentDirectory
+        Environment.CurrentDirectory = IO.Path.GetDirectoryName(GetType(GUI.MDI).Assembly.Location) 'the program runs from its folder
+        Try
+            GUI.FormsRegistration.Register()
+            GUI.My.MyProject.Forms.MDI.Show()
+            GUI.My.MyProject.Forms.MDI.GoogleAPISyncToolStripMenuItem.PerformClick()
+            Using frm = GUI.My.MyProject.Forms.GoogleAPISync
+                Dim ddl = DirectCast(frm.Controls.Find("ddlEmployee", True)(0), ComboBox)
+                ddl.SelectedItem = ddl.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = employee)
+                DirectCast(frm.Controls.Find("btnGetEmails", True)(0), Button).PerformClick()
+                Assert.Contains("Credentials opened from DB", frm.Controls.Find("txtResults", True)(0).Text)
+            End Using
+        Finally
+            Environment.CurrentDirectory = folder
+            Scalar("UPDATE Employee SET GoogleAPICredentials=@p0 WHERE ID=@p1", oldCredentials, employee)
         End Try
     End Sub
 End Class
