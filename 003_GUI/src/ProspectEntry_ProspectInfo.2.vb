@@ -2,7 +2,8 @@ Imports Logic
 
 'The prospect page's code-behind (lost; the fields stand in ProspectEntry_ProspectInfo.vb): the Prospect columns the
 'Sales Navigator and the prospect report read (status, sales stage and its date, assigned to, client and carrier type,
-'address, phone, e-mail, contacts, fleet size). The name is the entry form's own field.
+'address, phone, e-mail, contacts, fleet size), and the boxes no column of 01 held (_Boxes, the commodities hauled and the
+'operation classifications: Database/07-prospect.sql). The name is the entry form's own field.
 Partial Public Class ProspectEntry_ProspectInfo
 
     Public Sub Initialize(threadPool As ThreadPool)
@@ -13,6 +14,7 @@ Partial Public Class ProspectEntry_ProspectInfo
         _Fill(ddlCarrierType, GridScreen.Query("SELECT ID, Name FROM CustomerType ORDER BY Name").Rows.Cast(Of DataRow).
               Select(Function(r) New KeyValuePair(Of Integer, String)(Conversion.ToInteger(r(0)), Conversion.ToString(r(1)))))
         ddlBillingState.Items.AddRange(State.List().ToArray())
+        ddlComplianceState.Items.AddRange(State.List().ToArray())
         txtCompanyName.ReadOnly = True
     End Sub
 
@@ -21,11 +23,33 @@ Partial Public Class ProspectEntry_ProspectInfo
         ddl.Items.AddRange(items.Select(Function(i) New ListItem(i.Value, i.Key)).ToArray())
     End Sub
 
+    'The boxes the tab shows that no column above holds, by their Prospect column.
+    Private Function _Boxes() As Dictionary(Of String, Control)
+        Return New Dictionary(Of String, Control) From {{"DbaName", txtDbaName}, {"Address2", txtBillingAddress2}, {"Website", txtWebsite},
+            {"DOTNumber", txtDotNumber}, {"MCNumber", txtMcNumber}, {"EIN", txtEin}, {"SafetyRating", ddlSafetyRating}, {"CarrierOperation", ddlCarrierOperation},
+            {"DriversNonCDL", txtNonCdlDrivers}, {"TrucksNonCDL", txtNonCdlPowerUnits}, {"IFTAApplicable", chkIftaApplicable}, {"HASMAT", chkHazmat},
+            {"PassengerCarrier", chkPassengerCarrier}, {"Tanker", chkTanker}, {"HouseholdGoods", chkHouseholdGoods}, {"LogsRequired", chkLogsRequired},
+            {"TimeSheetsRequired", chkTimeSheetsRequired}, {"SecondaryContactAddress", txtComplianceAddress}, {"SecondaryContactCity", txtComplianceCity},
+            {"SecondaryContactState", ddlComplianceState}, {"SecondaryContactZip", txtComplianceZip}, {"SecondaryContactPhone1", txtCompliancePhone1},
+            {"SecondaryContactPhone2", txtCompliancePhone2}, {"SecondaryContactFax", txtComplianceFax}, {"SecondaryContactPhone1Type", ddlCompliancePhone1},
+            {"SecondaryContactPhone2Type", ddlCompliancePhone2}, {"SecondaryContactPhone3Type", ddlCompliancePhone3}, {"Notes", txtNotes}}
+    End Function
+
+    Private Shared Function _Ids(table As String, column As String, prospectId As Integer) As List(Of Integer)
+        Return GridScreen.Query("SELECT " & column & " FROM " & table & " WHERE ProspectID=@id", New SqlParameter("id", prospectId)).Rows.Cast(Of DataRow).Select(Function(r) Conversion.ToInteger(r(0))).ToList()
+    End Function
+
+    Private Shared Sub _SaveIds(table As String, column As String, prospectId As Integer, ids As List(Of Integer))
+        GridScreen.Query("DELETE FROM " & table & " WHERE ProspectID=@id", New SqlParameter("id", prospectId))
+        ids.ForEach(Sub(i) GridScreen.Query("INSERT INTO " & table & " (ProspectID, " & column & ") VALUES (@id, @item)", New SqlParameter("id", prospectId), New SqlParameter("item", i)))
+    End Sub
+
     Public Sub SetValues(prospect As Prospect)
         _prospect = prospect
         _isLoading = True
         Dim rows = GridScreen.Query("SELECT Status, NextActionID, ActionDate, AssignedToID, ClientTypeID, TypeID, Address1, City, State, Zip, Phone1, Email," &
-                                    " PrimaryContact, SecondaryContact, Drivers, Trucks, Trailers FROM Prospect WHERE ID=@id", New SqlParameter("id", prospect.id)).Rows
+                                    " PrimaryContact, SecondaryContact, Drivers, Trucks, Trailers, CommoditiesHauledOther, OperationClassificationOther, " &
+                                    String.Join(", ", _Boxes().Keys) & " FROM Prospect WHERE ID=@id", New SqlParameter("id", prospect.id)).Rows
         Dim r = If(rows.Count > 0, rows(0), Nothing)
         Dim value = Function(column As String) If(r Is Nothing, DBNull.Value, r(column))
         txtId.Text = prospect.id
@@ -49,6 +73,13 @@ Partial Public Class ProspectEntry_ProspectInfo
         txtCdlDrivers.Value = Conversion.ToInteger(value("Drivers"))
         txtCdlPowerUnits.Value = Conversion.ToInteger(value("Trucks"))
         txtTrailers.Value = Conversion.ToInteger(value("Trailers"))
+        For Each box In _Boxes()
+            If TypeOf box.Value Is CheckBox Then CType(box.Value, CheckBox).Checked = Conversion.ToBoolean(value(box.Key)) Else box.Value.Text = Conversion.ToString(value(box.Key))
+        Next
+        ctlCommodityHauled.SelectedIds = _Ids("ProspectCommodityHauled", "CommodityHauledID", prospect.id)
+        ctlCommodityHauled.SelectedOthers = Conversion.ToString(value("CommoditiesHauledOther")).Split({", "}, StringSplitOptions.RemoveEmptyEntries).ToList()
+        ctlOperationClassification.SelectedIds = _Ids("ProspectOperationClassification", "OperationClassificationID", prospect.id)
+        ctlOperationClassification.SelectedOthers = Conversion.ToString(value("OperationClassificationOther")).Split({", "}, StringSplitOptions.RemoveEmptyEntries).ToList()
         _isLoading = False
     End Sub
 
@@ -64,5 +95,11 @@ Partial Public Class ProspectEntry_ProspectInfo
                          New SqlParameter("email", txtEmail.Text), New SqlParameter("primary", txtOwnerName.Text), New SqlParameter("secondary", txtComplianceName.Text),
                          New SqlParameter("drivers", CInt(txtCdlDrivers.Value)), New SqlParameter("trucks", CInt(txtCdlPowerUnits.Value)),
                          New SqlParameter("trailers", CInt(txtTrailers.Value)), New SqlParameter("id", prospectId))
+        GridScreen.Query("UPDATE Prospect SET CommoditiesHauledOther=@commodities, OperationClassificationOther=@operations, " & String.Join(", ", _Boxes().Keys.Select(Function(c) c & "=@" & c)) & " WHERE ID=@id",
+                         _Boxes().Select(Function(b) New SqlParameter(b.Key, If(TypeOf b.Value Is CheckBox, CType(b.Value, CheckBox).Checked, CObj(b.Value.Text)))).
+                         Concat({New SqlParameter("commodities", String.Join(", ", ctlCommodityHauled.SelectedOthers)),
+                                 New SqlParameter("operations", String.Join(", ", ctlOperationClassification.SelectedOthers)), New SqlParameter("id", prospectId)}).ToArray())
+        _SaveIds("ProspectCommodityHauled", "CommodityHauledID", prospectId, ctlCommodityHauled.SelectedIds)
+        _SaveIds("ProspectOperationClassification", "OperationClassificationID", prospectId, ctlOperationClassification.SelectedIds)
     End Sub
 End Class

@@ -21,6 +21,11 @@ Public Class ProspectTabTests
         frm.tabProspectInfo_Contents.ddlStatus.Text = "Inactive"
         frm.tabProspectInfo_Contents.txtBillingCity.Text = "Baton Rouge"
         frm.tabProspectInfo_Contents.txtCdlDrivers.Value = 12
+        frm.tabProspectInfo_Contents.txtDotNumber.Text = "1234567"
+        frm.tabProspectInfo_Contents.chkHazmat.Checked = True
+        frm.tabProspectInfo_Contents.ddlComplianceState.Text = "LA"
+        frm.tabProspectInfo_Contents.ctlCommodityHauled.SelectedIds = New List(Of Integer) From {7}
+        frm.tabProspectInfo_Contents.ctlCommodityHauled.SelectedOthers = New List(Of String) From {"Gravel"}
         Assert.True(frm.Save())
         Dim id = CInt(frm.tabProspectInfo_Contents.txtId.Text)
 
@@ -36,6 +41,11 @@ Public Class ProspectTabTests
         Assert.Equal("Inactive", reopened.tabProspectInfo_Contents.ddlStatus.Text)
         Assert.Equal("Baton Rouge", reopened.tabProspectInfo_Contents.txtBillingCity.Text)
         Assert.Equal(12.0, reopened.tabProspectInfo_Contents.txtCdlDrivers.Value)
+        Assert.Equal("1234567", reopened.tabProspectInfo_Contents.txtDotNumber.Text)
+        Assert.True(reopened.tabProspectInfo_Contents.chkHazmat.Checked)
+        Assert.Equal("LA", reopened.tabProspectInfo_Contents.ddlComplianceState.Text)
+        Assert.Equal({7}, reopened.tabProspectInfo_Contents.ctlCommodityHauled.SelectedIds)
+        Assert.Equal({"Gravel"}, reopened.tabProspectInfo_Contents.ctlCommodityHauled.SelectedOthers)
         Assert.Equal(150.0, _Tab(Of GUI.ProspectEntry_NewClientInfo)(reopened).txtBmsFee.Value)
         Assert.Contains("Dana Dispatch", _Tab(Of GUI.ProspectEntry_ProspectStaff)(reopened).dgClientStaff.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(2).Value)))
         frm.Close()
