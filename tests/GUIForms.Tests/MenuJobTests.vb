@@ -1,0 +1,110 @@
+Imports System.Data.SqlClient
+Imports Xunit
+
+'Jobs the MDI's menus start, as the signed-in admin: reports through the report queue, a safety score found by the search.
+Public Class MenuJobTests
+
+    Public Sub New()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
+        GUI.JR.CAMSReportingSetup = New ReportingClass.SetupClass(Logic.Database.ConnectionString, "Co", "Addr", "City", "") 'as the MDI at sign-in
+    End Sub
+
+    Private Shared Function Scalar(sql As String, ParamArray values As Object()) As Object
+        Using cn As New SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand(sql, cn)
+            For i = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    Private Shared Function FromMenu(Of T As Form)(item As Func(Of GUI.MDI, ToolStripMenuItem)) As T
+        Dim mdi = CType(GUI.FormRegistry.Get("MDI"), GUI.MDI)
+        mdi.Show()
+        item(mdi).PerformClick()
+        Return Application.OpenForms.OfType(Of T).Single()
+    End Function
+
+    'The text of the report the newest report window shows; the window is closed.
+    Private Shared Function LastReport() As String
+        Using queue = Application.OpenForms.OfType(Of ReportingClass.ReportProcessQueue).Last()
+            Return Text.Encoding.GetEncoding(1252).GetString(ReportingClass.Reporting.StreamToByteArray(queue.ReportResult))
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub DocumentLogReportTakesTheWholeEndDay()
+        Dim contractId = CInt(Scalar("SELECT MIN(ID) FROM ServiceContract WHERE CustomerID IS NOT NULL"))
+        Dim doc = "Log " & Guid.NewGuid().ToString("N").Substring(0, 8) & ".pdf"
+        Dim id = Scalar("INSERT INTO DocumentsNew (ContractID, DocName, EnteredBy, EnteredDate) VALUES (@p0, @p1, 'admin', GETDATE()); SELECT SCOPE_IDENTITY()", contractId, doc)
+        Try
+            Using frm = FromMenu(Of GUI.DocumentLogReportScreen)(Function(m) m.optDocMgrLogReport)
+                frm.ddlServiceContract.SelectedItem = frm.ddlServiceContract.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = contractId)
+                frm.btnPrint.PerformClick() 'the dates as the screen opens: today to today
+            End Using
+            Assert.Contains(doc, LastReport())
+        Finally
+            Scalar("DELETE FROM DocumentsNew WHERE ID=@p0", id)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub LiveMvrListingNamesEachDriver()
+        Dim contractId = CInt(Scalar("SELECT MIN(ID) FROM ServiceContract WHERE Status='Active' AND CustomerID IS NOT NULL"))
+        Dim last = "Mvr" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim id = Scalar("INSERT INTO Driver (ContractID, FirstName, LastName, LiveMVR, Terminated) VALUES (@p0, 'Liv', @p1, 1, 0); SELECT SCOPE_IDENTITY()", contractId, last)
+        Try
+            Dim mdi = CType(GUI.FormRegistry.Get("MDI"), GUI.MDI)
+            mdi.Show()
+            mdi.optReport_LiveMVR.PerformClick()
+            Assert.Contains(last & ", Liv", LastReport())
+        Finally
+            Scalar("DELETE FROM Driver WHERE ID=@p0", id)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ClientResidualServicesReportRunsWithTheProgramsReportSetup()
+        Using frm = FromMenu(Of GUI.ClientResidualServicesReportScreen)(Function(m) m.ClientResidualServicesReportToolStripMenuItem)
+            Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.btnPrint.PerformClick()))
+        End Using
+        Assert.StartsWith("%PDF", LastReport())
+    End Sub
+
+    <Fact>
+    Public Sub ClientValuationReportRunsWithTheProgramsReportSetup()
+        Using frm = FromMenu(Of GUI.ClientValuationReportScreen)(Function(m) m.optReports_ClientValuation)
+            Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.btnPrint.PerformClick()))
+        End Using
+        Assert.StartsWith("%PDF", LastReport())
+    End Sub
+
+    <Fact>
+    Public Sub SearchNavigatorOpensASafetyScoreRow()
+        Dim notes = "Score " & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim contractId = CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES ((SELECT MIN(ID) FROM Customer), 'Active'); SELECT SCOPE_IDENTITY()"))
+        Dim id = CInt(Scalar("INSERT INTO SafetyScore (ContractID, ScoreDate, Notes) VALUES (@p0, GETDATE(), @p1); SELECT SCOPE_IDENTITY()", contractId, notes))
+        Try
+            Using nav = FromMenu(Of GUI.SearchNavigator)(Function(m) m.optServiceContracts_Navigator)
+                nav.chkSafetyScores.Checked = True
+                nav.txtQuery.Text = notes
+                nav.btnSearch.PerformClick()
+                Dim until = Now.AddSeconds(20)
+                While nav.gvResults.Rows.Count = 0 AndAlso Now < until
+                    Application.DoEvents()
+                End While
+                'a double click on the row
+                GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(nav.gvResults, {New DataGridViewCellEventArgs(0, 0)})
+            End Using
+            Using entry = Application.OpenForms.OfType(Of GUI.SafetyScoreEntry).Single()
+                Assert.Equal(CStr(id), entry.txtScoreID.Text)
+            End Using
+            CType(GUI.FormRegistry.Get("ServiceContractEntry_OBDAVIO"), Form).Close()
+        Finally
+            Scalar("DELETE FROM SafetyScore WHERE ID=@p0; DELETE FROM ServiceContract WHERE ID=@p1", id, contractId)
+        End Try
+    End Sub
+End Class
