@@ -41,7 +41,7 @@ Public Class ReviewDriver
     End Sub
 
     Private Sub btnGet_Click() Handles btnGet.Click
-        Response.Redirect($"GetDriver.aspx?contractId={contractId}&agencyId={agencyId}&driverId={driverId}")
+        Response.Redirect($"GetDriver.aspx?cid={contractId}&contractId={contractId}&agencyId={agencyId}&driverId={driverId}")
     End Sub
 
     Private Sub gvDocs_RowDataBound(sender As Object, e As GridViewRowEventArgs) Handles gvDocs.RowDataBound

@@ -50,7 +50,7 @@ Public Class PortalPagesTests
     Public Sub AgencyDriverWithAnApplicationIsReviewed()
         Dim agencyId = NewId("INSERT INTO ServiceContract (CustomerID, Status) VALUES (1, 'Active')")
         Scalar("INSERT INTO ContractAgencyMap (agencyId, contractId) VALUES (@p0, 1)", agencyId)
-        Dim appId = NewId("INSERT INTO web_DriverApplication (clientId, status) VALUES (@p0, 'in review')", agencyId)
+        Dim appId = NewId("INSERT INTO web_DriverApplication (clientId, driverAccountId, status) VALUES (@p0, 1, 'in review')", agencyId)
         Scalar("INSERT INTO web_DriverApplicationPdf (appId, pageTitle) VALUES (@p0, 'General Questions')", appId)
         Dim driverId = NewId("INSERT INTO Driver (ContractID, WebAppId, FirstName, MiddleName, LastName, Suffix, SSN, Terminated) VALUES (@p0, @p1, 'Lee', '', 'Agency', '', '123456789', 0)", agencyId, appId)
         Dim web = SignedInClient()
@@ -58,12 +58,14 @@ Public Class PortalPagesTests
 
         Assert.Equal(HttpStatusCode.OK, web.Get(page).StatusCode)
         Assert.Contains("General Questions", web.Html)
-        Assert.EndsWith($"GetDriver.aspx?contractId=1&agencyId={agencyId}&driverId={driverId}", web.PostBack(page, "btnGet").Headers.Location.ToString())
+        Dim getDriver = web.PostBack(page, "btnGet").Headers.Location.ToString()
+        Assert.EndsWith($"GetDriver.aspx?cid=1&contractId=1&agencyId={agencyId}&driverId={driverId}", getDriver)
+        web.Get(New Uri(New Uri("http://127.0.0.1:8081" & page), getDriver).ToString())
+        Assert.Equal(1L, CLng(Scalar("SELECT ContractID FROM Driver WHERE ID=@p0", driverId))) ' the driver moved to the contract
         Scalar("DELETE FROM ContractAgencyMap WHERE agencyId=@p0", agencyId) ' contract 1 keeps only the agencies others gave it
     End Sub
 
-    ''' <summary>The subcontract's rows are written as EditContract writes them (its own save links the new contract
-    ''' through @@IDENTITY inside an INSERT, which the SQL Server stand-in does not give yet).</summary>
+    ''' <summary>The subcontract's rows are written as EditContract writes them.</summary>
     <Fact>
     Public Sub SubcontractIsListedAndLeadsToItsEditPage()
         Dim name = Unique("Subcontract ")
