@@ -122,7 +122,7 @@ Namespace dsContractAuditDriversReportTableAdapters
         Public Sub New()
             MyBase.New("SELECT d.*, c.Name AS ClientName FROM Driver d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "WHERE d.ContractID = @ContractID AND d.TermDate >= @StartDate AND d.TermDate <= @EndDate" & vbCrLf &
-                "ORDER BY d.DocName", "StartDate", "EndDate", "ContractID")
+                "ORDER BY d.LastName, d.FirstName", "StartDate", "EndDate", "ContractID")
         End Sub
         Public Function Fill(dataTable As dsContractAuditDriversReport.AuditTerminatedDriversDataTableDataTable, StartDate As Object, EndDate As Object, ContractID As Object) As Integer
             Return FillTable(dataTable, StartDate, EndDate, ContractID)
@@ -172,7 +172,7 @@ Namespace dsContractDriversReportTableAdapters
             MyBase.New("SELECT d.*, c.Name AS ClientName FROM Driver d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "WHERE d.ContractID = @ContractID AND ISNULL(d.Terminated, 0) = @TerminatedStatus AND ISNULL(d.ApplicantOnly, 0) = @Applicants" & vbCrLf &
                 "AND (@UseDate = 0 OR (d.HireDate >= @StartDate AND d.HireDate <= @EndDate))" & vbCrLf &
-                "ORDER BY d.DocName", "TerminatedStatus", "UseDate", "StartDate", "EndDate", "Applicants", "ContractID")
+                "ORDER BY d.LastName, d.FirstName", "TerminatedStatus", "UseDate", "StartDate", "EndDate", "Applicants", "ContractID")
         End Sub
         Public Function Fill(dataTable As dsContractDriversReport.DriversDataTableDataTable, TerminatedStatus As Object, UseDate As Object, StartDate As Object, EndDate As Object, Applicants As Object, ContractID As Object) As Integer
             Return FillTable(dataTable, TerminatedStatus, UseDate, StartDate, EndDate, Applicants, ContractID)
@@ -357,7 +357,7 @@ Namespace dsDriverDetailReportTableAdapters
         Public Sub New()
             MyBase.New("SELECT d.*, c.Name AS ClientName FROM Driver d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "WHERE sc.Status = 'Active' AND ISNULL(d.Terminated, 0) = 0" & vbCrLf &
-                "ORDER BY c.Name, d.DocName")
+                "ORDER BY c.Name, d.LastName, d.FirstName")
         End Sub
         Public Function Fill(dataTable As dsDriverDetailReport.DiverDetailReport2DataTableDataTable) As Integer
             Return FillTable(dataTable)
@@ -368,7 +368,7 @@ Namespace dsDriverDetailReportTableAdapters
         Public Sub New()
             MyBase.New("SELECT d.*, c.Name AS ClientName FROM Driver d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "WHERE d.ContractID IN (@ids)" & vbCrLf &
-                "ORDER BY c.Name, d.DocName", "ids")
+                "ORDER BY c.Name, d.LastName, d.FirstName", "ids")
         End Sub
         Public Function Fill(dataTable As dsDriverDetailReport.DriverDetailReportDataTableDataTable, ids As Object) As Integer
             Return FillTable(dataTable, ids)
@@ -477,7 +477,7 @@ Namespace dsLiveMVRListingTableAdapters
             MyBase.New("SELECT sc.ID AS ContractID, c.Name, d.ID AS DriverID, d.LastName + ', ' + d.FirstName AS DriverName, d.DLNumber, d.DLState" & vbCrLf &
                 "FROM Driver d INNER JOIN ServiceContract sc ON sc.ID = d.ContractID INNER JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "WHERE sc.Status = 'Active' AND ISNULL(d.LiveMVR, 0) = 1 AND ISNULL(d.Terminated, 0) = 0" & vbCrLf &
-                "ORDER BY c.Name, d.DocName")
+                "ORDER BY c.Name, d.LastName, d.FirstName")
         End Sub
         Public Function Fill(dataTable As dsLiveMVRListing.LiveMVRDataTableDataTable) As Integer
             Return FillTable(dataTable)
@@ -652,7 +652,7 @@ Namespace dsSPHRecordTableAdapters
     Partial Public Class SPHRecordTableAdapter
         Inherits ReportTableAdapter
         Public Sub New()
-            MyBase.New("SELECT h.*, d.DocName AS DriverName, d.DLNumber, d.DLState, d.DOB, c.Name AS ClientName, @Staff AS Staff" & vbCrLf &
+            MyBase.New("SELECT h.*, d.LastName + ', ' + d.FirstName AS DriverName, d.DLNumber, d.DLState, d.DOB, c.Name AS ClientName, @Staff AS Staff" & vbCrLf &
                 "FROM DriverEmploymentHistory h INNER JOIN Driver d ON d.ID = h.DriverID LEFT JOIN ServiceContract sc ON sc.ID = d.ContractID LEFT JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "WHERE h.ID = @EmpID", "Staff", "EmpID")
         End Sub
@@ -666,7 +666,7 @@ Namespace dsSPHRequestReportTableAdapters
     Partial Public Class SPHRequestTableAdapter
         Inherits ReportTableAdapter
         Public Sub New()
-            MyBase.New("SELECT h.*, d.DocName AS DriverName, d.DLNumber, d.DLState, d.DOB, c.Name AS ClientName, c.Address1 AS ClientAddress1, c.City AS ClientCity, c.State AS ClientState, c.Zip AS ClientZip" & vbCrLf &
+            MyBase.New("SELECT h.*, d.LastName + ', ' + d.FirstName AS DriverName, d.DLNumber, d.DLState, d.DOB, c.Name AS ClientName, c.Address1 AS ClientAddress1, c.City AS ClientCity, c.State AS ClientState, c.Zip AS ClientZip" & vbCrLf &
                 "FROM DriverEmploymentHistory h INNER JOIN Driver d ON d.ID = h.DriverID LEFT JOIN ServiceContract sc ON sc.ID = d.ContractID LEFT JOIN Customer c ON c.ID = sc.CustomerID" & vbCrLf &
                 "WHERE h.ID = @PrevEmpID", "PrevEmpID")
         End Sub
