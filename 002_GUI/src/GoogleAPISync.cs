@@ -106,6 +106,12 @@ namespace GUI
             }
         }
 
+        // Google's sign-in flow with the program's sign-in server (as AutoSync's GoogleFlowInitializer does with its settings).
+        private class FlowInitializer : Google.Apis.Auth.OAuth2.Flows.GoogleAuthorizationCodeFlow.Initializer
+        {
+            public FlowInitializer(Logic.OauthProvider google) : base(google.AuthUri, google.TokenUri, new Uri(new Uri(google.TokenUri), "/revoke").ToString()) { }
+        }
+
         private bool Connect()
         {
             bool blnRet = false;
@@ -141,19 +147,21 @@ namespace GUI
 
                     // credentials.json is read from the working directory. If it is missing,
                     // FileStream throws, the error is logged and Connect returns false.
+                    var google = Logic.OauthProvider.CreateGoogleSmtpProvider(); // the program's Google sign-in server, as the calendar sync's
                     using (var stream = new FileStream("credentials.json", FileMode.Open, FileAccess.Read))
                     {
                         // The token file written just above sits in the same folder this
                         // FileDataStore reads, so the broker picks up the stored token for the key
                         // "user" rather than starting a fresh browser sign-in. The key and the
                         // file-name suffix must stay in step.
-                        credential = GoogleWebAuthorizationBroker.AuthorizeAsync(GoogleClientSecrets.FromStream(stream).Secrets, Scopes, "user", System.Threading.CancellationToken.None, new FileDataStore(strDir, true)).Result;
+                        credential = GoogleWebAuthorizationBroker.AuthorizeAsync(new FlowInitializer(google) { ClientSecrets = GoogleClientSecrets.FromStream(stream).Secrets }, Scopes, "user", System.Threading.CancellationToken.None, new FileDataStore(strDir, true)).Result;
                         txtResults.Text = txtResults.Text + "\r\nCredentials opened from DB";
                     }
 
                     var service = new BaseClientService.Initializer();
                     service.HttpClientInitializer = credential;
                     service.ApplicationName = ApplicationName;
+                    service.BaseUri = new Uri(new Uri(google.TokenUri), "/").ToString();
                     serviceEmail = new GmailService(service);
                     serviceCalendar = new CalendarService(service);
                     blnRet = true;

@@ -56,7 +56,7 @@ Public Class GoogleCalendarTests
     End Sub
 
     <Fact>
-    Public Sub GoogleApiSyncConnectsWithTheProgramsClient()
+    Public Sub GoogleApiSyncGetsTheEmployeesMails()
         Dim employee = Logic.User.current.id
         Dim oldCredentials = Scalar("SELECT GoogleAPICredentials FROM Employee WHERE ID=@p0", employee)
         Scalar("UPDATE Employee SET GoogleAPICredentials=@p0 WHERE ID=@p1", SignIn("admin@obdavio.test"), employee)
@@ -70,7 +70,7 @@ Public Class GoogleCalendarTests
                 Dim ddl = DirectCast(frm.Controls.Find("ddlEmployee", True)(0), ComboBox)
                 ddl.SelectedItem = ddl.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = employee)
                 DirectCast(frm.Controls.Find("btnGetEmails", True)(0), Button).PerformClick()
-                Assert.Contains("Credentials opened from DB", frm.Controls.Find("txtResults", True)(0).Text)
+                Assert.Contains("Emails Sycned", frm.Controls.Find("txtResults", True)(0).Text) ' through the Google stand-in
             End Using
         Finally
             Environment.CurrentDirectory = folder
