@@ -51,7 +51,7 @@ Public Class ServiceContractServiceItems
                             .id = Conversion.ToInteger(reader("ServiceItemID")),
                             .Checked = Conversion.ToBoolean(reader("Checked")),
                             .EditedBy = If(has("EditedBy"), Conversion.ToString(reader("EditedBy")), ""),
-                            .EditedDate = If(has("EditedDate"), Conversion.ToString(reader("EditedDate")), "")})
+                            .EditedDate = If(has("EditedDate"), Conversion.ToString(Conversion.ToDate(reader("EditedDate"))), "")})
                     End While
                 End Using
             End Using
