@@ -49,7 +49,7 @@ Partial Public Class VendorEntry
     ''' in the vendor list and its row's columns fill the boxes named after them (txt/chk/cmb/ddl + column).
     ''' </summary>
     Public Sub LoadVendor(ByVal vendorId As String)
-        If ddlVendor.Items.Count = 0 Then LoadVendors()
+        _LoadLists()
         _vendor = New Logic.Vendor(CInt(vendorId))
         For Each item As ListItem In ddlVendor.Items
             If item.Value = _vendor.id Then ddlVendor.SelectedItem = item
@@ -69,6 +69,7 @@ Partial Public Class VendorEntry
                 End If
             End Using
         End Using
+        _LoadAccounts()
         NotSaved = False
     End Sub
 End Class

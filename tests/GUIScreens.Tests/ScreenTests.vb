@@ -224,4 +224,30 @@ Public Class ScreenTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub VendorEntryAddsEditsAndDeletesAVendorAndAsksBeforeClosingAnEdit()
+        Dim name = "Vendor Test " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim frm = FromMenu(Of GUI.VendorEntry)(Function(m) m.optVendorNetwork_VendorEntry)
+        frm.btnNewCustomer.PerformClick()
+        frm.txtName.Text = name
+        frm.cmbState.Text = "TX"
+        frm.btnSaveCustomer.PerformClick()
+        frm.txtCity.Text = "Tyler"
+        frm.btnSaveCustomer.PerformClick()
+        frm.txtZip.Text = "75701"
+        Assert.Null(Answering(Sub() frm.btnExit.PerformClick()))
+        Assert.Contains("edited the vendor", GUI.My.MyProject.Forms.YesNoPrompt.lblMessage.Text)
+        Assert.True(frm.IsDisposed)
+        Dim id = CInt(Scalar("SELECT ID FROM Vendor WHERE Name=@p0", name))
+
+        Dim reopened = FromMenu(Of GUI.VendorEntry)(Function(m) m.optVendorNetwork_VendorEntry)
+        reopened.LoadVendor(CStr(id))
+        Assert.Equal("TX", reopened.cmbState.Text)
+        Assert.Equal("Tyler", reopened.txtCity.Text)
+        Assert.Equal("", reopened.txtZip.Text)
+        Assert.Null(Answering(Sub() reopened.btnDeleteCustomer.PerformClick()))
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Vendor WHERE ID=@p0", id)))
+        reopened.Close()
+    End Sub
+
 End Class
