@@ -288,7 +288,7 @@ namespace GUI
                 // month. Example: February 2024 gives 1 February to 29 February.
                 var endDate = firstOfMonth.AddMonths(1).AddDays(-1d);
                 My.MyProject.Forms.CalendarReportScreen.SetDateRange(startDate, endDate);
-                My.MyProject.Forms.CalendarReportScreen.ShowNormal();
+                ((Form)My.MyProject.Forms.CalendarReportScreen).ShowNormal();
             }
             catch (Exception ex)
             {

@@ -1014,7 +1014,7 @@ namespace GUI
             {
 
                 My.MyProject.Forms.MVREmailClientStaff.RefreshGridView(_contractId, _driverId, _reportId);
-                My.MyProject.Forms.MVREmailClientStaff.ShowModal(ParentForm);
+                ((Form)My.MyProject.Forms.MVREmailClientStaff).ShowModal(ParentForm);
                 
 
             }

@@ -231,7 +231,7 @@ namespace GUI
                 // vendors is "".
                 case "D&A Vendor":
                     {
-                        MyProject.Forms.VendorEntry.ShowDefault();
+                        ((Form)MyProject.Forms.VendorEntry).ShowDefault();
                         MyProject.Forms.VendorEntry.LoadVendor(Conversions.ToString(itemId));
                         break;
                     }

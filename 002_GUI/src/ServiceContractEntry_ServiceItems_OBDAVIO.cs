@@ -91,7 +91,7 @@ public partial class ServiceContractEntry_ServiceItems_OBDAVIO
             // Column 0 is the hidden Id column filled from acct.id.
             var clientId = Conversions.ToInteger(row.Cells[0].Value);
             // The form is shown before LoadById so the account loads into a visible window.
-            MyProject.Forms.ClientWebAccountEntry.ShowNormal();
+            ((Form)MyProject.Forms.ClientWebAccountEntry).ShowNormal();
             MyProject.Forms.ClientWebAccountEntry.LoadById(clientId);
         }
         catch (Exception ex)

@@ -403,7 +403,7 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 					_RefreshGridView();
 					_threadPool.StartAll();
 				};
-				My.MyProject.Forms.VendorEntry.ShowModal(ParentForm);
+				((Form)My.MyProject.Forms.VendorEntry).ShowModal(ParentForm);
 				My.MyProject.Forms.VendorEntry.LoadVendor(Conversions.ToString(vendorId));
 			}
 		}
@@ -454,7 +454,7 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 				_RefreshGridView();
 				_threadPool.StartAll();
 			};
-			My.MyProject.Forms.VendorEntry.ShowModal(ParentForm);
+			((Form)My.MyProject.Forms.VendorEntry).ShowModal(ParentForm);
 			My.MyProject.Forms.VendorEntry.LoadVendor(Conversions.ToString(num));
 		}
 		catch (Exception ex)

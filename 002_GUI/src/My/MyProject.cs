@@ -28,7 +28,7 @@ namespace GUI.My
             public static dynamic YesNoPrompt => FormRegistry.Get("YesNoPrompt");
             public static dynamic MessageError => FormRegistry.Get("MessageError");
             public static ProspectContactEntry ProspectContactEntry => (ProspectContactEntry)FormRegistry.Get("ProspectContactEntry");
-            public static dynamic ServiceItemEntry => FormRegistry.Get("ServiceItemEntry");  // typed once ServiceItemEntry.cs compiles
+            public static ServiceItemEntry ServiceItemEntry => (ServiceItemEntry)FormRegistry.Get("ServiceItemEntry");
             public static MaintenanceScheduleEntry MaintenanceScheduleEntry => (MaintenanceScheduleEntry)FormRegistry.Get("MaintenanceScheduleEntry");
             public static dynamic VendorEntry => FormRegistry.Get("VendorEntry");
             public static dynamic ServiceContractEntry_OBDAVIO => FormRegistry.Get("ServiceContractEntry_OBDAVIO");
@@ -44,13 +44,13 @@ namespace GUI.My
             public static dynamic IssueEntry => FormRegistry.Get("IssueEntry");
             public static dynamic DocumentManager => FormRegistry.Get("DocumentManager");
             public static ClientContactEntry ClientContactEntry => (ClientContactEntry)FormRegistry.Get("ClientContactEntry");
-            public static dynamic VendorSelection => FormRegistry.Get("VendorSelection");
+            public static VendorSelection VendorSelection => (VendorSelection)FormRegistry.Get("VendorSelection");
             public static dynamic ServicesChangedPrompt => FormRegistry.Get("ServicesChangedPrompt");
-            public static dynamic SafetyScoreEntry => FormRegistry.Get("SafetyScoreEntry");
+            public static SafetyScoreEntry SafetyScoreEntry => (SafetyScoreEntry)FormRegistry.Get("SafetyScoreEntry");
             public static dynamic RoadsideInspectionEntry => FormRegistry.Get("RoadsideInspectionEntry");
             public static dynamic MVREmailClientStaff => FormRegistry.Get("MVREmailClientStaff");
             public static dynamic EmployeeTimeEntry => FormRegistry.Get("EmployeeTimeEntry");
-            public static dynamic DriverAnnualReviewForm => FormRegistry.Get("DriverAnnualReviewForm");
+            public static DriverAnnualReviewForm DriverAnnualReviewForm => (DriverAnnualReviewForm)FormRegistry.Get("DriverAnnualReviewForm");
             public static dynamic ContractNotesEntry => FormRegistry.Get("ContractNotesEntry");
             public static dynamic ClientWebAccountEntry => FormRegistry.Get("ClientWebAccountEntry");
             public static dynamic ClientStaffEntry => FormRegistry.Get("ClientStaffEntry");
