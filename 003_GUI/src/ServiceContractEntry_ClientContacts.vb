@@ -61,9 +61,9 @@ Public Class ServiceContractEntry_ClientContacts
         If e.RowIndex < 0 Then Return
         Try
             Dim entry = FormRegistry.Get("ClientContactEntry")
+            entry.onChange = New ClientContactEntry.OnChangeDelegate(Sub(categories) RefreshData())
             entry.LoadById(CInt(gvContacts.Rows(e.RowIndex).Cells(0).Value))
             CType(entry, Form).ShowModal(Me.FindForm())
-            RefreshData()
         Catch ex As Exception
             Me.HandleException("Error opening the contact.", ex)
         End Try
@@ -72,9 +72,9 @@ Public Class ServiceContractEntry_ClientContacts
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
         Try
             Dim entry = FormRegistry.Get("ClientContactEntry")
+            entry.onChange = New ClientContactEntry.OnChangeDelegate(Sub(categories) RefreshData())
             entry.LoadNew(_contractId)
             CType(entry, Form).ShowModal(Me.FindForm())
-            RefreshData()
         Catch ex As Exception
             Me.HandleException("Error opening a new contact.", ex)
         End Try

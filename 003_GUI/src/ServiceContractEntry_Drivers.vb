@@ -51,9 +51,9 @@ Public Class ServiceContractEntry_Drivers
         If e.RowIndex < 0 Then Return
         Try
             Dim entry = FormRegistry.Get("DriverEntry")
+            entry.onChange = New DriverEntry.OnChangeDelegate(AddressOf RefreshData)
             entry.LoadById(CInt(gvDrivers.Rows(e.RowIndex).Cells(0).Value))
             CType(entry, Form).ShowModal(Me.FindForm())
-            RefreshData()
         Catch ex As Exception
             Me.HandleException("Error opening the driver.", ex)
         End Try
@@ -62,9 +62,9 @@ Public Class ServiceContractEntry_Drivers
     Private Sub btnNew_Click(sender As Object, e As EventArgs) Handles btnNew.Click
         Try
             Dim entry = FormRegistry.Get("DriverEntry")
+            entry.onChange = New DriverEntry.OnChangeDelegate(AddressOf RefreshData)
             entry.LoadNew(_contractId)
             CType(entry, Form).ShowModal(Me.FindForm())
-            RefreshData()
         Catch ex As Exception
             Me.HandleException("Error opening a new driver.", ex)
         End Try

@@ -103,4 +103,45 @@ Public Class ContractWindowTests
         End Using
         Assert.Equal(before, New Logic.ServiceContract(1).CountDocsToReview())
     End Sub
+
+    <Fact>
+    Public Sub ContractWhoseServiceItemsHaveNoEditedDateOpensAsTheSearchNavigatorOpensIt()
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today}
+        contract.Save("test")
+        Using cn As New SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New SqlClient.SqlCommand(
+            "INSERT INTO ContractServiceMap (ServiceContractID, ServiceItemID, Checked) VALUES (@id, 13, 1)", cn)
+            cmd.Parameters.AddWithValue("id", contract.id)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+
+        Dim frm = CType(GUI.FormRegistry.Get("ServiceContractEntry_OBDAVIO"), GUI.ServiceContractEntry_OBDAVIO)
+        frm.LoadById(contract.id)
+        frm.ShowDefault()
+        Dim items = CType(frm.Controls.Find("lstServiceItems", True)(0), GUI.ServiceItemsList).Items
+        Assert.True(items.Single(Function(item) item.Id = 13).Checked)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DriversTabListsTheDriverItsNewButtonAddsOnceTheDriverIsSaved()
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today}
+        contract.Save("test")
+        CType(GUI.FormRegistry.Get("MDI"), Form).Show()
+        Using frm As New GUI.ServiceContractEntry_OBDAVIO()
+            frm.Show()
+            frm.LoadById(contract.id)
+            Dim drivers = CType(frm.tabDrivers_Contents, GUI.ServiceContractEntry_Drivers)
+            frm.tabs.SelectedTab = CType(drivers.Parent, TabPage)
+            drivers.btnNew.PerformClick()
+            Dim entry = CType(GUI.FormRegistry.Get("DriverEntry"), GUI.DriverEntry)
+            entry.tabDriverInfo_Contents.txtFirstName.Text = "Nia"
+            entry.tabDriverInfo_Contents.txtLastName.Text = "Newhire"
+            entry.tabDriverInfo_Contents.dtHireDate.Value = New Date(2025, 1, 2)
+            entry.tabDriverInfo_Contents.dtHireDate.Checked = True
+            entry.btnSave.PerformClick()
+            Assert.Equal("Newhire, Nia", drivers.gvDrivers.Rows.Cast(Of DataGridViewRow).Single().Cells(1).Value)
+            entry.Close()
+        End Using
+    End Sub
 End Class
