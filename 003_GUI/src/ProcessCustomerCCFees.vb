@@ -137,6 +137,7 @@ Public Class ProcessCustomerCCFees
                         CCFees = IIf(CType(arr(i, 3), String) Is Nothing, "", CType(arr(i, 3), String))
 
 
+                        contractId = 0
                         cmd10.Parameters("@CustomerName").Value = CustomerName
                         Dim drd As IDataReader = cmd10.ExecuteReader
 

@@ -172,7 +172,7 @@ Partial Public Class ScreenTests
         Dim name = "Fee Test " & Guid.NewGuid().ToString("N").Substring(0, 6)
         Dim contractId = MakeContract(name)
         Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xlsx")
-        WriteXlsx(file, {New String() {"Date", "Customer", "Amount"}, New String() {"03/10/2026", name, "200"}})
+        WriteXlsx(file, {New String() {"Date", "Customer", "Amount"}, New String() {"03/10/2026", name, "200"}, New String() {"03/10/2026", name & " Unknown", "100"}})
         Try
             Using frm = FromMenu(Of GUI.ProcessCustomerCCFees)(Function(m) m.optFinancial_ProcessCustomerCCFees)
                 frm.txtFileName.Text = file
