@@ -11,6 +11,8 @@ Partial Public Class Vehicle
     Public Property notInService As Boolean
     Public Property notInServiceDate As Date = DateExtensions.NullDate
     Public Property notes As String = ""
+    ''' <summary>The contract's maintenance schedules that apply to the vehicle (VehicleMaintenanceSchedules).</summary>
+    Public Property maintenanceScheduleIds As New List(Of Integer)
 
     Private Shared ReadOnly _columns As String() = {"ContractID", "Unit", "UnitYear", "Make", "Model", "VIN", "TypeID", "OwnedLeased", "Location",
         "TagNumber", "TagState", "TagExpiration", "NotInService", "NotInServiceDate", "Notes"}
@@ -41,6 +43,7 @@ Partial Public Class Vehicle
                     notInService = Conversion.ToBoolean(r("NotInService"))
                     notInServiceDate = Conversion.ToDate(r("NotInServiceDate"))
                     notes = Conversion.ToString(r("Notes"))
+                    maintenanceScheduleIds = Record.LoadIds("SELECT scheduleId FROM VehicleMaintenanceSchedules WHERE vehicleId=@id", id)
                 End Using
             End Using
         End Using
@@ -66,11 +69,17 @@ Partial Public Class Vehicle
                     command.ExecuteNonQuery()
                 End If
             End Using
+            Record.SaveIds("VehicleMaintenanceSchedules", "vehicleId", "scheduleId", id, maintenanceScheduleIds, connection, Nothing)
         End Using
     End Sub
 
     ''' <summary>id -> name of the vehicle types (VehicleType), by name.</summary>
     Public Shared Function ListTypes() As OrderedDictionary(Of Integer, String)
         Return Record.ListQuery("SELECT ID, Name FROM VehicleType ORDER BY Name")
+    End Function
+
+    ''' <summary>id -> label of the contract's maintenance schedules, by label.</summary>
+    Public Shared Function ListMaintenanceSchedules(contractId As Integer) As OrderedDictionary(Of Integer, String)
+        Return Record.ListQuery("SELECT id, label FROM MaintenanceSchedules WHERE contractId=@contractId ORDER BY label", New SqlParameter("contractId", contractId))
     End Function
 End Class

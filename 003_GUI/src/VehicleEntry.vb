@@ -1,5 +1,6 @@
 ''' <summary>
-''' A contract's vehicle: unit (required), year, make, model, VIN, type, tag and whether it is in service. Opened by
+''' A contract's vehicle: unit (required), year, make, model, VIN, type, tag, whether it is in service and which of the
+''' contract's maintenance schedules apply to it (ticked; ServiceItemEntry and the portal offer those). Opened by
 ''' the Search Navigator over the contract and by the calendar; its documents control (VehiclesDocuments) reads the
 ''' shared ids.
 ''' </summary>
@@ -26,6 +27,7 @@ Public Class VehicleEntry
     Friend chkNotInService As CheckBox = AddField("Not In Service", New CheckBox)
     Friend dtNotInService As DateTimePicker = AddField("Not In Service Date", New DateTimePicker With {.Format = DateTimePickerFormat.Short, .ShowCheckBox = True})
     Friend txtNotes As TextBox = AddField("Notes", New TextBox With {.Multiline = True, .ScrollBars = ScrollBars.Vertical}, 60)
+    Friend lstMaintenanceSchedules As CheckedListBox = AddField("Maintenance Schedules", New CheckedListBox With {.CheckOnClick = True}, 80)
 
     Sub New()
         Me.Text = "Vehicle Entry"
@@ -62,6 +64,11 @@ Public Class VehicleEntry
         chkNotInService.Checked = _vehicle.notInService
         SetDate(dtNotInService, _vehicle.notInServiceDate)
         txtNotes.Text = _vehicle.notes
+        lstMaintenanceSchedules.Items.Clear()
+        For Each schedule In Logic.Vehicle.ListMaintenanceSchedules(_vehicle.contractId)
+            lstMaintenanceSchedules.Items.Add(New ListItem(schedule.Value, schedule.Key))
+        Next
+        lstMaintenanceSchedules.SelectIds(_vehicle.maintenanceScheduleIds)
         validator.Clear()
         _monitor.Reset()
     End Sub
@@ -84,6 +91,7 @@ Public Class VehicleEntry
             _vehicle.notInService = chkNotInService.Checked
             _vehicle.notInServiceDate = GetDate(dtNotInService)
             _vehicle.notes = txtNotes.Text
+            _vehicle.maintenanceScheduleIds = lstMaintenanceSchedules.SelectedIds()
             _vehicle.Save()
             _VehicleId = _vehicle.id
             _monitor.SignalSave(btnSave)

@@ -52,4 +52,41 @@ Public Class EntryFormTests
         Assert.Equal(New Date(2026, 3, 4), reopened.dtAccidentDate.Value.Date)
         Assert.Equal("Rear-ended at a light", reopened.txtDescription.Text)
     End Sub
+
+    <Fact>
+    Public Sub CalendarNavigatorPrintOpensTheCalendarReportScreen()
+        GUI.FormsRegistration.Register()
+        Dim mdi = CType(GUI.FormRegistry.Get("MDI"), GUI.MDI)
+        mdi.Show()
+        mdi.optCalendar_Navigator.PerformClick()
+        Dim navigator = CType(GUI.FormRegistry.Get("CalendarNavigator"), GUI.CalendarNavigator)
+        Assert.Equal("", CompanySettingsTests.Closing(Sub() navigator.tabContents_Calendar.btnPrint.PerformClick()))
+        Dim report = CType(GUI.FormRegistry.Get("CalendarReportScreen"), Form)
+        Assert.True(report.Visible)
+        report.Close()
+        navigator.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleTickedForAVehicleIsAServiceTypeOfItsServiceItemEntry()
+        GUI.FormsRegistration.Register()
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today}
+        contract.Save("test")
+        Dim schedule As New Logic.MaintenanceSchedule With {.contractId = contract.id, .label = "Oil change", .daySchedule = 90}
+        schedule.Save("test")
+
+        Dim vehicle = CType(GUI.FormRegistry.Get("VehicleEntry"), GUI.VehicleEntry)
+        vehicle.LoadNew(contract.id)
+        vehicle.Show()
+        vehicle.txtUnit.Text = "T-7"
+        vehicle.lstMaintenanceSchedules.SetItemChecked(0, True)
+        vehicle.btnSave.PerformClick()
+        vehicle.Close()
+
+        Dim entry = CType(GUI.FormRegistry.Get("ServiceItemEntry"), GUI.ServiceItemEntry)
+        entry.LoadNewForContract(contract.id)
+        entry.ddlVehicle.SelectedItem = entry.ddlVehicle.Items.Cast(Of GUI.ListItem).Single(Function(item) item.Value = GUI.VehicleEntry._VehicleId)
+        Assert.Contains(entry.ddlServiceType.Items.Cast(Of GUI.ListItem)(), Function(item) item.Value = schedule.id)
+        entry.Close()
+    End Sub
 End Class
