@@ -239,7 +239,7 @@ Public MustInherit Class Record
     End Sub
 
     ''' <summary>The values of the first column of a query that takes @id.</summary>
-    Friend Shared Function LoadIds(sql As String, key As Long) As List(Of Integer)
+    Public Shared Function LoadIds(sql As String, key As Long) As List(Of Integer)
         Dim result As New List(Of Integer)
         Using connection As New SqlConnection(Database.ConnectionString)
             connection.Open()
@@ -256,7 +256,7 @@ Public MustInherit Class Record
     End Function
 
     ''' <summary>Replaces the (keyColumn, valueColumn) pairs of a map table for one key.</summary>
-    Friend Shared Sub SaveIds(table As String, keyColumn As String, valueColumn As String, key As Long, ids As IEnumerable(Of Integer), connection As SqlConnection, transaction As SqlTransaction)
+    Public Shared Sub SaveIds(table As String, keyColumn As String, valueColumn As String, key As Long, ids As IEnumerable(Of Integer), connection As SqlConnection, transaction As SqlTransaction)
         Using command As New SqlCommand("DELETE FROM " & table & " WHERE " & keyColumn & "=@key", connection, transaction)
             command.Parameters.AddWithValue("key", key)
             command.ExecuteNonQuery()

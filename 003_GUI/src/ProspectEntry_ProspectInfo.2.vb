@@ -35,15 +35,6 @@ Partial Public Class ProspectEntry_ProspectInfo
             {"SecondaryContactPhone2Type", ddlCompliancePhone2}, {"SecondaryContactPhone3Type", ddlCompliancePhone3}, {"Notes", txtNotes}}
     End Function
 
-    Private Shared Function _Ids(table As String, column As String, prospectId As Integer) As List(Of Integer)
-        Return GridScreen.Query("SELECT " & column & " FROM " & table & " WHERE ProspectID=@id", New SqlParameter("id", prospectId)).Rows.Cast(Of DataRow).Select(Function(r) Conversion.ToInteger(r(0))).ToList()
-    End Function
-
-    Private Shared Sub _SaveIds(table As String, column As String, prospectId As Integer, ids As List(Of Integer))
-        GridScreen.Query("DELETE FROM " & table & " WHERE ProspectID=@id", New SqlParameter("id", prospectId))
-        ids.ForEach(Sub(i) GridScreen.Query("INSERT INTO " & table & " (ProspectID, " & column & ") VALUES (@id, @item)", New SqlParameter("id", prospectId), New SqlParameter("item", i)))
-    End Sub
-
     Public Sub SetValues(prospect As Prospect)
         _prospect = prospect
         _isLoading = True
@@ -76,9 +67,9 @@ Partial Public Class ProspectEntry_ProspectInfo
         For Each box In _Boxes()
             If TypeOf box.Value Is CheckBox Then CType(box.Value, CheckBox).Checked = Conversion.ToBoolean(value(box.Key)) Else box.Value.Text = Conversion.ToString(value(box.Key))
         Next
-        ctlCommodityHauled.SelectedIds = _Ids("ProspectCommodityHauled", "CommodityHauledID", prospect.id)
+        ctlCommodityHauled.SelectedIds = Record.LoadIds("SELECT CommodityHauledID FROM ProspectCommodityHauled WHERE ProspectID=@id", prospect.id)
         ctlCommodityHauled.SelectedOthers = Conversion.ToString(value("CommoditiesHauledOther")).Split({", "}, StringSplitOptions.RemoveEmptyEntries).ToList()
-        ctlOperationClassification.SelectedIds = _Ids("ProspectOperationClassification", "OperationClassificationID", prospect.id)
+        ctlOperationClassification.SelectedIds = Record.LoadIds("SELECT OperationClassificationID FROM ProspectOperationClassification WHERE ProspectID=@id", prospect.id)
         ctlOperationClassification.SelectedOthers = Conversion.ToString(value("OperationClassificationOther")).Split({", "}, StringSplitOptions.RemoveEmptyEntries).ToList()
         _isLoading = False
     End Sub
@@ -95,11 +86,15 @@ Partial Public Class ProspectEntry_ProspectInfo
                          New SqlParameter("email", txtEmail.Text), New SqlParameter("primary", txtOwnerName.Text), New SqlParameter("secondary", txtComplianceName.Text),
                          New SqlParameter("drivers", CInt(txtCdlDrivers.Value)), New SqlParameter("trucks", CInt(txtCdlPowerUnits.Value)),
                          New SqlParameter("trailers", CInt(txtTrailers.Value)), New SqlParameter("id", prospectId))
-        GridScreen.Query("UPDATE Prospect SET CommoditiesHauledOther=@commodities, OperationClassificationOther=@operations, " & String.Join(", ", _Boxes().Keys.Select(Function(c) c & "=@" & c)) & " WHERE ID=@id",
-                         _Boxes().Select(Function(b) New SqlParameter(b.Key, If(TypeOf b.Value Is CheckBox, CType(b.Value, CheckBox).Checked, CObj(b.Value.Text)))).
+        Dim boxes = _Boxes()
+        GridScreen.Query("UPDATE Prospect SET CommoditiesHauledOther=@commodities, OperationClassificationOther=@operations, " & String.Join(", ", boxes.Keys.Select(Function(c) c & "=@" & c)) & " WHERE ID=@id",
+                         boxes.Select(Function(b) New SqlParameter(b.Key, If(TypeOf b.Value Is CheckBox, CType(b.Value, CheckBox).Checked, CObj(b.Value.Text)))).
                          Concat({New SqlParameter("commodities", String.Join(", ", ctlCommodityHauled.SelectedOthers)),
                                  New SqlParameter("operations", String.Join(", ", ctlOperationClassification.SelectedOthers)), New SqlParameter("id", prospectId)}).ToArray())
-        _SaveIds("ProspectCommodityHauled", "CommodityHauledID", prospectId, ctlCommodityHauled.SelectedIds)
-        _SaveIds("ProspectOperationClassification", "OperationClassificationID", prospectId, ctlOperationClassification.SelectedIds)
+        Using connection As New SqlConnection(Database.ConnectionString)
+            connection.Open()
+            Record.SaveIds("ProspectCommodityHauled", "ProspectID", "CommodityHauledID", prospectId, ctlCommodityHauled.SelectedIds, connection, Nothing)
+            Record.SaveIds("ProspectOperationClassification", "ProspectID", "OperationClassificationID", prospectId, ctlOperationClassification.SelectedIds, connection, Nothing)
+        End Using
     End Sub
 End Class
