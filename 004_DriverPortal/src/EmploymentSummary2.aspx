@@ -14,6 +14,7 @@
         </Columns>
     </asp:GridView>
     <p>I certify that this employment history is complete and correct: <dp:YesNoPicker ID="ynAgree" runat="server" /></p>
-    <asp:CustomValidator ID="validateChkAgree" runat="server" OnServerValidate="validateChkAgree_ServerValidate"
+    <asp:RequiredFieldValidator runat="server" ControlToValidate="ynAgree" ErrorMessage="Please answer: I certify that this employment history is complete and correct" Display="Dynamic" EnableClientScript="false" />
+    <asp:CustomValidator ID="validateChkAgree" runat="server" ControlToValidate="ynAgree" OnServerValidate="validateChkAgree_ServerValidate"
         ErrorMessage="Please confirm your employment history." Display="Dynamic" />
 </asp:Content>

@@ -151,4 +151,23 @@ Public Class PortalTests
         Assert.Contains("invalid or has expired", web.Html)
         Assert.DoesNotContain("txtPassword", web.Html)
     End Sub
+
+    <Fact>
+    Public Sub EmploymentSummaryUnansweredLetsBackAndAddEmploymentGoAndNextAsks()
+        Dim appId = Insert("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, currentFile) VALUES (1, 1, 'incomplete', 1, 'EmploymentSummary2.aspx')")
+        Insert("INSERT INTO web_DriverApplicationEmploymentHistory (AppID, CompanyName, EmployedFrom, EmployedTo) VALUES (@p0, 'Haulers', '2000-01-01', GETDATE())", appId)
+        Dim url = "/EmploymentSummary2.aspx?appId=" & appId
+        Dim web As New Portal()
+        web.Get(url)
+        web.SignIn(DriverEmail, DriverPassword)
+
+        web.Get(url)
+        Assert.EndsWith("/Unemployment.aspx?appId=" & appId, web.PostBack(url, "btnBack").Headers.Location.ToString())
+        web.Get(url)
+        Assert.EndsWith("EmploymentHistoryAdd.aspx?id=0&appid=" & appId, web.PostBack(url, "btnAddEmployment").Headers.Location.ToString())
+        web.Get(url)
+        Assert.Equal(HttpStatusCode.OK, web.PostBack(url, "btnNext").StatusCode)
+        Assert.Contains("Please answer: I certify that this employment history is complete and correct", web.Html)
+    End Sub
+
 End Class
