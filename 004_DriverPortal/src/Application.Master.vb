@@ -174,5 +174,8 @@ Public Class Application
         If Not Page.IsValid Then Exit Sub
         GotoNextPage()
     End Sub
+    Private Sub nav_LinkClicked(item As SideNav.MenuItem) Handles nav.LinkClicked
+        Response.Redirect(item.target & "?appId=" & app.id)
+    End Sub
 
 End Class

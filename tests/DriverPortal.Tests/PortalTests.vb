@@ -170,4 +170,18 @@ Public Class PortalTests
         Assert.Contains("Please answer: I certify that this employment history is complete and correct", web.Html)
     End Sub
 
+    <Fact>
+    Public Sub SideNavigationOpensTheClickedStep()
+        Dim appId = Insert("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, currentFile) VALUES (1, 1, 'incomplete', 1, 'Licenses.aspx')")
+        Dim url = "/Licenses.aspx?appId=" & appId
+        Dim web As New Portal()
+        web.Get(url)
+        web.SignIn(DriverEmail, DriverPassword)
+
+        web.Get(url)
+        Dim addressInfo = Text.RegularExpressions.Regex.Match(web.Html, "value=""Address Info"" name=""([^""]+)""").Groups(1).Value
+        Dim r = web.PostBack(url, addressInfo)
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("/AddressInfo.aspx?appId=" & appId, r.Headers.Location.ToString())
+    End Sub
 End Class
