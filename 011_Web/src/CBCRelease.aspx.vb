@@ -208,10 +208,10 @@ Public Class CBCRelease
                         FROM web_driverApplication WHERE id=@appId"
                         dr = cm.ExecuteReader()
                         dr.Read()
-                        txtAddress.Text = dr("applicantAddress")
-                        txtCity.Text = dr("applicantCity")
-                        ddlState.SelectedValue = dr("applicantState")
-                        txtZip.Text = dr("applicantZip")
+                        txtAddress.Text = Conversion.ToString(dr("applicantAddress"))
+                        txtCity.Text = Conversion.ToString(dr("applicantCity"))
+                        ddlState.SelectedValue = Conversion.ToString(dr("applicantState"))
+                        txtZip.Text = Conversion.ToString(dr("applicantZip"))
                     End If
                 End If
             Next

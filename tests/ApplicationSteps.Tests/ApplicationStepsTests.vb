@@ -155,4 +155,40 @@ Public Class ApplicationStepsTests
         Assert.EndsWith("AddressInfo.aspx?appId=" & appId, r.Headers.Location.ToString())
         Assert.Equal("Dale", Db.Column(appId, "applicantNameFirst"))
     End Sub
+
+    ' An application to a company with the background check on passes that step in each wizard, its rows saved and shown again.
+    <Fact>
+    Public Sub CriminalBackgroundStepKeepsItsAddressesAndFormerNames()
+        Dim contractId = Convert.ToInt32(Db.Scalar("INSERT INTO ServiceContract (CustomerID, Status, DbaName, UsesCBC) VALUES (1, 'Active', 'Checked yard', 1); SELECT CAST(SCOPE_IDENTITY() AS int);"))
+        For Each wizardStep In {({"/Driver/Login.aspx", "/Driver/CBCRelease.aspx", "CurrentLicense.aspx"}), ({"/Driver2/Login2.aspx", "/Driver2/AgreementCBC.aspx", "ApplicationCertification.aspx"})}
+            Dim appId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, currentFile) VALUES (1, @p0, 'incomplete', 1, @p1); SELECT CAST(SCOPE_IDENTITY() AS int);",
+                                                  contractId, wizardStep(1).Substring(wizardStep(1).LastIndexOf("/"c) + 1)))
+            ' Driver2's Address Info step, before this one, requires the applicant's address; the first wizard asks none.
+            If wizardStep(1).StartsWith("/Driver2/") Then Db.Scalar("UPDATE web_DriverApplication SET applicantAddress='1 Main St', applicantCity='Monroe', applicantState='LA', applicantZip='71201' WHERE id=@p0", appId)
+            Dim page = wizardStep(1) & "?appId=" & appId
+            Dim driver As New Wizard(Web)
+            driver.Get(page)
+            driver.SignIn(wizardStep(0))
+            driver.Get(page)
+            Dim answers = driver.GoodAnswers()
+            answers("rptAddresses$ctl00$txtAddress") = "1 Main St"
+            answers("rptAddresses$ctl00$dtUntil") = ""
+            answers("sigBackground$txtData") = "image/svg+xml;base64,PHN2Zy8+"
+            answers("sigBackground$chkChanged") = "on"
+            driver.PostLink(page, "btnAddAddress", answers)
+            driver.PostLink(page, "btnAddName", answers)
+            answers("rptAddresses$ctl01$txtAddress") = "9 Old Rd"
+            answers("rptAddresses$ctl01$dtUntil") = "2019-05-01"
+            answers("rptFormerNames$ctl00$txtName") = "Dale Formerly"
+            answers("rptFormerNames$ctl00$dtName") = "2010-06-01"
+
+            Dim r = driver.PostBack(page, "btnNext", answers)
+
+            Assert.EndsWith(wizardStep(2) & "?appId=" & appId, r.Headers.Location.ToString())
+            driver.Get(page)
+            For Each shown In {"1 Main St", "9 Old Rd", "05/01/2019", "Dale Formerly", "06/01/2010"}
+                Assert.Contains("value=""" & shown & """", driver.Html)
+            Next
+        Next
+    End Sub
 End Class

@@ -36,6 +36,12 @@ Public Class Wizard
         Return answers
     End Function
 
+    ''' <summary>Presses a link button of the current page (a link that posts back through __doPostBack), with the given fields.</summary>
+    Public Function PostLink(url As String, id As String, fields As IDictionary(Of String, String)) As Http.HttpResponseMessage
+        Dim target = Regex.Match(Html, "__doPostBack\(&#39;([^&]*\$" & Regex.Escape(id) & ")&#39;").Groups(1).Value
+        Return PostBack(url, "__EVENTTARGET", New Dictionary(Of String, String)(fields) From {{"__EVENTTARGET", target}})
+    End Function
+
     ''' <summary>
     ''' From firstUrl, answers each step well and presses Next until the master leads to Submit.aspx;
     ''' answers the pages passed through and the page reached.
