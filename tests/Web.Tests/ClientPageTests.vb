@@ -39,4 +39,26 @@ Public Class ClientPageTests
         Assert.Equal(HttpStatusCode.OK, web.Get("/Client/MoveDriver.aspx?id=1&cid=1").StatusCode)
         Assert.Contains("Driver, Dale", web.Html)
     End Sub
+
+    ' Move with no target chosen (the list's blank item) asks for one and leaves the record on its contract.
+    <Fact>
+    Public Sub MoveWithNoTargetAsksForOneAndMovesNothing()
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        For Each record In {({"MoveDriver", "Driver", "(FirstName, LastName, MiddleName, Suffix, Terminated, ContractID) VALUES ('Lee', 'Mover', '', '', 0, 1)"}),
+                            ({"MoveVehicle", "Vehicle", "(Unit, ContractID) VALUES ('Unit 9', 1)"}),
+                            ({"MoveAccident", "Accident", "(AccidentDate, ContractID) VALUES (GETDATE(), 1)"}),
+                            ({"MoveRoadsideInspection", "RoadsideInspection", "(InspectionDate, ContractID) VALUES (GETDATE(), 1)"}),
+                            ({"MoveSafetyScore", "SafetyScore", "(ScoreDate, ContractID) VALUES (GETDATE(), 1)"})}
+            Dim id = CInt(Scalar($"INSERT INTO {record(1)} {record(2)}; SELECT CAST(SCOPE_IDENTITY() AS int)"))
+            Dim page = $"/Client/{record(0)}.aspx?id={id}&cid=1"
+            web.Get(page)
+
+            Dim r = web.PostBack(page, "btnMove", {"ddlToContract", "0"})
+
+            Assert.Equal(HttpStatusCode.OK, r.StatusCode)
+            Assert.Contains("Choose the contract to move to.", web.Html)
+            Assert.Equal(1, CInt(Scalar($"SELECT ContractID FROM {record(1)} WHERE ID=@p0", id)))
+        Next
+    End Sub
 End Class
