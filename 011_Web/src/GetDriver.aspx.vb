@@ -132,7 +132,7 @@ Public Class GetDriver
                 {"OLD_CUSTOMERNAME", oldClientName},
                 {"NEW_CUSTOMERNAME", newClientName},
                 {"DRIVERNAME", driversFullName},
-                {"LINK", settings.WebAppBaseUrl & "Driver/TransferApplication.aspx?xferId=" & moveDriverWebAppId}
+                {"LINK", settings.WebAppBaseUrl & "transfer/TransferApplication.aspx?xferId=" & moveDriverWebAppId}
             }
 
 

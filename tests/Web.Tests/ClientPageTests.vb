@@ -61,4 +61,30 @@ Public Class ClientPageTests
             Assert.Equal(1, CInt(Scalar($"SELECT ContractID FROM {record(1)} WHERE ID=@p0", id)))
         Next
     End Sub
+
+    ' Get (ReviewDriver) takes an agency's driver: the driver is mailed a link that, after sign-in, opens the transfer.
+    <Fact>
+    Public Sub DriverGotFromAnAgencyIsMailedTheWayToTheTransfer()
+        Dim agency = Unique("Agency ")
+        Dim agencyId = CInt(Scalar("INSERT INTO Customer (Name) VALUES (@p0); INSERT INTO ServiceContract (CustomerID, Status) VALUES (SCOPE_IDENTITY(), 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)", agency))
+        Scalar("INSERT INTO ContractAgencyMap (agencyId, contractId) VALUES (@p0, 1)", agencyId)
+        Dim appId = CInt(Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit) VALUES (1, @p0, 'in review', 1); SELECT CAST(SCOPE_IDENTITY() AS int)", agencyId))
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, MiddleName, Suffix, SSN, Terminated, ContractID, WebAppId) VALUES ('Dale', 'Driver', '', '', '123456789', 0, @p0, @p1); SELECT CAST(SCOPE_IDENTITY() AS int)", agencyId, appId))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        web.Get($"/Client/ReviewDriver.aspx?cid=1&id={driverId}")
+        Dim getDriver = web.PostBack($"/Client/ReviewDriver.aspx?cid=1&id={driverId}", "btnGet").Headers.Location.ToString()
+        Assert.EndsWith("Recruiting.aspx?cid=1", web.Get(getDriver).Headers.Location.ToString())
+
+        Dim mail = CStr(Scalar("SELECT EmailBody FROM AutomationServer_EmailsSent WHERE EmailTo='driver@example.test' AND EmailBody LIKE @p0", "%" & agency & "%"))
+        Assert.Contains("Driver, Dale", mail)
+        Assert.Contains("from " & agency & " to Bayou Freight LLC", mail)
+        Dim link = Text.RegularExpressions.Regex.Match(mail, Site.BaseUrl & "(/\S+)").Groups(1).Value
+        Dim driver As New Site()
+        driver.Get(link)
+        driver.Get("/Driver/Login.aspx")
+        driver.PostBack("/Driver/Login.aspx", "btnLogin", {"txtEmail", "driver@example.test"}, {"txtPassword", "Secret#1"})
+        Assert.Equal(HttpStatusCode.OK, driver.Get(link).StatusCode)
+        Assert.Contains("value=""" & agency & """", driver.Html)
+    End Sub
 End Class
