@@ -821,7 +821,7 @@ Public Class BackgroundReportUpdate
                     test.result1 = _Translate(.Result, i3ResultList, ourResultList)
                 End If
                 If test.test1 Is Nothing Then test.test1 = .Substance
-                If test.test1 = "Positive" Then test.testPositive = True
+                If test.result1 = "Positive" Then test.testPositive = True
             End With
         End If
         If Me.TestResults.Count > 1 Then
@@ -831,7 +831,7 @@ Public Class BackgroundReportUpdate
                     test.result2 = _Translate(.Result, i3ResultList, ourResultList)
                 End If
                 If test.test2 Is Nothing Then test.test2 = .Substance
-                If test.test2 = "Positive" Then test.testPositive = True
+                If test.result2 = "Positive" Then test.testPositive = True
             End With
         End If
         If Me.TestResults.Count > 2 Then
@@ -841,7 +841,7 @@ Public Class BackgroundReportUpdate
                     test.result3 = _Translate(.Result, i3ResultList, ourResultList)
                 End If
                 If test.test3 Is Nothing Then test.test3 = .Substance
-                If test.test3 = "Positive" Then test.testPositive = True
+                If test.result3 = "Positive" Then test.testPositive = True
             End With
         End If
         If Me.TestResults.Count > 3 Then
@@ -851,7 +851,7 @@ Public Class BackgroundReportUpdate
                     test.result4 = _Translate(.Result, i3ResultList, ourResultList)
                 End If
                 If test.test4 Is Nothing Then test.test4 = .Substance
-                If test.test4 = "Positive" Then test.testPositive = True
+                If test.result4 = "Positive" Then test.testPositive = True
             End With
         End If
         If Me.TestResults.Count > 4 Then
@@ -861,7 +861,7 @@ Public Class BackgroundReportUpdate
                     test.result5 = _Translate(.Result, i3ResultList, ourResultList)
                 End If
                 If test.test5 Is Nothing Then test.test5 = .Substance
-                If test.test5 = "Positive" Then test.testPositive = True
+                If test.result5 = "Positive" Then test.testPositive = True
             End With
         End If
         If Me.TestResults.Count > 5 Then
@@ -871,7 +871,7 @@ Public Class BackgroundReportUpdate
                     test.result6 = _Translate(.Result, i3ResultList, ourResultList)
                 End If
                 If test.test6 Is Nothing Then test.test6 = .Substance
-                If test.test6 = "Positive" Then test.testPositive = True
+                If test.result6 = "Positive" Then test.testPositive = True
             End With
         End If
 

@@ -222,12 +222,8 @@ Public Class WebTests
 
     <Fact>
     Public Sub ResultReportUpdatesTheDrugTest()
-        Dim typeId = CInt(Scalar("INSERT INTO DrugAlcoholTestType (Name, i3Name, IsDrugTest, IsTestDOT) VALUES (@p0, 'TCDOTU', 1, 1); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("DOT urine ")))
-        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, Terminated) VALUES ('Pat', @p0, 0); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("Driver")))
         Dim providerId = CStr(New Random().Next(10000000, 99999999))
-        Dim test As New Logic.DrugAlcoholTest With {.driverID = driverId, .driverName = "Driver, Pat", .testTypeID = typeId, .status = "Scheduled",
-            .obviVioId = providerId, .testDate = Today}
-        test.Save("[test]")
+        Dim test = ScheduledTest(providerId)
         Dim report = ResultReport("COMPANYORG", "COMPANYLOC", providerId, CStr(test.id), "123456789")
 
         Assert.Equal("<response><Status>Success</Status></response>", LiveService().BackgroundReports(LiveUser, LivePassword, report))
@@ -238,8 +234,30 @@ Public Class WebTests
         Assert.True(updated.results)
     End Sub
 
-    ''' <summary>A result report as obviVio posts it to BackgroundReports (a completed, negative urine test).</summary>
-    Private Shared Function ResultReport(org As String, location As String, providerId As String, clientReferenceId As String, governmentId As String) As String
+    ' The test is stored positive when a result is positive (and no longer once a negative result follows).
+    <Fact>
+    Public Sub PositiveResultMarksTheTestPositive()
+        Dim providerId = CStr(New Random().Next(10000000, 99999999))
+        Dim test = ScheduledTest(providerId)
+        For Each result In {"POSITIVE", "NEGATIVE"}
+            Assert.Equal("<response><Status>Success</Status></response>",
+                         LiveService().BackgroundReports(LiveUser, LivePassword, ResultReport("COMPANYORG", "COMPANYLOC", providerId, CStr(test.id), "123456789", result)))
+            Assert.Equal(If(result = "POSITIVE", 1, 0), CInt(Scalar("SELECT TestPositive FROM DrugAlcoholTest WHERE ID=@p0", test.id)))
+        Next
+    End Sub
+
+    ''' <summary>A DOT urine drug test ordered from obviVio (providerId) for a new driver, waiting for its result.</summary>
+    Private Shared Function ScheduledTest(providerId As String) As Logic.DrugAlcoholTest
+        Dim typeId = CInt(Scalar("INSERT INTO DrugAlcoholTestType (Name, i3Name, IsDrugTest, IsTestDOT) VALUES (@p0, 'TCDOTU', 1, 1); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("DOT urine ")))
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, Terminated) VALUES ('Pat', @p0, 0); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("Driver")))
+        Dim test As New Logic.DrugAlcoholTest With {.driverID = driverId, .driverName = "Driver, Pat", .testTypeID = typeId, .status = "Scheduled",
+            .obviVioId = providerId, .testDate = Today}
+        test.Save("[test]")
+        Return test
+    End Function
+
+    ''' <summary>A result report as obviVio posts it to BackgroundReports (a completed urine test, negative unless told).</summary>
+    Private Shared Function ResultReport(org As String, location As String, providerId As String, clientReferenceId As String, governmentId As String, Optional result As String = "NEGATIVE") As String
         Return $"<BackgroundReports account=""{org}""><ProviderReferenceId><IdValue>{providerId}</IdValue></ProviderReferenceId>
             <BackgroundReportPackage><ClientReferenceId><IdValue name=""LocationCode"">{location}</IdValue><IdValue name=""TRANSAFE"">{clientReferenceId}</IdValue></ClientReferenceId>
             <Screenings><Screening><ScreeningStatus><OrderStatus>Completed</OrderStatus></ScreeningStatus>
@@ -248,8 +266,8 @@ Public Class WebTests
             <ScreeningVerificationResults><ReasonForTest>RANDOM</ReasonForTest><TestType type=""DOT"" packageCode=""TCDOTU""/>
             <SpecimenCollectionDate><AnyDate>{Today:yyyy-MM-dd}</AnyDate></SpecimenCollectionDate><Laboratory>LabCorp</Laboratory>
             <SpecimenIdNumber><IdValue>SPEC{providerId}</IdValue></SpecimenIdNumber>
-            <TestResults><Substance><SubstanceType>Marijuana</SubstanceType><Results>NEGATIVE</Results></Substance></TestResults>
-            <AdditionalItems qualifier=""billableTestResult"">NEGATIVE</AdditionalItems></ScreeningVerificationResults></DrugAbuseReport>
+            <TestResults><Substance><SubstanceType>Marijuana</SubstanceType><Results>{result}</Results></Substance></TestResults>
+            <AdditionalItems qualifier=""billableTestResult"">{result}</AdditionalItems></ScreeningVerificationResults></DrugAbuseReport>
             </Screening></Screenings></BackgroundReportPackage></BackgroundReports>"
     End Function
 End Class
