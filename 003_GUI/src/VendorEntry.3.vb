@@ -62,8 +62,8 @@ Partial Public Class VendorEntry
                     For i = 0 To reader.FieldCount - 1
                         For Each prefix In {"txt", "chk", "cmb", "ddl"}
                             Dim found = Controls.Find(prefix & reader.GetName(i), True)
-                            If found.Length = 0 OrElse IsDBNull(reader(i)) Then Continue For
-                            If TypeOf found(0) Is CheckBox Then DirectCast(found(0), CheckBox).Checked = CBool(reader(i)) Else found(0).Text = CStr(reader(i))
+                            If found.Length = 0 Then Continue For
+                            If TypeOf found(0) Is CheckBox Then DirectCast(found(0), CheckBox).Checked = Not IsDBNull(reader(i)) AndAlso CBool(reader(i)) Else found(0).Text = If(IsDBNull(reader(i)), Nothing, CStr(reader(i)))
                         Next
                     Next
                 End If

@@ -43,7 +43,7 @@ Partial Public Class VendorEntry
                     For Each prefix In {"txt", "chk", "cmb"}
                         Dim found = Controls.Find(prefix & reader.GetName(i), True)
                         If found.Length = 0 OrElse {"ID", "EnteredBy", "EditedBy"}.Contains(reader.GetName(i), StringComparer.OrdinalIgnoreCase) Then Continue For
-                        values(reader.GetName(i)) = If(TypeOf found(0) Is CheckBox, DirectCast(found(0), CheckBox).Checked, If(found(0).Text = "", DBNull.Value, found(0).Text))
+                        values(reader.GetName(i)) = If(TypeOf found(0) Is CheckBox, DirectCast(found(0), CheckBox).Checked, found(0).Text)
                     Next
                 Next
             End Using

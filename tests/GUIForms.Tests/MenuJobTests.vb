@@ -1,7 +1,8 @@
 Imports System.Data.SqlClient
 Imports Xunit
 
-'Jobs the MDI's menus start, as the signed-in admin: reports through the report queue, a safety score found by the search.
+'Jobs the MDI's menus start, as the signed-in admin: reports through the report queue, a safety score found by the search,
+'vendor entry, CC fee contacts, a new staff user.
 Public Class MenuJobTests
 
     Public Sub New()
@@ -105,6 +106,24 @@ Public Class MenuJobTests
             CType(GUI.FormRegistry.Get("ServiceContractEntry_OBDAVIO"), Form).Close()
         Finally
             Scalar("DELETE FROM SafetyScore WHERE ID=@p0; DELETE FROM ServiceContract WHERE ID=@p1", id, contractId)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VendorEntryClearsWhatTheChosenVendorLacksAndSavesEmptyBoxesReadably()
+        Dim tag = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim first = Scalar("INSERT INTO Vendor (Name, obviVioId, State) VALUES (@p0, @p1, 'TX'); SELECT SCOPE_IDENTITY()", "Vendor A " & tag, "OV" & tag)
+        Dim second = Scalar("INSERT INTO Vendor (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", "Vendor B " & tag)
+        Try
+            Using frm = FromMenu(Of GUI.VendorEntry)(Function(m) m.optVendorNetwork_VendorEntry)
+                frm.ddlVendor.SelectedItem = frm.ddlVendor.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = CInt(first))
+                frm.ddlVendor.SelectedItem = frm.ddlVendor.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = CInt(second))
+                frm.txtName.Text = ""
+                Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.btnSaveCustomer.PerformClick())) 'the vendor list reads it back
+            End Using
+            Assert.Equal(New Object() {"", "", ""}, {Scalar("SELECT Name FROM Vendor WHERE ID=@p0", second), Scalar("SELECT obviVioId FROM Vendor WHERE ID=@p0", second), Scalar("SELECT State FROM Vendor WHERE ID=@p0", second)})
+        Finally
+            Scalar("DELETE FROM Vendor WHERE ID=@p0 OR ID=@p1", first, second)
         End Try
     End Sub
 End Class
