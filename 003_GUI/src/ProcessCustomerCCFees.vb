@@ -286,7 +286,7 @@ Public Class ProcessCustomerCCFees
                 If dgResults.Rows(i).Cells(0).Value = True Then
                     todocommand1.Parameters("@StartTime").Value = dgResults.Rows(i).Cells(4).Value
                     todocommand1.Parameters("@EndTime").Value = dgResults.Rows(i).Cells(4).Value
-                    todocommand1.Parameters("@ContractID").Value = 1
+                    todocommand1.Parameters("@ContractID").Value = dgResults.Rows(i).Cells(3).Value
                     contactID = CType(todocommand1.ExecuteScalar, Long)
 
 

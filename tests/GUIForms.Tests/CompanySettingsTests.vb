@@ -8,12 +8,12 @@ Public Class CompanySettingsTests
     End Sub
 
     'Closes each modal window the action opens (the "saved" message) and returns their titles.
-    Friend Shared Function Closing(action As Action) As String
+    Friend Shared Function Closing(action As Action, Optional answer As DialogResult = DialogResult.Cancel) As String
         Dim titles = ""
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
                                    For Each frm As Form In Application.OpenForms
-                                       If frm.Modal Then titles &= frm.Text & ";" : frm.DialogResult = DialogResult.Cancel : Exit For
+                                       If frm.Modal Then titles &= frm.Text & ";" : frm.DialogResult = answer : Exit For
                                    Next
                                End Sub
         timer.Start()

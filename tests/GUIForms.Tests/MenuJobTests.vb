@@ -126,4 +126,20 @@ Public Class MenuJobTests
             Scalar("DELETE FROM Vendor WHERE ID=@p0 OR ID=@p1", first, second)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub CustomerCCFeesGenerateEachContactOnItsRowsContract()
+        Dim contractId = CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES ((SELECT MIN(ID) FROM Customer), 'Active'); SELECT SCOPE_IDENTITY()"))
+        Try
+            Using frm = FromMenu(Of GUI.ProcessCustomerCCFees)(Function(m) m.optFinancial_ProcessCustomerCCFees)
+                frm.dgResults.ColumnCount = 7 'a row as Process leaves one whose customer's contract it found
+                frm.dgResults.Rows.Add(True, 2, "Fee Customer", CLng(contractId), "03/10/2026", -6.0, "Fee Calculated")
+                frm.ddlType.SelectedIndex = 1
+                Assert.Equal("Confirm Generation;", CompanySettingsTests.Closing(Sub() frm.btnGenerate.PerformClick(), DialogResult.Yes))
+            End Using
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM CustomerContact WHERE ContractID=@p0 AND Source='Process CC Fees'", contractId)))
+        Finally
+            Scalar("DELETE FROM CustomerContactTask WHERE ContactID IN (SELECT ID FROM CustomerContact WHERE ContractID=@p0); DELETE FROM CustomerContact WHERE ContractID=@p0; DELETE FROM ServiceContract WHERE ID=@p0", contractId)
+        End Try
+    End Sub
 End Class
