@@ -126,7 +126,7 @@ Public Class UserEntry_OBDAVIO
         MyBase.New("Employee", "user", {New Field("UserName", "User Name:"), New Field("Password", "Password:"), New Field("FirstName", "First Name:"),
                    New Field("LastName", "Last Name:"), New Field("Email", "Email:"), New Field("JobTitle", "Job Title:"), New Field("Phone1", "Phone:"),
                    New Field("UserTypeID", "User Type:", "SELECT ID, Name FROM EmployeeType ORDER BY Name"), New Field("ContractManager", "Contract Manager:"),
-                   New Field("ContractSpecialist", "Contract Specialist:"), New Field("Inactive", "Inactive:")})
+                   New Field("ContractSpecialist", "Contract Specialist:"), New Field("Inactive", "Inactive:"), New Field("OBDAVIOEmployee", "OBDAVIO (1=yes):")})
         CType(GroupBox1.Controls("txtPassword"), TextBox).UseSystemPasswordChar = True
     End Sub
 

@@ -142,4 +142,22 @@ Public Class MenuJobTests
             Scalar("DELETE FROM CustomerContactTask WHERE ContactID IN (SELECT ID FROM CustomerContact WHERE ContractID=@p0); DELETE FROM CustomerContact WHERE ContractID=@p0; DELETE FROM ServiceContract WHERE ID=@p0", contractId)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub UserMadeAsAnOBDAVIOEmployeeIsListedInGoogleAPISetup()
+        Dim name = "staff" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Try
+            Using frm = FromMenu(Of GUI.UserEntry_OBDAVIO)(Function(m) m.optAdministrative_UserEntry)
+                frm.Controls.Find("txtUserName", True)(0).Text = name
+                frm.Controls.Find("txtLastName", True)(0).Text = name
+                frm.Controls.Find("txtOBDAVIOEmployee", True)(0).Text = "1"
+                Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.btnSave.PerformClick()))
+            End Using
+            Using setup = FromMenu(Of GUI.GoogleAPIConnectionSetup)(Function(m) m.GoogleAPISetupToolStripMenuItem1)
+                Assert.Contains(setup.ddlUser.Items.Cast(Of Object), Function(i) i.ToString().StartsWith(name))
+            End Using
+        Finally
+            Scalar("DELETE FROM Employee WHERE UserName=@p0", name)
+        End Try
+    End Sub
 End Class
