@@ -1,7 +1,8 @@
 Imports System.Data.SqlClient
 Imports Xunit
 
-'Jobs the MDI's menus start, as the signed-in admin: reports through the report queue, a safety score found by the search.
+'Jobs the MDI's menus start, as the signed-in admin: reports through the report queue, a safety score found by the search,
+'vendor entry, CC fee contacts, a new staff user.
 Public Class MenuJobTests
 
     Public Sub New()
@@ -105,6 +106,58 @@ Public Class MenuJobTests
             CType(GUI.FormRegistry.Get("ServiceContractEntry_OBDAVIO"), Form).Close()
         Finally
             Scalar("DELETE FROM SafetyScore WHERE ID=@p0; DELETE FROM ServiceContract WHERE ID=@p1", id, contractId)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub VendorEntryClearsWhatTheChosenVendorLacksAndSavesEmptyBoxesReadably()
+        Dim tag = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim first = Scalar("INSERT INTO Vendor (Name, obviVioId, State) VALUES (@p0, @p1, 'TX'); SELECT SCOPE_IDENTITY()", "Vendor A " & tag, "OV" & tag)
+        Dim second = Scalar("INSERT INTO Vendor (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", "Vendor B " & tag)
+        Try
+            Using frm = FromMenu(Of GUI.VendorEntry)(Function(m) m.optVendorNetwork_VendorEntry)
+                frm.ddlVendor.SelectedItem = frm.ddlVendor.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = CInt(first))
+                frm.ddlVendor.SelectedItem = frm.ddlVendor.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = CInt(second))
+                frm.txtName.Text = ""
+                Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.btnSaveCustomer.PerformClick())) 'the vendor list reads it back
+            End Using
+            Assert.Equal(New Object() {"", "", ""}, {Scalar("SELECT Name FROM Vendor WHERE ID=@p0", second), Scalar("SELECT obviVioId FROM Vendor WHERE ID=@p0", second), Scalar("SELECT State FROM Vendor WHERE ID=@p0", second)})
+        Finally
+            Scalar("DELETE FROM Vendor WHERE ID=@p0 OR ID=@p1", first, second)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CustomerCCFeesGenerateEachContactOnItsRowsContract()
+        Dim contractId = CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES ((SELECT MIN(ID) FROM Customer), 'Active'); SELECT SCOPE_IDENTITY()"))
+        Try
+            Using frm = FromMenu(Of GUI.ProcessCustomerCCFees)(Function(m) m.optFinancial_ProcessCustomerCCFees)
+                frm.dgResults.ColumnCount = 7 'a row as Process leaves one whose customer's contract it found
+                frm.dgResults.Rows.Add(True, 2, "Fee Customer", CLng(contractId), "03/10/2026", -6.0, "Fee Calculated")
+                frm.ddlType.SelectedIndex = 1
+                Assert.Equal("Confirm Generation;", CompanySettingsTests.Closing(Sub() frm.btnGenerate.PerformClick(), DialogResult.Yes))
+            End Using
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM CustomerContact WHERE ContractID=@p0 AND Source='Process CC Fees'", contractId)))
+        Finally
+            Scalar("DELETE FROM CustomerContactTask WHERE ContactID IN (SELECT ID FROM CustomerContact WHERE ContractID=@p0); DELETE FROM CustomerContact WHERE ContractID=@p0; DELETE FROM ServiceContract WHERE ID=@p0", contractId)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserMadeAsAnOBDAVIOEmployeeIsListedInGoogleAPISetup()
+        Dim name = "staff" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Try
+            Using frm = FromMenu(Of GUI.UserEntry_OBDAVIO)(Function(m) m.optAdministrative_UserEntry)
+                frm.Controls.Find("txtUserName", True)(0).Text = name
+                frm.Controls.Find("txtLastName", True)(0).Text = name
+                frm.Controls.Find("txtOBDAVIOEmployee", True)(0).Text = "1"
+                Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.btnSave.PerformClick()))
+            End Using
+            Using setup = FromMenu(Of GUI.GoogleAPIConnectionSetup)(Function(m) m.GoogleAPISetupToolStripMenuItem1)
+                Assert.Contains(setup.ddlUser.Items.Cast(Of Object), Function(i) i.ToString().StartsWith(name))
+            End Using
+        Finally
+            Scalar("DELETE FROM Employee WHERE UserName=@p0", name)
         End Try
     End Sub
 End Class
