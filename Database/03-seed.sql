@@ -570,7 +570,8 @@ INSERT INTO dbo.ContractServiceMap ([ServiceContractID], [ServiceItemID], [Check
 INSERT INTO dbo.ContractServiceMap ([ServiceContractID], [ServiceItemID], [Checked]) VALUES (1, 31, 1);
 GO
 SET IDENTITY_INSERT dbo.Driver ON;
-INSERT INTO dbo.Driver ([ID], [ContractID], [FirstName], [MiddleName], [LastName], [Suffix], [SSN], [Email], [DLNumber], [DLState], [DLClass], [DLExpire], [DOB], [CDL], [Terminated], [ApplicantOnly], [DriverAccountID], [EnteredBy], [EnteredDate]) VALUES (1, 1, 'Dale', '', 'Driver', '', '', 'driver@example.test', 'D1234567', 'LA', 'A', '6/30/2030', '3/15/1980', 1, 0, 0, 1, 'SETUP', GETDATE());
+-- SSNCrypt/DLNumberCrypt as Logic's Driver.Save writes them: StringExtensions.passwordEncrypt(value, Database.EncryptionKey) with the default key
+INSERT INTO dbo.Driver ([ID], [ContractID], [FirstName], [MiddleName], [LastName], [Suffix], [SSN], [SSNCrypt], [Email], [DLNumber], [DLNumberCrypt], [DLState], [DLClass], [DLExpire], [DOB], [CDL], [Terminated], [ApplicantOnly], [DriverAccountID], [EnteredBy], [EnteredDate]) VALUES (1, 1, 'Dale', '', 'Driver', '', '', '', 'driver@example.test', 'D1234567', 'eFhnWqNgIelBvr1oSHA1dcA3vh3W0mSfTBOtpS/04BM=', 'LA', 'A', '6/30/2030', '3/15/1980', 1, 0, 0, 1, 'SETUP', GETDATE());
 SET IDENTITY_INSERT dbo.Driver OFF;
 GO
 SET IDENTITY_INSERT dbo.web_DriverAccount ON;

@@ -52,6 +52,19 @@ Public Class SchemaSeedTests
         End Using
     End Sub
 
+    ' The seeded driver chosen in the client portal's test request (RequestTest4, site on 8081) fills the licence: with
+    ' encryption on the page reads DLNumberCrypt, which the seed holds as the programs write it.
+    <Fact>
+    Public Sub SeededDriverChosenInRequestTest4FillsTheLicence()
+        Dim web As New Browser("http://127.0.0.1:8081")
+        web.Get("/Client/Login.aspx")
+        web.PostBack("/Client/Login.aspx", "btnLogin", {"txtUsername", "client"}, {"txtPassword", "Secret#1"})
+        Const page As String = "/Client/RequestTest4.aspx?cid=1"
+        web.Get(page)
+        web.PostChange(page, "ddlDriver", "1")
+        Assert.Matches("value=""D1234567"" name=""[^""]*txtDLNumber""", web.Html)
+    End Sub
+
     ' The billing tab's amount keeps its cents (BillingNavigator invoices it as the price).
     <Fact>
     Public Sub BillAmountKeepsCents()
