@@ -15,6 +15,20 @@ Public Class ComplianceJobTests
         Assert.Equal("Open", Scalar("SELECT Status FROM Issues WHERE ItemID = @p0 AND Category = 'Driver' AND AUTO_Item = 'DL Expire' AND ContractID = @p1", driverId, contractId))
     End Sub
 
+    ' The seeded "Issue / Due Date Approach" alert tells the client's staff of an open issue due soon; it adds no issue.
+    <Fact>
+    Public Sub CreateAutoIssuesTellsOfAnIssueDueSoonWithoutAddingOne()
+        Dim u = Unique(), contractId As Long
+        LiveMvrDriver(u, "TX", contractId)
+        Insert("INSERT INTO ClientStaff (ContractID, CategoryID, Email, ENIssueDriver) VALUES (@p0, 1, @p1, 1)", contractId, $"safety{u}@example.test")
+        Dim issueId = Insert("INSERT INTO Issues (ContractID, Category, Description, ItemDesc, DueDate, Status) VALUES (@p0, 'Driver', 'Renew permit', 'Unit 7', @p1, 'Open')", contractId, Today.AddDays(5))
+
+        Run("CreateAutoIssues")
+
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailTo = @p0 AND EmailBody LIKE @p1", $"safety{u}@example.test;", $"%Item ID: {issueId}%")))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Issues WHERE ContractID = @p0", contractId)))
+    End Sub
+
     <Fact>
     Public Sub DeleteReportBuilderReportsDropsReportsOlderThanThreeDays()
         Scalar("INSERT INTO ReportBuilder (ReportDate) VALUES (@p0)", Now.AddDays(-5))
