@@ -560,7 +560,7 @@ INSERT INTO dbo.Customer ([ID], [Name], [Address1], [City], [State], [Zip], [DOT
 SET IDENTITY_INSERT dbo.Customer OFF;
 GO
 SET IDENTITY_INSERT dbo.ServiceContract ON;
-INSERT INTO dbo.ServiceContract ([ID], [CustomerID], [Status], [DbaName], [Address1], [City], [State], [Zip], [Email], [Phone1], [PrimaryContact], [PrimaryContactEmail], [ContractDate], [ContractManagerID], [BillPeriodID], [enteredBy], [enteredDate]) VALUES (1, 1, 'Active', 'Bayou Freight', '200 River Road', 'Baton Rouge', 'LA', '70802', 'safety@bayoufreight.test', '225-555-0200', 'Pat Client', 'safety@bayoufreight.test', '1/1/2024', 1, 1, 'SETUP', GETDATE());
+INSERT INTO dbo.ServiceContract ([ID], [CustomerID], [Status], [DbaName], [Address1], [City], [State], [Zip], [Email], [Phone1], [PrimaryContact], [PrimaryContactEmail], [ContractDate], [ContractManagerID], [BillPeriodID], [RandomDrugPoolProfileID], [enteredBy], [enteredDate]) VALUES (1, 1, 'Active', 'Bayou Freight', '200 River Road', 'Baton Rouge', 'LA', '70802', 'safety@bayoufreight.test', '225-555-0200', 'Pat Client', 'safety@bayoufreight.test', '1/1/2024', 1, 1, 1, 'SETUP', GETDATE());
 SET IDENTITY_INSERT dbo.ServiceContract OFF;
 GO
 INSERT INTO dbo.ServiceContractSpecialist ([ServiceContractID], [EmployeeID]) VALUES (1, 1);
@@ -568,6 +568,12 @@ GO
 INSERT INTO dbo.ContractServiceMap ([ServiceContractID], [ServiceItemID], [Checked]) VALUES (1, 1, 1);
 INSERT INTO dbo.ContractServiceMap ([ServiceContractID], [ServiceItemID], [Checked]) VALUES (1, 13, 1);
 INSERT INTO dbo.ContractServiceMap ([ServiceContractID], [ServiceItemID], [Checked]) VALUES (1, 31, 1);
+GO
+-- the contract's random drug pool: ContractProfileMap (the driver window's pools) and ServiceContract.RandomDrugPoolProfileID (navigator, participation summary)
+SET IDENTITY_INSERT dbo.DrugRandomizerProfile ON;
+INSERT INTO dbo.DrugRandomizerProfile ([ID], [Name], [Occurence], [DrugSelectionRate], [DrugTestTypeID], [DrugAlternates], [AlcoholSelectionRate], [AlcoholTestTypeID], [AlcoholAlternates], [Inactive]) VALUES (1, 'Bayou Freight DOT Random Pool', 'Quarterly', 50, 1, '1', 10, 2, '1', 0);
+SET IDENTITY_INSERT dbo.DrugRandomizerProfile OFF;
+INSERT INTO dbo.ContractProfileMap ([contractId], [profileId]) VALUES (1, 1);
 GO
 SET IDENTITY_INSERT dbo.Driver ON;
 -- SSNCrypt/DLNumberCrypt as Logic's Driver.Save writes them: StringExtensions.passwordEncrypt(value, Database.EncryptionKey) with the default key

@@ -9,7 +9,7 @@ Public Class ScreenTests
     End Sub
 
     'Answers the modal dialog the action opens: Yes to a question; any other dialog (an error) is closed and kept.
-    Private Shared Function Answering(action As Action) As String
+    Friend Shared Function Answering(action As Action) As String
         Dim other As String = Nothing
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
