@@ -2258,7 +2258,7 @@ CREATE TABLE dbo.[SuperVision_MVRReport] (
     [MiddleName] varchar(255) NULL,
     [NeedsBilled] bit NULL DEFAULT 0,
     [NeedsDriverDoc] bit NULL DEFAULT 0,
-    [NeedsNotificationEmail] bit NULL DEFAULT 0,
+    [NeedsNotificationEmail] bit NULL,
     [NeedsReportEmail] bit NULL DEFAULT 0,
     [PostalCode] varchar(255) NULL,
     [preEmpID] bigint NULL,

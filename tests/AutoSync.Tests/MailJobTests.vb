@@ -58,8 +58,9 @@ Public Class MailJobTests
     Public Sub MvrNotificationMailsReportErrorsOnce()
         Dim contractId As Long
         Dim driverId = LiveMvrDriver(Unique(), "TX", contractId)
-        Dim reportId = Insert("INSERT INTO SuperVision_MVRReport (driverId, contractId, receivedDate, ReportId, DivisionName, FirstName, MiddleName, LastName, BirthDate, LicenseNumber, LicenseState, ErrorCode, ErrorDescription, NeedsNotificationEmail)
-            VALUES (@p0, @p1, GETDATE(), 9001, 'North', 'Ann', '', 'Lee', '1980-03-04', 'X', 'TX', 'E1', @p2, 1)", driverId, contractId, $"No record {driverId}")
+        ' a report stored without the flag is one not yet told of (the schema gives the column no default)
+        Dim reportId = Insert("INSERT INTO SuperVision_MVRReport (driverId, contractId, receivedDate, ReportId, DivisionName, FirstName, MiddleName, LastName, BirthDate, LicenseNumber, LicenseState, ErrorCode, ErrorDescription)
+            VALUES (@p0, @p1, GETDATE(), 9001, 'North', 'Ann', '', 'Lee', '1980-03-04', 'X', 'TX', 'E1', @p2)", driverId, contractId, $"No record {driverId}")
 
         Run("EmailMvrNotification")
 
