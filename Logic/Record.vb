@@ -164,6 +164,7 @@ Public MustInherit Class Record
         For Each pair In extra
             If columns.Contains(pair.Key) Then values(pair.Key) = ToColumn(TableName, pair.Key, pair.Value)
         Next
+        If Not isNew Then values.Remove("enteredBy") : values.Remove("enteredDate")
         For Each stamp In If(isNew, {"enteredBy", "editedBy"}, {"editedBy"})
             If columns.Contains(stamp) Then values(stamp) = If(CObj(by), DBNull.Value)
         Next

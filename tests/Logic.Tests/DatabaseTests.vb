@@ -178,4 +178,20 @@ Public Class DatabaseTests
             Execute("DELETE FROM AutomationServer_EmailsSent WHERE ID=@id", New SqlParameter("id", email.id))
         End Try
     End Sub
+
+    <Fact>
+    Public Sub SavingARecordAgainKeepsWhoEnteredItAndWhen()
+        Dim schedule As New Logic.MaintenanceSchedule With {.label = "Oil change"}
+        schedule.Save("alice")
+        Try
+            schedule.label = "Oil and filter"
+            schedule.Save("bob")
+            Dim reloaded As New Logic.MaintenanceSchedule(schedule.id)
+            Assert.Equal("alice", reloaded.enteredBy)
+            Assert.NotEqual(DateExtensions.NullDate, reloaded.enteredDate)
+            Assert.Equal("bob", reloaded.editedBy)
+        Finally
+            Execute("DELETE FROM MaintenanceSchedules WHERE ID=@id", New SqlParameter("id", schedule.id))
+        End Try
+    End Sub
 End Class
