@@ -32,7 +32,8 @@ namespace CrystalDecisions.Windows.Forms
 
         void ShowReport()
         {
-            foreach (Control c in pages.Controls) { var pb = c as PictureBox; if (pb != null) pb.Image?.Dispose(); }
+            // each old page's box is disposed before its image: a box left alive may still paint (a modal dialog's Enabled change calls Refresh)
+            for (int i = pages.Controls.Count - 1; i >= 0; i--) { var c = pages.Controls[i]; var img = (c as PictureBox)?.Image; c.Dispose(); img?.Dispose(); }
             pages.Controls.Clear();
             var r = reportSource as ReportDocument;
             if (r == null) return;
