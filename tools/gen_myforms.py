@@ -8,7 +8,7 @@ ClientValuationReportScreen DACHQueryFileImport DocumentLogReportScreen Document
 DrugPoolEligibilityReportScreen DrugRandomizerNavigator DrugSelectionTest EmployeeActivityReportScreen FMCSAAutoProcess
 FollowUpTestNavigator GoogleAPISync GoogleCalendarSetup HOSMassUpdate HoursOfService MVRDACHNavigator MoveDriverPrompt
 OnsiteContractReportTemplateEntry SearchNavigator SendEmailTest TrainingMassEntry WebAppEntry
-ServiceItemEntry DriverFollowUpTestingEntry SafetyScoreEntry DriverAnnualReviewForm DriverEntry ClientContactEntry""".split()
+ServiceItemEntry DriverFollowUpTestingEntry SafetyScoreEntry DriverAnnualReviewForm DriverEntry ClientContactEntry MVRViewer""".split()
 built = set(sys.argv[1:])
 names = [n for n in wanted if n in built]
 props = ''.join('''

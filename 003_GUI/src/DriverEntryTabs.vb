@@ -349,7 +349,7 @@ End Class
 Public Class DriverEntry_MVRs
     Inherits DriverEntryTab
 
-    Friend gvMVRs As New DataGridView With {.Location = New Point(12, 12), .Size = New Size(900, 500), .ReadOnly = True, .AllowUserToAddRows = False,
+    Friend WithEvents gvMVRs As New DataGridView With {.Location = New Point(12, 12), .Size = New Size(900, 500), .ReadOnly = True, .AllowUserToAddRows = False,
         .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
 
     Sub New()
@@ -377,5 +377,16 @@ Public Class DriverEntry_MVRs
                 End While
             End Using
         End Using
+    End Sub
+
+    Private Sub gvMVRs_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles gvMVRs.CellDoubleClick
+        If e.RowIndex < 0 Then Return
+        Try
+            Dim viewer = FormRegistry.Get("MVRViewer")
+            CType(viewer, Form).ShowModal(Me.FindForm()) 'shown first: the viewer's report thread writes into the window once it is made
+            viewer.LoadForReportId(CInt(gvMVRs.Rows(e.RowIndex).Cells(0).Value))
+        Catch ex As Exception
+            Me.HandleException("Error opening the MVR.", ex)
+        End Try
     End Sub
 End Class

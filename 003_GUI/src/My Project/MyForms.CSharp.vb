@@ -451,6 +451,20 @@ Namespace My
                     Dispose__Instance__(m_ClientContactEntry)
                 End Set
             End Property
+
+            <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Never)>
+            Public m_MVRViewer As Global.GUI.MVRViewer
+            Public Property MVRViewer As Global.GUI.MVRViewer
+                Get
+                    m_MVRViewer = Create__Instance__(m_MVRViewer)
+                    Return m_MVRViewer
+                End Get
+                Set(value As Global.GUI.MVRViewer)
+                    If value Is m_MVRViewer Then Return
+                    If value IsNot Nothing Then Throw New Global.System.ArgumentException("Property can only be set to Nothing")
+                    Dispose__Instance__(m_MVRViewer)
+                End Set
+            End Property
         End Class
     End Module
 End Namespace
