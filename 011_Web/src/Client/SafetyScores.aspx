@@ -23,6 +23,7 @@
             <asp:BoundField DataField="Score8" HeaderText="Score 8" />
             <asp:TemplateField />
             <asp:BoundField DataField="Notes" HeaderText="Notes" />
+            <asp:HyperLinkField Text="Move" DataNavigateUrlFields="ID,ContractID" DataNavigateUrlFormatString="MoveSafetyScore.aspx?id={0}&amp;cid={1}" />
         </Columns>
     </asp:GridView>
     <asp:SqlDataSource ID="dsScores" runat="server" CancelSelectOnNullParameter="false"

@@ -1,0 +1,58 @@
+Imports System.Net
+Imports System.Text.RegularExpressions
+Imports Xunit
+
+' Pages reached only through a link on another page (issue 28): each job is started from that link.
+Public Class LinkedPagesTests
+
+    ' Follows the link to pageName.aspx?id=id from the current page; answers the address it opened.
+    Private Shared Function FollowLink(web As Site, folder As String, pageName As String, Optional id As Object = Nothing) As String
+        Dim href = Regex.Match(web.Html, "href=""(" & pageName & "\.aspx" & If(id Is Nothing, "", "\?id=" & id & "&amp;cid=1") & ")""").Groups(1).Value
+        Assert.NotEqual("", href)
+        Dim url = folder & WebUtility.HtmlDecode(href)
+        Assert.Equal(HttpStatusCode.OK, web.Get(url).StatusCode)
+        Return url
+    End Function
+
+    ' Move on the vehicle, roadside inspection and safety score lists moves the row to the contract chosen.
+    <Fact>
+    Public Sub MoveLinkOfAListMovesTheRow()
+        Dim target = CInt(Scalar("INSERT INTO Customer (Name, OwnerContractId) VALUES (@p0, 1); INSERT INTO ServiceContract (CustomerID, Status) VALUES (SCOPE_IDENTITY(), 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("Move target ")))
+        Scalar("INSERT INTO web_ClientContractsMap (clientId, contractId) VALUES (1, @p0)", target)
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        For Each list In {({"Vehicles", "MoveVehicle", "Vehicle", "(Unit, ContractID) VALUES ('Unit 7', 1)"}),
+                          ({"RoadsideInspections", "MoveRoadsideInspection", "RoadsideInspection", "(InspectionDate, ContractID) VALUES (GETDATE(), 1)"}),
+                          ({"SafetyScores", "MoveSafetyScore", "SafetyScore", "(ScoreDate, ContractID) VALUES (GETDATE(), 1)"})}
+            Dim id = CInt(Scalar($"INSERT INTO {list(2)} {list(3)}; SELECT CAST(SCOPE_IDENTITY() AS int)"))
+            web.Get($"/Client/{list(0)}.aspx?cid=1")
+            Dim page = FollowLink(web, "/Client/", list(1), id)
+
+            Dim r = web.PostBack(page, "btnMove", {"ddlToContract", CStr(target)})
+
+            Assert.EndsWith($"{list(0)}.aspx?cid=1", r.Headers.Location.ToString())
+            Assert.Equal(target, CInt(Scalar($"SELECT ContractID FROM {list(2)} WHERE ID=@p0", id)))
+        Next
+    End Sub
+
+    ' Remove on the maintenance schedule, service record, roadside inspection and training lists takes the row off the list.
+    <Fact>
+    Public Sub RemoveLinkOfAListTakesTheRowOff()
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        For Each list In {({"Vehicles", "RemoveSchedule", "MaintenanceSchedules (contractId, label, isActive) VALUES (1, 'Oil', 1)"}),
+                          ({"Vehicles", "RemoveServiceItem", "VehicleServiceItems (contractId, vehicleId, label, serviceDate) VALUES (1, 0, 'Tires', GETDATE())"}),
+                          ({"RoadsideInspections", "RemoveRoadsideInspection", "RoadsideInspection (InspectionDate, ContractID) VALUES (GETDATE(), 1)"}),
+                          ({"Training", "RemoveTraining", "Training (TrainingDate, ContractID) VALUES (GETDATE(), 1)"})}
+            Dim id = CInt(Scalar($"INSERT INTO {list(2)}; SELECT CAST(SCOPE_IDENTITY() AS int)"))
+            web.Get($"/Client/{list(0)}.aspx?cid=1")
+            Dim page = FollowLink(web, "/Client/", list(1), id)
+
+            Dim r = web.PostBack(page, "btnDelete")
+
+            Assert.EndsWith($"{list(0)}.aspx?cid=1", r.Headers.Location.ToString())
+            web.Get($"/Client/{list(0)}.aspx?cid=1")
+            Assert.DoesNotContain($"{list(1)}.aspx?id={id}&amp;", web.Html)
+        Next
+    End Sub
+End Class
