@@ -55,4 +55,15 @@ Public Class LinkedPagesTests
             Assert.DoesNotContain($"{list(1)}.aspx?id={id}&amp;", web.Html)
         Next
     End Sub
+
+    ' Each sign-in page links its forgot-password page.
+    <Fact>
+    Public Sub SignInPagesLinkForgotPassword()
+        Dim web As New Site()
+        For Each signIn In {({"/Client/", "Login", "ForgotPassword"}), ({"/Driver/", "Login", "ForgotPassword"}), ({"/Driver2/", "Login2", "ForgotPassword2"})}
+            web.Get(signIn(0) & signIn(1) & ".aspx")
+            FollowLink(web, signIn(0), signIn(2))
+            Assert.Contains("btnSubmit", web.Html)
+        Next
+    End Sub
 End Class

@@ -9,5 +9,6 @@
     <asp:Button ID="btnDefault" runat="server" Text="" style="display:none" />
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
     <asp:Button ID="btnLogin" runat="server" Text="Sign in" />
+    <a href="ForgotPassword.aspx">Forgot password</a>
     </asp:Panel>
 </asp:Content>

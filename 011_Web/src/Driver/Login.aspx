@@ -7,4 +7,5 @@
     <asp:Button ID="btnDefault" runat="server" Text="" style="display:none" />
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
     <asp:Button ID="btnLogin" runat="server" Text="Login" />
+    <a href="ForgotPassword.aspx">Forgot password</a>
 </asp:Content>

@@ -8,4 +8,5 @@
     <asp:Button ID="btnCancel" runat="server" Text="Cancel" CausesValidation="false" />
     <asp:Button ID="btnLogin" runat="server" Text="Login" />
     <a href="CreateAccount2.aspx">Create account</a>
+    <a href="ForgotPassword2.aspx">Forgot password</a>
 </asp:Content>
