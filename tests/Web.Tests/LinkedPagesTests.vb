@@ -66,4 +66,24 @@ Public Class LinkedPagesTests
             Assert.Contains("btnSubmit", web.Html)
         Next
     End Sub
+
+    ' The second wizard's criminal-background consent answered No stays on its step.
+    <Fact>
+    Public Sub Driver2BackgroundConsentRefusesNo()
+        Dim contractId = CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status, UsesCBC) VALUES (1, 'Active', 1); SELECT CAST(SCOPE_IDENTITY() AS int)"))
+        Dim appId = CInt(Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, currentFile, applicantAddress, applicantCity, applicantState, applicantZip)
+            VALUES (1, @p0, 'incomplete', 1, 'AgreementCBC.aspx', '1 Main St', 'Monroe', 'LA', '71201'); SELECT CAST(SCOPE_IDENTITY() AS int)", contractId))
+        Dim page = "/Driver2/AgreementCBC.aspx?appId=" & appId
+        Dim web As New Site()
+        web.Get(page)
+        web.Get("/Driver2/Login2.aspx")
+        web.PostBack("/Driver2/Login2.aspx", "btnLogin", {"txtEmail", "driver@example.test"}, {"txtPassword", "Secret#1"})
+        web.Get(page)
+
+        Dim r = web.PostBack(page, "btnNext", {"ynAgree$rbAnswer", "0"}, {"ynAgree2$rbAnswer", "1"})
+
+        Assert.Equal(HttpStatusCode.OK, r.StatusCode)
+        Assert.Contains("You must agree to continue.", web.Html)
+        Assert.Equal("AgreementCBC.aspx", Scalar("SELECT currentFile FROM web_DriverApplication WHERE id=@p0", appId))
+    End Sub
 End Class
