@@ -63,7 +63,7 @@ Partial Public Class VendorEntry
                         For Each prefix In {"txt", "chk", "cmb", "ddl"}
                             Dim found = Controls.Find(prefix & reader.GetName(i), True)
                             If found.Length = 0 Then Continue For
-                            If TypeOf found(0) Is CheckBox Then DirectCast(found(0), CheckBox).Checked = Not IsDBNull(reader(i)) AndAlso CBool(reader(i)) Else found(0).Text = If(IsDBNull(reader(i)), Nothing, CStr(reader(i)))
+                            If TypeOf found(0) Is CheckBox Then DirectCast(found(0), CheckBox).Checked = Not IsDBNull(reader(i)) AndAlso CBool(reader(i)) Else found(0).Text = If(IsDBNull(reader(i)) OrElse CStr(reader(i)) = "", Nothing, CStr(reader(i)))
                         Next
                     Next
                 End If

@@ -112,8 +112,8 @@ Public Class MenuJobTests
     <Fact>
     Public Sub VendorEntryClearsWhatTheChosenVendorLacksAndSavesEmptyBoxesReadably()
         Dim tag = Guid.NewGuid().ToString("N").Substring(0, 6)
-        Dim first = Scalar("INSERT INTO Vendor (Name, obviVioId, State) VALUES (@p0, @p1, 'TX'); SELECT SCOPE_IDENTITY()", "Vendor A " & tag, "OV" & tag)
-        Dim second = Scalar("INSERT INTO Vendor (Name) VALUES (@p0); SELECT SCOPE_IDENTITY()", "Vendor B " & tag)
+        Dim first = Scalar("INSERT INTO Vendor (Name, obviVioId, State, ContactState) VALUES (@p0, @p1, 'TX', 'CO'); SELECT SCOPE_IDENTITY()", "Vendor A " & tag, "OV" & tag)
+        Dim second = Scalar("INSERT INTO Vendor (Name, State) VALUES (@p0, ''); SELECT SCOPE_IDENTITY()", "Vendor B " & tag) 'no state as Save stores it, no contact state
         Try
             Using frm = FromMenu(Of GUI.VendorEntry)(Function(m) m.optVendorNetwork_VendorEntry)
                 frm.ddlVendor.SelectedItem = frm.ddlVendor.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = CInt(first))
@@ -121,7 +121,7 @@ Public Class MenuJobTests
                 frm.txtName.Text = ""
                 Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.btnSaveCustomer.PerformClick())) 'the vendor list reads it back
             End Using
-            Assert.Equal(New Object() {"", "", ""}, {Scalar("SELECT Name FROM Vendor WHERE ID=@p0", second), Scalar("SELECT obviVioId FROM Vendor WHERE ID=@p0", second), Scalar("SELECT State FROM Vendor WHERE ID=@p0", second)})
+            Assert.Equal(New Object() {"", "", "|"}, {Scalar("SELECT Name FROM Vendor WHERE ID=@p0", second), Scalar("SELECT obviVioId FROM Vendor WHERE ID=@p0", second), Scalar("SELECT State + '|' + ContactState FROM Vendor WHERE ID=@p0", second)})
         Finally
             Scalar("DELETE FROM Vendor WHERE ID=@p0 OR ID=@p1", first, second)
         End Try
