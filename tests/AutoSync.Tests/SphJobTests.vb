@@ -26,6 +26,10 @@ Public Class SphJobTests
 
         Assert.True(CBool(Scalar("SELECT SecondAttemptMade FROM DriverEmploymentHistory WHERE ID = @p0", historyId)))
         Assert.Equal("SPHRelease.pdf", Scalar("SELECT AttachmentName FROM AutomationServer_EmailsSent WHERE EmailTo = @p0 AND EmailSubject LIKE '%Lee, Ann%'", $"safety{u}@example.test"))
+        ' the seeded request names the previous employer and links its SPH form for this history row
+        Dim body = CStr(Scalar("SELECT EmailBody FROM AutomationServer_EmailsSent WHERE EmailTo = @p0", $"safety{u}@example.test"))
+        Assert.Contains("Gulf Haulers", body)
+        Assert.Contains($"SPHSubmittalForm.aspx?did={driverId}&pid={historyId}", body)
     End Sub
 
 End Class

@@ -36,7 +36,7 @@ Public Class EmailScreensTests
         Using frm As New GUI.DriverDPQStatusEmail()
             frm.Show()
             frm.FillData(driverId)
-            Assert.Equal("DPQStatus notice", frm.txtSubject.Text)
+            Assert.Equal("DPQ status of Status, Dee   (DPQ Test Freight)", frm.txtSubject.Text)
             Assert.Equal(1, frm.dgClientStaff.Rows.Count)
             Dim row = frm.dgClientStaff.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(4).Value) = staffEmail)
             Assert.Equal("YES", row.Cells(6).Value)
