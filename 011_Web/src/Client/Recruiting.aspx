@@ -15,4 +15,15 @@
     <asp:SqlDataSource ID="dsList" runat="server" ConnectionString="<%$ ConnectionStrings:CSLive %>" CancelSelectOnNullParameter="false" SelectCommand="SELECT id, clientId, applicantNameLast + ', ' + applicantNameFirst AS Applicant, status, dateSubmitted FROM web_DriverApplication WHERE clientId=@cid ORDER BY dateSubmitted DESC, id DESC">
       <SelectParameters><asp:QueryStringParameter Name="cid" QueryStringField="cid" Type="Int32" /></SelectParameters>
     </asp:SqlDataSource>
+    <h2>Qualified drivers</h2>
+    <asp:GridView ID="gvDrivers" runat="server" DataSourceID="dsDrivers" AutoGenerateColumns="false" EmptyDataText="No records.">
+        <Columns>
+            <asp:BoundField DataField="Name" HeaderText="Driver" />
+            <asp:BoundField DataField="Agency" HeaderText="Agency" />
+            <asp:HyperLinkField Text="Review" DataNavigateUrlFields="cid,ID" DataNavigateUrlFormatString="ReviewDriver.aspx?cid={0}&amp;id={1}" />
+        </Columns>
+    </asp:GridView>
+    <asp:SqlDataSource ID="dsDrivers" runat="server" ConnectionString="<%$ ConnectionStrings:CSLive %>" CancelSelectOnNullParameter="false" SelectCommand="SELECT d.ID, @cid AS cid, d.LastName + ', ' + d.FirstName AS Name, cust.Name AS Agency FROM Driver d LEFT JOIN ServiceContract sc ON sc.ID=d.ContractID LEFT JOIN Customer cust ON cust.ID=sc.CustomerID WHERE d.ContractID IN (SELECT agencyId FROM ContractAgencyMap WHERE contractId=@cid) AND EXISTS (SELECT 1 FROM web_ClientPermsMap m INNER JOIN web_ClientPerms p ON p.id=m.permId WHERE m.clientId=@clientId AND p.name='View Qualified Drivers') ORDER BY d.LastName, d.FirstName">
+      <SelectParameters><asp:QueryStringParameter Name="cid" QueryStringField="cid" Type="Int32" /><asp:SessionParameter Name="clientId" SessionField="ClientID" Type="Int32" /></SelectParameters>
+    </asp:SqlDataSource>
 </asp:Content>
