@@ -72,6 +72,13 @@ Public Class Browser
         Return r
     End Function
 
+    ''' <summary>Posts form fields as a page's script does (no postback); keeps the answer.</summary>
+    Public Function Post(url As String, ParamArray fields()() As String) As HttpResponseMessage
+        Dim r = Send(Function() _client.PostAsync(url, New FormUrlEncodedContent(fields.ToDictionary(Function(f) f(0), Function(f) f(1)))))
+        Html = r.Content.ReadAsStringAsync().Result
+        Return r
+    End Function
+
     ' A 502 is Mono's FastCGI host losing the answer (it fails to reset a redirect's thread abort): the request is
     ' sent again, up to three times in all.
     Private Function Send(request As Func(Of Threading.Tasks.Task(Of HttpResponseMessage))) As HttpResponseMessage

@@ -20,4 +20,39 @@ Public Class RecruitingTests
         Assert.Equal(HttpStatusCode.OK, web.Get("/Client/" & WebUtility.HtmlDecode(link)).StatusCode)
         Assert.Contains("value=""" & last & """", web.Html)
     End Sub
+
+    ' Not tested on a test's row posts its id and the reason to SetNotTested, which answers and marks the test.
+    <Fact>
+    Public Sub NotTestedMarksTheTestWithTheReason()
+        Dim name = Unique("Tested ")
+        Dim testId = CInt(Scalar("INSERT INTO DrugAlcoholTest (ContractID, DriverName, TestDate, Status, Notes) VALUES (1, @p0, GETDATE(), 'Scheduled', ''); SELECT CAST(SCOPE_IDENTITY() AS int)", name))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        web.Get("/Client/DrugAlcoholTests.aspx?cid=1")
+        Assert.Contains($"setNotTested({testId})", web.Html)
+        Assert.Contains("'SetNotTested.aspx'", web.Html)
+
+        web.Post("/Client/SetNotTested.aspx", {"testId", CStr(testId)}, {"reason", "on leave"})
+
+        Assert.Equal("success", web.Html)
+        Assert.Equal("Not Tested", Scalar("SELECT Status FROM DrugAlcoholTest WHERE ID=@p0", testId))
+        Assert.StartsWith("Reason Not Being Tested: on leave", CStr(Scalar("SELECT Notes FROM DrugAlcoholTest WHERE ID=@p0", testId)))
+    End Sub
+
+    ' Send link on Recruiting posts the contract, name and e-mail to EmailAppLink, which queues the link to start an application.
+    <Fact>
+    Public Sub SendLinkQueuesTheMailWithTheStartLink()
+        Dim email = Unique("applicant") & "@example.test"
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        web.Get("/Client/Recruiting.aspx?cid=1")
+        Assert.Contains("'EmailAppLink.aspx'", web.Html)
+
+        web.Post("/Client/EmailAppLink.aspx", {"contractId", "1"}, {"driverName", "Pat Applicant"}, {"driverEmail", email})
+
+        Assert.Equal("success", web.Html)
+        Dim body = CStr(Scalar("SELECT EmailBody FROM AutomationServer_EmailsSent WHERE EmailTo=@p0", email))
+        Assert.Contains("Pat Applicant", body)
+        Assert.Contains("Driver/StartApplication.aspx?clientId=1", body)
+    End Sub
 End Class

@@ -15,6 +15,20 @@
     <asp:SqlDataSource ID="dsList" runat="server" ConnectionString="<%$ ConnectionStrings:CSLive %>" CancelSelectOnNullParameter="false" SelectCommand="SELECT id, clientId, applicantNameLast + ', ' + applicantNameFirst AS Applicant, status, dateSubmitted FROM web_DriverApplication WHERE clientId=@cid ORDER BY dateSubmitted DESC, id DESC">
       <SelectParameters><asp:QueryStringParameter Name="cid" QueryStringField="cid" Type="Int32" /></SelectParameters>
     </asp:SqlDataSource>
+    <p>Email a driver the link to start an application: name <input id="driverName" /> e-mail <input id="driverEmail" />
+        <button type="button" onclick="emailAppLink()">Send link</button> <span id="emailAppLinkAnswer"></span></p>
+    <script>
+        function emailAppLink() {
+            var data = new FormData();
+            data.append('contractId', (/[?&]cid=(\d+)/.exec(location.search) || ['', ''])[1]);
+            data.append('driverName', document.getElementById('driverName').value);
+            data.append('driverEmail', document.getElementById('driverEmail').value);
+            var x = new XMLHttpRequest();
+            x.open('POST', 'EmailAppLink.aspx');
+            x.onload = function () { document.getElementById('emailAppLinkAnswer').textContent = x.responseText; };
+            x.send(data);
+        }
+    </script>
     <h2>Qualified drivers</h2>
     <asp:GridView ID="gvDrivers" runat="server" DataSourceID="dsDrivers" AutoGenerateColumns="false" EmptyDataText="No records.">
         <Columns>
