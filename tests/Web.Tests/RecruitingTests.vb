@@ -19,6 +19,7 @@ Public Class RecruitingTests
 
         Assert.Equal(HttpStatusCode.OK, web.Get("/Client/" & WebUtility.HtmlDecode(link)).StatusCode)
         Assert.Contains("value=""" & last & """", web.Html)
+        Scalar("DELETE FROM ContractAgencyMap WHERE agencyId=@p0", agencyId) ' contract 1 keeps only the agencies others gave it
     End Sub
 
     ' Not tested on a test's row posts its id and the reason to SetNotTested, which answers and marks the test.
