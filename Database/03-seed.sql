@@ -7,6 +7,8 @@ GO
 SET IDENTITY_INSERT dbo.CompanyEmails ON;
 INSERT INTO dbo.CompanyEmails ([id], [Address], [User], [Password]) VALUES (1, 'noreply@obdavio.test', 'noreply@obdavio.test', '');
 INSERT INTO dbo.CompanyEmails ([id], [Address], [User], [Password]) VALUES (2, 'compliance@obdavio.test', 'compliance@obdavio.test', '');
+-- the desktop's Email MVR (MVREmailClientStaff) queues its mail from this address
+INSERT INTO dbo.CompanyEmails ([id], [Address], [User], [Password]) VALUES (3, 'support@fleetservices.example', 'support@fleetservices.example', '');
 SET IDENTITY_INSERT dbo.CompanyEmails OFF;
 GO
 SET IDENTITY_INSERT dbo.SafetyScoreSetup ON;
@@ -577,7 +579,7 @@ INSERT INTO dbo.ContractProfileMap ([contractId], [profileId]) VALUES (1, 1);
 GO
 SET IDENTITY_INSERT dbo.Driver ON;
 -- SSNCrypt/DLNumberCrypt as Logic's Driver.Save writes them: StringExtensions.passwordEncrypt(value, Database.EncryptionKey) with the default key
-INSERT INTO dbo.Driver ([ID], [ContractID], [FirstName], [MiddleName], [LastName], [Suffix], [SSN], [SSNCrypt], [Email], [DLNumber], [DLNumberCrypt], [DLState], [DLClass], [DLExpire], [DOB], [CDL], [Terminated], [ApplicantOnly], [DriverAccountID], [EnteredBy], [EnteredDate]) VALUES (1, 1, 'Dale', '', 'Driver', '', '', '', 'driver@example.test', 'D1234567', 'eFhnWqNgIelBvr1oSHA1dcA3vh3W0mSfTBOtpS/04BM=', 'LA', 'A', '6/30/2030', '3/15/1980', 1, 0, 0, 1, 'SETUP', GETDATE());
+INSERT INTO dbo.Driver ([ID], [ContractID], [FirstName], [MiddleName], [LastName], [Suffix], [SSN], [SSNCrypt], [Email], [DLNumber], [DLNumberCrypt], [DLState], [DLClass], [DLExpire], [DOB], [CDL], [Terminated], [ApplicantOnly], [DriverAccountID], [HireDate], [EnteredBy], [EnteredDate]) VALUES (1, 1, 'Dale', '', 'Driver', '', '', '', 'driver@example.test', 'D1234567', 'eFhnWqNgIelBvr1oSHA1dcA3vh3W0mSfTBOtpS/04BM=', 'LA', 'A', '6/30/2030', '3/15/1980', 1, 0, 0, 1, '3/1/2020', 'SETUP', GETDATE());
 SET IDENTITY_INSERT dbo.Driver OFF;
 GO
 SET IDENTITY_INSERT dbo.web_DriverAccount ON;
