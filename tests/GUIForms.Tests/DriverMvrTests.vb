@@ -49,4 +49,56 @@ Public Class DriverMvrTests
         viewer.Close()
         entry.Close()
     End Sub
+
+    ' Send in Email MVR queues the report from the form's own sender; AutoSync's SendAllEmails sends it to the sink.
+    <Fact>
+    Public Sub EmailMvrIsSentBySendAllEmails()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
+        Dim recipient = "fleet" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@example.test"
+        Dim driver As New Logic.Driver With {.contractID = DriverEntryTests.NewContract(), .firstName = "Max", .lastName = "Mailed"}
+        driver.Save("admin", 1)
+        Dim reportId As Integer
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO ClientStaff (ContractID, Name, Email) VALUES (@c, 'Fleet Manager', @e);
+                INSERT INTO SuperVision_MVRReport (contractId, driverId, receivedDate, ClientName, FirstName, LastName, LicenseNumber, LicenseState, reportId)
+                VALUES (@c, @d, GETDATE(), 'Driver Test Freight', 'Max', 'Mailed', 'D7654321', 'LA', 7002); SELECT CAST(SCOPE_IDENTITY() AS int)", cn)
+            cmd.Parameters.AddWithValue("c", driver.contractID)
+            cmd.Parameters.AddWithValue("d", driver.id)
+            cmd.Parameters.AddWithValue("e", recipient)
+            reportId = CInt(cmd.ExecuteScalar())
+        End Using
+        Dim email = CType(GUI.FormRegistry.Get("MVREmailClientStaff"), GUI.MVREmailClientStaff)
+        email.RefreshGridView(driver.contractID, driver.id, reportId) 'as the viewer's Email MVR does
+        email.Show()
+        email.dgClientStaff.Rows(0).Cells(0).Value = True
+        Dim timer As New Timer With {.Interval = 50} 'answers the "Email has been sent!" message
+        AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.OK)
+        timer.Start()
+        email.btnSendEmail.PerformClick()
+        timer.Stop()
+
+        SignIn("support@fleetservices.example")
+        IO.Directory.CreateDirectory("C:/temp") 'SendAllEmails writes attachments to C:\temp (MONO_IOMAP: below the working folder)
+        Call New AutoSync.SendAllEmails().Run() 'the job AutoSync's engine runs as "SendAllEmails"
+
+        Dim sent = IO.Directory.GetFiles("/tmp/smtp-sink").Select(Function(f) IO.File.ReadAllText(f)).Where(Function(t) t.Contains("X-Sink-Rcpt-To: " & recipient)).ToList()
+        Assert.Single(sent)
+        Assert.Contains("X-Sink-Mail-From: support@fleetservices.example", sent(0))
+        Assert.Contains($"_MVR_{reportId}.pdf", sent(0))
+    End Sub
+
+    ' The sender's Google sign-in through the stand-in, cached where SendAllEmails loads it
+    Private Shared Sub SignIn(address As String)
+        Dim wrapper As New Logic.OauthDesktopWrapper(Logic.OauthProvider.CreateGoogleSmtpProvider())
+        wrapper.Provider.UserEmail = address
+        Dim request = CType(Net.WebRequest.Create(wrapper.GetFullAuthUri()), Net.HttpWebRequest)
+        request.AllowAutoRedirect = False
+        Using response = request.GetResponse()
+            wrapper.Provider.AuthorizationCode = Uri.UnescapeDataString(Text.RegularExpressions.Regex.Match(response.Headers("Location"), "[?&]code=([^&]*)").Groups(1).Value)
+        End Using
+        wrapper.LoadTokenCache(address)
+        wrapper.RequestAccessTokenAndUserEmail()
+    End Sub
 End Class
