@@ -6,19 +6,6 @@ Imports Xunit
 <Collection("database")>
 Public Class MailJobTests
 
-    ' The sender's Google sign-in, done once through the sign-in stand-in, cached as the program keeps it
-    Private Shared Sub SignIn(address As String)
-        Dim wrapper As New Logic.OauthDesktopWrapper(Logic.OauthProvider.CreateGoogleSmtpProvider())
-        wrapper.Provider.UserEmail = address
-        Dim request = CType(WebRequest.Create(wrapper.GetFullAuthUri()), HttpWebRequest)
-        request.AllowAutoRedirect = False
-        Using response = request.GetResponse()
-            wrapper.Provider.AuthorizationCode = Web.HttpUtility.ParseQueryString(New Uri(response.Headers("Location")).Query)("code")
-        End Using
-        wrapper.LoadTokenCache(address)
-        wrapper.RequestAccessTokenAndUserEmail()
-    End Sub
-
     <Fact>
     Public Sub SendAllEmailsDeliversQueuedMail()
         Dim recipient = $"driver{Unique()}@example.test"

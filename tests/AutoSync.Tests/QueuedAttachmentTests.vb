@@ -9,15 +9,7 @@ Public Class QueuedAttachmentTests
 
     <Fact>
     Public Sub SendAllEmailsSendsTheSecondToFifthAttachments()
-        Dim wrapper As New Logic.OauthDesktopWrapper(Logic.OauthProvider.CreateGoogleSmtpProvider())
-        wrapper.Provider.UserEmail = "noreply@obdavio.test"
-        Dim request = CType(WebRequest.Create(wrapper.GetFullAuthUri()), HttpWebRequest)
-        request.AllowAutoRedirect = False
-        Using response = request.GetResponse()
-            wrapper.Provider.AuthorizationCode = Web.HttpUtility.ParseQueryString(New Uri(response.Headers("Location")).Query)("code")
-        End Using
-        wrapper.LoadTokenCache("noreply@obdavio.test")
-        wrapper.RequestAccessTokenAndUserEmail()
+        SignIn("noreply@obdavio.test")
         Directory.CreateDirectory("C:/temp")
 
         Dim recipient = $"staff{Unique()}@example.test"

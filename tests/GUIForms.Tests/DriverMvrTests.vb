@@ -88,17 +88,4 @@ Public Class DriverMvrTests
         Assert.Contains("X-Sink-Mail-From: support@fleetservices.example", sent(0))
         Assert.Contains($"_MVR_{reportId}.pdf", sent(0))
     End Sub
-
-    ' The sender's Google sign-in through the stand-in, cached where SendAllEmails loads it
-    Private Shared Sub SignIn(address As String)
-        Dim wrapper As New Logic.OauthDesktopWrapper(Logic.OauthProvider.CreateGoogleSmtpProvider())
-        wrapper.Provider.UserEmail = address
-        Dim request = CType(Net.WebRequest.Create(wrapper.GetFullAuthUri()), Net.HttpWebRequest)
-        request.AllowAutoRedirect = False
-        Using response = request.GetResponse()
-            wrapper.Provider.AuthorizationCode = Uri.UnescapeDataString(Text.RegularExpressions.Regex.Match(response.Headers("Location"), "[?&]code=([^&]*)").Groups(1).Value)
-        End Using
-        wrapper.LoadTokenCache(address)
-        wrapper.RequestAccessTokenAndUserEmail()
-    End Sub
 End Class
