@@ -9,10 +9,10 @@ Partial Public Class DriverEmploymentHistory
         Dim sqlCommand As New SqlCommand()
         Dim sqlDataReader As SqlDataReader
         Dim sqlConnection As New SqlConnection(Database.ConnectionString)
-        ' Despite the names, driverWAID and driverID hold the signature ids read from the
+        ' Despite the names, driverWAID and docSigID hold the signature ids read from the
         ' history row, not driver ids.
         Dim driverWAID As Long = 0
-        Dim driverID As Long = 0
+        Dim docSigID As Long = 0
         ' Holds the driver's WebAppID; the query maps a null to 0, so this is 0 when the
         ' driver has no web app link or no Driver row joins.
         Dim driverWAID2 As Long = 0
@@ -111,7 +111,7 @@ Partial Public Class DriverEmploymentHistory
                     txtappID.Text = ""
                 End If
                 If Not IsDBNull(sqlDataReader("webAppSafetyHistoryReleaseSignatureID")) Then driverWAID = CLng(sqlDataReader("webAppSafetyHistoryReleaseSignatureID"))
-                If Not IsDBNull(sqlDataReader("docSafetyHistoryReleaseID")) Then driverID = CLng(sqlDataReader("docSafetyHistoryReleaseID"))
+                If Not IsDBNull(sqlDataReader("docSafetyHistoryReleaseID")) Then docSigID = CLng(sqlDataReader("docSafetyHistoryReleaseID"))
             End If
             sqlDataReader.Close()
             ' The signature lists are loaded only after the reader is closed, because the same
@@ -125,8 +125,8 @@ Partial Public Class DriverEmploymentHistory
             Else
                 cmbWebAppSig.SelectedIndex = -1
             End If
-            If driverID > 0 Then
-                JR.LoadItemInCombo(cmbDocSig, CStr(driverID), True)
+            If docSigID > 0 Then
+                JR.LoadItemInCombo(cmbDocSig, CStr(docSigID), True)
             Else
                 cmbDocSig.SelectedIndex = -1
             End If

@@ -12,8 +12,8 @@
     <div><label><input type="checkbox" id="yn3" runat="server" /> Was the applicant a safe and efficient driver?</label></div>
     <div><label><input type="checkbox" id="yn4" runat="server" /> Was the applicant involved in any accidents while employed by you?</label></div>
     <div><label>Reason for leaving</label> <asp:DropDownList ID="ddlReasonLeft" runat="server">
-        <asp:ListItem Value="">(choose)</asp:ListItem><asp:ListItem>Resigned</asp:ListItem><asp:ListItem>Discharged</asp:ListItem>
-        <asp:ListItem>Laid off</asp:ListItem><asp:ListItem>Retired</asp:ListItem><asp:ListItem>Other</asp:ListItem>
+        <asp:ListItem Value="">(choose)</asp:ListItem><asp:ListItem>Lay Off</asp:ListItem><asp:ListItem>Resignation</asp:ListItem>
+        <asp:ListItem>Termination</asp:ListItem><asp:ListItem>Other</asp:ListItem>
     </asp:DropDownList></div>
     <div><label><input type="checkbox" id="yn6" runat="server" /> Did the applicant have a verified positive drug test or an alcohol test of 0.04 or more?</label></div>
     <div><label><input type="checkbox" id="yn7" runat="server" /> Did the applicant have any other violation of the alcohol rules?</label></div>

@@ -79,6 +79,7 @@ Partial Public Class Vehicles
         Response.AddHeader("Content-Disposition", "attachment;filename=" + FileName)
         gvVehicles.GridLines = GridLines.Both
         gvVehicles.HeaderStyle.Font.Bold = True
+        gvVehicles.Columns(0).Visible = False
         gvVehicles.RenderControl(HtmlTextWriter)
         Response.Write(StrStream.ToString())
         ' Ends the response so the page's normal markup is not appended after the exported grid.

@@ -87,4 +87,31 @@ Public Class ClientPageTests
         Assert.Equal(HttpStatusCode.OK, driver.Get(link).StatusCode)
         Assert.Contains("value=""" & agency & """", driver.Html)
     End Sub
+
+    ' A training added with a driver chosen from the list (no name typed) is listed under that driver's name.
+    <Fact>
+    Public Sub TrainingListNamesTheDriverChosen()
+        Dim last = Unique("Trainee")
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, MiddleName, Suffix, Terminated, ContractID) VALUES ('Lee', @p0, '', '', 0, 1); SELECT CAST(SCOPE_IDENTITY() AS int)", last))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        web.Get("/Client/EditTraining.aspx?cid=1")
+        web.PostBack("/Client/EditTraining.aspx?cid=1", "btnSave", {"ddlDriver", CStr(driverId)}, {"ddlTopic", CStr(Scalar("SELECT MIN(ID) FROM TrainingTopic"))}, {"txtDate", Date.Today.ToString("yyyy-MM-dd")})
+        web.Get("/Client/Training.aspx?cid=1")
+        Assert.Contains(last & ", Lee", web.Html)
+    End Sub
+
+    ' Export answers the contract's vehicle list without the Move links of the page's grid.
+    <Fact>
+    Public Sub VehicleExportHoldsTheVehiclesAndNoMoveLink()
+        Dim unit = Unique("Unit ")
+        Scalar("INSERT INTO Vehicle (Unit, ContractID) VALUES (@p0, 1)", unit)
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        web.Get("/Client/Vehicles.aspx?cid=1")
+        Dim r = web.PostBack("/Client/Vehicles.aspx?cid=1", "btnExport")
+        Assert.Contains("VehicleList_1.xls", r.Content.Headers.ContentDisposition.ToString())
+        Assert.Contains(unit, web.Html)
+        Assert.DoesNotContain("MoveVehicle.aspx", web.Html)
+    End Sub
 End Class

@@ -145,12 +145,12 @@ Public Class WebTests
         web.Get(page)
         Assert.Contains("XXX-XX-6789", web.Html)
 
-        Dim r = web.PostBack(page, "btnSave", {"yn1", "on"}, {"yn2", "on"}, {"yn3", "on"}, {"ddlReasonLeft", "Resigned"}, {"ddl9", "N/A"},
+        Dim r = web.PostBack(page, "btnSave", {"yn1", "on"}, {"yn2", "on"}, {"yn3", "on"}, {"ddlReasonLeft", "Resignation"}, {"ddl9", "N/A"},
                              {"txtByName", "Morgan Safety"}, {"txtByTitle", "Safety Director"})
 
         Assert.Equal(HttpStatusCode.Found, r.StatusCode)
         Assert.Contains("SPHSubmittalComplete.aspx", r.Headers.Location.ToString())
-        Assert.Equal("Resigned", Scalar("SELECT ResultReasonLeaving FROM DriverEmploymentHistory WHERE ID=@p0 AND ResultReceived=1", historyId))
+        Assert.Equal("Resignation", Scalar("SELECT ResultReasonLeaving FROM DriverEmploymentHistory WHERE ID=@p0 AND ResultReceived=1", historyId))
         Assert.Equal("Morgan Safety", Scalar("SELECT SubmitBy FROM DriverEmploymentHistoryWebLinkLog WHERE DriverEmploymentHistoryID=@p0", historyId))
     End Sub
 
