@@ -64,7 +64,7 @@ Public Class AttachMvrToDriver
         Dim command As New SqlClient.SqlCommand
         Dim commandBlob As New SqlClient.SqlCommand
         Dim DocumentID As Int64 = 0
-        Dim conn As New SqlClient.SqlConnection(My.Settings.ConnectionString)
+        Using conn As New SqlClient.SqlConnection(My.Settings.ConnectionString)
         conn.Open()
         command.Connection = conn
 
@@ -75,7 +75,7 @@ Public Class AttachMvrToDriver
         command.Parameters.Add(New SqlClient.SqlParameter("@CategoryID", SqlDbType.BigInt)).Value = 3
         command.Parameters.Add(New SqlClient.SqlParameter("@SubCategoryId", SqlDbType.BigInt)).Value = 32
         command.Parameters.Add(New SqlClient.SqlParameter("@ItemID", SqlDbType.BigInt)).Value = report.driverId
-        Dim Expire = DateAdd(DateInterval.Year, 1, Now)
+        Dim Expire = DateAdd(DateInterval.Year, 1, report.receivedDate)
         command.Parameters.Add(New SqlClient.SqlParameter("@DocName", SqlDbType.VarChar)).Value = String.Format("{0}.MVR.Exp.{1}.{2}.{3}.pdf", report.driverLastName, Expire.Month, Expire.Day, Expire.Year)
         command.Parameters.Add(New SqlClient.SqlParameter("@FileType", SqlDbType.VarChar)).Value = "pdf"
         command.Parameters.Add(New SqlClient.SqlParameter("@EnteredBy", SqlDbType.VarChar)).Value = report.ReportSource
@@ -84,7 +84,7 @@ Public Class AttachMvrToDriver
 
         DocumentID = CType(command.ExecuteScalar(), Int64)
 
-        Dim connBlob As New SqlClient.SqlConnection(My.Settings.CSDriverDoc)
+        Using connBlob As New SqlClient.SqlConnection(My.Settings.CSDriverDoc)
 
         connBlob.Open()
         commandBlob.Connection = connBlob
@@ -102,6 +102,8 @@ Public Class AttachMvrToDriver
 
         conn.Close()
         connBlob.Close()
+        End Using
+        End Using
     End Sub
 
     Private Sub UpdateMVRExpire(ByVal report As MvrReportData)
@@ -153,7 +155,7 @@ Public Class AttachMvrToDriver
             setup = New ReportingClass.SetupClass(My.Settings.ConnectionString,
                                    reader("name"),
                                    reader("address1"),
-                                   CType(reader("city"), String) & ", " & reader("state") & CType(reader("zip"), String).TrimEnd("-", " "),
+                                   CType(reader("city"), String) & ", " & reader("state") & " " & CType(reader("zip"), String).TrimEnd("-", " "),
                                    reader("phone"))
         End Using
 
@@ -234,7 +236,7 @@ WHERE NeedsDriverDoc = 1 And SuperVision_MVRReport.driverId Is NULL And Not Driv
         Dim command As New SqlClient.SqlCommand
         Dim commandBlob As New SqlClient.SqlCommand
         Dim DocumentID As Int64 = 0
-        Dim conn As New SqlClient.SqlConnection(My.Settings.ConnectionString)
+        Using conn As New SqlClient.SqlConnection(My.Settings.ConnectionString)
         conn.Open()
         command.Connection = conn
 
@@ -254,7 +256,7 @@ WHERE NeedsDriverDoc = 1 And SuperVision_MVRReport.driverId Is NULL And Not Driv
 
         DocumentID = CType(command.ExecuteScalar(), Int64)
 
-        Dim connBlob As New SqlClient.SqlConnection(My.Settings.CSDriverDoc)
+        Using connBlob As New SqlClient.SqlConnection(My.Settings.CSDriverDoc)
 
         connBlob.Open()
         commandBlob.Connection = connBlob
@@ -272,6 +274,8 @@ WHERE NeedsDriverDoc = 1 And SuperVision_MVRReport.driverId Is NULL And Not Driv
 
         conn.Close()
         connBlob.Close()
+        End Using
+        End Using
     End Sub
 
     Private Sub FlagReportAsSaved(ByVal report As MvrReportData)
@@ -296,7 +300,7 @@ WHERE NeedsDriverDoc = 1 And SuperVision_MVRReport.driverId Is NULL And Not Driv
             setup = New ReportingClass.SetupClass(My.Settings.ConnectionString,
                                    reader("name"),
                                    reader("address1"),
-                                   CType(reader("city"), String) & ", " & reader("state") & CType(reader("zip"), String).TrimEnd("-", " "),
+                                   CType(reader("city"), String) & ", " & reader("state") & " " & CType(reader("zip"), String).TrimEnd("-", " "),
                                    reader("phone"))
         End Using
 
