@@ -72,7 +72,7 @@ Public Class BillReceivedMVRs
                     ShortDescription,Description,Location,Status)
                SELECT CASE WHEN ISNULL(DriverPreEmploymentMVR.ID,0)=0 THEN ISNULL(Rep.ReportSource,'[MVR]') ELSE ISNULL(Rep.ReportSource,'[MVR]')+' (' + ISNULL(DriverPreEmploymentMVR.RequestedBy,'') + ')' END,
                     GETDATE(),rep.contractId,
-                    CASE WHEN ISNULL(DriverPreEmploymentMVR.ID,0)=0 THEN ISNULL(Rep.ReportSource,'[MVR]') ELSE ISNULL(Rep.ReportSource,'[MVR] (') + ISNULL(DriverPreEmploymentMVR.RequestedBy,'') + ')' END,GETDATE(),
+                    CASE WHEN ISNULL(DriverPreEmploymentMVR.ID,0)=0 THEN ISNULL(Rep.ReportSource,'[MVR]') ELSE ISNULL(Rep.ReportSource,'[MVR]')+' (' + ISNULL(DriverPreEmploymentMVR.RequestedBy,'') + ')' END,GETDATE(),
                     CASE WHEN ISNULL(DriverPreEmploymentMVR.ID,0)=0 THEN ISNULL(req.sentById,0) ELSE 0 END,
                     GETDATE(),GETDATE(),0,5,     'MVR - ' + ISNULL(rep.FirstName+' ','')+ISNULL(rep.MiddleName+' ','')+ISNULL(rep.LastName,''),
                     '','','Closed'
