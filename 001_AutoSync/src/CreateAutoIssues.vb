@@ -134,7 +134,7 @@ Public Class CreateAutoIssues
       ProcessByDate("Driver", "HMEExpirationDate", "'Driver: ' + Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.Suffix,'')",
                     "Driver", "HME Expire",
                     " AND ISNULL(Driver.HireDate,'9/9/2099')<=GETDATE() AND ISNULL(Driver.Terminated,0)=0 AND ISNULL(Driver.Suspended,0)=0 " &
-                    "AND ISNULL(Driver.ApplicantOnly,0)=0 AND ISNULL(Driver.Unregulated,0)=0 AND ISNULL(Driver.DAOnly,0)=0 AND ISNULL(Driver.OtherDateEnabled,0)=1 " &
+                    "AND ISNULL(Driver.ApplicantOnly,0)=0 AND ISNULL(Driver.Unregulated,0)=0 AND ISNULL(Driver.DAOnly,0)=0 " &
                     "AND (ISNULL(Driver.CDL,0)=1 AND (ISNULL(Driver.X,0)=1 OR ISNULL(Driver.H,0)=1))")
 
 
@@ -270,7 +270,7 @@ Public Class CreateAutoIssues
 
       CheckClose("Driver", "MVRExpire", "'Driver: ' + Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.Suffix,'')", "Driver", "MVR Expire", " (Driver.Terminated=1 OR Driver.ApplicantOnly=1 OR Driver.Unregulated=1 OR Driver.DAOnly=1)")
 
-      CheckClose("Driver", "COVExpire", "'Driver: ' + Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.Suffix,'')", "Driver", "COV Expire", " (Driver.Terminated=1 OR Driver.ApplicantOnly=1 OR Driver.Unregulated=1 OR Driver.DAOnly=1)")
+      CheckClose("Driver", "COVExpire", "'Driver: ' + Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.Suffix,'')", "Driver", "Annual Review of Driving Record Expires", " (Driver.Terminated=1 OR Driver.ApplicantOnly=1 OR Driver.Unregulated=1 OR Driver.DAOnly=1)")
 
       CheckClose("Driver", "TWICExpiration", "'Driver: ' + Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.Suffix,'')", "Driver", "TWIC Expire", " (Driver.Terminated=1 OR Driver.TWIC=0 OR Driver.ApplicantOnly=1 OR Driver.Unregulated=1 OR Driver.DAOnly=1)")
 
@@ -353,6 +353,11 @@ Public Class CreateAutoIssues
       Return String.Format("Auto Issues -  Issues Created: " & Count_Issues & " Issues Closed: " & Count_IssuesClose & " Emails: " & Count_Emails)
 
     Catch ex As Exception
+      Try
+        cmd.CommandText = "INSERT INTO AutomationServer_Log (LogDate,CountEmails,CountIssues,CountIssuesClose) VALUES (GETDATE()," & Count_Emails & "," & Count_Issues & "," & Count_IssuesClose & ")"
+        cmd.ExecuteNonQuery()
+      Catch
+      End Try
       Return ex.ToString
     Finally
       cn.Close()
@@ -479,7 +484,7 @@ Public Class CreateAutoIssues
       SqlText &= "UPDATE Issues SET Status='Closed' FROM Issues LEFT JOIN SafetyScore ON Issues.ItemID=SafetyScore.ID WHERE Issues.Category='Safety Score' AND SafetyScore.ID IS NULL;"
       SqlText &= "UPDATE Issues SET Status='Closed' FROM Issues LEFT JOIN Accident ON Issues.ItemID=Accident.ID WHERE Issues.Category='Accident' AND Accident.ID IS NULL;"
       SqlText &= "UPDATE Issues SET Status='Closed' FROM Issues LEFT JOIN DrugAlcoholTest ON Issues.ItemID=DrugAlcoholTest.ID WHERE Issues.Category='Drug & Alcohol Test' AND DrugAlcoholTest.ID IS NULL;"
-      SqlText &= "UPDATE Issues SET Status='Closed' FROM Issues LEFT JOIN RegistrationDoc ON Issues.ItemID=RegistrationDoc.ID WHERE Issues.Category='Registration Doc' AND RegistrationDoc.ID IS NULL;"
+      SqlText &= "UPDATE Issues SET Status='Closed' FROM Issues LEFT JOIN RegistrationDoc ON Issues.ItemID=RegistrationDoc.ID WHERE Issues.Category IN ('Registration Doc','Registration Document') AND RegistrationDoc.ID IS NULL;"
       cmd.CommandText = SqlText
       cmd.ExecuteNonQuery()
 
@@ -566,7 +571,7 @@ Public Class CreateAutoIssues
                     WHERE ISNULL(AutomationServer_Alert2.AutoCloseIssue,Def.AutoCloseIssue)=1"
 
       If PWhereClause <> "" Then
-        SqlText &= " AND " & PWhereClause
+        SqlText &= " AND (" & PWhereClause & ")"
       End If
 
       SqlText &= " ORDER BY " & pDBTable & ".ContractID"
@@ -1352,7 +1357,7 @@ Public Class CreateAutoIssues
 
       dr = cmd.ExecuteReader
       While dr.Read
-        If dr("Email") <> "" Then
+        If Not IsDBNull(dr("Email")) AndAlso dr("Email") <> "" Then
           funcReturn = funcReturn & dr("Email") & ";"
         End If
       End While

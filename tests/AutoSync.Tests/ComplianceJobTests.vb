@@ -29,6 +29,46 @@ Public Class ComplianceJobTests
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Issues WHERE ContractID = @p0", contractId)))
     End Sub
 
+    ' The HME date of a CDL driver with a hazmat endorsement is watched whether or not the driver's "other date" is on
+    <Fact>
+    Public Sub CreateAutoIssuesOpensAnIssueForAnHmeAboutToExpire()
+        Dim contractId As Long
+        Dim driverId = LiveMvrDriver(Unique(), "TX", contractId)
+        Scalar("UPDATE Driver SET H = 1, HMEExpirationDate = @p0, HireDate = '2020-01-02' WHERE ID = @p1", Today.AddDays(10), driverId)
+
+        Run("CreateAutoIssues")
+
+        Assert.Equal("Open", Scalar("SELECT Status FROM Issues WHERE ItemID = @p0 AND Category = 'Driver' AND AUTO_Item = 'HME Expire' AND ContractID = @p1", driverId, contractId))
+    End Sub
+
+    ' A contract that turned auto-close off keeps its open issue when the vehicle no longer needs the check
+    <Fact>
+    Public Sub CreateAutoIssuesLeavesTheIssueOpenForAContractWithoutAutoClose()
+        Dim contractId As Long
+        LiveMvrDriver(Unique(), "TX", contractId)
+        Dim vehicleId = Insert("INSERT INTO Vehicle (ContractID, Unit, Make, TankerIExpire, NotInService, Suspended) VALUES (@p0, 'T1', 'Mack', 0, 0, 0)", contractId)
+        Insert("INSERT INTO AutomationServer_Alert2 (ContractID, Category, Item, CreateIssue, AutoCloseIssue, EmailClient, EmailDriver, EmailContractSpecialist) VALUES (@p0, 'Vehicle', 'I - Internal Visual', 1, 0, 0, 0, 0)", contractId)
+        Dim issueId = Insert("INSERT INTO Issues (ContractID, Category, ItemID, AUTO_Item, EnteredBy, Description, Status) VALUES (@p0, 'Vehicle', @p1, 'I - Internal Visual', 'AUTO SERVER', '', 'Open')", contractId, vehicleId)
+
+        Run("CreateAutoIssues")
+
+        Assert.Equal("Open", Scalar("SELECT Status FROM Issues WHERE ID = @p0", issueId))
+    End Sub
+
+    ' A contract specialist with no e-mail on file does not stop the run: the client's staff are still told
+    <Fact>
+    Public Sub CreateAutoIssuesMailsTheClientWhenTheSpecialistHasNoEmail()
+        Dim u = Unique(), contractId As Long
+        Dim driverId = LiveMvrDriver(u, "TX", contractId)
+        Scalar("UPDATE Driver SET DLExpire = @p0, HireDate = '2020-01-02' WHERE ID = @p1", Today.AddDays(10), driverId)
+        Scalar("INSERT INTO ServiceContractSpecialist (ServiceContractID, EmployeeID) VALUES (@p0, NULL)", contractId)
+        Insert("INSERT INTO ClientStaff (ContractID, CategoryID, Email, ENIssueDriver) VALUES (@p0, 1, @p1, 1)", contractId, $"safety{u}@example.test")
+
+        Run("CreateAutoIssues")
+
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailTo = @p0 AND EmailSubject LIKE '%DL Expire'", $"safety{u}@example.test;")))
+    End Sub
+
     <Fact>
     Public Sub DeleteReportBuilderReportsDropsReportsOlderThanThreeDays()
         Scalar("INSERT INTO ReportBuilder (ReportDate) VALUES (@p0)", Now.AddDays(-5))
