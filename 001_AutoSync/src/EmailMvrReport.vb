@@ -192,7 +192,7 @@ Public Class EmailMvrReport
                 My.Settings.ConnectionString,
                 dbr("name"),
                 dbr("address1"),
-                CStr(dbr("city")) & ", " & dbr("state") & CStr(dbr("zip")).TrimEnd("-"c, " "c),
+                CStr(dbr("city")) & ", " & dbr("state") & " " & CStr(dbr("zip")).TrimEnd("-"c, " "c),
                 dbr("phone")
             )
         End Using
