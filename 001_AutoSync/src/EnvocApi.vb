@@ -72,7 +72,7 @@ Public Class EnvocApi
         req.Headers.Add("Authorization", My.Settings.EnvocApiKey)
 
         If method = "POST" Or payload.Length > 0 Then
-            req.ContentLength = payload.Length
+            req.ContentLength = System.Text.Encoding.UTF8.GetByteCount(payload)
             Using sw As New StreamWriter(req.GetRequestStream)
                 sw.Write(payload)
             End Using

@@ -54,4 +54,14 @@ Public Class EnvocJobTests
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject = 'LADPS AutoServ Fatal Error' AND EmailBody LIKE @p0", $"%DL{clientId}%No driving record%")))
     End Sub
 
+    ' A webhook whose name is not plain ASCII
+    <Fact>
+    Public Sub ApiSendsANameWithAnAccent()
+        Dim api As New AutoSync.EnvocApi()
+        Dim response = api.addWebhook(New AutoSync.EnvocApi.AddWebhookRequest With {.name = "Café " & Unique(), .targetUrl = "http://127.0.0.1/hook", .[event] = "DriverFlagged"})
+
+        Assert.Contains("""success"": true", response)
+        api.deleteWebhook(CInt(Text.RegularExpressions.Regex.Match(response, """id"": (\d+)").Groups(1).Value))
+    End Sub
+
 End Class
