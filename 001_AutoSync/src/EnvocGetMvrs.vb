@@ -81,11 +81,11 @@ Public Class EnvocGetMvrs : Inherits ServiceBase
             Do While reader.Read()
                 ret.Add(New MvrRequestData With {
                             .requestId = reader("requestId"),
-                            .requestedBy = reader("sentBy"),
+                            .requestedBy = Logic.Conversion.ToString(reader("sentBy")),
                             .requestedDate = If(IsDBNull(reader("dateSent")), Nothing, CType(reader("dateSent"), Date?)),
                             .driverId = Logic.Conversion.ToInteger(reader("driverId")),
-                            .contractId = reader("contractId"),
-                            .customerName = reader("customerName"),
+                            .contractId = Logic.Conversion.ToInteger(reader("contractId")),
+                            .customerName = Logic.Conversion.ToString(reader("customerName")),
                             .dlClass = Logic.Conversion.ToString(Trim(reader("dlClass"))),
                             .dlNumber = reader("dlNumber"),
                             .DoNotBill = reader("DoNotBill")
@@ -353,6 +353,8 @@ Public Class EnvocGetMvrs : Inherits ServiceBase
         If Not String.IsNullOrEmpty(data.commercialLearnersPermitStatus) Then
             cmd.CommandText = classInsertQuery
             cmd.Parameters("Code").Value = data.commercialLearnersPermitClass
+            cmd.Parameters("Description").Value = data.commercialLearnersPermitClass
+            cmd.Parameters("Type").Value = "COMMERCIAL"
             cmd.Parameters("Status").Value = data.commercialLearnersPermitStatus
             cmd.Parameters("IssueDate").Value = DBNull.Value
             cmd.Parameters("ExpirationDate").Value = data.commercialLearnersPermitExpirationDate
@@ -379,6 +381,7 @@ Public Class EnvocGetMvrs : Inherits ServiceBase
             cmd.Parameters("ExpirationDate").Value = If(data.medicalCertificateExpirationDate.HasValue, CType(data.medicalCertificateExpirationDate.Value, DateTime), DBNull.Value)
             cmd.Parameters("Status").Value = If(Not String.IsNullOrEmpty(data.medicalCertificateStatus), data.medicalCertificateStatus, DBNull.Value)
             cmd.Parameters("SelfCertificate").Value = data.driverSelfCertification
+            cmd.Parameters("Description").Value = DBNull.Value
             cmd.Parameters("IssueDate").Value = If(data.medicalCertificateEffectiveDate.HasValue, CType(data.medicalCertificateEffectiveDate.Value, DateTime), DBNull.Value)
             cmd.Parameters("VarianceIssueDate").Value = If(data.varianceEffectiveDate.HasValue, CType(data.varianceEffectiveDate.Value, DateTime), DBNull.Value)
             cmd.Parameters("VarianceExpDate").Value = If(data.varianceExpirationDate.HasValue, CType(data.varianceExpirationDate.Value, DateTime), DBNull.Value)
@@ -410,6 +413,7 @@ Public Class EnvocGetMvrs : Inherits ServiceBase
             VALUES (@_reportId,@Type,@ViolSusDate,@ConvReinsDate,@StateDescription,@StatePoints,@CommercialIncident,@AcknowledgementDate,@AcknowledgedByFirstName,@AcknowledgedByLastName,@AcknowledgementStatus,@AlertId,@RiskPoints,
             @HazardousMaterialIndicator,@HardshipIssueDate,@SR22Compliance,@InterlockBeginDate,@InterlockEndDate,@Disposition,@PendingFeeLiteral,@IssuingAgency,@ArrestCity,@ArrestParish);
             SELECT @@IDENTITY;"
+            cmd.Parameters("Type").Value = DBNull.Value
             cmd.Parameters("ViolSusDate").Value = oconv.dateOfViolation
             cmd.Parameters("ConvReinsDate").Value = oconv.dateOfConviction
             cmd.Parameters("StateDescription").Value = oconv.violation & vbCrLf & "Court: " & oconv.courtLiteral & vbCrLf & "Vehicle Type: " & oconv.vehicleType & If(IsNumeric(oconv.feeAmount.Trim("$")), vbCrLf & "Fee: " & oconv.feeAmount, "")

@@ -64,4 +64,14 @@ Public Class EnvocJobTests
         api.deleteWebhook(CInt(Text.RegularExpressions.Regex.Match(response, """id"": (\d+)").Groups(1).Value))
     End Sub
 
+    ' An applicant's request (no driver, so no contract, customer or sender) is ordered like any other
+    <Fact>
+    Public Sub GetMvrsOrdersAnApplicantsRequestWithoutAContract()
+        Dim requestId = Insert("INSERT INTO SuperVision_MVRRequest (rDLState, rDLNumber, rDLClass, dateSent) VALUES ('LA', @p0, 'D', GETDATE())", "AP" & Unique())
+
+        Run("TorvevikGetMvrs")
+
+        Assert.Equal("Error", Scalar("SELECT RequestStatus FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
+    End Sub
+
 End Class
