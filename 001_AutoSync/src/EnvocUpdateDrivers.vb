@@ -169,7 +169,7 @@ Public Class EnvocUpdateDrivers : Inherits ServiceBase
 
 				If Not String.IsNullOrWhiteSpace(response) Then
 					Dim parsed = JsonConvert.DeserializeObject(Of EnvocApi.DeleteDriverResponse)(response)
-					Throw New Exception("Envoc returned an error while removing driver: " & parsed.errors.FirstOrDefault())
+					Return "Envoc returned an error while removing driver: " & parsed.errors.FirstOrDefault()
 				End If
 
 				localCommand.CommandText = "DELETE FROM EnvocRoster WHERE ourDriverId=@driverId"

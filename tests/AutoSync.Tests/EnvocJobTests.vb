@@ -74,4 +74,20 @@ Public Class EnvocJobTests
         Assert.Equal("Error", Scalar("SELECT RequestStatus FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
     End Sub
 
+    ' A removal Envoc refuses is mailed as skipped; the other drivers are still enrolled
+    <Fact>
+    Public Sub UpdateDriversGoesOnAfterARefusedRemoval()
+        Dim u = Unique(), contractId As Long
+        Dim driverId = LiveMvrDriver(u, "LA", contractId)
+        Dim goneId = LiveMvrDriver(u + 1, "LA", contractId)
+        Scalar("UPDATE Driver SET Terminated = 1 WHERE ID = @p0", goneId)
+        Insert("INSERT INTO EnvocRoster (envocDriverId, ourDriverId, dlNumber, dob) VALUES (@p0, @p1, @p2, '1980-03-04')", u, goneId, "DL" & (u + 1))
+
+        Run("TorvevikUpdateDrivers")
+        Scalar("DELETE FROM EnvocRoster WHERE ourDriverId = @p0", goneId)
+
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject = 'Envoc AutoServ Roster Errors' AND EmailBody LIKE @p0", $"%DriverId={goneId},%")))
+        Assert.True(CLng(Scalar("SELECT envocDriverId FROM EnvocRoster WHERE ourDriverId = @p0", driverId)) > 0)
+    End Sub
+
 End Class
