@@ -84,11 +84,17 @@ Public Class GoogleAPISync
             Return $"Google API Sync.  {count} Employees Processed."
 
         Catch ex As Exception
-            strSQL = "INSERT INTO GoogleAPISyncLog (LogDate,Result,ErrorText) VALUES (GETDATE(),@Result,@ErrorText)"
-            cmd.Parameters.Add(New SqlParameter("@Result", SqlDbType.VarChar)).Value = "ERROR"
-            cmd.Parameters.Add(New SqlParameter("@ErrorText", SqlDbType.VarChar)).Value = ex.ToString
-            cmd.CommandText = strSQL
-            cmd.ExecuteNonQuery()
+            Try
+                If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+                cmd.Parameters.Clear()
+                strSQL = "INSERT INTO GoogleAPISyncLog (LogDate,Result,ErrorText) VALUES (GETDATE(),@Result,@ErrorText)"
+                cmd.Parameters.Add(New SqlParameter("@Result", SqlDbType.VarChar)).Value = "ERROR"
+                cmd.Parameters.Add(New SqlParameter("@ErrorText", SqlDbType.VarChar)).Value = ex.ToString
+                cmd.CommandText = strSQL
+                cmd.ExecuteNonQuery()
+            Catch
+            End Try
+            Return $"Google API Sync.  {count} Employees Processed before an error."
         Finally
             connection.Close()
         End Try
@@ -185,7 +191,6 @@ Public Class GoogleAPISync
                 CalendarEvent.Reminders.Overrides = New List(Of EventReminder)
                 CalendarEvent.Reminders.Overrides.Add(OneHour)
 
-                CalendarEvent.Reminders = New [Event].RemindersData()
                 CalendarEvent.Reminders.UseDefault = False
                 Dim SendRequest = serviceCalendar.Events.Insert(CalendarEvent, "primary")
                 Dim createdEvent As [Event] = SendRequest.Execute()
@@ -285,9 +290,12 @@ Public Class GoogleAPISync
             Request.MaxResults = 1000
             Request.IncludeSpamTrash = True
             Request.Q = "after:" & DateAdd(DateInterval.Day, -2, Now.Date) & " before:" & DateAdd(DateInterval.Day, 1, Now.Date)
-            Dim response As ListMessagesResponse = Request.Execute()
+            Dim response As ListMessagesResponse
+            Do
+            response = Request.Execute()
             If response IsNot Nothing AndAlso response.Messages IsNot Nothing Then
                 For Each msg As Message In response.Messages
+                    Try
                     Dim mFrom As String = ""
                     Dim mTo As String = ""
                     Dim mDate As String = ""
@@ -317,8 +325,8 @@ Public Class GoogleAPISync
                         mBody = GetNestedBodyParts(msgDetails.Payload.Parts, "")
                     End If
                     Dim date1 As DateTime = DateTimeOffset.FromUnixTimeMilliseconds(msgDetails.InternalDate).DateTime
-                    Dim date2 As DateTime = date1 - New TimeSpan(5, 0, 0)
-                    If msgDetails.LabelIds(0).ToString = "SENT" Then
+                    Dim date2 As DateTime = DateTimeOffset.FromUnixTimeMilliseconds(msgDetails.InternalDate).LocalDateTime
+                    If msgDetails.LabelIds IsNot Nothing AndAlso msgDetails.LabelIds.Contains("SENT") Then
                         Dim rAddresses() As String = ExtractEmailAddressesFromString(mTo)
                         For inx As Integer = 0 To rAddresses.Count - 1
                             countFrom += CreateClientContact(msg.Id, mFrom, rAddresses(inx), date2, mSubject, mBody, "SEND", ID)
@@ -333,10 +341,16 @@ Public Class GoogleAPISync
                     End If
                     'End should be here or other emails won't be saved
                     count += 1
+                    Catch ex As Exception
+                        LogSyncError(ex.ToString)
+                    End Try
                 Next
             End If
+            Request.PageToken = If(response IsNot Nothing, response.NextPageToken, Nothing)
+            Loop While Not String.IsNullOrEmpty(Request.PageToken)
             Success = True
         Catch ex As Exception
+            LogSyncError(ex.ToString)
         Finally
         End Try
         Return Success
@@ -514,7 +528,7 @@ Public Class GoogleAPISync
                         ts
                     End If
                 Else
-                    Return GetNestedBodyParts(parts.Parts, str)
+                    str = GetNestedBodyParts(parts.Parts, str)
                 End If
             Next
 
@@ -538,6 +552,8 @@ Public Class GoogleAPISync
                 cmd.ExecuteScalar()
             End If
         Catch ex As Exception
+        Finally
+            connection.Close()
         End Try
     End Sub
 
@@ -556,6 +572,22 @@ Public Class GoogleAPISync
                 cmd.ExecuteScalar()
             End If
         Catch ex As Exception
+        Finally
+            connection.Close()
+        End Try
+    End Sub
+
+    Private Sub LogSyncError(ErrorText As String)
+        Try
+            Using Conn As New SqlConnection(My.Settings.ConnectionString)
+                Conn.Open()
+                Using cmd As New SqlCommand("INSERT INTO GoogleAPISyncLog (LogDate,Result,ErrorText) VALUES (GETDATE(),@Result,@ErrorText)", Conn)
+                    cmd.Parameters.Add(New SqlParameter("@Result", SqlDbType.VarChar)).Value = "ERROR"
+                    cmd.Parameters.Add(New SqlParameter("@ErrorText", SqlDbType.VarChar)).Value = ErrorText
+                    cmd.ExecuteNonQuery()
+                End Using
+            End Using
+        Catch
         End Try
     End Sub
 
