@@ -22,7 +22,7 @@ Public Class SendAllEmails
                 If cmd.ExecuteScalar() > 0 Then
                     Return 900
                 Else
-                    cmd.CommandText = "SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSent=0 AND EmailTo<>''"
+                    cmd.CommandText = "SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSent=0 AND EmailTo<>'' AND ISNULL(ErrorMessage,'')=''"
                     If cmd.ExecuteScalar() > 0 Then
                         Return 0
                     Else
@@ -138,7 +138,7 @@ Public Class SendAllEmails
                 End If
                 strEmailFromCombined = dr("EmailFrom")
                 strEmailFromName = dr("EmailFromName")
-                strEmailFromPW = dr("FROMPW")
+                strEmailFromPW = If(IsDBNull(dr("FROMPW")), "", dr("FROMPW"))
                 If dr("EmailSubject") = "New Client Notification" Or dr("EmailSubject") = strDPQCompleteEmailSubject Or dr("EmailSubject") = strEmailConstractServiceSubject Or dr("AttachmentName") <> "" Then
                     strSubject = dr("EmailSubject")
                     strBody = dr("EmailBody") & vbCrLf

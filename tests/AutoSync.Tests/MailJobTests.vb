@@ -41,6 +41,20 @@ Public Class MailJobTests
         Assert.Contains(Directory.GetFiles("/tmp/smtp-sink"), Function(f) File.ReadAllText(f).Contains("X-Sink-Rcpt-To: " & recipient))
     End Sub
 
+    ' A sender with no row among the company's mail accounts (so no stored password) still sends
+    <Fact>
+    Public Sub SendAllEmailsSendsForASenderWithoutAnAccountRow()
+        Dim u = Unique()
+        SignIn($"office{u}@obdavio.test")
+        Dim id = Insert("INSERT INTO AutomationServer_EmailsSent (EmailFrom, EmailFromName, EmailTo, EmailSubject, EmailBody, EmailSent, KeepSubject)
+            VALUES (@p0, 'Office', @p1, 'Hello', 'Body text', 0, 1)", $"office{u}@obdavio.test", $"client{u}@example.test")
+        Scalar("UPDATE AutomationServer_EmailsSent SET EmailSent = 1 WHERE EmailSent = 0 AND ID <> @p0", id)
+
+        Run("SendAllEmails")
+
+        Assert.True(CBool(Scalar("SELECT EmailSent FROM AutomationServer_EmailsSent WHERE ID = @p0", id)))
+    End Sub
+
     <Fact>
     Public Sub MvrNotificationMailsReportErrorsOnce()
         Dim contractId As Long
