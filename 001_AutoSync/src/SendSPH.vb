@@ -240,6 +240,8 @@ Public Class SendSPH
         Dim NewDocID As Long = 0
 
         Dim CAMSCN As New SqlClient.SqlConnection(Logic.Database.ConnectionString)
+        Dim ConDocs As SqlClient.SqlConnection = Nothing
+        Try
         CAMSCN.Open()
         cmdCAMS.Connection = CAMSCN
         strSQL = "Insert Into DocumentsNew (ContractId,ItemID,CategoryID,SubCategoryId,FileType,DocName,DocSize,EnteredDate,EnteredBy,EditedDate,EditedBy,UploadNotes,DocReviewed,DocReviewedDate,DocReviewedBy) "
@@ -267,7 +269,7 @@ Public Class SendSPH
 
         'Save file blob
         Logic.Database.IsTestDB = False
-        Dim ConDocs As New SqlClient.SqlConnection(Logic.Database.DocumentMannagerConnectionString("Driver"))
+        ConDocs = New SqlClient.SqlConnection(Logic.Database.DocumentMannagerConnectionString("Driver"))
         ConDocs.Open()
         cmdDocs.Connection = ConDocs
         cmdDocs.Parameters.Add(New SqlClient.SqlParameter("@DocBlob", SqlDbType.VarBinary)).Value = bBlob
@@ -277,8 +279,10 @@ Public Class SendSPH
         strSQLBlob = "INSERT INTO Documents (DocumentID,DocBlob,DocSize,FileType) VALUES (@DocumentID,@DocBlob,@DocSize,@FileType)"
         cmdDocs.CommandText = strSQLBlob
         cmdDocs.ExecuteNonQuery()
+        Finally
         CAMSCN.Close()
-        ConDocs.Close()
+        If ConDocs IsNot Nothing Then ConDocs.Close()
+        End Try
     End Sub
     Private Function GenerateReport(ID As Long) As Byte()
         Dim strEmployee As String = "Auto Server"
@@ -312,7 +316,7 @@ Public Class SendSPH
 
 
             Using rCAMS As SqlClient.SqlDataReader = cmdCAMS.ExecuteReader
-                If rCAMS.Read() = False OrElse String.IsNullOrEmpty(rCAMS(0)) = True Then
+                If rCAMS.Read() = False OrElse rCAMS.IsDBNull(0) OrElse String.IsNullOrEmpty(rCAMS(0)) = True Then
                     'No from address found
                     Return False
                 Else
@@ -325,7 +329,7 @@ Public Class SendSPH
 
             Dim strDriverName As String = "", strPrevEmployer As String = "", strProsEmployer As String = "", dRequestDate As Date = Now.Date, strLink As String = ""
             cmdCAMS = New SqlClient.SqlCommand("SELECT 
-			Driver.LastName + ', ' + Driver.FirstName + ' ' + driver.MiddleName + ' ' + driver.Suffix AS DriverName,
+			Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName,'') + ' ' + ISNULL(driver.Suffix,'') AS DriverName,
 			Driver.SSN,
 			DriverEmploymentHistory.EmployedFrom,
 			DriverEmploymentHistory.EmployedTo,
@@ -390,10 +394,10 @@ Public Class SendSPH
                         .EmailAttachmentLength = reader("DocSize"),
                         .isHTML = bEmailFromHTML}
                     Email.Create(CAMSCN)
+                    SendEmail = True
                 End If
                 reader.Close()
                 CDocsCN.Close()
-                SendEmail = True
             Else
                 Return True
 
