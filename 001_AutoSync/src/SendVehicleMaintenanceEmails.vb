@@ -123,11 +123,12 @@ Public Class SendVehicleMaintenanceEmails
             Return ex.ToString & " ID:" & emailID
         Finally
             connection.Close()
+            clientConnection2.Close()
         End Try
 
     End Function
     Private Function GetClientEmail(ContractID As Long) As String
-        Dim clientConnection As New SqlConnection(Logic.Database.ConnectionString)
+        Using clientConnection As New SqlConnection(Logic.Database.ConnectionString)
         Dim EmailToList As String = ""
 
         Dim cmd As New SqlCommand("SELECT Email FROM ClientStaff WHERE ContractID=@ContractID AND ISNULL(ENIssueVehicle,0)=1 AND ISNULL(Email,'')<>''", clientConnection)
@@ -144,10 +145,11 @@ Public Class SendVehicleMaintenanceEmails
         clientConnection.Close()
 
         Return EmailToList
+        End Using
     End Function
     Private Function SendEmail(EmailTo As String, VehicleServiceItemsID As Long) As Long
         Dim returnValue As Long = 0
-        Dim connection As New SqlConnection(Logic.Database.ConnectionString)
+        Using connection As New SqlConnection(Logic.Database.ConnectionString)
         Dim cmd As New SqlCommand
 
         connection.Open()
@@ -277,6 +279,7 @@ Public Class SendVehicleMaintenanceEmails
         returnValue = newEmail.id
 
         Return returnValue
+        End Using
     End Function
     Public Function ValidateEmail(strCheck As String) As Boolean
         Try
