@@ -244,6 +244,7 @@ Public Class SuperVisionSyncFtpFrom
             Dim ContractId As Integer = 0
             Dim DriverId As Integer = 0
 
+            cmd.Parameters("_requestId").Value = DBNull.Value
             If IsNumeric(report.Quoteback) Then
                 cmd.CommandText =
                     "SELECT req.driverId, ISNULL(ISNULL(d.contractId,req.rContractId),0) contractId,isnull(req.DoNotBill,0) AS DoNotBill
@@ -266,15 +267,17 @@ Public Class SuperVisionSyncFtpFrom
                 Using reader As SqlClient.SqlDataReader = cmd.ExecuteReader
                     Try
                         If Not reader.Read Then
+                            reader.Close()
                             Dim ExceptionBodyNoContract As String =
                                 "Cannot match up contract to MVR. Client ID: " & report.ClientId
                             HandleErrorProcessing(reportFile.Name, reportFile.Content.Length,
                                                   "MVR", reportFile.LastModified, ExceptionBodyNoContract,
                                                   connection, transaction)
+                        Else
+                            ContractId = reader(0)
                         End If
-
-                        ContractId = reader(0)
-                        If reader.Read Then
+                        If Not reader.IsClosed AndAlso reader.Read Then
+                            reader.Close()
                             Dim ExceptionBodyMultiClient As String =
                                 "Client in MVR is ambiguous. Client ID: " & report.ClientId
                             HandleErrorProcessing(reportFile.Name, reportFile.Content.Length,
@@ -650,9 +653,11 @@ Public Class SuperVisionSyncFtpFrom
             End While
         End Using
 
-        Return New List(Of String) From {
-            My.Settings.ClientEmail
-        }
+        If emailList.Count = 0 Then
+            emailList.Add(My.Settings.ClientEmail)
+        End If
+
+        Return emailList
     End Function
 
     Private Sub SendEmails(email As EmailData, connection As SqlClient.SqlConnection, transaction As SqlClient.SqlTransaction)

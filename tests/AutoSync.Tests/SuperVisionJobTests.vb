@@ -53,6 +53,46 @@ Public Class SuperVisionJobTests
         Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject = 'Error processing file from LiveMVR' AND EmailBody LIKE @p0", $"%1000.mvr.{clientId}.2.xml%")))
     End Sub
 
+    ' A report with no quoteback whose client no contract has is stored apart: the file's other report keeps its request
+    <Fact>
+    Public Sub SyncFromKeepsAReportOfAnUnknownClientApartFromTheFilesOtherReports()
+        Dim clientId = Unique(), contractId As Long
+        Dim requestId = Insert("INSERT INTO SuperVision_MVRRequest (driverId, dateSent) VALUES (@p0, GETDATE())", LiveMvrDriver(clientId, "TX", contractId))
+        Scalar("UPDATE Company SET SuperVisionSyncFromTime = @p0", Now.AddSeconds(-1))
+        Dim report = Function(attributes As String, client As Integer, licence As String) $"<MVRReport {attributes}><Client><ClientID>{client}</ClientID><ClientName>Bayou Freight</ClientName></Client>" &
+            $"<Driver><FirstName>Ann</FirstName><LastName>Lee</LastName><BirthDate>1980-03-04</BirthDate></Driver><License><LicenseNumber>{licence}</LicenseNumber><LicenseState>TX</LicenseState></License></MVRReport>"
+        Put($"1000.mvr.{clientId}.1.xml", "<MVRReports>" & report($"ReportID=""{clientId}"" Quoteback=""{requestId}""", clientId, "DL" & clientId) & report($"ReportID=""{clientId}""", clientId + 1, "DX" & clientId) & "</MVRReports>")
+
+        Run("SuperVisionSyncFtpFrom")
+
+        Using sftp As New SftpClient("127.0.0.1", 2222, "supervision", "supervision")
+            sftp.Connect()
+            sftp.DeleteFile($"/outgoing/1000.mvr.{clientId}.1.xml")
+        End Using
+        Assert.Equal(Scalar("SELECT ID FROM SuperVision_MVRReport WHERE LicenseNumber = @p0", "DL" & clientId), Scalar("SELECT reportId FROM SuperVision_MVRRequest WHERE id = @p0", requestId))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM SuperVision_MVRReport WHERE LicenseNumber = @p0 AND contractId IS NULL", "DX" & clientId)))
+    End Sub
+
+    ' Pointer notices go to the client's staff who take LiveMVR mail
+    <Fact>
+    Public Sub SyncFromMailsPointersToTheClientsStaff()
+        Dim clientId = Unique(), contractId As Long
+        LiveMvrDriver(clientId, "TX", contractId)
+        Insert("INSERT INTO ClientStaff (ContractID, CategoryID, Email, ENLiveMVR) VALUES (@p0, 1, @p1, 1)", contractId, $"safety{clientId}@example.test")
+        Scalar("UPDATE Company SET SuperVisionSyncFromTime = @p0", Now.AddSeconds(-1))
+        Put($"1000.pointer.{clientId}.1.xml", $"<PointerReport AbstractDate=""2024-05-01"" ReportID=""{clientId}""><Client><ClientID>{clientId}</ClientID><ClientName>Bayou Freight</ClientName>" &
+            "<DivisionName/><DivisionTag/></Client><Driver><DriverReferenceNumber/><FirstName>Ann</FirstName><MiddleName/><LastName>Lee</LastName><BirthDate>1980-03-04</BirthDate></Driver>" &
+            $"<License><LicenseNumber>DL{clientId}</LicenseNumber><LicenseState>TX</LicenseState></License><Pointers><Pointer><ActivityDate>2024-04-30</ActivityDate></Pointer></Pointers></PointerReport>")
+
+        Run("SuperVisionSyncFtpFrom")
+
+        Using sftp As New SftpClient("127.0.0.1", 2222, "supervision", "supervision")
+            sftp.Connect()
+            sftp.DeleteFile($"/outgoing/1000.pointer.{clientId}.1.xml")
+        End Using
+        Assert.Equal($"safety{clientId}@example.test", Scalar("SELECT EmailTo FROM AutomationServer_EmailsSent WHERE EmailSubject = 'Pointer Data from LiveMVR' AND EmailBody LIKE @p0", $"%DL{clientId}%"))
+    End Sub
+
     <Fact>
     Public Sub MvrsToOrdersPendingRequestsAndStoresTheAnswer()
         Dim clientId = Unique(), contractId As Long
