@@ -173,7 +173,7 @@ Partial Class APITest
         Me.txtPostData.Name = "txtPostData"
         Me.txtPostData.Size = New System.Drawing.Size(529, 125)
         Me.txtPostData.TabIndex = 30
-        Me.txtPostData.Text = "{""""case_number"""":""""184665"""",""""collection_site_link_id"""":""""8679""""}"
+        Me.txtPostData.Text = "{""case_number"":""184665"",""collection_site_link_id"":""8679""}"
         '
         'TextBox1
         '
