@@ -54,14 +54,15 @@ Public Class APITest
             'basic auth with base64 encoded uname+pw
             Dim usertext As String = Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes("USERNAME:PASSWORD"))
             req.Headers.Add("Authorization", "Basic " + usertext)
-            Dim stream As System.IO.Stream = req.GetRequestStream()
-            stream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
-            stream.Close()
-            Dim response As System.Net.HttpWebResponse = CType(req.GetResponse(), System.Net.HttpWebResponse)
-            Dim reader As System.IO.StreamReader
-            reader = New System.IO.StreamReader(response.GetResponseStream())
-            Dim rawResponse As String = reader.ReadToEnd()
-            retVal = rawResponse
+            Using stream As System.IO.Stream = req.GetRequestStream()
+                stream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
+            End Using
+            Using response As System.Net.HttpWebResponse = CType(req.GetResponse(), System.Net.HttpWebResponse)
+                Using reader As New System.IO.StreamReader(response.GetResponseStream())
+                    Dim rawResponse As String = reader.ReadToEnd()
+                    retVal = rawResponse
+                End Using
+            End Using
         Catch ex As Exception
             retVal = "ERROR " + ex.ToString
         Finally
@@ -98,7 +99,7 @@ Public Class APITest
         Dim pdata = ""
         'base oath does not allow for post data in header either... must be addede to url and not as a "post"
         Dim u As String
-        u = sURL & "&client_id=" & clientID & "&client_secret=" & clientSecret
+        u = sURL & "?client_id=" & clientID & "&client_secret=" & clientSecret
         Dim uu As New System.Uri(u)
         Dim resp As String
         Dim myWebRequest As System.Net.WebRequest
