@@ -9,7 +9,9 @@ Public Class AutomationServerSettings
     Sub New()
         InitializeComponent()
         If DesignMode Or LicenseManager.UsageMode = LicenseUsageMode.Designtime Then Exit Sub
-        UpdatePerPermissions(Logic.User.current.GeneratePermissionFunc)
+        Dim permFunc As Func(Of String, Boolean) = Logic.User.current.GeneratePermissionFunc
+        UpdatePerPermissions(permFunc)
+        If Not permFunc("Company Info") Then Exit Sub
         _gvAlerts_SelectionChanged = AddressOf gvAlerts_SelectionChanged
 
         LoadClients()
@@ -23,7 +25,11 @@ Public Class AutomationServerSettings
 
     Public Overloads Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
         If Not permFunc("Company Info") Then
-            Me.Close()
+            If IsHandleCreated Then
+                Me.Close()
+            Else
+                AddHandler Me.Shown, Sub(s, ev) Me.Close()
+            End If
         Else
             If Not CompanySettings.LoadCached().isOBDAVIO Then
                 chkEmailDriver.Visible = False
@@ -266,12 +272,11 @@ Public Class AutomationServerSettings
                     txtAutoIssueDueDays.Text = dr("DueDays")
                 End If
                 dr.Close()
-                conn.Close()
-                Cursor.Current = Cursors.Default
             Catch ex As Exception
                 Me.HandleException("An Error Occurred while Loading Item", ex)
             Finally
-
+                conn.Close()
+                Cursor.Current = Cursors.Default
             End Try
 
         End If
@@ -289,12 +294,11 @@ Public Class AutomationServerSettings
                 cmd.Parameters.Add(New SqlParameter("@ID", SqlDbType.BigInt)).Value = ddlAutoIssueDueDays.SelectedItem.Value
                 cmd.Parameters.Add(New SqlParameter("@DueDays", SqlDbType.BigInt)).Value = JR.GetValue(txtAutoIssueDueDays.Text)
                 cmd.ExecuteNonQuery()
-                conn.Close()
-                Cursor.Current = Cursors.Default
             Catch ex As Exception
                 Me.HandleException("An Error Occurred while Saving Item", ex)
             Finally
-
+                conn.Close()
+                Cursor.Current = Cursors.Default
             End Try
 
 

@@ -160,4 +160,26 @@ Public Class MenuJobTests
             Scalar("DELETE FROM Employee WHERE UserName=@p0", name)
         End Try
     End Sub
+
+    'A user without a screen's permission who opens it as its menu item does gets no window and no error.
+    <Fact>
+    Public Sub ScreensCloseForAUserWithoutTheirPermission()
+        Dim name = "noperm" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Scalar("INSERT INTO Employee (UserName, FirstName, LastName, Password, Inactive) VALUES (@p0, 'No', 'Rights', @p1, 0)", name, Logic.User.PasswordHash("pw"))
+        CType(GUI.FormRegistry.Get("MDI"), Form).Show()
+        Try
+            Assert.True(Logic.User.Login(name, "pw"))
+            For Each screen In {"AutomationServerSettings", "ClientContactTaskTypeEntry", "ClientWebMessagesEntry", "ContractEndReasonEntry", "DriverWebAccountEdit", "DrugAndAlcoholTestTypeEntry", "ClientContactEntry",
+                                  "ClientWebAccountEntry", "ClientContactTypeEntry", "CommodityHauledEntry", "ProspectActionEntry", "ClientEntry_OBDAVIO", "DriverEntry",
+                                  "HOSMassUpdate", "SafetyScoreEntry", "SearchNavigator", "ServiceItemEntry", "WebAppEntry"}
+                Dim frm = CType(GUI.FormRegistry.Get(screen), Form)
+                GUI.FormExtensions.ShowNormal(frm)
+                Application.DoEvents()
+                Assert.True(frm.IsDisposed, screen)
+            Next
+        Finally
+            Assert.True(Logic.User.Login("admin", "admin"))
+            Scalar("DELETE FROM Employee WHERE UserName=@p0", name)
+        End Try
+    End Sub
 End Class
