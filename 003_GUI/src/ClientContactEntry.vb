@@ -66,7 +66,10 @@ Public Class ClientContactEntry
     End Sub
 
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
-        If Not permFunc("Client Contact Entry/Edit") Then Me.Close() : Exit Sub
+        If Not permFunc("Client Contact Entry/Edit") Then
+            If IsHandleCreated Then Me.Close() Else AddHandler Me.Shown, Sub(s, ev) Me.Close()
+            Exit Sub
+        End If
         tabContactInfo_Contents.UpdatePerPermissions(permFunc)
         tabTaskInfo_Contents.UpdatePerPermissions(permFunc)
     End Sub
