@@ -96,11 +96,13 @@ Public Class ClientContactTaskTypeEntry
             ]]>.Value
 
         Dim cn As New SqlClient.SqlConnection(Database.ConnectionString)
+        Dim tx As SqlClient.SqlTransaction = Nothing
 
         Try
             Dim cmd As SqlClient.SqlCommand
             cn.Open()
-            cmd = New SqlClient.SqlCommand(deleteSql, cn)
+            tx = cn.BeginTransaction()
+            cmd = New SqlClient.SqlCommand(deleteSql, cn, tx)
             cmd.Parameters.AddWithValue("taskId", Me._taskType.id)
             cmd.ExecuteNonQuery()
 
@@ -129,9 +131,11 @@ Public Class ClientContactTaskTypeEntry
                     cmd.ExecuteNonQuery()
                 End If
             Next
+            tx.Commit()
 
         Catch ex As Exception
-            Me.HandleException("Error saving state prices.", ex)
+            If tx IsNot Nothing Then tx.Rollback()
+            Throw
         Finally
             cn.Close()
 
@@ -181,7 +185,11 @@ Public Class ClientContactTaskTypeEntry
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
 
         If permFunc.Invoke("Administrative Item Entry/Edit") = False Then
-            Me.Close()
+            If Me.IsHandleCreated Then
+                Me.Close()
+            Else
+                AddHandler Me.Shown, Sub(s As Object, ev As EventArgs) Me.Close()
+            End If
             Exit Sub
         End If
 
