@@ -23,7 +23,10 @@ Public Class ClientWebAccountEntry
     End Sub
 
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
-        If Not permFunc("Client Web Account Entry/Edit") Then Me.Close() : Exit Sub
+        If Not permFunc("Client Web Account Entry/Edit") Then
+            If IsHandleCreated Then Me.Close() Else AddHandler Me.Shown, Sub(s, ev) Me.Close()
+            Exit Sub
+        End If
         Me.btnDelete.HasPermission = permFunc("Delete Client Web Account")
     End Sub
 
@@ -189,7 +192,7 @@ Public Class ClientWebAccountEntry
             'add back the ones that needed to be reconciled against the parent node further in the loop and got added to the rootNodes
             For Each cn As TreeNode In rootNodes
                 contract = If(cn.Tag, New ContractData)
-                contractNodes(contract.parentId).Nodes.Add(cn)
+                If contractNodes.ContainsKey(contract.parentId) Then contractNodes(contract.parentId).Nodes.Add(cn)
             Next
 
             lstContracts.BeginUpdate()
@@ -266,6 +269,7 @@ Public Class ClientWebAccountEntry
         If _user.id = 0 Then
             btnNew.Enabled = False
             btnDelete.Enabled = False
+            txtLastLogin.Text = ""
             txtUsername.Enabled = True
             txtPassword.Width = txtUsername.Width
             reminder.SetReminder(txtPassword, Nothing)
@@ -320,15 +324,15 @@ Public Class ClientWebAccountEntry
 #End Region
 
     Private Sub btnSelectAll_Click(sender As Object, e As EventArgs) Handles btnSelectAll.Click
-        For i As Integer = 0 To lstContracts.Nodes.Count - 1
-            lstContracts.Nodes(i).Checked = True
+        For Each node As TreeNode In contractNodes.Values
+            node.Checked = True
         Next
 
     End Sub
 
     Private Sub btnSelectNone_Click(sender As Object, e As EventArgs) Handles btnSelectNone.Click
-        For i As Integer = 0 To lstContracts.Nodes.Count - 1
-            lstContracts.Nodes(i).Checked = False
+        For Each node As TreeNode In contractNodes.Values
+            node.Checked = False
         Next
 
     End Sub

@@ -112,4 +112,42 @@ Public Class ClientFormTests
             Assert.Equal(7, check.contactTypeID)
         End Using
     End Sub
+
+    'The client web account window's contract tree, for the admin: a contract whose owner contract is not active is
+    'listed on its own, and Select All / Select None reach the contracts listed under their owner.
+    <Fact>
+    Public Sub WebAccountContractTreeListsContractsWithAnInactiveOwnerAndSelectsThoseUnderAnOwner()
+        Dim ids As New List(Of Long)
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("", cn)
+            cmd.Parameters.AddWithValue("o", 0L)
+            cmd.Parameters.AddWithValue("s", "")
+            For Each status In {"Pending", "Active", "Active", "Active"}
+                cmd.CommandText = "INSERT INTO Customer (Name, OwnerContractId) VALUES ('Web Tree Freight', NULLIF(@o, 0)); INSERT INTO ServiceContract (CustomerID, Status) VALUES (SCOPE_IDENTITY(), @s); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)"
+                cmd.Parameters("o").Value = If(ids.Count = 2, ids(0), If(ids.Count = 3, ids(1), 0L))
+                cmd.Parameters("s").Value = status
+                ids.Add(CLng(cmd.ExecuteScalar()))
+            Next
+        End Using
+        Try
+            Using frm As New GUI.ClientWebAccountEntry()
+                frm.Show()
+                Dim nodes = frm.lstContracts.Nodes.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(n.Nodes.Cast(Of TreeNode)))
+                Dim node = Function(id As Long) nodes.Single(Function(n) n.Text.EndsWith(" - " & id))
+                Assert.Null(node(ids(2)).Parent)
+                Assert.Same(node(ids(1)), node(ids(3)).Parent)
+                frm.tabs.SelectedTab = frm.TabPage3
+                frm.btnSelectAll.PerformClick()
+                Assert.True(node(ids(3)).Checked)
+                frm.btnSelectNone.PerformClick()
+                Assert.False(node(ids(3)).Checked)
+            End Using
+        Finally
+            Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New System.Data.SqlClient.SqlCommand("DELETE FROM Customer WHERE ID IN (SELECT CustomerID FROM ServiceContract WHERE ID IN (" & String.Join(",", ids) & ")); DELETE FROM ServiceContract WHERE ID IN (" & String.Join(",", ids) & ")", cn)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
 End Class
