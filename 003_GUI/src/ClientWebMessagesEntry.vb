@@ -7,8 +7,13 @@ Public Class ClientWebMessagesEntry
 
     Private _monitor As SaveMonitor
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
-        If Not permFunc.Invoke("Client Web Messages Entry/Edit") Then _
-            Close()
+        If Not permFunc.Invoke("Client Web Messages Entry/Edit") Then
+            If IsHandleCreated Then
+                Close()
+            Else
+                AddHandler Shown, Sub(s, e) Close()
+            End If
+        End If
 
     End Sub
 
@@ -68,6 +73,7 @@ Public Class ClientWebMessagesEntry
         Catch ex As Exception
 
             Me.HandleException("Error saving client web message.", ex)
+            Return
 
         End Try
 
