@@ -52,7 +52,7 @@ Public Class CollectionSiteSearch
                 Dim zip As String = txtZip.Text
 
                 If String.IsNullOrWhiteSpace(address & city & state & zip) Then
-                    Dim geoWatcher As New GeoCoordinateWatcher()
+                    Using geoWatcher As New GeoCoordinateWatcher()
                     geoWatcher.TryStart(False, TimeSpan.FromMilliseconds(1000))
                     Dim coord As GeoCoordinate = geoWatcher.Position.Location
                     If coord.IsUnknown Then
@@ -64,6 +64,7 @@ Public Class CollectionSiteSearch
                         _AddressPosition.Latitude = coord.Latitude
                         _AddressPosition.Longitude = coord.Longitude
                     End If
+                    End Using
                 Else
                     _AddressPosition = GoogleMap.GetLocation(address, city, state, zip, Nothing)
                     _AddressChanged = False
