@@ -138,7 +138,7 @@ Public Class CollectionSiteSearchNew
     End Sub
 
     Public Sub AddCenterMarker(lat As Double, lng As Double)
-        WebView21.CoreWebView2.ExecuteScriptAsync($"addCenterMarker({lat:0.000},{lng:0.000})")
+        WebView21.CoreWebView2.ExecuteScriptAsync(FormattableString.Invariant($"addCenterMarker({lat:0.000},{lng:0.000})"))
         Dim pos As New GeoPosition With {.Latitude = lat, .Longitude = lng}
         If markerPositions.ContainsKey(0) Then
             markerPositions(0) = pos
@@ -149,7 +149,7 @@ Public Class CollectionSiteSearchNew
 
     Public Sub AddMarker(title As String, lat As Double, lng As Double, Optional id As Integer = 0)
         Dim safeTitle As String = If(title, "").Replace("\", "\\").Replace("'", "\'")
-        WebView21.CoreWebView2.ExecuteScriptAsync($"addMarker({lat:0.000},{lng:0.000},'{safeTitle}',{id})")
+        WebView21.CoreWebView2.ExecuteScriptAsync(FormattableString.Invariant($"addMarker({lat:0.000},{lng:0.000},'{safeTitle}',{id})"))
         Dim pos As New GeoPosition With {.Latitude = lat, .Longitude = lng}
         If markerPositions.ContainsKey(id) Then
             markerPositions(id) = pos
@@ -159,7 +159,7 @@ Public Class CollectionSiteSearchNew
     End Sub
 
     Public Sub ClearMarkers()
-        WebView21.CoreWebView2.ExecuteScriptAsync("clearMarkers")
+        WebView21.CoreWebView2.ExecuteScriptAsync("clearMarkers()")
         markerPositions.Clear()
     End Sub
 
@@ -170,7 +170,7 @@ Public Class CollectionSiteSearchNew
     End Sub
 
     Public Sub CenterMap(lat As Double, lng As Double)
-        WebView21.CoreWebView2.ExecuteScriptAsync($"centerMap({lat:0.000},{lng:0.000})")
+        WebView21.CoreWebView2.ExecuteScriptAsync(FormattableString.Invariant($"centerMap({lat:0.000},{lng:0.000})"))
     End Sub
 
     Public Sub New()
@@ -217,9 +217,11 @@ Handles txtAddress.TextChanged, txtCity.TextChanged, ddlState.SelectedIndexChang
                 Dim aState = ddlState.SelectedItem
                 Dim aZip As String = txtZip.Text
                 If String.IsNullOrWhiteSpace(aAddress & aCity & aState & aZip) Then
-                    Dim watcher As New GeoCoordinateWatcher
-                    watcher.TryStart(False, TimeSpan.FromMilliseconds(1000))
-                    Dim coord As GeoCoordinate = watcher.Position.Location
+                    Dim coord As GeoCoordinate
+                    Using watcher As New GeoCoordinateWatcher
+                        watcher.TryStart(False, TimeSpan.FromMilliseconds(1000))
+                        coord = watcher.Position.Location
+                    End Using
                     If coord.IsUnknown Then
                         _AddressPosition.Latitude = Double.NaN
                         _AddressPosition.Longitude = Double.NaN
