@@ -3,10 +3,11 @@ Imports System.Data.SqlClient
 
 Public Class CompanySettings_Emails
     Dim _settings As CompanySettings
+    Dim _currentTemplate As String = Nothing
     Public IsTabActive As Boolean = False
 
     Public Sub GetUserEdits()
-        _SaveEmail(lstTemplates.SelectedItem)
+        _SaveEmail(_currentTemplate)
     End Sub
     Public Sub SetValues(settings As CompanySettings)
         hecBody.LicenceKey = "YOUR-LICENCE-KEY"
@@ -23,19 +24,23 @@ Public Class CompanySettings_Emails
 
         End Using
 
+        _currentTemplate = Nothing
         _settings = settings
         lstTemplates.SelectedIndex = 0
     End Sub
 
     Private Sub lstTemplates_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstTemplates.SelectedIndexChanged
+        _SaveEmail(_currentTemplate)
         _LoadEmail(lstTemplates.SelectedItem)
     End Sub
     Private Sub _LoadEmail(name As String)
+        _currentTemplate = Nothing
         txtBody.Visible = True
         hecBody.Visible = True
         txtBody.Text = ""
 
         If IsTabActive Then
+            _currentTemplate = name
             hecBody.Document.Body.InnerText = ""
             Select Case name
                 Case "HTML Editor Test"
@@ -668,7 +673,7 @@ Public Class CompanySettings_Emails
             email.EmailTo = txtTestTo.Text
             email.EmailSubject = txtSubject.Text
             email.KeepSubject = True
-            email.EmailBody = IIf(hecBody.Visible, hecBody.Document.Body.InnerHtml, txtBody.Text)
+            email.EmailBody = IIf(chkSendAsHTML.Checked OrElse txtBody.Text = "", hecBody.Document.Body.InnerHtml, txtBody.Text)
             email.isHTML = chkSendAsHTML.Checked
             email.Create()
         End If

@@ -58,6 +58,27 @@ Public Class CompanySettingsTests
         saved.Save()
     End Sub
 
+    'An e-mail template's edits are kept when another template is chosen before saving.
+    <Fact>
+    Public Sub EmailTemplateEditedBeforeChoosingAnotherIsSaved()
+        Dim before As New Logic.CompanySettings
+        Dim subject = "DPQ done " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Using frm As New GUI.CompanySettings_OBDAVIO()
+            frm.Show()
+            frm.TabControl1.SelectedIndex = 4
+            Dim emails = frm.tabContents_Emails
+            emails.lstTemplates.SelectedItem = "DPQ Status"
+            emails.lstTemplates.SelectedItem = "DPQ Complete"
+            emails.txtSubject.Text = subject
+            emails.lstTemplates.SelectedItem = "DPQ Status"
+            Assert.Equal("Saved;", Closing(Sub() frm.btnSave.PerformClick()))
+        End Using
+        Dim saved As New Logic.CompanySettings
+        Assert.Equal(subject, saved.dpqCompleteEmailSubject)
+        saved.dpqCompleteEmailSubject = before.dpqCompleteEmailSubject
+        saved.Save()
+    End Sub
+
     <Fact>
     Public Sub ServiceAgreementTemplateLoadsAndSavesTheTemplateAndEmailProgram()
         GUI.FormsRegistration.Register()
