@@ -119,9 +119,14 @@ Public Class CompanySettings_OBDAVIO
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim imgData As Byte() = {}
+        Dim pdfPath As String = Nothing
+        Using dlg As New OpenFileDialog With {.Filter = "PDF files (*.pdf)|*.pdf"}
+            If dlg.ShowDialog(Me) <> DialogResult.OK Then Return
+            pdfPath = dlg.FileName
+        End Using
 
         Try
-            Dim br As New IO.BinaryReader(IO.File.OpenRead("C:\Data\Projects\TorlaLin\Temp\SELLETIA TPA FLYER w FAQ.pdf"))
+            Dim br As New IO.BinaryReader(IO.File.OpenRead(pdfPath))
             imgData = br.ReadBytes(CInt(br.BaseStream.Length))
             br.Close()
             br = Nothing
@@ -135,7 +140,7 @@ Public Class CompanySettings_OBDAVIO
                 sql = "UPDATE Company SET DrugTestPositiveEmailAttachmentPDFData=@DrugTestPositiveEmailAttachmentPDFData,DrugTestPositiveEmailAttachmentPDFSize=@DrugTestPositiveEmailAttachmentPDFSize,DrugTestPositiveEmailAttachmentPDFName=@DrugTestPositiveEmailAttachmentPDFName"
                 cmd.Parameters.AddWithValue("@DrugTestPositiveEmailAttachmentPDFData", imgData)
                 cmd.Parameters.AddWithValue("@DrugTestPositiveEmailAttachmentPDFSize", imgData.Length)
-                cmd.Parameters.AddWithValue("@DrugTestPositiveEmailAttachmentPDFName", "SELLETIA TPA FLYER w FAQ.pdf")
+                cmd.Parameters.AddWithValue("@DrugTestPositiveEmailAttachmentPDFName", IO.Path.GetFileName(pdfPath))
                 cmd.CommandText = sql
                 cmd.ExecuteNonQuery()
                 '***********************************************************************************************************
