@@ -41,7 +41,7 @@ Public Class ContractCopyPrompt
     End Sub
 
     Private Function _Validate() As Boolean
-        Dim error_ As String = If(ddlContracts.SelectedIndex = 0, "required", Nothing)
+        Dim error_ As String = If(ddlContracts.SelectedIndex <= 0, "required", Nothing)
         validator.SetError(ddlContracts, error_)
         btnOkay.Enabled = Not validator.HasErrors()
 

@@ -66,6 +66,18 @@ Public Class DriverEntryTests
         Assert.True(entry.tabDPQ_Contents.Enabled)
         entry.Close()
     End Sub
+
+    'The copy prompt calls back only with a chosen contract.
+    <Fact>
+    Public Sub CopyPromptDoesNotCopyWithoutAChosenContract()
+        Dim chosen As New List(Of Integer)
+        Using prompt As New GUI.ContractCopyPrompt()
+            prompt.onOkay = Sub(contractId) chosen.Add(contractId)
+            prompt.Show()
+            prompt.btnOkay.PerformClick()
+            Assert.Empty(chosen)
+        End Using
+    End Sub
 End Class
 
 'The driver's follow-up testing plan window (C#), opened through My.Forms as the GARVINEX tab and the navigator do.
