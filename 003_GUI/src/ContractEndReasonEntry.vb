@@ -129,7 +129,11 @@ Public Class ContractEndReasonEntry
 
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
         If Not permFunc("Administrative Item Entry/Edit") Then
-            Me.Close()
+            If Me.IsHandleCreated Then
+                Me.Close()
+            Else
+                AddHandler Me.Shown, Sub(sender, e) Me.Close()
+            End If
             Exit Sub
         End If
     End Sub
