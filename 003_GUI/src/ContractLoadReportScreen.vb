@@ -36,7 +36,6 @@ Public Class ContractLoadReportScreen
             ddlSpecialist.Items.Clear()
             ddlSpecialist.Items.AddRange({New ListItem("*** All Specialists ***", 0)}.Concat(User.ListContractSpecialists().Select(Function(specialist) New ListItem(specialist.Value, specialist.Key))).ToArray)
             ddlSpecialist.SelectedIndex = 0
-            dtStart.Value = Today
             dtEnd.Value = Today
         Catch ex As Exception
             Me.HandleException("Error loading specialists.", ex)
