@@ -38,7 +38,7 @@ Public Class DocumentDateUpdate
                     Command.Parameters.Add(New SqlParameter("@Item2", SqlDbType.VarChar)).Value = txtTableToUpdateDoc.Text
                     Command.Parameters.Add(New SqlParameter("@Field2", SqlDbType.VarChar)).Value = txtFieldToUpdateDoc.Text
                     Command.Parameters.Add(New SqlParameter("@oldValue2", SqlDbType.VarChar)).Value = OldDocValue
-                    Command.Parameters.Add(New SqlParameter("@NewVavlue2", SqlDbType.VarChar)).Value = IIf(cmbDoc.Text = "Yes", True, False)
+                    Command.Parameters.Add(New SqlParameter("@NewVavlue2", SqlDbType.VarChar)).Value = IIf(cmbDoc.Text = "Yes", "Yes", "No")
                     Command.ExecuteNonQuery()
                 Else
                     Command.CommandText = " UPDATE " + txtTableToUpdateDoc.Text + " SET " + txtFieldToUpdateDoc.Text + "=@NewDoc, EditedDate=GETDATE(),EditedBy=@EditedBy2 where Id=@ItemID2 "
@@ -52,7 +52,7 @@ Public Class DocumentDateUpdate
                     Command.Parameters.Add(New SqlParameter("@Item2", SqlDbType.VarChar)).Value = txtTableToUpdateDoc.Text
                     Command.Parameters.Add(New SqlParameter("@Field2", SqlDbType.VarChar)).Value = txtFieldToUpdateDoc.Text
                     Command.Parameters.Add(New SqlParameter("@oldValue2", SqlDbType.VarChar)).Value = OldDocValue
-                    Command.Parameters.Add(New SqlParameter("@NewVavlue2", SqlDbType.VarChar)).Value = IIf(cmbDoc.Text = "Yes", True, False)
+                    Command.Parameters.Add(New SqlParameter("@NewVavlue2", SqlDbType.VarChar)).Value = IIf(cmbDoc.Text = "Yes", "Yes", "No")
                     Command.ExecuteNonQuery()
                 End If
 
