@@ -99,9 +99,10 @@ Partial Public Class DocumentManagerMain_OBDAVIO
                     If rdr_blob.Read Then
                         Dim myBin As Byte() = rdr_blob("DocBlob")
                         Dim strm As New IO.MemoryStream(myBin)
-                        Dim fs As New IO.FileStream(file_name, IO.FileMode.Create, IO.FileAccess.Write)
-                        strm.WriteTo(fs)
-                        fs.Close()
+                        Using fs As New IO.FileStream(file_name, IO.FileMode.Create, IO.FileAccess.Write)
+                            strm.WriteTo(fs)
+                            fs.Close()
+                        End Using
                         strm.Close()
 
                         myBin = Nothing
@@ -109,7 +110,8 @@ Partial Public Class DocumentManagerMain_OBDAVIO
                     End If
                     rdr_blob.Close()
                     cnSELECT_blob.Close()
-                Catch ex As Exception
+                Finally
+                    cnSELECT_blob.Close()
                 End Try
 
             End While
