@@ -74,7 +74,7 @@ Public Class DriverDPQStatusEmail
             cmd.Parameters.Add(New SqlParameter("@ContractID", SqlDbType.BigInt)).Value = ContractID
             Dim rd As SqlDataReader = cmd.ExecuteReader
             Do While rd.Read
-                If rd.Item("Email") <> "" Then
+                If rd.Item("Email").ToString <> "" Then
 
                     Dim rowID As Long = dgClientStaff.Rows.Add
                     dgClientStaff.Rows(rowID).Cells(0).Value = False
@@ -83,7 +83,7 @@ Public Class DriverDPQStatusEmail
                     dgClientStaff.Rows(rowID).Cells(3).Value = rd.Item("Name")
                     dgClientStaff.Rows(rowID).Cells(4).Value = rd.Item("Email")
                     dgClientStaff.Rows(rowID).Cells(5).Value = rd.Item("Title")
-                    dgClientStaff.Rows(rowID).Cells(6).Value = IIf(rd.Item("ENDriverApp"), "YES", "NO")
+                    dgClientStaff.Rows(rowID).Cells(6).Value = IIf(Not IsDBNull(rd.Item("ENDriverApp")) AndAlso CBool(rd.Item("ENDriverApp")), "YES", "NO")
                 End If
             Loop
 
@@ -125,6 +125,7 @@ Public Class DriverDPQStatusEmail
         Dim cmd As New SqlCommand
         cmd.Connection = con
         con.Open()
+        Try
         hecBody.LicenceKey = "YOUR-HTMLEDITOR-LICENCE-KEY"
         hecBody.LicenceActivationKey = "YOUR-HTMLEDITOR-LICENCE-ACTIVATION-KEY"
         JR.wait(1)
@@ -136,26 +137,28 @@ WHERE Driver.ID=@DriverID"
         cmd.Parameters.AddWithValue("DriverID", DriverID)
         rd = cmd.ExecuteReader
         If rd.Read Then
-            ContractID = rd.Item("ContractID")
-            CustomerName = rd.Item("CUstomerName")
+            ContractID = If(IsDBNull(rd.Item("ContractID")), 0L, CLng(rd.Item("ContractID")))
+            CustomerName = rd.Item("CUstomerName").ToString
             DriverName = rd.Item("LastName") & ", " & rd.Item("FirstName") & " " & rd.Item("MiddleName") & " " & rd.Item("Suffix")
-            MVRStatus = rd.Item("DPQMVRStatus")
-            MVRNote = rd.Item("DPQMVRNote")
-            PSPStatus = rd.Item("DPQPSPStatus")
-            PSPNote = rd.Item("DPQPSPNote")
-            CBCStatus = rd.Item("DPQCBCStatus")
-            CBCNote = rd.Item("DPQCBCNote")
-            DrugResultsStatus = rd.Item("DPQDrugTestStatus")
-            DrugResultsNote = rd.Item("DPQDrugTestNote")
-            InitialReviewStatus = rd.Item("DPQInitialReviewStatus")
-            InitialReviewNote = rd.Item("DPQInitialReviewNote")
-            SPHStatus = rd.Item("DPQSPHStatus3")
-            SPHNote = rd.Item("DPQSPHNote3")
-            DACHStatus = rd.Item("DPQDACHStatus")
-            DACHNote = rd.Item("DPQDACHNote")
+            MVRStatus = rd.Item("DPQMVRStatus").ToString
+            MVRNote = rd.Item("DPQMVRNote").ToString
+            PSPStatus = rd.Item("DPQPSPStatus").ToString
+            PSPNote = rd.Item("DPQPSPNote").ToString
+            CBCStatus = rd.Item("DPQCBCStatus").ToString
+            CBCNote = rd.Item("DPQCBCNote").ToString
+            DrugResultsStatus = rd.Item("DPQDrugTestStatus").ToString
+            DrugResultsNote = rd.Item("DPQDrugTestNote").ToString
+            InitialReviewStatus = rd.Item("DPQInitialReviewStatus").ToString
+            InitialReviewNote = rd.Item("DPQInitialReviewNote").ToString
+            SPHStatus = rd.Item("DPQSPHStatus3").ToString
+            SPHNote = rd.Item("DPQSPHNote3").ToString
+            DACHStatus = rd.Item("DPQDACHStatus").ToString
+            DACHNote = rd.Item("DPQDACHNote").ToString
         End If
         rd.Close()
-        con.Close()
+        Finally
+            con.Close()
+        End Try
 
         Dim Subject As String = cs.emailDPQStatusSubject
         Dim Body As String = cs.emailDPQStatusBody
@@ -201,6 +204,7 @@ WHERE Driver.ID=@DriverID"
         Dim fromid = cs.emailDPQStatusFromID
         Dim con As New SqlConnection(Database.ConnectionString)
         con.Open()
+        Try
 
         ' checkbox selection
         Dim emailString As String = ""
@@ -339,7 +343,9 @@ WHERE Driver.ID=@DriverID"
             MsgBox("You must select one or more recipients!", vbOKOnly, Nothing)
         End If
 
-        con.Close()
+        Finally
+            con.Close()
+        End Try
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click

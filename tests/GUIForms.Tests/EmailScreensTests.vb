@@ -53,6 +53,22 @@ Public Class EmailScreensTests
         Assert.Equal(16L, CLng(Scalar("SELECT AttachmentLength3 FROM AutomationServer_EmailsSent WHERE EmailTo=@p0", staffEmail & ";")))
     End Sub
 
+    'A new driver has no DPQ statuses or notes yet, and a staff member may have no e-mail address.
+    <Fact>
+    Public Sub DpqStatusEmailFillsForADriverWithoutStatusesAndLeavesOutStaffWithoutEmail()
+        Dim customerId = CLng(Scalar("INSERT INTO Customer (Name) VALUES ('DPQ Blank Freight'); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)"))
+        Dim contractId = CLng(Scalar("INSERT INTO ServiceContract (CustomerID) VALUES (@p0); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)", customerId))
+        Scalar("INSERT INTO ClientStaff (ContractID, Name, Email) VALUES (@p0, 'Ann Mail', 'ann@example.test'), (@p0, 'Bo NoMail', NULL)", contractId)
+        Dim driverId = CLng(Scalar("INSERT INTO Driver (ContractID, FirstName, MiddleName, LastName, Suffix) VALUES (@p0, 'Nell', '', 'Blank', ''); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)", contractId))
+
+        Using frm As New GUI.DriverDPQStatusEmail()
+            frm.Show()
+            Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.FillData(driverId)))
+            Assert.Equal("DPQ status of Blank, Nell   (DPQ Blank Freight)", frm.txtSubject.Text)
+            Assert.Equal("ann@example.test", frm.dgClientStaff.Rows.Cast(Of DataGridViewRow).Single().Cells(4).Value)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub EASendMailTestSignsInAtGoogleAndSendsThroughTheSmtpSink()
         Dim sink = If(Environment.GetEnvironmentVariable("SMTP_SINK_DIR"), "/tmp/smtp-sink")
