@@ -32,6 +32,7 @@ Partial Public Class DriverEmploymentHistory
             Else
                 SQL = "INSERT INTO DriverEmploymentHistory (DriverID, EmployerID, CompanyName, Address, City, State, Zip, ContactName, Phone, Fax, EmployedFrom, EmployedTo, TotalMonths, PositionHeld, WasSubjectToFMCSR, WasSafetySensitive, 
                          ReasonForLeaving, LeavingExplanation, 
+                         CompanyNameOrig, AddressOrig, CityOrig, StateOrig, ZipOrig, ContactNameOrig, PhoneOrig, FaxOrig, 
                          FirstAttemptMade, FirstAttemptMethod, FirstAttemptMethodOther, FirstAttemptDate, FirstAttemptRemarks, 
                          SecondAttemptMade, SecondAttemptMethod, SecondAttemptMethodOther, SecondAttemptDate, SecondAttemptRemarks,
                          FinalAttemptMade, FinalAttemptMethod, FinalAttemptMethodOther, FinalAttemptDate, FinalAttemptRemarks, 
@@ -39,6 +40,7 @@ Partial Public Class DriverEmploymentHistory
                          ResultReasonLeaving, ResultPositiveControlledSubstance, ResultAlcohol, ResultRefusedTest, ResultRehab, ResultViolatePolicy, ResultComments, ResultName, ResultTitle, EnteredDate, EnteredBy, EditedDate, EditedBy,webAppSafetyHistoryReleaseSignatureID,docSafetyHistoryReleaseID)
                          VALUES (@DriverID, @EmployerID, @CompanyName, @Address, @City, @State, @Zip, @ContactName, @Phone, @Fax, @EmployedFrom, @EmployedTo, @TotalMonths, @PositionHeld, @WasSubjectToFMCSR, @WasSafetySensitive, 
                          @ReasonForLeaving, @LeavingExplanation, 
+                         @CompanyNameOrig, @AddressOrig, @CityOrig, @StateOrig, @ZipOrig, @ContactNameOrig, @PhoneOrig, @FaxOrig, 
                          @FirstAttemptMade, @FirstAttemptMethod, @FirstAttemptMethodOther, @FirstAttemptDate, @FirstAttemptRemarks, 
                          @SecondAttemptMade, @SecondAttemptMethod, @SecondAttemptMethodOther, @SecondAttemptDate, @SecondAttemptRemarks, 
                          @FinalAttemptMade, @FinalAttemptMethod, @FinalAttemptMethodOther, @FinalAttemptDate, @FinalAttemptRemarks, 
