@@ -105,7 +105,7 @@ Public Class DriverEntry
       End If
 
       'check if driver is marked ineligible
-      If _driver.id <> 0 And _driver.dpqDACHStatus = "DACH Completed - Driver Prohibited" Then
+      If _driver.dpqDACHStatus = "DACH Completed - Driver Prohibited" Then
         YesNoPrompt.ShowDialog("DACH Completed", "Are you sure the driver is prohibited in the Drug & Alcohol Clearinghouse?", Nothing)
       End If
 
