@@ -87,6 +87,8 @@ Public Class DriverEntry_EmploymentHistory
 
         If gvEmploymentHistory.Visible Then
             gvEmploymentHistory.AutoResizeCells(True)
+        Else
+            _gvEmploymentHistory_NeedsResized = True
         End If
     End Sub
 
