@@ -174,7 +174,7 @@ Public Class DriverEntry_Training
     Dim EmailFromID As Integer = settings.emailDriverTrainingAssignedFromID
 
 
-    Dim Conn As SqlConnection = New SqlConnection(Database.ConnectionString)
+    Using Conn As SqlConnection = New SqlConnection(Database.ConnectionString)
     Conn.Open()
 
     Dim EmailSubject As String = settings.emailDriverTrainingAssignedSubject
@@ -261,13 +261,14 @@ WHERE Training.ID=@TrainingID AND Training.DriverID=@DriverID"
 
       MsgBox("Email has been sent to Driver!")
     End If
+    End Using
 
   End Sub
   Private Sub chkExpires_CheckedChanged() Handles chkExpires.CheckedChanged
     dtExpires.Enabled = chkExpires.Checked
     If chkExpires.Checked Then
       If dtTraining.Value > #9/9/9996# Then
-        dtExpires.Value = New Date((Today.Year + 3), Today.Month, Today.Day)
+        dtExpires.Value = Today.AddYears(3)
       Else
         dtExpires.Value = dtTraining.Value.AddYears(3)
       End If
