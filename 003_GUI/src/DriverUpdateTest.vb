@@ -17,7 +17,7 @@ Public Class DriverUpdateTest
                 _driver.Save(User.current.username, User.current.id)
                 txtLog.AppendText("Saved " & _i & " - " & Now() & " - " & DateDiff(DateInterval.Second, old, Now()) & vbCrLf)
             Catch ex As Exception
-                txtLog.AppendText("ERROR " & _i & " - " & Now() & " - " & DateDiff(DateInterval.Second, old, Now()) & vbCrLf)
+                txtLog.AppendText("ERROR " & _i & " - " & Now() & " - " & DateDiff(DateInterval.Second, old, Now()) & " - " & ex.Message & vbCrLf)
             Finally
                 old = Now()
                 _i += 1
