@@ -22,7 +22,11 @@ Public Class DriverWebAccountEdit
 
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
         If permFunc.Invoke("Driver Web Account Entry/Edit") = False Then
-            Me.Close()
+            If Me.IsHandleCreated Then
+                Me.Close()
+            Else
+                AddHandler Me.Shown, Sub(s As Object, ev As EventArgs) Me.Close()
+            End If
         End If
     End Sub
 
