@@ -141,7 +141,11 @@ Public Class DrugAndAlcoholTestTypeEntry
 
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
         If Not permFunc.Invoke("Administrative Item Entry/Edit") Then
-            Close()
+            If IsHandleCreated Then
+                Close()
+            Else
+                AddHandler Me.Shown, Sub(s As Object, a As EventArgs) Close()
+            End If
             Return
         End If
     End Sub
