@@ -46,6 +46,7 @@ Public Class DrugRandomizerProfileEntry
 
             _profile.Delete()
             MessageSuccess.ShowDialog("Deleted", "The Drug Randomizer Profile has been deleted.")
+            _RefreshDropdowns()
             LoadNew()
         Catch ioEx As InvalidOperationException
             MessageError.ShowDialog("Cannot Delete Profile", ioEx.Message)
@@ -67,7 +68,9 @@ Public Class DrugRandomizerProfileEntry
             _GetUserEdits()
             _profile.Save(Logic.User.current.username)
             _monitor.SignalSave(btnSave)
-            LoadById(_profile.Id)
+            Dim savedId = _profile.Id
+            _RefreshDropdowns()
+            LoadById(savedId)
         Catch ex As Exception
             Me.HandleException("Error saving profile.", ex)
         End Try
@@ -124,6 +127,10 @@ Public Class DrugRandomizerProfileEntry
         Dim dict = Logic.DrugAlcoholTestType.List
         ddlAlcoholTestType.Items.AddRange((From type In dict Select New ListItem(type.Value, type.Key)).ToArray)
         ddlDrugTestType.Items.AddRange((From type In dict Select New ListItem(type.Value, type.Key)).ToArray)
+        If _profile IsNot Nothing Then
+            ddlDrugTestType.SelectId(_profile.DrugTestTypeId, True)
+            ddlAlcoholTestType.SelectId(_profile.AlcoholTestTypeId, True)
+        End If
 
         ddlProfile.Items.Clear()
         If chkActiveOnly.Checked Then

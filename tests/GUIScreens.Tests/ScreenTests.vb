@@ -250,4 +250,28 @@ Public Class ScreenTests
         reopened.Close()
     End Sub
 
+    'The drug pool profile window: a saved profile joins the profile list, and showing only the active profiles while
+    'editing keeps its test types.
+    <Fact>
+    Public Sub DrugRandomizerProfileIsListedOnceSavedAndKeepsItsTestTypes()
+        Dim name = "Pool " & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Try
+            Using frm As New GUI.DrugRandomizerProfileEntry()
+                frm.LoadNew()
+                frm.Show()
+                frm.txtName.Text = name
+                frm.ddlDrugTestType.SelectedItem = frm.ddlDrugTestType.Items.Cast(Of GUI.ListItem).First(Function(i) i.Value = 3)
+                frm.ddlAlcoholTestType.SelectedItem = frm.ddlAlcoholTestType.Items.Cast(Of GUI.ListItem).First(Function(i) i.Value = 4)
+                Assert.Null(Answering(Sub() frm.btnSave.PerformClick()))
+                Assert.Contains(name, frm.ddlProfile.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+
+                frm.chkActiveOnly.Checked = Not frm.chkActiveOnly.Checked
+                Assert.Null(Answering(Sub() frm.btnSave.PerformClick()))
+            End Using
+            Assert.Equal("3 4", Scalar("SELECT CAST(DrugTestTypeID AS varchar(10)) + ' ' + CAST(AlcoholTestTypeID AS varchar(10)) FROM DrugRandomizerProfile WHERE Name=@p0", name))
+        Finally
+            Scalar("DELETE FROM DrugRandomizerProfile WHERE Name=@p0", name)
+        End Try
+    End Sub
+
 End Class
