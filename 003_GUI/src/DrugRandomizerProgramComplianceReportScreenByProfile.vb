@@ -61,6 +61,7 @@ Public Class DrugRandomizerProgramComplianceReportScreenByProfile
                 myDR.Close()
 
             Catch ex As Exception
+                Throw
             Finally
                 myConn.Close()
             End Try
