@@ -6,7 +6,12 @@ Partial Public Class FMCSAProcessor
     Private Sub btnProcessXML_Click(sender As Object, e As EventArgs) Handles btnProcessXML.Click
         Dim strresults As String = ""
         If cmbContract.Text <> "" And txtISSScore.Text <> "" And txtFileNameXML.Text <> "" Then
-            strresults = ProcessFMCSAXML(CType(cmbContract.SelectedItem, ListItem).Value, dtStartDate.Value.Date, chkDisableEmail.Checked)
+            Try
+                strresults = ProcessFMCSAXML(CType(cmbContract.SelectedItem, ListItem).Value, dtStartDate.Value.Date, chkDisableEmail.Checked)
+            Catch ex As Exception
+                MsgBox("Process Failed: " & ex.Message, MsgBoxStyle.OkOnly, "Process Failed")
+                Exit Sub
+            End Try
             MsgBox("Process Complete: " & strresults, MsgBoxStyle.OkOnly, "Process Complete")
             Exit Sub
         Else
@@ -347,6 +352,8 @@ Partial Public Class FMCSAProcessor
             Cursor.Current = Cursors.Default
         Catch ex As Exception
             LogData(-1, "ERROR", "Error Save SS: " & mcontractid, ex.ToString, 0)
+            Cursor.Current = Cursors.Default
+            Throw
         Finally : mConnection.Close() : End Try
     End Sub
 
