@@ -62,8 +62,8 @@ WHERE SafetyScore.ID=@ID", connection)
                 SSData += reader("Score9Name") & " (Intervention Threshold [" & reader("ScoreThreshold09") & "]): " & Math.Round(JR.GetValue(reader("Score9")), 1) & "<BR/>"
                 SSData += reader("Score10Name") & " (Intervention Threshold [" & reader("ScoreThreshold10") & "]): " & Math.Round(JR.GetValue(reader("Score10")), 1) & "<BR/>"
                 SSData += reader("Score11Name") & " (Intervention Threshold [" & reader("ScoreThreshold11") & "]): " & Math.Round(JR.GetValue(reader("Score11")), 1) & "<BR/>"
-                EmailSubjectFMCSASSPosted = EmailSubjectFMCSASSPosted.Replace("#CUSTOMERNAME#", reader("CustomerName"))
-                CustomerName = reader("CustomerName")
+                EmailSubjectFMCSASSPosted = EmailSubjectFMCSASSPosted.Replace("#CUSTOMERNAME#", reader("CustomerName").ToString())
+                CustomerName = reader("CustomerName").ToString()
             Else
                 'we do not have SS data, skip method
                 Exit Sub
@@ -78,7 +78,7 @@ WHERE SafetyScore.ID=@ID", connection)
             End While
         End Using
 
-        EmailBodyFMCSASSPosted = EmailBodyFMCSASSPosted.Replace("#SSDATA#", SSData).Replace("#CUSTOMERNAME#", CustomerName).Replace("#CONTRACTID#", SSID)
+        EmailBodyFMCSASSPosted = EmailBodyFMCSASSPosted.Replace("#SSDATA#", SSData).Replace("#CUSTOMERNAME#", CustomerName).Replace("#CONTRACTID#", ContractID)
         Dim EmailClass As New AutomationServer_EmailsSent() With {.EmailTo = EmailTo, .EmailSubject = EmailSubjectFMCSASSPosted, .EmailFrom = EmailFrom, .EmailFromName = EmailFrom, .EmailBody = EmailBodyFMCSASSPosted, .KeepSubject = True, .isHTML = EmailFMCSASSPostedisHTML}
         EmailClass.Create(connection)
     End Sub
