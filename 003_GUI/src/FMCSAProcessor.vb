@@ -1,6 +1,7 @@
 Imports EASendMail
 Imports Logic
 Imports System.IO
+Imports System.Collections.Generic
 Imports System.Data.SqlClient
 Partial Public Class FMCSAProcessor
     Inherits System.Windows.Forms.Form
@@ -26,6 +27,22 @@ Partial Public Class FMCSAProcessor
             objConnection.Close()
         End Try
     End Sub
+
+    Private Function SplitQuoted(ByVal line As String) As String()
+        Dim fields As New List(Of String)
+        Dim inQuotes As Boolean = False
+        Dim start As Integer = 0
+        For i As Integer = 0 To line.Length - 1
+            If line(i) = """"c Then
+                inQuotes = Not inQuotes
+            ElseIf line(i) = ","c AndAlso Not inQuotes Then
+                fields.Add(line.Substring(start, i - start))
+                start = i + 1
+            End If
+        Next
+        fields.Add(line.Substring(start))
+        Return fields.ToArray()
+    End Function
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         Me.Dispose()
@@ -75,7 +92,7 @@ Partial Public Class FMCSAProcessor
         Dim RowCount As Long = 0 ' we are counting the number of rows in the text file
         Dim DriverCount As Long = 0 ' we are counting the number of inspections added/updated
         Dim aryLine As String
-        Dim BulkMail As StreamReader
+        Dim BulkMail As StreamReader = Nothing
         Dim BulkRec() As String
         Dim Message As String = "Success"
         Dim DOT As String = ""
@@ -170,13 +187,13 @@ Partial Public Class FMCSAProcessor
                 BulkMail = New StreamReader(strFilename)
                 Do While BulkMail.EndOfStream = False
                     aryLine = BulkMail.ReadLine
-                    BulkRec = aryLine.Split(",")
+                    BulkRec = SplitQuoted(aryLine)
 
                     ' This section filters out the rows that do not match DOT numbers in the database
                     RowCount = RowCount + 1
                     ' Column 4 should only be a date, make sure that it is and then process it
-                    If IsDate(Replace(Trim(BulkRec(4)), """", "")) = True Then
-                        FMCSAID = Trim(BulkRec(0))
+                    If BulkRec.Length > 32 AndAlso IsDate(Replace(Trim(BulkRec(4)), """", "")) = True Then
+                        FMCSAID = Replace(Trim(BulkRec(0)), """", "")
                         ReportNo = Replace(Trim(BulkRec(1)), """", "")
                         DOT = Replace(Trim(BulkRec(3)), """", "")
                         InspectionDate = CDate(Replace(Trim(BulkRec(4)), """", ""))
@@ -238,6 +255,7 @@ Partial Public Class FMCSAProcessor
             Catch eX As Exception
                 MessageBox.Show(eX.ToString)
             Finally
+                If BulkMail IsNot Nothing Then BulkMail.Dispose()
                 objConnection.Close()
             End Try
         Else

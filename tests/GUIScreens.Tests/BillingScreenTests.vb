@@ -167,6 +167,28 @@ Partial Public Class ScreenTests
         End Try
     End Sub
 
+    'The same file with every column quoted, a comma inside a quoted column and a short line between the rows.
+    <Fact>
+    Public Sub FMCSAInspectionsFileTakesQuotedColumnsWithCommasAndGoesPastAShortLine()
+        Dim report = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim line = Function(no As String, unitType As String) String.Join(",", Enumerable.Range(0, 33).Select(Function(i) If(Choose(i + 1, """5551234""", """" & no & """", "", """1234567""", """03/10/2026""", "2", """LA""", """1015""", "", "", "", "", "", "", """" & unitType & """"), "")))
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), report & ".txt")
+        IO.File.WriteAllLines(file, {"INSPECTION_ID,REPORT_NUMBER,X,DOT_NUMBER,INSP_DATE", line(report & "A", "TRUCK, TRACTOR"), """5551234"",""" & report & "C""", line(report & "B", "TRAILER")})
+        Try
+            Using frm As New GUI.FMCSAProcessor()
+                frm.Show()
+                frm.dtStartDate.Value = New Date(2026, 1, 1)
+                frm.txtFileNameInspections.Text = file
+                Assert.Null(Answering(Sub() frm.btnProcessInspections.PerformClick()))
+            End Using
+            Assert.Equal("TRUCK, TRACTOR", Scalar("SELECT InspectionVehicleType1 FROM RoadsideInspection WHERE InspectionReportNo=@p0", report & "A"))
+            Assert.Equal("LA", Scalar("SELECT InspectionState FROM RoadsideInspection WHERE InspectionReportNo=@p0", report & "B"))
+        Finally
+            Scalar("DELETE FROM RoadsideInspection WHERE InspectionReportNo LIKE @p0", report & "%")
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CustomerCCFeesFindTheCustomersContractAndRecordTheFee()
         Dim name = "Fee Test " & Guid.NewGuid().ToString("N").Substring(0, 6)
