@@ -49,7 +49,8 @@ Public Class DrugRandomizerParticipationSummaryReportScreen
                 dr.Close()
 
             Catch ex As Exception
-                'ignore errors
+                Me.HandleException("Unable to load drug pool profiles.", ex)
+                Exit Sub
             Finally
                 cn.Close()
             End Try
