@@ -14,9 +14,10 @@ Public Class HintedComboBox
 	End Sub
 
 	Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
+		MyBase.OnValidating(e)
 		If (Not Me.Strict) Then Return
 
-		If (Me.SelectedItem Is Nothing) Then Me.SelectedItem = _FindBestMatch()
+		If (Me.SelectedItem Is Nothing AndAlso Not String.IsNullOrEmpty(Me.Text)) Then Me.SelectedItem = _FindBestMatch()
 
 		If (Not String.IsNullOrEmpty(Me.Text) AndAlso Me.SelectedItem Is Nothing) Then
 			Me.Text = ""

@@ -51,4 +51,23 @@ Public Class ControlTests
         Assert.Equal("", txt.Text)
     End Sub
 
+    'Leaving the box: the form's own Validating handlers run, a cleared box stays empty, typed text picks its match.
+    <Fact>
+    Public Sub HintedComboBoxRaisesValidatingAndLeavesAClearedBoxEmpty()
+        Dim ddl As New GUI.HintedComboBox()
+        ddl.Items.AddRange({New GUI.ListItem("Alpha", 1), New GUI.ListItem("Beta", 2)})
+        Dim raised = 0
+        AddHandler ddl.Validating, Sub() raised += 1
+        Dim leave = Sub() GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ddl, {New System.ComponentModel.CancelEventArgs()})
+
+        ddl.Text = ""
+        leave()
+        Assert.Null(ddl.SelectedItem)
+        Assert.Equal(1, raised)
+
+        ddl.Text = "be"
+        leave()
+        Assert.Equal(2, CType(ddl.SelectedItem, GUI.ListItem).Value)
+    End Sub
+
 End Class
