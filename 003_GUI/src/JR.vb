@@ -200,8 +200,11 @@ Module JR
     End Function
     Public Sub wait(ByVal seconds As Single)
         ti = Microsoft.VisualBasic.Timer
-        Do While Microsoft.VisualBasic.Timer < ti + seconds
+        Dim t As Double = ti
+        Do While t < ti + seconds
             System.Windows.Forms.Application.DoEvents()
+            t = Microsoft.VisualBasic.Timer
+            If t < ti - 43200 Then t += 86400
         Loop
     End Sub
 
@@ -251,6 +254,7 @@ Module JR
             MessageBox.Show(ex.ToString)
         Finally
             cn.Close()
+            cn2.Close()
         End Try
     End Sub
 
