@@ -77,6 +77,7 @@ Public Class LogBook
     Public Sub Clear()
         SuspendLayout()
         SuspendDrawing()
+        _DisposeControls(table.Controls)
         table.Controls.Clear()
         _activeCell = Nothing
         _data = Nothing
@@ -129,7 +130,7 @@ End Class
 Partial Public Class LogBook
     Private Sub _Redimension()
         ' Use TableLayoutPanels because there's no nice X/Y scroll controls
-        Dim columns As Long = DateDiff(DateInterval.Day, _dimensions.StartDate, _dimensions.EndDate, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) + 1
+        Dim columns As Long = DateDiff(DateInterval.Day, _dimensions.StartDate.Date, _dimensions.EndDate.Date, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1) + 1
         ReDim _data(columns * _dimensions.DriverCount)
         _GridSize = New Size(columns, _dimensions.DriverCount)
         headers.ColumnCount = columns
@@ -142,6 +143,9 @@ Partial Public Class LogBook
         ' Suspend drawing and layout
         SuspendLayout()
         SuspendDrawing()
+        _DisposeControls(headers.Controls)
+        _DisposeControls(table.Controls)
+        _activeCell = Nothing
         headers.ColumnStyles.Clear()
         table.ColumnStyles.Clear()
 
@@ -165,10 +169,11 @@ Partial Public Class LogBook
         ' Month year
         While date_tmp.Year * 12 + date_tmp.Month <= _dimensions.EndDate.Year * 12 + _dimensions.EndDate.Month
             Dim span As Integer = DateTime.DaysInMonth(date_tmp.Year, date_tmp.Month) ' How many days this month/year has
-            If date_tmp.Month = _dimensions.StartDate.Month Then
+            If date_tmp.Year = _dimensions.StartDate.Year AndAlso date_tmp.Month = _dimensions.StartDate.Month Then
                 span = span - date_tmp.Day + 1 ' Offset the starting Month/Year by the Start Date
-            ElseIf date_tmp.Month = _dimensions.EndDate.Month Then
-                span = _dimensions.EndDate.Day ' Offset the ending Month/Year by the End Date
+            End If
+            If date_tmp.Year = _dimensions.EndDate.Year AndAlso date_tmp.Month = _dimensions.EndDate.Month Then
+                span = span - DateTime.DaysInMonth(date_tmp.Year, date_tmp.Month) + _dimensions.EndDate.Day ' Offset the ending Month/Year by the End Date
             End If
             Dim tmp = New Label() With {
                 .Dock = DockStyle.Fill,
@@ -182,7 +187,7 @@ Partial Public Class LogBook
 
         ' Day of week
         date_tmp = _dimensions.StartDate
-        While date_tmp <> _dimensions.EndDate.AddDays(1)
+        While date_tmp.Date <= _dimensions.EndDate.Date
             Dim tmp = New Label() With {
                 .Dock = DockStyle.Fill,
                 .Text = date_tmp.ToString("ddd"),
@@ -195,7 +200,7 @@ Partial Public Class LogBook
 
         ' Day of month
         date_tmp = _dimensions.StartDate
-        While date_tmp <> _dimensions.EndDate.AddDays(1)
+        While date_tmp.Date <= _dimensions.EndDate.Date
             Dim tmp = New Label() With {
                 .Dock = DockStyle.Fill,
                 .Text = date_tmp.Day,
@@ -208,7 +213,7 @@ Partial Public Class LogBook
         ' Populate the "table" with cells
         For y = 1 To _dimensions.DriverCount
             date_tmp = _dimensions.StartDate
-            While date_tmp <> _dimensions.EndDate.AddDays(1)
+            While date_tmp.Date <= _dimensions.EndDate.Date
                 Dim tmp = New Label With {
                     .BackColor = Color.White,
                     .Dock = DockStyle.Fill,
@@ -278,6 +283,11 @@ Partial Public Class LogBook
     End Sub
     Private Sub _ScrollTableY(position As Integer)
         table.Top = -22 * position
+    End Sub
+    Private Sub _DisposeControls(controls As Control.ControlCollection)
+        For i = controls.Count - 1 To 0 Step -1
+            controls(i).Dispose()
+        Next
     End Sub
 End Class
 #End Region

@@ -70,4 +70,19 @@ Public Class ControlTests
         Assert.Equal(2, CType(ddl.SelectedItem, GUI.ListItem).Value)
     End Sub
 
+    'The log book's headers: the month label spans the days shown, and a new range replaces the old headers.
+    <Fact>
+    Public Sub LogBookHeadersFitTheRangeAndAreReplacedByANewOne()
+        Using book As New GUI.LogBook()
+            Dim headers = CType(book.Controls.Find("headers", True)(0), TableLayoutPanel)
+            book.Dimensions = New GUI.LogBook.TDimensions With {.StartDate = #1/5/2026#, .EndDate = #1/20/2026#, .DriverCount = 2}
+            Assert.Equal(1 + 16 + 16, headers.Controls.Count)
+            Assert.Equal(16, headers.GetColumnSpan(headers.Controls(0)))
+
+            book.Dimensions = New GUI.LogBook.TDimensions With {.StartDate = #12/30/2025#, .EndDate = #1/2/2026#, .DriverCount = 1}
+            Assert.Equal(2 + 4 + 4, headers.Controls.Count)
+            Assert.Equal({2, 2}, {headers.GetColumnSpan(headers.Controls(0)), headers.GetColumnSpan(headers.Controls(1))})
+        End Using
+    End Sub
+
 End Class
