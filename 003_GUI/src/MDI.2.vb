@@ -109,13 +109,22 @@ Partial Public Class MDI
                 Dim cmd As New SqlClient.SqlCommand("SELECT TOP 1 DATEDIFF(MINUTE, LogDate, GETDATE())
                     FROM AutomationServer_Log ORDER BY ID DESC", cnn)
                 Dim cmd2 As New SqlClient.SqlCommand("SELECT TOP 1 DATEDIFF(MINUTE, LogDate, GETDATE()) FROM GoogleAPISyncLog WHERE Result='Success' ORDER BY ID DESC", cnn)
-                _SetAutoServStatus(cmd.ExecuteScalar)
-                _SetAutoServGoogleStatus(cmd2.ExecuteScalar)
+                Dim lastRun As Object = cmd.ExecuteScalar
+                Dim lastGoogleRun As Object = cmd2.ExecuteScalar
+                Invoke(New MethodInvoker(Sub()
+                                             _SetAutoServStatus(lastRun)
+                                             _SetAutoServGoogleStatus(lastGoogleRun)
+                                         End Sub))
 
             End Using
         Catch ex As Exception
-            _SetAutoServStatus(Nothing)
-            _SetAutoServGoogleStatus(Nothing)
+            Try
+                Invoke(New MethodInvoker(Sub()
+                                             _SetAutoServStatus(Nothing)
+                                             _SetAutoServGoogleStatus(Nothing)
+                                         End Sub))
+            Catch
+            End Try
         Finally
             Interlocked.Exchange(_IsAutoServUpdatebusy, False)
         End Try
@@ -129,7 +138,10 @@ Partial Public Class MDI
             Dim currTime As Date = Now + CompanySettings.LoadCached.serverTimeDifference
             Invoke(New MethodInvoker(Sub() _SetServerTime(currTime)))
         Catch ex As Exception
-            Invoke(New MethodInvoker(Sub() _SetServerTime(Nothing)))
+            Try
+                Invoke(New MethodInvoker(Sub() _SetServerTime(Nothing)))
+            Catch
+            End Try
         Finally
             Interlocked.Exchange(_IsTimeUpdateBusy, False)
         End Try
