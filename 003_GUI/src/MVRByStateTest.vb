@@ -4,20 +4,23 @@ Public Class MVRByStateTest
         Try
             Dim request As Net.WebRequest = Net.WebRequest.Create(uri)
             request.Method = method
-            request.Headers.Add("20", contentType)
+            request.ContentType = contentType
             ' Get the request stream.  
-            Dim dataStream As IO.Stream = request.GetRequestStream
-            ' Write the data to the request stream.  
-            dataStream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
-            ' Close the Stream object.  
-            dataStream.Close()
+            Using dataStream As IO.Stream = request.GetRequestStream
+                ' Write the data to the request stream.  
+                dataStream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
+                ' Close the Stream object.  
+                dataStream.Close()
+            End Using
             ' Get the response.  
-            Dim response As Net.HttpWebResponse = CType(request.GetResponse, Net.HttpWebResponse)
-            Dim sr As New IO.StreamReader(response.GetResponseStream)
+            Using response As Net.HttpWebResponse = CType(request.GetResponse, Net.HttpWebResponse)
+                Using sr As New IO.StreamReader(response.GetResponseStream)
 
-            Dim responseString = sr.ReadToEnd()
+                    Dim responseString = sr.ReadToEnd()
 
-            result = responseString
+                    result = responseString
+                End Using
+            End Using
 
         Catch ex As Exception
             result = "ERROR " & ex.ToString
@@ -56,7 +59,9 @@ Public Class MVRByStateTest
             'End Needed for transactionID lookup
             responseRecord.Save()
         Catch ex As Exception
-
+            txtResponse.Text &= "ERROR " & ex.ToString & vbCrLf
+            txtResponse.SelectionStart = txtResponse.TextLength
+            txtResponse.ScrollToCaret()
         End Try
     End Sub
 
