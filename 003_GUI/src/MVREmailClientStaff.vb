@@ -86,7 +86,7 @@ Public Class MVREmailClientStaff
             'Execute the Reader
             myReader = cmd.ExecuteReader()
             While myReader.Read
-                If myReader.Item("Email") <> "" Then
+                If Not IsDBNull(myReader.Item("Email")) AndAlso myReader.Item("Email") <> "" Then
                     Dim rowID As Long = dgClientStaff.Rows.Add
                     dgClientStaff.Rows.Item(rowID).Cells(0).Value = False
                     dgClientStaff.Rows.Item(rowID).Cells(1).Value = myReader.Item("ID")
@@ -176,7 +176,7 @@ Public Class MVREmailClientStaff
                 End Using
 
                 command.CommandText = "SELECT ViolSusDate[Date],ISNULL(StateDescription,'') FROM SuperVision_Incident WHERE reportId=@reportId
-                    UNION ALL SELECT Date,Description FROM SuperVision_AdditionalAlert WHERE reportId=@reportId
+                    UNION ALL SELECT Date,ISNULL(Description,'') FROM SuperVision_AdditionalAlert WHERE reportId=@reportId
                     ORDER BY Date DESC"
                 Using reader As SqlDataReader = command.ExecuteReader()
                     While reader.Read

@@ -88,4 +88,48 @@ Public Class DriverMvrTests
         Assert.Contains("X-Sink-Mail-From: support@fleetservices.example", sent(0))
         Assert.Contains($"_MVR_{reportId}.pdf", sent(0))
     End Sub
+
+    'A staff member without an email is left out of the list; an alert without a description goes with the report.
+    <Fact>
+    Public Sub EmailMvrLeavesOutStaffWithoutEmailAndTakesAnAlertWithoutDescription()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
+        Dim recipient = "fleet" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@example.test"
+        Dim driver As New Logic.Driver With {.contractID = DriverEntryTests.NewContract(), .firstName = "Ada", .lastName = "Alerted"}
+        driver.Save("admin", 1)
+        Dim reportId As Integer
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO ClientStaff (ContractID, Name) VALUES (@c, 'Alex Phoneonly');
+                INSERT INTO ClientStaff (ContractID, Name, Email) VALUES (@c, 'Fleet Manager', @e);
+                INSERT INTO SuperVision_MVRReport (contractId, driverId, receivedDate, ClientName, FirstName, LastName, LicenseNumber, LicenseState, reportId)
+                VALUES (@c, @d, GETDATE(), 'Driver Test Freight', 'Ada', 'Alerted', 'D7654322', 'LA', 7003); SELECT CAST(SCOPE_IDENTITY() AS int)", cn)
+            cmd.Parameters.AddWithValue("c", driver.contractID)
+            cmd.Parameters.AddWithValue("d", driver.id)
+            cmd.Parameters.AddWithValue("e", recipient)
+            reportId = CInt(cmd.ExecuteScalar())
+            cmd = New System.Data.SqlClient.SqlCommand("INSERT INTO SuperVision_AdditionalAlert (reportId, Date) VALUES (@r, GETDATE())", cn)
+            cmd.Parameters.AddWithValue("r", reportId)
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim email = CType(GUI.FormRegistry.Get("MVREmailClientStaff"), GUI.MVREmailClientStaff)
+        Dim timer As New Timer With {.Interval = 50} 'answers the form's messages
+        AddHandler timer.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.OK)
+        timer.Start()
+        email.RefreshGridView(driver.contractID, driver.id, reportId)
+        email.Show()
+        Dim row = Assert.Single(email.dgClientStaff.Rows.Cast(Of DataGridViewRow))
+        Assert.Equal(recipient, row.Cells(4).Value)
+        row.Cells(0).Value = True
+        email.btnSendEmail.PerformClick()
+        timer.Stop()
+        email.Close()
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailTo=@e AND AttachmentName=@a", cn)
+            cmd.Parameters.AddWithValue("e", recipient & ";")
+            cmd.Parameters.AddWithValue("a", "MVR_" & reportId & ".pdf")
+            Assert.Equal(1, CInt(cmd.ExecuteScalar()))
+        End Using
+    End Sub
 End Class
