@@ -49,6 +49,7 @@ Public Class MessageInformation
         Me.pnlMessage.AutoScroll = True
         ' An unanchored auto-size label can outgrow the panel, so the panel can scroll it.
         Me.lblMessage.Anchor = AnchorStyles.Left Or AnchorStyles.Top
+        Me.lblMessage.MaximumSize = New Size(Me.lblMessage.Width - SystemInformation.VerticalScrollBarWidth, 0)
         Me.lblMessage.AutoSize = True
     End Sub
 
@@ -57,6 +58,7 @@ Public Class MessageInformation
         Me.pnlMessage.AutoScroll = False
         Me.lblMessage.Anchor = AnchorStyles.Left Or AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Right
         Me.lblMessage.AutoSize = False
+        Me.lblMessage.MaximumSize = Size.Empty
         Me.lblMessage.Width = Me.pnlMessage.Width
         Me.lblMessage.Height = Me.pnlMessage.Height
     End Sub
