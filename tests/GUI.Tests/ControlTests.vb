@@ -85,4 +85,14 @@ Public Class ControlTests
         End Using
     End Sub
 
+    'A message taller than the label grows the dialog, and the label grows with it, so no text is cut off.
+    <Fact>
+    Public Sub MessageLabelGrowsWithTheDialog()
+        Using dlg As New GUI.MessageSuccess()
+            Dim before = dlg.lblMessage.Height
+            dlg.ClientSize = New Drawing.Size(dlg.ClientSize.Width, dlg.ClientSize.Height + 40)
+            Assert.Equal(before + 40, dlg.lblMessage.Height)
+        End Using
+    End Sub
+
 End Class
