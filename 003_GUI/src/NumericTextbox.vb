@@ -55,7 +55,7 @@ Public Class NumericTextbox
 	End Sub
 
 	Private Function _CanAddCharacter(ByVal c As Char) As Boolean
-		Return (Char.IsNumber(c) OrElse Char.IsControl(c) OrElse (allowDecimals AndAlso c = "."c AndAlso Not Text.Contains(".")) OrElse c = "-"c)
+		Return (Char.IsNumber(c) OrElse Char.IsControl(c) OrElse (allowDecimals AndAlso c = "."c AndAlso Not Text.Contains(".")) OrElse (c = "-"c AndAlso Me.SelectionStart = 0 AndAlso (Not Text.Contains("-") OrElse Me.SelectedText.Contains("-"))))
 	End Function
 
 	Private Function _CanAddCharacters(ByVal s As String) As Boolean

@@ -95,4 +95,21 @@ Public Class ControlTests
         End Using
     End Sub
 
+    'A key typed into the box as a user would, through the box's own key handling.
+    Private Shared Function Typed(txt As TextBox, key As Char) As Boolean
+        Dim press As New KeyPressEventArgs(key)
+        GetType(TextBox).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(txt, {press})
+        Return Not press.Handled
+    End Function
+
+    <Fact>
+    Public Sub NumericTextboxTakesAMinusOnlyInFront()
+        Dim txt As New GUI.NumericTextbox()
+        txt.Text = "12"
+        txt.SelectionStart = 1
+        Assert.False(Typed(txt, "-"c))
+        txt.SelectionStart = 0
+        Assert.True(Typed(txt, "-"c))
+    End Sub
+
 End Class
