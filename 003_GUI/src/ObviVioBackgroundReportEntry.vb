@@ -65,12 +65,15 @@ Public Class ObviVioBackgroundReportEntry
 
                 While reader.Read()
                     Me.txtLogId.Text = CStr(reader("ID"))
+                    txtPayload.Text = ""
                     LoadData()
-                    ProcessData()
+                    If txtPayload.Text <> "" Then
+                        ProcessData()
+                    End If
                 End While
                 reader.Close()
 
-                txtPayload.Text = CStr(cmd.ExecuteScalar())
+                txtPayload.Text = ""
             End Using
 
         Catch ex As Exception
