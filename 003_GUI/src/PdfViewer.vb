@@ -3,6 +3,8 @@
 ''' bytes to a time-stamped temp file and navigating to that.
 ''' </summary>
 Public Class PdfViewer
+    Private lastTempFile As String
+
     Public Sub New()
         MyBase.New()
 
@@ -20,13 +22,30 @@ Public Class PdfViewer
 
         Me.Text = pdfTitle
 
+        DeleteLastTempFile()
+
         Dim tempFile As String = System.IO.Path.GetTempPath() + Now.ToString("yyyyMMddHHmmssff") + ".pdf"
 
         Using stream As New System.IO.FileStream(tempFile, System.IO.FileMode.Create, System.IO.FileAccess.Write)
             stream.Write(pdfData, 0, pdfData.Length)
         End Using
 
+        lastTempFile = tempFile
         Me.wbDoc.Navigate(tempFile)
+    End Sub
+
+    Private Sub DeleteLastTempFile()
+        If lastTempFile Is Nothing Then Return
+        Try
+            System.IO.File.Delete(lastTempFile)
+        Catch ex As System.IO.IOException
+        Catch ex As UnauthorizedAccessException
+        End Try
+        lastTempFile = Nothing
+    End Sub
+
+    Private Sub PdfViewer_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        DeleteLastTempFile()
     End Sub
 
     Sub LoadDocument(pdfTitle As String, pdfFilename As String)
