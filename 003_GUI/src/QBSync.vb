@@ -192,13 +192,23 @@ Public Class QBSync
                     sqlcmd.Parameters("InvoiceId").Value = r.Cells(Column6.Index).Value
                     Dim sqlread As SqlClient.SqlDataReader = sqlcmd.ExecuteReader
                     While sqlread.Read
+                        ' A credit memo's lines go with the signs they were created with.
+                        Dim qty = CDbl(sqlread("Qty")), price = CDbl(sqlread("PriceEach"))
+                        If CDbl(r.Cells(Column11.Index).Value) < 0 Then
+                            If JR.GetValue(CStr(sqlread("PriceExt"))) >= 0 Then
+                                price = -price
+                            Else
+                                qty = Math.Abs(qty)
+                                price = Math.Abs(price)
+                            End If
+                        End If
                         invoiceitems.Add(New QBInvoiceItem With _
                         {
                             .ItemName = CStr(sqlread("QBItemName")),
                             .ItemDescription = CStr(sqlread("Description")),
                             .ItemClassName = Logic.Conversion.ToString(r.Cells(Column16.Index).Value),
-                            .Quantity = CDbl(sqlread("Qty")),
-                            .PriceEach = CDbl(sqlread("PriceEach"))
+                            .Quantity = qty,
+                            .PriceEach = price
                         })
                     End While
                     sqlread.Close()
@@ -217,7 +227,8 @@ Public Class QBSync
                                 .CustomerName = CStr(r.Cells(Column5.Index).Value),
                                 .TransactionDate = CDate(r.Cells(Column7.Index).Value),
                                 .DueDate = CDate(r.Cells(col8.Index).Value),
-                                .IsToBePrinted = True
+                                .IsToBePrinted = True,
+                                .Items = invoiceitems
                             }
                             qbinvoice.Update()
                             r.Cells(Column13.Index).Value = qbinvoice.RefId
@@ -231,7 +242,8 @@ Public Class QBSync
                                 .CustomerName = CStr(r.Cells(Column5.Index).Value),
                                 .TransactionDate = CDate(r.Cells(Column7.Index).Value),
                                 .DueDate = CDate(r.Cells(col8.Index).Value),
-                                .IsToBePrinted = True
+                                .IsToBePrinted = True,
+                                .Items = invoiceitems
                             }
                             qbcreditmemo.Update()
                             r.Cells(Column13.Index).Value = qbcreditmemo.RefId
@@ -301,8 +313,8 @@ Public Class QBSync
                     Try
                         sqlcmd.Parameters("InvoiceId").Value = r.Cells(colInvoice.Index).Value
                         sqlcmd.Parameters("QBId").Value = r.Cells(Column2.Index).Value
-                        sqlcmd.ExecuteNonQuery()
                         QBInvoice.Delete(CStr(r.Cells(Column2.Index).Value))
+                        sqlcmd.ExecuteNonQuery()
                         r.Cells(Column3.Index).Value = "Successful"
                     Catch ex As Exception
                         If Not error1 Then Logic.Error.Log(ex)
@@ -426,7 +438,7 @@ Public Class QBSync
                 SELECT Customer.Name AS CustomerName,Invoice.ID,Invoice.InvoiceDate,CAST(Invoice.DueDate AS DATE) AS DueDate,Invoice.PONumber,Invoice.Subtotal,Invoice.Tax,Invoice.Total,
                     Invoice.NeedsUpdated,Invoice.QBID,Invoice.QBTaxItemName,ISNULL(ServiceContract.QBClass,'') AS QBClass 
                 FROM Invoice LEFT JOIN Customer ON Invoice.CustomerID = Customer.ID LEFT JOIN ServiceContract ON Invoice.ContractID=ServiceContract.ID 
-                WHERE (Invoice.NeedsUpdated <> '' OR Invoice.NeedsUpdated IS NOT NULL) AND (Invoice.QBID <> '' OR Invoice.QBID IS NOT NULL) 
+                WHERE (Invoice.NeedsUpdated <> '' AND Invoice.NeedsUpdated IS NOT NULL) AND (Invoice.QBID <> '' AND Invoice.QBID IS NOT NULL) 
                 ORDER BY Customer.Name,Invoice.ID", sqlc)
             Dim sqlread As SqlClient.SqlDataReader = sqlcmd.ExecuteReader
             While sqlread.Read

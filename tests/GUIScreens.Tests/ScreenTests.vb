@@ -136,6 +136,62 @@ Public Class ScreenTests
         End Try
     End Sub
 
+    'Invoices already in QB whose update flag is set: the update sends their changed lines, a credit memo's as the positive
+    'amounts it was created with; one whose flag is empty is not listed.
+    <Fact>
+    Public Sub QBSyncUpdateSendsTheChangedLinesOfAnInvoiceAndACreditMemo()
+        Dim contractId = CInt(Scalar("SELECT MIN(ID) FROM ServiceContract"))
+        Dim make = Function(total As Integer) CInt(Scalar("INSERT INTO Invoice (ContractID, CustomerID, InvoiceDate, DueDate, Subtotal, Tax, Total) VALUES (@p0, (SELECT CustomerID FROM ServiceContract WHERE ID=@p0), @p1, @p1, @p2, 0, @p2); SELECT SCOPE_IDENTITY()", contractId, Today, total))
+        Dim invoiceId = make(120), memoId = make(-120), unflaggedId = make(50)
+        Scalar("INSERT INTO InvoiceItems (InvoiceID, Row, Qty, Description, PriceEach, PriceExt, ItemType, QBItemName) VALUES (@p0, 1, 2, 'Site visit', 60, 120, 'Item', 'Consulting')", invoiceId)
+        Scalar("INSERT INTO InvoiceItems (InvoiceID, Row, Qty, Description, PriceEach, PriceExt, ItemType, QBItemName) VALUES (@p0, 1, 2, 'Refund', -60, -120, 'Item', 'Consulting')", memoId)
+        Try
+            Using frm As New GUI.QBSync()
+                Assert.Null(Answering(Sub() frm.Show()))
+                For Each r In frm.gvInvoices1.Rows.Cast(Of DataGridViewRow).Where(Function(row) {invoiceId, memoId}.Contains(CInt(row.Cells(frm.Column19.Index).Value)))
+                    r.Cells(frm.Column17.Index).Value = True
+                Next
+                Assert.Contains("Created in QB", Answering(Sub() frm.btnSend1.PerformClick()))
+
+                Scalar("UPDATE InvoiceItems SET PriceEach=PriceEach*1.25, PriceExt=PriceExt*1.25 WHERE InvoiceID IN (@p0, @p1); UPDATE Invoice SET NeedsUpdated='Y' WHERE ID IN (@p0, @p1); UPDATE Invoice SET QBID='X1', NeedsUpdated='' WHERE ID=@p2", invoiceId, memoId, unflaggedId)
+                frm.TabControl1.SelectedTab = frm.TabPage2
+                frm.btnRefresh2.PerformClick()
+                Dim listed = frm.gvInvoices2.Rows.Cast(Of DataGridViewRow).Where(Function(row) {invoiceId, memoId, unflaggedId}.Contains(CInt(row.Cells(frm.Column6.Index).Value))).ToList()
+                Assert.Equal({invoiceId, memoId}, listed.Select(Function(row) CInt(row.Cells(frm.Column6.Index).Value)).OrderBy(Function(id) Math.Abs(id - invoiceId)))
+                listed.ForEach(Sub(row) row.Cells(frm.Column4.Index).Value = True)
+                Assert.Contains("Updated in QB", Answering(Sub() frm.btnUpdate2.PerformClick()))
+            End Using
+            Dim qbInvoice As New nsoftware.InQB.Invoice()
+            qbInvoice.Get(CStr(Scalar("SELECT QBID FROM Invoice WHERE ID=@p0", invoiceId)))
+            Assert.Equal("75.00", qbInvoice.ItemRate(0))
+            Dim qbMemo As New nsoftware.InQB.Creditmemo()
+            qbMemo.Get(CStr(Scalar("SELECT QBID FROM Invoice WHERE ID=@p0", memoId)))
+            Assert.Equal("2", qbMemo.ItemQuantity(0))
+            Assert.Equal("75.00", qbMemo.ItemRate(0))
+        Finally
+            Scalar("DELETE FROM InvoiceItems WHERE InvoiceID IN (@p0, @p1); DELETE FROM Invoice WHERE ID IN (@p0, @p1, @p2)", invoiceId, memoId, unflaggedId)
+        End Try
+    End Sub
+
+    'An old invoice to remove from QB stays listed when QB fails to remove it, to be tried again.
+    <Fact>
+    Public Sub QBSyncKeepsAnOldInvoiceToRemoveWhenQuickBooksFailsToRemoveIt()
+        Dim invoiceId = CLng(Scalar("SELECT ISNULL(MAX(ID), 0) + 1000000 FROM Invoice"))
+        Scalar("INSERT INTO QBInvoicesToBeDeleted (InvoiceID, QBID) VALUES (@p0, 404)", invoiceId)
+        Try
+            Using frm As New GUI.QBSync()
+                Assert.Null(Answering(Sub() frm.Show()))
+                frm.TabControl1.SelectedTab = frm.TabPage3
+                Dim row = frm.gvInvoices3.Rows.Cast(Of DataGridViewRow).Single(Function(r) CLng(r.Cells(frm.colInvoice.Index).Value) = invoiceId)
+                row.Cells(frm.Column1.Index).Value = True
+                Assert.Contains("Partial Success", Answering(Sub() frm.btnRemoveFromQB3.PerformClick()))
+            End Using
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM QBInvoicesToBeDeleted WHERE InvoiceID=@p0", invoiceId)))
+        Finally
+            Scalar("DELETE FROM QBInvoicesToBeDeleted WHERE InvoiceID=@p0", invoiceId)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub GoogleSignInWindowGetsTheCodeTheWrapperTradesForATokenOfThatAccount()
         Dim wrapper As New Logic.OauthDesktopWrapper(Logic.OauthProvider.CreateGoogleSmtpProvider())
