@@ -63,7 +63,7 @@ Public Class RegistrationDocumentEntry
     End Sub
     Public Sub UpdatePerPermissions(ByVal permFunc As Func(Of String, Boolean))
         If Not permFunc("Registration Document Entry/Edit") Then
-            Me.Close()
+            If Me.IsHandleCreated Then Me.Close() Else AddHandler Me.Shown, Sub(s, ev) Me.Close()
         Else
 
         End If
@@ -102,15 +102,17 @@ Public Class RegistrationDocumentEntry
 
     End Sub
     Sub CheckIfHasDocuments()
-        Dim cmd As New SqlClient.SqlCommand
-        Dim TypeID As Long
-        Dim cs As New SqlClient.SqlConnection(Database.DocumentMannagerConnectionString("RoadSideInspections"))
-        cs.Open()
-        cmd.Connection = cs
-        cmd.CommandText = "Select Count(ID) from Documents where InspectionId = @InspectionId"
-        cmd.Parameters.Add(New SqlClient.SqlParameter("@InspectionId", SqlDbType.BigInt)).Value = txtDocID.Text
+        Using cmd As New SqlClient.SqlCommand
+            Dim TypeID As Long
+            Using cs As New SqlClient.SqlConnection(Database.DocumentMannagerConnectionString("RoadSideInspections"))
+                cs.Open()
+                cmd.Connection = cs
+                cmd.CommandText = "Select Count(ID) from Documents where InspectionId = @InspectionId"
+                cmd.Parameters.Add(New SqlClient.SqlParameter("@InspectionId", SqlDbType.BigInt)).Value = txtDocID.Text
 
-        TypeID = cmd.ExecuteScalar
+                TypeID = cmd.ExecuteScalar
+            End Using
+        End Using
         Return
     End Sub
 
