@@ -15,9 +15,9 @@ Public Class ServiceAgreementTemplateEntry
 
                 cmd.CommandText = "SELECT ServiceAgreementTemplate FROM Company"
                 Using reader = cmd.ExecuteReader
-                    reader.Read()
-
-                    doc.Rtf = CStr(reader(0))
+                    If reader.Read() AndAlso Not reader.IsDBNull(0) Then
+                        doc.Rtf = CStr(reader(0))
+                    End If
                 End Using
 
                 cmd.CommandText = "SELECT ISNULL(EmailProgramPath,'') FROM Employee WHERE id=@userId"
