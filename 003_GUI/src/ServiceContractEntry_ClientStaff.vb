@@ -23,6 +23,7 @@ Public Class ServiceContractEntry_ClientStaff
             chkDisableAll.Checked = .disableEmailNotifications
             chkEnableDriverEmails.Checked = .enableDirectDriverNotificationEmails
             If .disableEmailNotifications24Hour AndAlso .disableEmailNotifications24HourTimeStamp.AddHours(24) > Now Then
+                timeEnd = .disableEmailNotifications24HourTimeStamp
                 chkEnableAfter24.ThreeState = True
                 chkEnableAfter24.CheckState = CheckState.Indeterminate
             Else
@@ -42,12 +43,12 @@ Public Class ServiceContractEntry_ClientStaff
     Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnCSNew.Click
         Try
             ClientStaffEntry.LoadNew(_contractId)
-            ClientStaffEntry.ShowModal(ParentForm)
             ClientStaffEntry.onChange =
                 Sub()
                     _RefreshGridView()
                     _threadPool.StartAll()
                 End Sub
+            ClientStaffEntry.ShowModal(ParentForm)
         Catch ex As Exception
             Me.HandleException("Error opening Client Staff.", ex)
         End Try
@@ -74,12 +75,12 @@ Public Class ServiceContractEntry_ClientStaff
             Dim row = dgClientStaff.SelectedCells(0).OwningRow
             Dim id = CInt(row.Cells(0).Value)
             ClientStaffEntry.LoadById(id)
-            ClientStaffEntry.ShowModal(ParentForm)
             ClientStaffEntry.onChange =
                 Sub()
                     _RefreshGridView()
                     _threadPool.StartAll()
                 End Sub
+            ClientStaffEntry.ShowModal(ParentForm)
         Catch ex As Exception
             Me.HandleException("Error opening Client Staff.", ex)
         End Try
@@ -383,12 +384,12 @@ Public Class ServiceContractEntry_ClientStaff
             Dim row = dgClientStaff.Rows(e.RowIndex)
             Dim id = CInt(row.Cells(0).Value)
             ClientStaffEntry.LoadById(id)
-            ClientStaffEntry.ShowModal(ParentForm)
             ClientStaffEntry.onChange =
                 Sub()
                     _RefreshGridView()
                     _threadPool.StartAll()
                 End Sub
+            ClientStaffEntry.ShowModal(ParentForm)
         Catch ex As Exception
             Me.HandleException("Error opening Client Staff.", ex)
         End Try
@@ -408,7 +409,7 @@ Public Class ServiceContractEntry_ClientStaff
         Using cnn As New SqlConnection(Logic.Database.ConnectionString)
             cnn.Open()
             Using trn = cnn.BeginTransaction
-                serviceContractNotifications._SaveEmailNotificationsNew(ServiceContractEntry_OBDAVIO._ContractId, Logic.User.current.username, cnn, trn)
+                serviceContractNotifications._SaveEmailNotificationsNew(_contractId, Logic.User.current.username, cnn, trn)
                 trn.Commit()
             End Using
         End Using

@@ -50,4 +50,35 @@ Public Class ContractTabTests
         Assert.Equal(New Date(2026, 6, 30), saved.contractEndDate.Date)
         Assert.Equal(CType(tab.ddlReason.SelectedItem, GUI.ListItem).Value, saved.contractEndReasonID)
     End Sub
+
+    'The client staff tab's notification settings save to the contract the tab shows, whichever contract window opened
+    'last, and a running 24-hour pause keeps its start.
+    <Fact>
+    Public Sub NotificationsSaveToTheTabsOwnContractAndKeepARunningPause()
+        Dim id = _NewContract(), otherId = _NewContract()
+        Dim pausedAt = Date.Now.AddHours(-1)
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("UPDATE ServiceContract SET DisableEmailNotifications24Hour=1, DisableEmailNotifications24HourTimeStamp=@t WHERE ID=@id", cn)
+            cmd.Parameters.AddWithValue("t", pausedAt)
+            cmd.Parameters.AddWithValue("id", id)
+            cmd.ExecuteNonQuery()
+        End Using
+        GUI.ServiceContractEntry_OBDAVIO._ContractId = otherId 'the contract window opened last
+        Using frm As New Form()
+            Dim tab As New GUI.ServiceContractEntry_ClientStaff()
+            frm.Controls.Add(tab)
+            frm.Show()
+            tab.Initialize(Nothing)
+            tab.SetValues(New Logic.ServiceContract(id))
+            Assert.Equal(CheckState.Indeterminate, tab.chkEnableAfter24.CheckState)
+            tab.chkDisableAll.Checked = True
+            tab.btnSave.PerformClick()
+        End Using
+        Dim saved As New Logic.ServiceContract(id)
+        Assert.True(saved.disableEmailNotifications)
+        Assert.True(saved.disableEmailNotifications24Hour)
+        Assert.Equal(pausedAt, saved.disableEmailNotifications24HourTimeStamp, TimeSpan.FromSeconds(1))
+        Assert.False(New Logic.ServiceContract(otherId).disableEmailNotifications)
+    End Sub
 End Class
