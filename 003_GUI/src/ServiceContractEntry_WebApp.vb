@@ -154,7 +154,7 @@ Partial Public Class ServiceContractEntry_WebApp
 #Region "UpdatePerPerm, Visible, Resized"
 
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
-        If permFunc("Web Application View") Or permFunc("Web Application View") Then
+        If permFunc("Web Application View") Or permFunc("Web Application Edit") Then
             btnEdit.HasPermission = True
             AddHandler gvApps.CellDoubleClick, _gvApp_CellDoubleClick
             AddHandler gvInc.CellDoubleClick, _gvInc_CellDoubleClick
