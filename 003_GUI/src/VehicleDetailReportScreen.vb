@@ -52,7 +52,12 @@ Public Class VehicleDetailReportScreen
 
             'Copy data to clipboard
             gvCopy.SelectAll()
-            Clipboard.SetDataObject(gvCopy.GetClipboardContent(), True)
+            Dim content As DataObject = gvCopy.GetClipboardContent()
+            If content Is Nothing Then
+                Clipboard.Clear()
+            Else
+                Clipboard.SetDataObject(content, True)
+            End If
         Catch ex As Exception
             HandleException("Error copying data.", ex)
         End Try
