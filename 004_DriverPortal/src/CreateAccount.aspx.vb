@@ -54,7 +54,7 @@ Public Class CreateAccount
         End If
 
         ' The validator already check this, but we want to be sure since they are required to create an account.
-        If String.IsNullOrWhiteSpace(txtEmail.Text & txtPassword.Text & txtNameFirst.Text & txtNameLast.Text & txtPhone.Text) Then
+        If String.IsNullOrWhiteSpace(txtEmail.Text) Or String.IsNullOrWhiteSpace(txtPassword.Text) Or String.IsNullOrWhiteSpace(txtNameFirst.Text) Or String.IsNullOrWhiteSpace(txtNameLast.Text) Or String.IsNullOrWhiteSpace(txtPhone.Text) Then
             phIncomplete.Visible = True
             Exit Sub
         End If

@@ -108,6 +108,16 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub CreateAccountRefusesABlankPhone()
+        Dim email = Seed.Unique("new") & "@example.test"
+        Dim web As New Portal()
+        web.Get("/CreateAccount.aspx")
+        web.PostBack("/CreateAccount.aspx", "btnCreate", {"txtEmail", email}, {"txtPassword", "Secret#1"}, {"txtPassword2", "Secret#1"}, {"txtNameFirst", "Pat"}, {"txtNameLast", "New"}, {"txtPhone", ""})
+        Assert.Contains("Please fill in every required field.", web.Html)
+        Assert.Equal(0, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM web_DriverAccount WHERE email=@p0", email)))
+    End Sub
+
+    <Fact>
     Public Sub UploadedDocumentIsStoredForTheDriver()
         Dim driver As New Logic.DriverAccount(DriverEmail)
         Dim web As New Portal()
