@@ -64,6 +64,7 @@ Public Class DocUpload
             End While
             TRd.Close()
         Catch ex As Exception
+            Throw
         Finally
             cn.Close()
         End Try
@@ -90,6 +91,7 @@ Public Class DocUpload
                 End While
                 TRd.Close()
             Catch ex As Exception
+                Throw
             Finally
                 cn.Close()
             End Try
@@ -116,6 +118,7 @@ Public Class DocUpload
             End While
             TRd.Close()
         Catch ex As Exception
+            Throw
         Finally
             cn.Close()
         End Try
@@ -244,6 +247,7 @@ Public Class DocUpload
                 lblError.Text = "You must have a Category Selected and 1 or more files selected before saving."
             End If
         Catch ex As Exception
+            lblError.Text = "An error occurred while saving the document(s): " + ex.Message
         Finally
             cn.Close()
             btnSave.Enabled = True
