@@ -78,7 +78,7 @@ ORDER BY EndDate DESC"
                 reader = sqlcmd.ExecuteReader
                 While reader.Read = True
                     ' Rows come newest end date first, so this measures from the current row's end
-                    ' to the start of the period read before it, or to today for the first row.
+                    ' to the earliest start of the periods read before it, or to today for the first row.
                     ' Example: the previous period started 100 days ago and this one ended 140
                     ' days ago, so daydiff is 40, which is over 30 and records a gap.
                     Dim daydiff As Double = DateDiff(DateInterval.Day, CDate(reader("EndDate")), prevDate)
@@ -102,9 +102,9 @@ ORDER BY EndDate DESC"
                         hasError = True
                     End If
                     If reader("StartDate") < oldestStartDate Then oldestStartDate = reader("StartDate")
-                    ' The next row is measured against this row's start, which chains the periods
-                    ' backwards in time.
-                    prevDate = CDate(reader("StartDate"))
+                    ' The next row is measured against the earliest start read so far, which chains
+                    ' the periods backwards in time.
+                    prevDate = oldestStartDate
                 End While
                 reader.Close()
                 ' The picker is blocked when the oldest start is later than today minus numYears

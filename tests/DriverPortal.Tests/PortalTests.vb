@@ -181,6 +181,21 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub EmploymentSummaryFindsNoGapBesideAJobInsideALongerOne()
+        Dim appId = Insert("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, currentFile) VALUES (1, 1, 'incomplete', 1, 'EmploymentSummary2.aspx')")
+        Insert("INSERT INTO web_DriverApplicationEmploymentHistory (AppID, CompanyName, EmployedFrom, EmployedTo) VALUES (@p0, 'Haulers', '2000-01-01', GETDATE())", appId)
+        Insert("INSERT INTO web_DriverApplicationEmploymentHistory (AppID, CompanyName, EmployedFrom, EmployedTo) VALUES (@p0, 'Weekend Freight', '2010-01-01', '2011-01-01')", appId)
+        Insert("INSERT INTO web_DriverApplicationEmploymentHistory (AppID, CompanyName, EmployedFrom, EmployedTo) VALUES (@p0, 'Movers', '1990-01-01', '1999-12-20')", appId)
+        Dim url = "/EmploymentSummary2.aspx?appId=" & appId
+        Dim web As New Portal()
+        web.Get(url)
+        web.SignIn(DriverEmail, DriverPassword)
+
+        Assert.Equal(HttpStatusCode.OK, web.Get(url).StatusCode)
+        Assert.Equal(0, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM web_DriverEmploymentSummary WHERE AppID=@p0 AND Status='MISSING'", appId)))
+    End Sub
+
+    <Fact>
     Public Sub SideNavigationOpensTheClickedStep()
         Dim appId = Insert("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, currentFile) VALUES (1, 1, 'incomplete', 1, 'Licenses.aspx')")
         Dim url = "/Licenses.aspx?appId=" & appId
