@@ -33,6 +33,7 @@ Public Class Login2
             txtPassword.Focus()
             login = False
         Catch ex As Exception
+            login = False
             Dim id As Integer = Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         Finally
@@ -44,11 +45,15 @@ Public Class Login2
 
         Dim isValidTarget As Func(Of String, Boolean) =
                 Function(other As String) As Boolean
-                    If Not New Uri(other, UriKind.RelativeOrAbsolute).IsAbsoluteUri Then
+                    Dim parsed As Uri = Nothing
+                    If Not Uri.TryCreate(other, UriKind.RelativeOrAbsolute, parsed) Then Return False
+                    If Not parsed.IsAbsoluteUri Then
                         other = My.Settings.baseUrl & other
                     End If
 
-                    Return Uri.Compare(Request.Url, New Uri(other), UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal) = 0
+                    Dim absolute As Uri = Nothing
+                    If Not Uri.TryCreate(other, UriKind.Absolute, absolute) Then Return False
+                    Return Uri.Compare(Request.Url, absolute, UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal) = 0
                 End Function
 
         Dim target As String = SessionVars.PostLoginUrl(Session)

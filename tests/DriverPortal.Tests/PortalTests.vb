@@ -25,6 +25,16 @@ Public Class PortalTests
     End Sub
 
     <Fact>
+    Public Sub SignInWithAReturnAddressThatIsNoUrlGoesToTheDashboard()
+        Dim url = "/Login2.aspx?r=" & Uri.EscapeDataString("http://")
+        Dim web As New Portal()
+        web.Get(url)
+        Dim r = web.PostBack(url, "btnLogin", {"txtEmail", DriverEmail}, {"txtPassword", DriverPassword})
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("Dashboard2.aspx", r.Headers.Location.ToString())
+    End Sub
+
+    <Fact>
     Public Sub ApiCompanyAnswersEmployersAsJson()
         Dim name = Seed.Unique("Haulers ")
         Dim id = Insert("INSERT INTO Employer (DBAName, LegalName, Address1, City, State, Zip, PrimaryContact, Phone1, Fax) VALUES (@p0, 'Legal', '1 Main', 'Austin', 'TX', '78701', 'Pat', '5550101', '')", name)
