@@ -24,6 +24,7 @@ Public Class Training
 					SessionVars.PostLoginUrl(Session) = Request.Url.ToString()
 				End If
 				Response.Redirect("/Login2.aspx", False)
+				Return
 			End If
 			If Not Page.IsPostBack Then
 				_FillData()
