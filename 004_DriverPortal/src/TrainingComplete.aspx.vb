@@ -31,6 +31,10 @@ Public Class TrainingComplete
 
             If DriverID > 0 Then
                 Me.CurrentDriver = New DriverAccount(DriverID)
+                If TrainingID <> 0 Then
+                    Dim owned As New Logic.Training(TrainingID)
+                    If owned.driverID <> CurrentDriver.DriverID Then TrainingID = 0
+                End If
             Else
                 If String.IsNullOrEmpty(SessionVars.PostLoginUrl(Session)) Then
                     SessionVars.PostLoginUrl(Session) = Request.Url.ToString()
@@ -51,6 +55,7 @@ Public Class TrainingComplete
     End Sub
 
     Private Sub btnBacktoVideo_Click() Handles btnBackToVideo.Click
+        If CurrentDriver Is Nothing Then Return
         Using cn As New SqlConnection(Database.ConnectionString)
             Dim cmdText As String = "UPDATE Training SET TrainingCurrentQuestion=1 WHERE ID=@TrainingID;"
             cn.Open()
@@ -65,6 +70,7 @@ Public Class TrainingComplete
     End Sub
 
     Private Sub btnNextTraining_Click() Handles btnNextTraining.Click
+        If CurrentDriver Is Nothing Then Return
         Using cn As New SqlConnection(Database.ConnectionString)
             Dim cmdText As String = "SELECT  TOP 1 ISNULL(Training.ID,0)
                                     FROM Training LEFT JOIN TrainingTopic ON Training.TopicID=TrainingTopic.ID
@@ -162,7 +168,13 @@ ORDER BY TrainingStatus DESC,Training.TrainingAssignedDate,TrainingTopic.Name
         Dim sql As New SqlClient.SqlConnection(scName)
         Dim sqlCmd As SqlClient.SqlCommand
         Dim sqlDR As SqlClient.SqlDataReader
+        Dim cnDM As SqlClient.SqlConnection = Nothing
         sql.Open()
+        Try
+        Using cmdSent As New SqlCommand("SELECT COUNT(*) FROM DocumentsNew WHERE ItemID=@TrainingID AND CategoryID=8 AND SubCategoryId=69", sql)
+            cmdSent.Parameters.AddWithValue("TrainingID", TrainingID)
+            If CInt(cmdSent.ExecuteScalar()) > 0 Then Exit Sub
+        End Using
         Dim EmailSubject As String = SetupRecord.emailDriverTrainingCompletedSubject
         Dim EmailBody As String = SetupRecord.emailDriverTrainingCompletedBody
 
@@ -276,7 +288,7 @@ ORDER BY TrainingStatus DESC,Training.TrainingAssignedDate,TrainingTopic.Name
         Dim NewDocID As Long = sqlCmd.ExecuteScalar
 
         ' --- This is a new connection just to Document Mannager DB:
-        Dim cnDM As New SqlClient.SqlConnection(Database.DocumentMannagerConnectionString("Training"))
+        cnDM = New SqlClient.SqlConnection(Database.DocumentMannagerConnectionString("Training"))
         cnDM.Open()
         Dim sqlCmdDM As New SqlCommand
         sqlCmdDM.Connection = cnDM
@@ -288,8 +300,10 @@ ORDER BY TrainingStatus DESC,Training.TrainingAssignedDate,TrainingTopic.Name
         sqlCmdDM.CommandText = "INSERT INTO Documents (DocumentID,DocBlob,DocSize,FileType) VALUES (@DocumentID,@DocBlob,@DocSize,@FileType)"
         sqlCmdDM.ExecuteNonQuery()
 
+        Finally
         sql.Close()
-        cnDM.Close()
+        If cnDM IsNot Nothing Then cnDM.Close()
+        End Try
     End Sub
 #End Region
 

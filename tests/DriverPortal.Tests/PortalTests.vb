@@ -84,6 +84,10 @@ Public Class PortalTests
             cmd.Parameters.AddWithValue("id", certificate)
             Assert.StartsWith("%PDF", Text.Encoding.ASCII.GetString(CType(cmd.ExecuteScalar(), Byte()), 0, 4))
         End Using
+
+        web.Get(url)                                                      ' both pages revisited after passing
+        web.Get(r.Headers.Location.ToString())
+        Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM DocumentsNew WHERE ItemID=@p0 AND SubCategoryID=69", training)))
     End Sub
 
     <Fact>
