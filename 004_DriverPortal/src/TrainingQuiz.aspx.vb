@@ -33,6 +33,7 @@ Public Class TrainingQuiz
 
 
     Private Sub btnBack_Click() Handles btnBack.Click
+        If CurrentDriver Is Nothing Then Exit Sub
 
         Using myConn As New SqlConnection(Logic.Database.ConnectionString)
 
@@ -58,6 +59,7 @@ Public Class TrainingQuiz
     End Sub
 
     Private Sub btnNext_Click() Handles btnNext.Click
+        If CurrentDriver Is Nothing Then Exit Sub
 
         If rbAnswer1.Checked Or rbAnswer2.Checked Or rbAnswer3.Checked Or rbAnswer4.Checked Or rbAnswer5.Checked Then
 
@@ -266,7 +268,7 @@ Public Class TrainingQuiz
                     myResult = "Pass"
                     myStatus = "Complete"
 
-                    myCmd.CommandText = "UPDATE Training SET TrainingQuizAttempts=ISNULL(TrainingQuizAttempts,0)+1,TrainingQuiz=@TrainingQuiz,TrainingQuizDate=GETDATE(),TrainingStatus=@TrainingStatus,TrainingQuizResult=@TrainingQuizResult,TrainingQuestionCount=@TrainingQuestionCount,TrainingQuestionCorrect=@TrainingQuestionCorrect,TrainingScore=@TrainingScore WHERE ID=@TrainingID"
+                    myCmd.CommandText = "UPDATE Training SET TrainingQuizAttempts=ISNULL(TrainingQuizAttempts,0)+1,TrainingQuiz=@TrainingQuiz,TrainingQuizDate=GETDATE(),TrainingStatus=@TrainingStatus,TrainingQuizResult=@TrainingQuizResult,TrainingQuestionCount=@TrainingQuestionCount,TrainingQuestionCorrect=@TrainingQuestionCorrect,TrainingScore=@TrainingScore WHERE ID=@TrainingID AND ISNULL(TrainingStatus,'')<>'Complete'"
                     myCmd.Parameters.AddWithValue("TrainingQuizResult", myResult)
                     myCmd.Parameters.AddWithValue("TrainingStatus", myStatus)
                     myCmd.Parameters.AddWithValue("TrainingQuestionCount", QuestionCount)

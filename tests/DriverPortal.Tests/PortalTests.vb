@@ -87,6 +87,7 @@ Public Class PortalTests
 
         web.Get(url)                                                      ' both pages revisited after passing
         web.Get(r.Headers.Location.ToString())
+        Assert.Equal(1, Convert.ToInt32(Scalar("SELECT TrainingQuizAttempts FROM Training WHERE ID=@p0", training)))
         Assert.Equal(1, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM DocumentsNew WHERE ItemID=@p0 AND SubCategoryID=69", training)))
     End Sub
 
@@ -105,6 +106,25 @@ Public Class PortalTests
         Assert.Equal(HttpStatusCode.OK, web.PostBack(url, "btnNext").StatusCode)
         Assert.Contains("Question 1 of 1", web.Html)
         Assert.EndsWith("/LMS/Training.aspx?id=" & training, web.PostBack(url, "btnBackToVideo").Headers.Location.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub QuizAnsweredAfterTheSessionEndedGoesToSignInAndKeepsNoAnswer()
+        Dim driver As New Logic.DriverAccount(DriverEmail)
+        Dim topic = Insert("INSERT INTO TrainingTopic (Name, Description, VideoName, LMS, QuizPassPercent) VALUES (@p0, 'Fueling', 'https://video.example.test/3', 1, 50)", Seed.Unique("Fueling "))
+        Dim question = Insert("INSERT INTO TrainingQuestion (TrainingID, QuestionText, OrderBy) VALUES (@p0, 'Question 1', 1)", topic)
+        Insert("INSERT INTO TrainingQuestionAnswer (QuestionID, AnswerText, Correct, OrderBy, InActive) VALUES (@p0, 'right', 1, 1, 0)", question)
+        Dim training = Insert("INSERT INTO Training (ContractID, DriverID, TopicID, TrainingStatus, TrainingAssignedDate) VALUES (@p0, @p1, @p2, 'Not Started', GETDATE())", driver.DriverContractID, driver.DriverID, topic)
+        Dim web As New Portal()
+        web.SignIn(DriverEmail, DriverPassword)
+        Dim url = "/LMS/TrainingQuiz.aspx?id=" & training
+        web.Get(url)
+
+        Dim ended As New Portal() With {.Html = web.Html}                  ' the same page, posted in a new session
+        Dim r = ended.PostBack(url, "btnNext", {"answer", "rbAnswer1"})
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("/Login2.aspx", r.Headers.Location.ToString())
+        Assert.Equal(0, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM TrainingQuizLog WHERE TrainingID=@p0", training)))
     End Sub
 
     <Fact>
