@@ -31,7 +31,8 @@ Public Class YesNoPicker
 
     Public Property UndefinedValue As Boolean
         Get
-            Return CBool(rbAnswer.Attributes("data-undefined"))
+            Dim raw As String = rbAnswer.Attributes("data-undefined")
+            Return Not String.IsNullOrEmpty(raw) AndAlso CBool(raw)
         End Get
         Set(value As Boolean)
             rbAnswer.Attributes("data-undefined") = CStr(value)
