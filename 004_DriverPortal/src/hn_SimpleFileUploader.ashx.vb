@@ -3,7 +3,7 @@ Imports System.Web.SessionState
 Imports System.IO
 
 Public Class hn_SimpleFileUploader
-	Implements System.Web.IHttpHandler, IReadOnlySessionState
+	Implements System.Web.IHttpHandler, IRequiresSessionState
 
 	Sub ProcessRequest(ByVal context As System.Web.HttpContext) Implements System.Web.IHttpHandler.ProcessRequest
 
@@ -32,13 +32,13 @@ Public Class hn_SimpleFileUploader
 			FileName = Path.GetFileName(PostedFile.FileName)
 			fileExt = PostedFile.ContentType
 			fileSize = PostedFile.ContentLength
-			If FileName IsNot DBNull.Value Then
+			If Not String.IsNullOrEmpty(FileName) Then
 				fileExt = Path.GetExtension(FileName)
 				shortLength = FileName.LastIndexOf(".")
 				If shortLength < 1 Then
 					shortLength = Len(FileName)
 				End If
-				shortName = Mid(FileName, 1, shortLength) & "_" & fileCount.ToString & fileExt
+				shortName = Mid(FileName, 1, shortLength) & "_" & Guid.NewGuid().ToString("N") & fileExt
 				' Save the file in app_data folder, so we can create
 				' a datastream from it in order to save it in db
 				saveLocation = HttpContext.Current.Server.MapPath("~/DocUploads/") & shortName
