@@ -77,11 +77,11 @@ Public Class UnprocessedFile
             Dim parts = Name.Split(".")
             Select Case parts.Length
                 Case 4
-                    If parts.Last() = "xml" And parts(1).ToLower() = "processingrejects" Then Return parts(1).ToLower() Else Return Nothing
+                    If parts.Last().ToLower() = "xml" And parts(1).ToLower() = "processingrejects" Then Return parts(1).ToLower() Else Return Nothing
                 Case Is < 4
                     Return Nothing
                 Case Else
-                    If parts.Last() <> "xml" Then Return Nothing
+                    If parts.Last().ToLower() <> "xml" Then Return Nothing
             End Select
 
 
@@ -102,9 +102,9 @@ Public Class UnprocessedFile
     End Sub
     Sub Download(sftp As SftpClient)
         Dim filename = Directory.TrimEnd("/") & "/" & Name
-        ReDim Content(Size - 1)
-        Using stream As New IO.MemoryStream(Content)
+        Using stream As New IO.MemoryStream()
             sftp.DownloadFile(filename, stream)
+            Content = stream.ToArray()
         End Using
     End Sub
 End Class

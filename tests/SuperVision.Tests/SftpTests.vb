@@ -60,6 +60,19 @@ Public Class SftpTests
         RemoveAll(tag)
     End Sub
 
+    ' The listing takes .XML as .xml; the file is read like any other
+    <Fact>
+    Public Sub GetUpdatesReadsAFileNamedInCapitals()
+        Dim tag = Guid.NewGuid().ToString("N")
+        Put($"77.mvr.{tag}.1.XML", MvrReportFileTests.Report())
+
+        Dim sync As New SyncFrom(Host, User, Password)
+        sync.GetUpdates(Now.AddMinutes(-1))
+        RemoveAll(tag)
+
+        Assert.Equal({$"77.mvr.{tag}.1.XML"}, sync.MvrReports.Select(Function(f) f.Name).Where(Function(n) n.Contains(tag)))
+    End Sub
+
     <Fact>
     Public Sub CleanDeletesOnlyFilesOlderThanTheCutoff()
         Dim tag = Guid.NewGuid().ToString("N")
