@@ -33,7 +33,7 @@ Public Class RosterSyncTo
 				cmd.ExecuteNonQuery()
 			End Using
 		Catch ex As Exception
-			Dim s As String = ex.ToString()
+			Throw
 		End Try
 	End Sub
 
@@ -121,6 +121,8 @@ Public Class RosterEntry
 		_WriteColumn(sb, sSSN)
 		_WriteColumn(sb, sPostalCode)
 		_WriteColumn(sb, WorkStartDate)
+		_WriteColumn(sb, CustomDate1)
+		sb.Length -= 1 ' no comma after the last column, as in the header
 		sb.AppendLine()
 	End Sub
 
