@@ -36,11 +36,11 @@ Partial Public Class Reporting
         sql = sql + " LEFT JOIN (SELECT ServiceContract.ID,CASE WHEN MONTH(DrugAlcoholTest.TestDate) IN (1,2,3) THEN '1-'+CAST(YEAR(DrugAlcoholTest.TestDate) AS VARCHAR) WHEN MONTH(DrugAlcoholTest.TestDate) IN (4,5,6) THEN '2-'+CAST(YEAR(DrugAlcoholTest.TestDate) AS VARCHAR) WHEN MONTH(DrugAlcoholTest.TestDate) IN (7,8,9) THEN '3-'+CAST(YEAR(DrugAlcoholTest.TestDate) AS VARCHAR) WHEN MONTH(DrugAlcoholTest.TestDate) IN (10,11,12) THEN '4-'+CAST(YEAR(DrugAlcoholTest.TestDate) AS VARCHAR) END AS Qtr, SUM(CASE WHEN isnull(IsDrugTest,0)=1 AND DrugAlcoholTest.TestReasonID=6 THEN 1 ELSE 0 END) AS Drug,SUM(CASE WHEN isnull(IsDrugTest,0)=0 AND DrugAlcoholTest.TestReasonID=6 THEN 1 ELSE 0 END) AS Alcohol FROM DrugRandomizerProfile LEFT JOIN ServiceContract ON DrugRandomizerProfile.ID=ServiceContract.RandomDrugPoolProfileID"
         sql = sql + " LEFT JOIN DrugAlcoholTest ON ServiceContract.ID=DrugAlcoholTest.ContractID AND (DrugRandomizerProfile.DrugTestTypeID=DrugAlcoholTest.TestTypeID OR DrugRandomizerProfile.AlcoholTestTypeID=DrugAlcoholTest.TestTypeID) LEFT JOIN Driver ON DrugAlcoholTest.DriverID=Driver.ID LEFT JOIN DrugRandomizerTestDetail ON DrugAlcoholTest.ID=DrugRandomizerTestDetail.DrugAlcoholTestID LEFT JOIN DrugAlcoholTestType ON DrugAlcoholTest.TestTypeID=DrugAlcoholTestType.ID"
         sql = sql + " LEFT JOIN DrugAlcoholTestStatus ON DrugAlcoholTest.TestStatusID=DrugAlcoholTestStatus.ID"
-        sql = sql + " Where DrugRandomizerProfile.ID IN (" & ProfileInList & ") AND YEAR(DrugAlcoholTest.TestDate)=YEAR('" + EndDate + "') AND DrugAlcoholTest.TestDate<='" + EndDate + "' AND DrugAlcoholTest.Completed=1 AND NOT (ISNULL(DrugAlcoholTestStatus.Name,'') IN ('Cancelled','Refusal','Not Tested')) AND DrugRandomizerTestDetail.TestID IS NULL"
+        sql = sql + " Where DrugRandomizerProfile.ID IN (" & ProfileInList & ") AND YEAR(DrugAlcoholTest.TestDate)=YEAR(@EndDate) AND DrugAlcoholTest.TestDate<=@EndDate AND DrugAlcoholTest.Completed=1 AND NOT (ISNULL(DrugAlcoholTestStatus.Name,'') IN ('Cancelled','Refusal','Not Tested')) AND DrugRandomizerTestDetail.TestID IS NULL"
         sql = sql + " GROUP BY ServiceContract.ID,CASE WHEN MONTH(DrugAlcoholTest.TestDate) IN (1,2,3) THEN '1-'+CAST(YEAR(DrugAlcoholTest.TestDate) AS VARCHAR) WHEN MONTH(DrugAlcoholTest.TestDate) IN (4,5,6) THEN '2-'+CAST(YEAR(DrugAlcoholTest.TestDate) AS VARCHAR) WHEN MONTH(DrugAlcoholTest.TestDate) IN (7,8,9) THEN '3-'+CAST(YEAR(DrugAlcoholTest.TestDate) AS VARCHAR) WHEN MONTH(DrugAlcoholTest.TestDate) IN (10,11,12) THEN '4-'+CAST(YEAR(DrugAlcoholTest.TestDate) AS VARCHAR) END) "
         sql = sql + " ManualTest ON CASE WHEN MONTH(DrugRandomizerTest.TestDate) IN (1,2,3) THEN '1-'+CAST(YEAR(DrugRandomizerTest.TestDate) AS VARCHAR) WHEN MONTH(DrugRandomizerTest.TestDate) IN (4,5,6) THEN '2-'+CAST(YEAR(DrugRandomizerTest.TestDate) AS VARCHAR) WHEN MONTH(DrugRandomizerTest.TestDate) IN (7,8,9) THEN '3-'+CAST(YEAR(DrugRandomizerTest.TestDate) AS VARCHAR) WHEN MONTH(DrugRandomizerTest.TestDate) IN (10,11,12) THEN '4-'+CAST(YEAR(DrugRandomizerTest.TestDate) AS VARCHAR) END=ManualTest.Qtr AND ServiceContract.ID=ManualTest.ID"
         sql = sql + " WHERE DrugRandomizerTest.ProfileID IN (" & ProfileInList & ")"
-        sql = sql & " AND DrugRandomizerTest.TestDate >= '" & StartDate & "' AND DrugRandomizerTest.TestDate <= '" & EndDate & "'"
+        sql = sql & " AND DrugRandomizerTest.TestDate >= @StartDate AND DrugRandomizerTest.TestDate <= @EndDate"
         sql = sql + " ORDER BY DrugRandomizerProfile.Name,DrugRandomizerTest.ProfileID,DrugRandomizerTest.ID,Customer.Name,ServiceContract.ID"
 
         Using connection = New SqlConnection(Database.ConnectionString)
@@ -49,6 +49,8 @@ Partial Public Class Reporting
             For i As Integer = 0 To ProfileParams.Count - 1
                 cmd.Parameters.AddWithValue(ProfileParams(i), ProfileValues(i))
             Next
+            cmd.Parameters.AddWithValue("@StartDate", StartDate)
+            cmd.Parameters.AddWithValue("@EndDate", EndDate)
             Dim da As SqlDataAdapter = New SqlDataAdapter(cmd)
             Dim ds As dsDrugRandomizerProgramComplianceReport.DataTable1DataTable = New dsDrugRandomizerProgramComplianceReport.DataTable1DataTable()
             da.Fill(ds)
@@ -73,6 +75,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ds
@@ -102,7 +105,7 @@ Partial Public Class Reporting
             FROM DrugRandomizerTestReportDetail DRD
             LEFT JOIN ServiceContract SC ON DRD.ContractID=SC.ID LEFT JOIN Customer Cust ON SC.CustomerID=Cust.ID
             LEFT JOIN DrugRandomizerTest DR ON DRD.TestID=DR.ID
-			LEFT JOIN (SELECT TOP 1 * FROM ClientStaff WHERE ISNULL(ENDARandom,0)=1 AND ISNULL(Email,'')<>'' AND ContractID IN (SELECT DISTINCT ContractID FROM DrugRandomizerTestReportDetail WHERE TestID=" & TestID & ") ORDER BY ID) " &
+			LEFT JOIN (SELECT * FROM (SELECT *,ROW_NUMBER() OVER (PARTITION BY ContractID ORDER BY ID) AS StaffRowNum FROM ClientStaff WHERE ISNULL(ENDARandom,0)=1 AND ISNULL(Email,'')<>'' AND ContractID IN (SELECT DISTINCT ContractID FROM DrugRandomizerTestReportDetail WHERE TestID=" & TestID & ")) CSR WHERE StaffRowNum=1) " &
             " CS ON SC.ID=CS.ContractID 
             WHERE DRD.TestID=" & TestID & "
             ORDER BY Cust.Name,SC.ID,DRD.GroupOrder,DRD.DriverName,DRD.DriverSSN"
@@ -143,6 +146,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ds
@@ -217,11 +221,15 @@ Partial Public Class Reporting
         txtHeader = rpt.ReportDefinition.ReportObjects("PrintDateTime")
         txtHeader.Text = "Printed By: " + User.current.username & " - " & Now()
 
-        Dim s As System.IO.Stream = rpt.ExportToStream(ExportFormatType.PortableDocFormat)
-        Dim pdf(s.Length - 1) As Byte
-        s.Read(pdf, 0, s.Length)
-        rpt.Dispose()
-        Return New Tuple(Of Integer, Byte())(s.Length, pdf)
+        Try
+            Using s As System.IO.Stream = rpt.ExportToStream(ExportFormatType.PortableDocFormat)
+                Dim pdf(s.Length - 1) As Byte
+                s.Read(pdf, 0, s.Length)
+                Return New Tuple(Of Integer, Byte())(s.Length, pdf)
+            End Using
+        Finally
+            rpt.Dispose()
+        End Try
 
     End Function
 
@@ -267,6 +275,7 @@ Partial Public Class Reporting
 
 
         Dim connection_doc As SqlConnection = New SqlConnection(Database.DocumentMannagerConnectionString("Drug And Alcohol"))
+        Try
         connection_doc.Open()
         select_command_doc.Connection = connection_doc
 
@@ -293,7 +302,9 @@ Partial Public Class Reporting
         Next
 
         connection.Close()
-        connection_doc.Close()
+        Finally
+            connection_doc.Close()
+        End Try
     End Sub
 
 End Class

@@ -50,6 +50,44 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub SelectionReportsShowEachContractsOwnPrimaryContact()
+        Assert.True(Logic.User.Login("admin", "admin"))
+        Dim customerId = CLng(Scalar("INSERT INTO Customer (Name) VALUES ('Two Yards Inc'); SELECT SCOPE_IDENTITY()"))
+        Dim contracts = {CLng(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES (" & customerId & ", 'Active'); SELECT SCOPE_IDENTITY()")),
+                         CLng(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES (" & customerId & ", 'Active'); SELECT SCOPE_IDENTITY()"))}
+        Dim testId = CLng(Scalar("INSERT INTO DrugRandomizerTest (ProfileName, EnteredBy, EnteredDate) VALUES ('Pool B', 'admin', GETDATE()); SELECT SCOPE_IDENTITY()"))
+        For Each c In contracts
+            Scalar("INSERT INTO ClientStaff (ContractID, Name, Email, ENDARandom) VALUES (" & c & ", 'Staff " & c & "', 'staff" & c & "@example.test', 1)")
+            Scalar("INSERT INTO DrugRandomizerTestReportDetail (TestID, ContractID, PoolName, GroupName, DriverName, DrugSelection) VALUES (" & testId & ", " & c & ", 'Pool B', 'Random Selection - Selected Participants', 'PAT POOL', 1)")
+        Next
+        Try
+            Dim setup As New SetupClass(CS, "Co", "Addr", "City", "")
+            For Each rows As DataTable In {ReportingClass.Reporting.DrugRandomizerSelectionDetailsReport(setup, 1, CInt(testId), False), ReportingClass.Reporting.DrugRandomizerSelectionNotificationReport(setup, 1, CInt(testId), False)}
+                For Each c In contracts
+                    Assert.Equal("Staff " & c, rows.Select("ContractID = " & c)(0)("PrimaryContact").ToString())
+                Next
+            Next
+        Finally
+            Scalar("DELETE FROM DrugRandomizerTestReportDetail WHERE TestID = " & testId & "; DELETE FROM DrugRandomizerTest WHERE ID = " & testId & "; DELETE FROM ClientStaff WHERE ContractID IN (" & String.Join(",", contracts) & "); DELETE FROM ServiceContract WHERE CustomerID = " & customerId & "; DELETE FROM Customer WHERE ID = " & customerId)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ComplianceReportRunsUnderADayFirstCulture()
+        Assert.True(Logic.User.Login("admin", "admin"))
+        Dim testId = CLng(Scalar("INSERT INTO DrugRandomizerTest (ProfileID, ProfileName, TestDate, EnteredBy, EnteredDate) VALUES (1, 'Pool A', '12/15/2026', 'admin', GETDATE()); SELECT SCOPE_IDENTITY()"))
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Try
+            Dim rows As DataTable = ReportingClass.Reporting.DrugRandomizerProgramComplianceReport(New SetupClass(CS, "Co", "Addr", "City", ""), 1, "1", New Date(2026, 1, 1), New Date(2026, 12, 31, 23, 59, 59), False)
+            Assert.Single(rows.Select("TestID = " & testId))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            Scalar("DELETE FROM DrugRandomizerTest WHERE ID = " & testId)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub QueueRunsTheNamedReportIntoItsViewer()
         Dim client = CStr(Scalar("SELECT TOP 1 c.Name FROM ServiceContract sc INNER JOIN Customer c ON c.ID = sc.CustomerID WHERE sc.Status = 'Active'"))
         Using queue As New ReportProcessQueue
