@@ -18,7 +18,7 @@ Partial Public Class Reporting
             FROM DrugRandomizerTestReportDetail DRD
             LEFT JOIN ServiceContract SC ON DRD.ContractID=SC.ID LEFT JOIN Customer Cust ON SC.CustomerID=Cust.ID
             LEFT JOIN DrugRandomizerTest DR ON DRD.TestID=DR.ID
-			LEFT JOIN (SELECT TOP 1 * FROM ClientStaff WHERE ISNULL(ENDARandom,0)=1 AND ISNULL(Email,'')<>'' AND ContractID IN (SELECT DISTINCT ContractID FROM DrugRandomizerTestReportDetail WHERE TestID=@DataId) ORDER BY ID)  CS ON SC.ID=CS.ContractID 
+			LEFT JOIN (SELECT * FROM (SELECT *,ROW_NUMBER() OVER (PARTITION BY ContractID ORDER BY ID) AS StaffRowNum FROM ClientStaff WHERE ISNULL(ENDARandom,0)=1 AND ISNULL(Email,'')<>'' AND ContractID IN (SELECT DISTINCT ContractID FROM DrugRandomizerTestReportDetail WHERE TestID=@DataId)) CSR WHERE StaffRowNum=1)  CS ON SC.ID=CS.ContractID 
             WHERE DRD.GroupName='Random Selection - Selected Participants' AND DRD.TestID=@DataId
             ORDER BY Cust.Name,SC.ID,DRD.GroupOrder,DRD.DriverName,DRD.DriverSSN"
         Using cn As New SqlClient.SqlConnection(Database.ConnectionString)
@@ -152,6 +152,7 @@ Partial Public Class Reporting
 
         Dim docInsertConnection As New SqlConnection(CStr(Database.DocumentMannagerConnectionString("Drug And Alcohol")))
         docInsertConnection.Open()
+        Try
         docInsertCmd.Connection = docInsertConnection
         docInsertCmd.Parameters.Add(New SqlParameter("@DocBlob", SqlDbType.VarBinary)).Value = DBNull.Value
         docInsertCmd.Parameters.Add(New SqlParameter("@DocSize", SqlDbType.BigInt)).Value = 0
@@ -172,7 +173,9 @@ Partial Public Class Reporting
             docInsertCmd.ExecuteNonQuery()
         Next
         connection.Close()
-        docInsertConnection.Close()
+        Finally
+            docInsertConnection.Close()
+        End Try
 
     End Sub
 
