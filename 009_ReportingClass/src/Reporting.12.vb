@@ -17,7 +17,7 @@ Partial Public Class Reporting
             "SELECT 'Time' AS TranType,EmployeeTime.ID AS TranID,TranDate,Hours," &
             "Employee.LastName + ', ' + Employee.FirstName AS EmployeeName, " &
             "EmployeeTimeType.Name AS TypeContract," &
-            "CAST(EmployeeTime.Description AS VARCHAR) AS Description,EmployeeTime.EnteredBy,EmployeeTime.EnteredDate,EmployeeTime.EditedBy,EmployeeTime.EditedDate,0 AS TravelTime"
+            "CAST(EmployeeTime.Description AS VARCHAR(MAX)) AS Description,EmployeeTime.EnteredBy,EmployeeTime.EnteredDate,EmployeeTime.EditedBy,EmployeeTime.EditedDate,0 AS TravelTime"
         sql &= " FROM EmployeeTime" &
             " LEFT JOIN Employee" &
             " ON EmployeeTime.EmployeeID = Employee.ID" &
@@ -94,6 +94,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Preview = False Then
                 report.PrintToPrinter(1, True, 0, 0)
+                report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return dtContractSummaryReport
@@ -154,6 +155,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Preview = False Then
                 report.PrintToPrinter(1, True, 0, 0)
+                report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return dtEmployeeTimeNavigatorReport
@@ -188,6 +190,7 @@ Partial Public Class Reporting
 
         If returnObject = 0 And preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf returnObject = 1 Then
             Return ds
@@ -230,6 +233,7 @@ Partial Public Class Reporting
 
         If returnObject = 0 And preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf returnObject = 1 Then
             Return ds
@@ -270,6 +274,7 @@ Partial Public Class Reporting
 
         If returnObject = 0 And preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf returnObject = 1 Then
             Return ds
@@ -311,6 +316,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Preview = False Then
                 report.PrintToPrinter(1, True, 0, 0)
+                report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return dtData
@@ -346,6 +352,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return HOS
@@ -390,6 +397,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -431,6 +439,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -480,6 +489,7 @@ Partial Public Class Reporting
         End If
         If ReturnObject = 0 And Preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
