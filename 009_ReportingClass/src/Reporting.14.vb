@@ -56,6 +56,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 ProspectReport.PrintToPrinter(1, True, 0, 0)
+                ProspectReport.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return DT
@@ -100,6 +101,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 VendorReport.PrintToPrinter(1, True, 0, 0)
+                VendorReport.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return DT
@@ -150,6 +152,7 @@ Partial Public Class Reporting
         If ReturnObject = 0 And Not Preview Then
 
             DER.PrintToPrinter(1, True, 0, 0)
+            DER.Dispose()
 
             Return Nothing
         ElseIf ReturnObject = 1 Then
@@ -196,6 +199,7 @@ Partial Public Class Reporting
         If ReturnObject = 0 And Not Preview Then
 
             DER.PrintToPrinter(1, True, 0, 0)
+            DER.Dispose()
 
             Return Nothing
         ElseIf ReturnObject = 1 Then
@@ -240,12 +244,13 @@ Partial Public Class Reporting
 
         Dim S As Stream = DER.ExportToStream(ExportFormatType.PortableDocFormat)
 
-        Dim B(S.Length()) As Byte
+        Dim B(S.Length() - 1) As Byte
         S.Read(B, 0, S.Length())
+        S.Close()
 
         DER.Dispose()
 
-        Return New Tuple(Of Integer, Byte())(S.Length(), B)
+        Return New Tuple(Of Integer, Byte())(B.Length, B)
 
 
     End Function
@@ -274,6 +279,7 @@ Partial Public Class Reporting
         If ReturnObject = 0 And Not Preview Then
 
             DER.PrintToPrinter(1, True, 0, 0)
+            DER.Dispose()
 
             Return Nothing
         ElseIf ReturnObject = 1 Then
@@ -318,7 +324,7 @@ Partial Public Class Reporting
 
         Dim S As Stream = DER.ExportToStream(ExportFormatType.PortableDocFormat)
 
-        Dim B(S.Length()) As Byte
+        Dim B(S.Length() - 1) As Byte
         S.Read(B, 0, S.Length())
 
         DER.Dispose()
@@ -343,7 +349,7 @@ Partial Public Class Reporting
 
         Dim S As Stream = DER.ExportToStream(ExportFormatType.PortableDocFormat)
 
-        Dim B(S.Length()) As Byte
+        Dim B(S.Length() - 1) As Byte
         S.Read(B, 0, S.Length())
 
         DER.Dispose()
@@ -367,7 +373,7 @@ Partial Public Class Reporting
 
         Dim S As Stream = DER.ExportToStream(ExportFormatType.PortableDocFormat)
 
-        Dim B(S.Length()) As Byte
+        Dim B(S.Length() - 1) As Byte
         S.Read(B, 0, S.Length())
 
         DER.Dispose()

@@ -88,6 +88,15 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub RequestDocumentsAreExactlyTheExportedPdf()
+        Dim setup As New SetupClass(CS, "Co", "Addr", "City", "")
+        For Each pdf In {ReportingClass.Reporting.DrugAlcoholTestRequestReportPrint(setup, 0), ReportingClass.Reporting.DrugAlcoholTestRequestReportPrint2(setup, 0), ReportingClass.Reporting.SPHRequestReportSave(setup, 0, 0, True)}
+            Assert.Equal(pdf.Item1, pdf.Item2.Length)
+            Assert.EndsWith("%%EOF", PdfText(pdf.Item2).TrimEnd())
+        Next
+    End Sub
+
+    <Fact>
     Public Sub QueueRunsTheNamedReportIntoItsViewer()
         Dim client = CStr(Scalar("SELECT TOP 1 c.Name FROM ServiceContract sc INNER JOIN Customer c ON c.ID = sc.CustomerID WHERE sc.Status = 'Active'"))
         Using queue As New ReportProcessQueue
