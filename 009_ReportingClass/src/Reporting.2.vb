@@ -23,6 +23,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Not Preview Then
             theReport.PrintToPrinter(1, True, 0, 0)
+            theReport.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -35,10 +36,12 @@ Partial Public Class Reporting
 
         ElseIf ReturnObject = 4 Then
             Dim stream = theReport.ExportToStream(CrystalDecisions.[Shared].ExportFormatType.PortableDocFormat)
-            Dim bytes(CInt(stream.Length)) As Byte
-            stream.Read(bytes, 0, CInt(stream.Length) - 1)
+            Dim length As Integer = CInt(stream.Length)
+            Dim bytes(length - 1) As Byte
+            stream.Read(bytes, 0, length)
+            stream.Dispose()
             theReport.Dispose()
-            Return New Tuple(Of Integer, Byte())(CInt(stream.Length), bytes)
+            Return New Tuple(Of Integer, Byte())(length, bytes)
         Else
             Throw New ArgumentException("Invalid ReturnObject Number")
         End If
@@ -64,6 +67,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Not Preview Then
             theReport.PrintToPrinter(1, True, 0, 0)
+            theReport.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -99,6 +103,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Not Preview Then
             theReport.PrintToPrinter(1, True, 0, 0)
+            theReport.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -144,6 +149,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Not Preview Then
             theReport.PrintToPrinter(1, True, 0, 0)
+            theReport.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -200,6 +206,7 @@ Partial Public Class Reporting
 
             If (ReturnObject = 0 And Not Preview) Then
                 theReport.PrintToPrinter(1, True, 0, 0)
+                theReport.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ds1
@@ -244,6 +251,7 @@ Partial Public Class Reporting
 
             If (ReturnObject = 0 And Preview = False) Then
                 theReport.PrintToPrinter(1, True, 0, 0)
+                theReport.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ds1
@@ -278,6 +286,7 @@ Partial Public Class Reporting
 
         If (ReturnObject = 0 And Preview = False) Then
             theReport.PrintToPrinter(1, True, 0, 0)
+            theReport.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return Ds
@@ -350,6 +359,7 @@ LEFT JOIN Employee ON ContractLoad.ContractSpecialistID=Employee.ID
 
             If (ReturnObject = 0 And Preview = False) Then
                 theReport.PrintToPrinter(1, True, 0, 0)
+                theReport.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ds1
@@ -406,6 +416,7 @@ ORDER BY Customer.Name,SC.ID,ClientStaffCategory.Name,ClientStaff.Name
 
             If (ReturnObject = 0 And Preview = False) Then
                 theReport.PrintToPrinter(1, True, 0, 0)
+                theReport.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ds1
