@@ -31,7 +31,12 @@ Partial Public Class Reporting
         FilterTextBox.Text = filterText
 
         If ReturnObject = 0 And preview = False Then
-            report.PrintToPrinter(1, True, 0, 0)
+            Try
+                report.PrintToPrinter(1, True, 0, 0)
+            Finally
+                report.Close()
+                report.Dispose()
+            End Try
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return mydata
@@ -93,6 +98,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             Report.PrintToPrinter(1, True, 0, 0)
+            Report.Dispose()
         ElseIf ReturnObject = 1 Then
             Return mydata
         ElseIf ReturnObject = 2 Then
@@ -131,6 +137,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             Report.PrintToPrinter(1, True, 0, 0)
+            Report.Dispose()
         ElseIf ReturnObject = 1 Then
             Return mydata
         ElseIf ReturnObject = 2 Then
@@ -294,6 +301,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Preview = False Then
                 Report.PrintToPrinter(1, True, 0, 0)
+                Report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ContractsTable
