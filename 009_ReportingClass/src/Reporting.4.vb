@@ -104,7 +104,7 @@ Partial Public Class Reporting
             CType(rpt.ReportDefinition.ReportObjects("Address"), TextObject).Text = Setup.Header2
             CType(rpt.ReportDefinition.ReportObjects("CityStateZip"), TextObject).Text = Setup.Header3
             CType(rpt.ReportDefinition.ReportObjects("PrintDateTime"), TextObject).Text = Logic.User.current.username & " - " & DateAndTime.Now
-            CType(rpt.ReportDefinition.ReportObjects("PrintDateTime"), TextObject).Text = VisitStart & " - " & VisitEnd
+            CType(rpt.ReportDefinition.ReportObjects("PrintDateTime"), TextObject).Text &= " | " & VisitStart & " - " & VisitEnd
 
             Dim objFormula As CrystalDecisions.CrystalReports.Engine.FormulaFieldDefinition
             objFormula = rpt.DataDefinition.FormulaFields("HidePricing")
