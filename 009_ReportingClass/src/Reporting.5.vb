@@ -59,6 +59,8 @@ Partial Public Class Reporting
         'return
         If ReturnObject = 0 And Not Preview Then
             Report.PrintToPrinter(1, True, Nothing, Nothing)
+            Report.Close()
+            Report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return Data
@@ -109,6 +111,7 @@ Partial Public Class Reporting
         'return
         If ReturnObject = 0 And Not Preview Then
             Report.PrintToPrinter(1, True, Nothing, Nothing)
+            Report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return Data
@@ -163,6 +166,7 @@ ORDER BY D.LastName, D.FirstName, D.MiddleName, D.Suffix, D.SSN"
 
             If Database.EncryptionLive Then
                 For Each Driver As DataRow In Data.Rows
+                    Driver("SSN") = StringExtensions.MaskSocial(StringExtensions.passwordDecrypt(Driver("SSNCrypt"), Database.EncryptionKey))
                     Driver("DLNumber") = StringExtensions.passwordDecrypt(Driver("DLNumberCrypt"), Database.EncryptionKey)
                 Next
             End If
@@ -184,6 +188,7 @@ ORDER BY D.LastName, D.FirstName, D.MiddleName, D.Suffix, D.SSN"
         'return
         If ReturnObject = 0 And Not Preview Then
             Report.PrintToPrinter(1, True, Nothing, Nothing)
+            Report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return Data
@@ -225,6 +230,7 @@ ORDER BY D.LastName, D.FirstName, D.MiddleName, D.Suffix, D.SSN"
         'return
         If ReturnObject = 0 And Not Preview Then
             Report.PrintToPrinter(1, True, Nothing, Nothing)
+            Report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return Data
@@ -265,6 +271,7 @@ ORDER BY D.LastName, D.FirstName, D.MiddleName, D.Suffix, D.SSN"
         'return
         If ReturnObject = 0 And Not Preview Then
             Report.PrintToPrinter(1, True, Nothing, Nothing)
+            Report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return Data
@@ -356,6 +363,7 @@ WHERE ServiceContract.Status<>'InActive'
             'return
             If ReturnObject = 0 And Not Preview Then
                 Report.PrintToPrinter(1, True, Nothing, Nothing)
+                Report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return Data
