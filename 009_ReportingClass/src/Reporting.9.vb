@@ -138,8 +138,12 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 CR.PrintToPrinter(1, True, 0, 0)
+                CR.Close()
+                CR.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
+                CR.Close()
+                CR.Dispose()
                 Return DT
             ElseIf ReturnObject = 2 Then
                 Return CR
