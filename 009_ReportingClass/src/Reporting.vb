@@ -132,8 +132,9 @@ Partial Public Class Reporting
 
         Using tImage As Image = Image.FromFile(FilePath)
 
-            Dim imgOriginal As New Bitmap(tImage)
-            SetPicture(PictureBox, LinkedFormula, FilePath, imgOriginal, MaxSize, CenterImage)
+            Using imgOriginal As New Bitmap(tImage)
+                SetPicture(PictureBox, LinkedFormula, FilePath, imgOriginal, MaxSize, CenterImage)
+            End Using
 
 
         End Using
@@ -188,6 +189,7 @@ Partial Public Class Reporting
 
         Dim filePath = System.IO.Path.GetTempFileName()
         SetPicture(PictureBox, LinkedFormula, filePath, img, MaxSize, False)
+        img?.Dispose()
         System.IO.File.Delete(filePath)
         Return filePath & ".png"
 
@@ -349,7 +351,7 @@ Partial Public Class Reporting
         Dim reportObj As TextObject
 
         If Logic.Database.EncryptionLive Then
-            For Each dr As Data.DataRow In ds.DriverDetailReportDataTable.Rows
+            For Each dr As Data.DataRow In ds.DiverDetailReport2DataTable.Rows
                 dr("DLNumber") = Logic.StringExtensions.passwordDecrypt(dr.Item("DLNumberCrypt"), Logic.Database.EncryptionKey)
             Next
         End If

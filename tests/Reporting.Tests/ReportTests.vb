@@ -97,6 +97,22 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub DriverReportsShowTheDecryptedNumbersOfEncryptedDrivers()
+        Dim ssn = Logic.StringExtensions.passwordEncrypt("123-45-6789", Logic.Database.EncryptionKey)
+        Dim dl = Logic.StringExtensions.passwordEncrypt("DLX4711", Logic.Database.EncryptionKey)
+        Dim id = CLng(Scalar("INSERT INTO Driver (ContractID, FirstName, LastName, SSNCrypt, DLNumberCrypt, HireDate, Terminated) VALUES (1, 'Cy', 'Pher', '" & ssn & "', '" & dl & "', '1/1/2024', 0); SELECT SCOPE_IDENTITY()"))
+        Try
+            Dim setup As New SetupClass(CS, "Co", "Addr", "City", "")
+            Dim audit As DataTable = ReportingClass.Reporting.ContractDriverAuditReportPrint_OBDAVIO(setup, 1, 1, True, Today, Today, False)
+            Assert.Equal("XXX-XX-6789", audit.Select("ID = " & id)(0)("SSN").ToString())
+            Dim detail As dsDriverDetailReport = ReportingClass.Reporting.DriverDetail2Report_OBDAVIO(setup, 1, False)
+            Assert.Equal("DLX4711", detail.DiverDetailReport2DataTable.Select("ID = " & id)(0)("DLNumber").ToString())
+        Finally
+            Scalar("DELETE FROM Driver WHERE ID = " & id)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub QueueRunsTheNamedReportIntoItsViewer()
         Dim client = CStr(Scalar("SELECT TOP 1 c.Name FROM ServiceContract sc INNER JOIN Customer c ON c.ID = sc.CustomerID WHERE sc.Status = 'Active'"))
         Using queue As New ReportProcessQueue
