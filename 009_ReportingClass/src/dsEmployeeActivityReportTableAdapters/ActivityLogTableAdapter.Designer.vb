@@ -442,6 +442,9 @@ Namespace dsEmployeeActivityReportTableAdapters
         
         Public Property SelectCommandTimeout() As Integer
             Get
+                If (Me.Adapter.SelectCommand Is Nothing) Then
+                    Return Me.CommandCollection(0).CommandTimeout
+                End If
                 Return CType(Me.Adapter.SelectCommand,Global.System.Data.SqlClient.SqlCommand).CommandTimeout
             End Get
             Set
