@@ -289,6 +289,10 @@ Public Class Form1
             Return False
         End If
 
+        If _SyncFromLastTime.AddMilliseconds(_SyncFromDefaultDelay * Math.Pow(_RepeatingSyncFromFatalErrorCount + 1, 2)) < Now Then
+            Return True
+        End If
+
         Dim nextSyncFrom = _SyncFromLastTime.AddMilliseconds(_SyncFromMvrDelay * Math.Pow(_RepeatingSyncFromFatalErrorCount + 1, 2))
         If nextSyncFrom >= Now Then
             Return False
@@ -316,6 +320,7 @@ Public Class Form1
             _RepeatingSyncRosterToFatalErrorCount = 0
             _Log("Roster sync to SuperVision complete. " & rosterSync.RosterEntries.Count & " drivers in roster. " & rosterSync.SkippedEntries.Count & " drivers skipped.")
         Catch ex As Exception
+            _SyncRosterToTime = Now
             _RepeatingSyncRosterToFatalErrorCount += 1
             If _RepeatingSyncRosterToFatalErrorCount >= 3 Then
                 _LogFatalError("A fatal error occurred while syncing roster to SuperVision three times in a row. SuperVision 'roster sync to' has been turned off.", ex)
@@ -360,6 +365,7 @@ Public Class Form1
             _RepeatingSyncMvrToFatalErrorCount = 0
             _Log($"MVR sync to SuperVision complete. {productRequests.Count - errors} MVRs requested.  {errors} errors.")
         Catch ex As Exception
+            _SyncMVRsToTime = Now
             _RepeatingSyncMvrToFatalErrorCount += 1
             If _RepeatingSyncMvrToFatalErrorCount >= 3 Then
                 _LogFatalError("A fatal error occurred while syncing MVRs to SuperVision three times in a row. SuperVision 'MVR sync to' has been turned off.", ex)
