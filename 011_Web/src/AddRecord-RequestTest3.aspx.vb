@@ -125,7 +125,7 @@ Partial Public Class RequestTest3
                 'Retreive Contract Name to use as token
                 command.CommandText = "SELECT Name FROM ServiceContract sc LEFT JOIN Customer cust ON cust.ID=sc.CustomerID WHERE sc.ID=@contractId"
                 command.Parameters.AddWithValue("contractId", contractId)
-                Dim customerName As String = CStr(command.ExecuteScalar())
+                Dim customerName As String = Convert.ToString(command.ExecuteScalar())
 
                 Dim tokens As New Dictionary(Of String, String) From {
                     {"CONTRACTID", CStr(contractId)},
@@ -212,13 +212,16 @@ Partial Public Class RequestTest3
             Dim authToken As String = Convert.ToBase64String(System.Text.Encoding.UTF8.GetBytes(authTokenUnencoded))
             httpWebRequest.Headers.Add("Authorization", "Basic " & authToken)
 
-            Dim requestStream As IO.Stream = httpWebRequest.GetRequestStream()
-            requestStream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
-            requestStream.Close()
-            Dim httpResponse As System.Net.HttpWebResponse = CType(httpWebRequest.GetResponse(), System.Net.HttpWebResponse)
-            Dim reader As IO.StreamReader = New IO.StreamReader(httpResponse.GetResponseStream())
-            Dim responseText As String = reader.ReadToEnd()
-            returnMessage = responseText
+            Using requestStream As IO.Stream = httpWebRequest.GetRequestStream()
+                requestStream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
+                requestStream.Close()
+            End Using
+            Using httpResponse As System.Net.HttpWebResponse = CType(httpWebRequest.GetResponse(), System.Net.HttpWebResponse)
+                Using reader As IO.StreamReader = New IO.StreamReader(httpResponse.GetResponseStream())
+                    Dim responseText As String = reader.ReadToEnd()
+                    returnMessage = responseText
+                End Using
+            End Using
 
         Catch ex As Exception
             returnMessage = "ERROR " & ex.ToString()
@@ -277,6 +280,10 @@ Partial Public Class RequestTest3
 
                 'Get List of Available Sites
                 sitelist = GetSiteListFromI3ViaPost(CStr(Session("ProviderReferenceId")), txtMiles.Text, txtZip.Text)
+                If sitelist.StartsWith("ERROR ") AndAlso ddlTestTypeDrug.SelectedValue <> "None" Then
+                    Dim errorId As Integer = Logic.Error.Log(New Exception(sitelist))
+                    Response.Redirect("/Error.aspx?id=" & errorId)
+                End If
                 'Process Sitelist and add to DrugAlcoholTestSites Database
                 ProcessSiteData(sitelist)
             End If
