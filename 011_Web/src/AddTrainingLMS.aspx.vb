@@ -95,7 +95,7 @@ Public Class AddTrainingLMS
         cs = Logic.CompanySettings.LoadFresh()
 
         Dim EmailFromId As Integer = cs.emailDriverTrainingAssignedFromID
-        Dim cn As New Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+        Using cn As New Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
         cn.Open()
 
         Dim EmailSubject As String = cs.emailDriverTrainingAssignedSubject
@@ -123,7 +123,7 @@ WHERE Training.ID=@TrainingID AND Training.DriverID=@DriverID"
         rdr = cmd.ExecuteReader()
         If rdr.Read Then
             ContractID = rdr("ContractID")
-            CustomerName = rdr("CUstomerName")
+            CustomerName = Logic.Conversion.ToString(rdr("CUstomerName"))
             DriverName = rdr("DriverName")
             TopicName = rdr("TrainingTopic")
             LMS = rdr("LMS")
@@ -176,6 +176,7 @@ WHERE Training.ID=@TrainingID AND Training.DriverID=@DriverID"
 
             emailSent.Create(cn)
         End If
+        End Using
 
     End Sub
 
