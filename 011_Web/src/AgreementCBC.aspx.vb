@@ -91,6 +91,7 @@ Public Class AgreementCBC
             ' Rebinds from the database, so the removed row disappears and any unsaved blank row
             ' is dropped.
             _LoadNameList()
+            _SaveDocument()
 
         Catch ex As Exception
             Dim id As Integer = Logic.Error.Log(ex)
@@ -114,6 +115,7 @@ Public Class AgreementCBC
             End Using
 
             _LoadAddressList()
+            _SaveDocument()
 
         Catch ex As Exception
             Dim id As Integer = Logic.Error.Log(ex)
@@ -187,7 +189,7 @@ Public Class AgreementCBC
             ' A NULL dateUntil sorts as a far-future date, so the current address (no end date)
             ' comes first and aligns with item 0.
             cm.CommandText = "SELECT * FROM web_driverApplicationCBCAddresses
-                WHERE appId=@appId ORDER BY ISNULL(dateUntil,'9/9/2999') DESC"
+                WHERE appId=@appId ORDER BY ISNULL(dateUntil,'9/9/2999') DESC, id"
             Dim dr As SqlDataReader = cm.ExecuteReader
 
             For Each item As RepeaterItem In rptAddresses.Items
@@ -408,11 +410,13 @@ Public Class AgreementCBC
         TA3.Fill(DS.web_DriverApplicationCBCNames, Master.app.id)
 
         '* Create Report Class
-        Dim rpt As New ReportingClass.crptAppCBCRelease
-        rpt.SetDataSource(DS)
+        Dim docTmp As Byte()
+        Using rpt As New ReportingClass.crptAppCBCRelease
+            rpt.SetDataSource(DS)
 
-        '* Save temp release
-        Dim docTmp As Byte() = ReportingClass.Reporting.StreamToByteArray(rpt)
+            '* Save temp release
+            docTmp = ReportingClass.Reporting.StreamToByteArray(rpt)
+        End Using
 
         '* Insert to database
         Using cn As New SqlConnection(Logic.Database.ConnectionString)

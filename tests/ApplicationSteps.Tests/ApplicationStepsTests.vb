@@ -191,4 +191,29 @@ Public Class ApplicationStepsTests
             Next
         Next
     End Sub
+
+    ' A former name removed on the background-check step is left out of the stored release form too, in each wizard.
+    <Fact>
+    Public Sub RemovedFormerNameIsLeftOutOfTheStoredRelease()
+        Dim contractId = Convert.ToInt32(Db.Scalar("INSERT INTO ServiceContract (CustomerID, Status, DbaName, UsesCBC) VALUES (1, 'Active', 'Checked yard', 1); SELECT CAST(SCOPE_IDENTITY() AS int);"))
+        For Each wizardStep In {({"/Driver/Login.aspx", "/Driver/CBCRelease.aspx"}), ({"/Driver2/Login2.aspx", "/Driver2/AgreementCBC.aspx"})}
+            Dim appId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, currentFile, applicantAddress, applicantCity, applicantState, applicantZip)
+                VALUES (1, @p0, 'incomplete', 1, @p1, '1 Main St', 'Monroe', 'LA', '71201'); SELECT CAST(SCOPE_IDENTITY() AS int);", contractId, wizardStep(1).Substring(wizardStep(1).LastIndexOf("/"c) + 1)))
+            Dim page = wizardStep(1) & "?appId=" & appId
+            Dim driver As New Wizard(Web)
+            driver.Get(page)
+            driver.SignIn(wizardStep(0))
+            driver.Get(page)
+            Dim answers = driver.GoodAnswers()
+            answers("rptAddresses$ctl00$dtUntil") = ""
+            driver.PostLink(page, "btnAddName", answers)
+            answers("rptFormerNames$ctl00$txtName") = "Dale Removed"
+            answers("rptFormerNames$ctl00$dtName") = "2010-06-01"
+
+            driver.PostLink(page, "ctl00$btnRemoveName", answers)
+
+            Dim pdf = CType(Db.Scalar("SELECT pdfData FROM web_DriverApplicationPdf WHERE appId=@p0", appId), Byte())
+            Assert.DoesNotContain("Dale Removed", Text.Encoding.GetEncoding(1252).GetString(pdf))
+        Next
+    End Sub
 End Class
