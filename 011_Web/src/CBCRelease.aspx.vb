@@ -92,6 +92,7 @@ Public Class CBCRelease
             End Using
 
             _LoadNameList()
+            _SaveDocument()
         Catch ex As Exception
             Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
@@ -115,6 +116,7 @@ Public Class CBCRelease
             End Using
 
             _LoadAddressList()
+            _SaveDocument()
         Catch ex As Exception
             Dim errId As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errId)
@@ -178,7 +180,7 @@ Public Class CBCRelease
             rptAddresses.DataBind()
 
             cm.CommandText = "SELECT * FROM web_driverApplicationCBCAddresses
-                WHERE appId=@appId ORDER BY ISNULL(dateUntil,'9/9/2999') DESC"
+                WHERE appId=@appId ORDER BY ISNULL(dateUntil,'9/9/2999') DESC, id"
             Dim dr = cm.ExecuteReader()
 
             For Each rptItem As RepeaterItem In rptAddresses.Items
@@ -403,6 +405,7 @@ Public Class CBCRelease
         adpNames = Nothing
 
         Dim rpt As New crptAppCBCRelease
+        Try
         rpt.SetDataSource(ds)
 
         ' An unsigned control passes 0 through GetValueOrDefault.
@@ -432,6 +435,10 @@ Public Class CBCRelease
              })
             cmSave.ExecuteNonQuery()
         End Using
+        Finally
+            rpt.Close()
+            rpt.Dispose()
+        End Try
 
     End Sub
 
