@@ -105,9 +105,9 @@ Public Class ClientMaster
                         WHERE sc.ID=@contractId", conn)
                     cmd1.Parameters.AddWithValue("contractId", CurrentContractId)
                     Dim reader1 As SqlDataReader = cmd1.ExecuteReader()
-                    reader1.Read()
-                    CurrentContractName = reader1(0)
-                    If reader1(1) = False Then
+                    Dim found As Boolean = reader1.Read()
+                    If found AndAlso Not IsDBNull(reader1(0)) Then CurrentContractName = CStr(reader1(0))
+                    If Not found OrElse CBool(reader1(1)) = False Then
                         phNavContracts.Visible = False
                     End If
                 End Using
