@@ -15,10 +15,10 @@ Public Class CreateAccount
         If Not Page.IsValid Then Exit Sub
 
         '-- Test for empty fields.
-        Dim concat As String = (txtEmail.Text & txtPassword.Text & txtNameFirst.Text & txtNameLast.Text & txtPhone.Text)
-        ' The test is on the joined text, so it fires only when all five fields are blank
-        ' together.
-        If String.IsNullOrWhiteSpace(concat) Then
+        ' The test is on each field, so it fires when any of the five fields is blank.
+        If String.IsNullOrWhiteSpace(txtEmail.Text) OrElse String.IsNullOrWhiteSpace(txtPassword.Text) OrElse
+           String.IsNullOrWhiteSpace(txtNameFirst.Text) OrElse String.IsNullOrWhiteSpace(txtNameLast.Text) OrElse
+           String.IsNullOrWhiteSpace(txtPhone.Text) Then
             phIncomplete.Visible = True
             Exit Sub
         End If
