@@ -7,9 +7,9 @@ Public Class CreateAccount2
 
     Private Sub btnCreate_Click(sender As Object, e As EventArgs) Handles btnCreate.Click
         If Not Page.IsValid Then Return
-        ' Fields are joined before the test, so the incomplete message shows only when all five
-        ' are blank; one filled field lets the request through.
-        If String.IsNullOrWhiteSpace(txtEmail.Text & txtPassword.Text & txtNameFirst.Text & txtNameLast.Text & txtPhone.Text) Then
+        ' Each required field is tested on its own, so the incomplete message shows when any
+        ' one of the five is blank.
+        If String.IsNullOrWhiteSpace(txtEmail.Text) OrElse String.IsNullOrWhiteSpace(txtPassword.Text) OrElse String.IsNullOrWhiteSpace(txtNameFirst.Text) OrElse String.IsNullOrWhiteSpace(txtNameLast.Text) OrElse String.IsNullOrWhiteSpace(txtPhone.Text) Then
             phIncomplete.Visible = True
             Exit Sub
         End If

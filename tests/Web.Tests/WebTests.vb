@@ -49,6 +49,19 @@ Public Class WebTests
             WHERE a.email=@p0 AND app.clientId=1", email))
     End Sub
 
+    ' Both account pages refuse an account while a required field is blank.
+    <Fact>
+    Public Sub AccountIsNotCreatedWithOnlyTheEmailFilled()
+        For Each page In {"/Driver/CreateAccount.aspx", "/Driver2/CreateAccount2.aspx"}
+            Dim email = Unique("driver") & "@example.test"
+            Dim web As New Site()
+            web.Get(page)
+            web.PostBack(page, "btnCreate", {"txtEmail", email})
+            Assert.Contains("Please fill in every required field.", web.Html)
+            Assert.Null(Scalar("SELECT id FROM web_DriverAccount WHERE email=@p0", email))
+        Next
+    End Sub
+
     <Fact>
     Public Sub SeededClientAddsAnAccident()
         Dim place = Unique("Austin ")
