@@ -64,7 +64,7 @@ Public Class DeleteApplication
     End Sub
 
     Private Sub _SafeRedirect(destination As String)
-        Dim isSameHost As Func(Of String, Boolean) = Function(other As String) (0 = Uri.Compare(Request.Url, New Uri(other), UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal))
+        Dim isSameHost As Func(Of String, Boolean) = Function(other As String) (0 = Uri.Compare(Request.Url, New Uri(Request.Url, other), UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal))
 
         If destination.Length > 0 AndAlso isSameHost.Invoke(destination) Then Response.Redirect(destination)
         Response.Redirect("Applications.aspx")

@@ -22,6 +22,20 @@ Public Class RecruitingTests
         Scalar("DELETE FROM ContractAgencyMap WHERE agencyId=@p0", agencyId) ' contract 1 keeps only the agencies others gave it
     End Sub
 
+    ' Delete with a return page (a relative address) deletes the application and goes back to that page.
+    <Fact>
+    Public Sub DeleteWithAReturnPageGoesBackThere()
+        Dim appId = CInt(Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status) VALUES (1, 1, 'submitted'); SELECT CAST(SCOPE_IDENTITY() AS int)"))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+
+        Dim r = web.Get($"/Client/DeleteApplication.aspx?id={appId}&cid=1&return=Recruiting.aspx%3Fcid%3D1")
+
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("Recruiting.aspx?cid=1", r.Headers.Location.ToString())
+        Assert.Null(Scalar("SELECT id FROM web_DriverApplication WHERE id=@p0", appId))
+    End Sub
+
     ' Not tested on a test's row posts its id and the reason to SetNotTested, which answers and marks the test.
     <Fact>
     Public Sub NotTestedMarksTheTestWithTheReason()
