@@ -198,7 +198,7 @@ Public Class Document
 
 			' The blob is read from a separate database chosen by category name, using the same
 			' docId as DocumentID.
-			Dim docMannSqlConnection As New SqlConnection(Database.DocumentMannagerConnectionString(category))
+			Using docMannSqlConnection As New SqlConnection(Database.DocumentMannagerConnectionString(category))
 			Dim docMannSqlCommand As New SqlCommand
 			With docMannSqlConnection
 				.Open()
@@ -219,6 +219,7 @@ Public Class Document
 						}
 				End Using
 			End With
+			End Using
 		End Using
 	End Function
 
