@@ -117,11 +117,12 @@ Public Class DocumentsNew
         Dim myConn As New SqlClient.SqlConnection(Logic.Database.ConnectionString)
         Dim myConnSub As New SqlClient.SqlConnection(Logic.Database.DocumentMannagerConnectionString(""))
         Dim fPath, BasePath As String
+        Dim ExportDir As String = "~/Exports/" & ContractID & "/" & CategoryName & "/" & Guid.NewGuid().ToString("N")
         SQLCat = ""
         Try
             'Copy the files to Exports
-            BasePath = System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID)
-            ServerFile = System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & CategoryName & "-" & ItemID & ".zip")
+            BasePath = System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & ItemID)
+            ServerFile = System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & CategoryName & "-" & ItemID & ".zip")
 
             If (File.Exists(ServerFile)) Then
                 File.Delete(ServerFile)
@@ -178,31 +179,34 @@ Public Class DocumentsNew
             Rs = Cmd.ExecuteReader
             While Rs.Read
                 dt = Trim(Rs("SubCat").Replace("&", "-").Replace(",", "_").Replace(".", "_").Replace("/", "_").Replace("\", "_").Replace("'", ""))
-                If Not Directory.Exists(System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & dt)) Then
-                    Directory.CreateDirectory(System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & dt))
+                If Not Directory.Exists(System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & ItemID & "/" & dt)) Then
+                    Directory.CreateDirectory(System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & ItemID & "/" & dt))
                 End If
 
                 If InStr(Rs("DocName"), ".") > 1 Then
-                    fPath = System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & dt & "/" & Rs("DocName"))
+                    fPath = System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & ItemID & "/" & dt & "/" & Rs("DocName"))
                 Else
-                    fPath = System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & dt & "/" & Rs("DocName") & "." & Rs("FileType"))
+                    fPath = System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & ItemID & "/" & dt & "/" & Rs("DocName") & "." & Rs("FileType"))
                 End If
                 myConnSub = New SqlClient.SqlConnection(Logic.Database.DocumentMannagerConnectionString(Rs("Cat")))
                 myConnSub.Open()
                 CmdSub.Connection = myConnSub
                 CmdSub.Parameters("@DocID").Value = Rs("DocID")
                 RsSub = CmdSub.ExecuteReader
+                Using RsSub
                 If RsSub.Read Then
                     Dim MyData As Byte() = CType(RsSub("DocBlob"), Byte())
                     Dim ms As New MemoryStream(MyData)
-                    Dim fs As New FileStream(fPath, FileMode.Create, FileAccess.Write)
+                    Using fs As New FileStream(fPath, FileMode.Create, FileAccess.Write)
                     ms.WriteTo(fs)
                     fs.Close()
+                    End Using
                     ms.Close()
                     MyData = Nothing
                     ms = Nothing
                 End If
                 RsSub.Close()
+                End Using
                 myConnSub.Close()
             End While
             Rs.Close()
@@ -225,11 +229,11 @@ Public Class DocumentsNew
                     Rs.Close()
 
                     If outputDoc.PageCount > 0 Then
-                        If Not Directory.Exists(System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application")) Then
-                            Directory.CreateDirectory(System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application"))
+                        If Not Directory.Exists(System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & ItemID & "/Web Application")) Then
+                            Directory.CreateDirectory(System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & ItemID & "/Web Application"))
                         End If
 
-                        fPath = System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application/AllAppDocs-" & ItemID & ".pdf")
+                        fPath = System.Web.HttpContext.Current.Server.MapPath(ExportDir & "/" & ItemID & "/Web Application/AllAppDocs-" & ItemID & ".pdf")
                         outputDoc.Save(fPath)
                     End If
 
@@ -250,11 +254,16 @@ Public Class DocumentsNew
                 .End()
             End With
 
-        Catch ex As Exception
+        Catch ex As Exception When Not TypeOf ex Is System.Threading.ThreadAbortException
+            Dim id = Logic.[Error].Log(ex)
 
+            Response.Redirect("/Error.aspx?id=" & id)
         Finally
             myConn.Close()
             myConnSub.Close()
+            If Directory.Exists(System.Web.HttpContext.Current.Server.MapPath(ExportDir)) Then
+                Directory.Delete(System.Web.HttpContext.Current.Server.MapPath(ExportDir), True)
+            End If
         End Try
     End Sub
 
