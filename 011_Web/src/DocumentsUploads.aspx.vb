@@ -113,6 +113,7 @@ Public Class DocumentsUploads
                 End While
                 objCatagotyReader.Close()
             Catch ex As Exception
+                Me.lblError.Text = "Unable to load the document categories."
             Finally
                 objConn.Close()
             End Try
@@ -142,6 +143,7 @@ Public Class DocumentsUploads
 
                 objSubCatagotyReader.Close()
             Catch ex As Exception
+                Me.lblError.Text = "Unable to load the subcategories."
             Finally
                 objConn.Close()
             End Try
@@ -165,6 +167,7 @@ Public Class DocumentsUploads
             End While
             objDetailsReader.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -185,6 +188,7 @@ Public Class DocumentsUploads
             End While
             objTestReader.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -205,6 +209,7 @@ Public Class DocumentsUploads
             End While
             objRoadsideInspection.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -225,6 +230,7 @@ Public Class DocumentsUploads
             End While
             objRedistrationDoc.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -253,6 +259,7 @@ Public Class DocumentsUploads
             End While
             objDriverReader.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -273,6 +280,7 @@ Public Class DocumentsUploads
             End While
             objTrainingReader.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -301,6 +309,7 @@ Public Class DocumentsUploads
             End While
             objVehicleReader.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -321,6 +330,7 @@ Public Class DocumentsUploads
             End While
             objClientContact.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -341,6 +351,7 @@ Public Class DocumentsUploads
             End While
             objContractNote.Close()
         Catch ex As Exception
+            Me.lblError.Text = "Unable to load the related records."
         Finally
             objConn.Close()
         End Try
@@ -364,6 +375,7 @@ Public Class DocumentsUploads
         Dim strFileAndPath As String = ""
         Dim lngNewDocumentID As Long = 0
         Dim blnHasUpload As Boolean = False
+        Dim objTrans As SqlTransaction = Nothing
         Try
             btnSave.Enabled = False
 
@@ -469,6 +481,9 @@ Public Class DocumentsUploads
                             ' The metadata row is inserted first because SELECT scope_identity()
                             ' returns its new ID, and that ID keys both the blob row and the log
                             ' row. The identity comes back as a decimal and is converted to Long.
+                            objTrans = objConn.BeginTransaction()
+                            objCommand.Transaction = objTrans
+                            objCommandDocumentLog.Transaction = objTrans
                             lngNewDocumentID = objCommand.ExecuteScalar()
 
                             Dim objDocumentConn As SqlConnection
@@ -477,6 +492,7 @@ Public Class DocumentsUploads
                             ' closed for each file.
                             objDocumentConn = New SqlConnection(Database.DocumentMannagerConnectionString(ddlCategory.SelectedItem.Text))
                             objDocumentConn.Open()
+                            Try
                             objCommandDocument.Connection = objDocumentConn
                             objCommandDocument.Parameters("@DocBlob").Value = bytes
                             objCommandDocument.Parameters("@DocSize").Value = bytes.Length
@@ -487,7 +503,9 @@ Public Class DocumentsUploads
                             strSQLDocumentInsert = "INSERT INTO Documents (DocumentID,DocBlob,DocSize,FileType) VALUES (@DocumentID,@DocBlob,@DocSize,@FileType)"
                             objCommandDocument.CommandText = strSQLDocumentInsert
                             objCommandDocument.ExecuteNonQuery()
+                            Finally
                             objDocumentConn.Close()
+                            End Try
                             bytes = Nothing
 
                             ' One log row is written per stored file, with the same document ID
@@ -496,6 +514,8 @@ Public Class DocumentsUploads
                             objCommandDocumentLog.Parameters("@DocumentID").Value = lngNewDocumentID
                             objCommandDocumentLog.Parameters("@OrigDocName").Value = strFileName
                             objCommandDocumentLog.ExecuteNonQuery()
+                            objTrans.Commit()
+                            objTrans = Nothing
                         End If
 
                         ' The temporary file is removed only after its blob and log rows are
@@ -525,6 +545,8 @@ Public Class DocumentsUploads
                 Me.lblError.Text = "You have a Contract Selected, Category Selected, and 1 or more files selected before saving."
             End If
         Catch ex As Exception
+            Me.lblError.Text = "The documents could not be saved. Please try again."
+            If objTrans IsNot Nothing AndAlso objTrans.Connection IsNot Nothing Then objTrans.Rollback()
         Finally
             objConn.Close()
             btnSave.Enabled = True
