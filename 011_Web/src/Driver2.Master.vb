@@ -25,10 +25,11 @@ Public Class DriverMaster2
                 If String.IsNullOrEmpty(SessionVars.PostLoginUrl(Session)) Then
                     SessionVars.PostLoginUrl(Session) = Request.Url.ToString
                 End If
-                ' False lets the rest of the page lifecycle run instead of ending the response
-                ' here.
-                Response.Redirect("/Driver2/Login2.aspx", False)
+                ' True ends the response here so the rest of the page lifecycle does not run.
+                Response.Redirect("/Driver2/Login2.aspx", True)
             End If
+        Catch ex As Threading.ThreadAbortException
+            Throw
         Catch ex As Exception
             Dim id As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id, False)

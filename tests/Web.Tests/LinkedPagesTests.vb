@@ -67,6 +67,15 @@ Public Class LinkedPagesTests
         Next
     End Sub
 
+    ' A signed-out visitor of a Driver2 page is sent to sign in and gets none of the page.
+    <Fact>
+    Public Sub Driver2PageSendsASignedOutVisitorToSignIn()
+        Dim web As New Site()
+        Dim r = web.Get("/Driver2/Dashboard2.aspx")
+        Assert.EndsWith("/Driver2/Login2.aspx", r.Headers.Location.ToString())
+        Assert.DoesNotContain("btnLogout", web.Html)
+    End Sub
+
     ' The second wizard's criminal-background consent answered No stays on its step.
     <Fact>
     Public Sub Driver2BackgroundConsentRefusesNo()
