@@ -227,13 +227,15 @@ Public Class EditAccident
 
         Dim FileName As String
         Dim FileLocation As String = ""
+        ' Each export gets its own folder, so two exports of the same item do not share files.
+        Dim exportDir As String = "~/Exports/" & Guid.NewGuid().ToString("N") & "/"
         Try
             '******PLEASE DO NOT DELETE THIS STUFF BELOW ********************************************************************
 
-            Dim path As String = HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID)
+            Dim path As String = HttpContext.Current.Server.MapPath(exportDir & ContractID & "/" & CategoryName & "/" & ItemID)
             ' The zip sits in ~/Exports beside the item folder, not inside it, so
             ' CreateFromDirectory never packs the zip into itself. Example name: Accident-57.zip.
-            Dim zipPath As String = HttpContext.Current.Server.MapPath("~/Exports/" & CategoryName & "-" & ItemID & ".zip")
+            Dim zipPath As String = HttpContext.Current.Server.MapPath(exportDir & CategoryName & "-" & ItemID & ".zip")
             If File.Exists(zipPath) Then
                 File.Delete(zipPath)
             End If
@@ -296,16 +298,16 @@ Public Class EditAccident
                 ' "\" become "_"; apostrophes are dropped. Example: "Police/Insurance" becomes
                 ' "Police_Insurance".
                 SubDir = Trim(sdr("SubCat").Replace("&", "-").Replace(",", "_").Replace(".", "_").Replace("/", "_").Replace("\", "_").Replace("'", ""))
-                If Not Directory.Exists(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubDir)) Then
-                    Directory.CreateDirectory(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubDir))
+                If Not Directory.Exists(HttpContext.Current.Server.MapPath(exportDir & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubDir)) Then
+                    Directory.CreateDirectory(HttpContext.Current.Server.MapPath(exportDir & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubDir))
                 End If
                 ' A dot after the first character means the name already has an extension.
                 ' Otherwise FileType is appended, so "report" with "pdf" becomes "report.pdf", and
                 ' ".notes" becomes ".notes.pdf".
                 If InStr(sdr("DocName"), ".") > 1 Then
-                    FileName = HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubDir & "/" & sdr("DocName"))
+                    FileName = HttpContext.Current.Server.MapPath(exportDir & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubDir & "/" & sdr("DocName"))
                 Else
-                    FileName = HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubDir & "/" & sdr("DocName") & "." & sdr("FileType"))
+                    FileName = HttpContext.Current.Server.MapPath(exportDir & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubDir & "/" & sdr("DocName") & "." & sdr("FileType"))
                 End If
                 ' A document whose built path would fall outside this item's export folder, for
                 ' instance a DocName holding "..\" segments, is skipped. It is neither fetched nor
@@ -324,9 +326,10 @@ Public Class EditAccident
                 If sdrBlob.Read Then
                     data = CType(sdrBlob("DocBlob"), [Byte]())
                     m = New MemoryStream(data)
-                    Dim fs As FileStream = New FileStream(FileName, FileMode.Create, FileAccess.Write)
+                    Using fs As FileStream = New FileStream(FileName, FileMode.Create, FileAccess.Write)
                     m.WriteTo(fs)
                     fs.Close()
+                    End Using
                     m.Close()
                     data = Nothing
                     m = Nothing
@@ -352,10 +355,10 @@ Public Class EditAccident
                     End While
                     sdr.Close()
                     If outPdf.PageCount > 0 Then
-                        If Not Directory.Exists(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application")) Then
-                            Directory.CreateDirectory(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application"))
+                        If Not Directory.Exists(HttpContext.Current.Server.MapPath(exportDir & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application")) Then
+                            Directory.CreateDirectory(HttpContext.Current.Server.MapPath(exportDir & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application"))
                         End If
-                        FileName = HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application/" & "AllAppDocs-" & ItemID & ".pdf")
+                        FileName = HttpContext.Current.Server.MapPath(exportDir & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application/" & "AllAppDocs-" & ItemID & ".pdf")
                         outPdf.Save(FileName)
                     End If
                 End Using
@@ -379,10 +382,16 @@ Public Class EditAccident
                 ' written after the zip.
                 .End()
             End With
+        Catch ex1 As Threading.ThreadAbortException
+            Throw
         Catch ex As Exception
+            Dim errorId As Integer
+            errorId = Logic.Error.Log(ex)
+            Response.Redirect("/Error.aspx?id=" + errorId.ToString)
         Finally
             conDocs.Close()
             conDocsBlob.Close()
+            If Directory.Exists(HttpContext.Current.Server.MapPath(exportDir)) Then Directory.Delete(HttpContext.Current.Server.MapPath(exportDir), True)
         End Try
     End Sub
 
