@@ -90,9 +90,10 @@ Partial Public Class EditAutoServerSetting
             Using cn As New SqlConnection(Database.ConnectionString)
                 cn.Open()
 
-                Dim cm As New SqlCommand("Select * from automationserver_alert2 where (id=@ID or id=@DefID) ORDER BY ContractID Desc", cn)
+                Dim cm As New SqlCommand("Select * from automationserver_alert2 where ((id=@ID and ContractID=@ContractID) or (id=@DefID and ContractID=0)) ORDER BY ContractID Desc", cn)
 
                 cm.Parameters.AddWithValue("ID", id)
+                cm.Parameters.AddWithValue("ContractID", contractId)
                 cm.Parameters.AddWithValue("DefID", DefID)
 
                 Dim rd As SqlDataReader = cm.ExecuteReader

@@ -15,6 +15,22 @@ Public Class ClientPageTests
         Assert.Equal(name, Scalar("SELECT c.Name FROM ServiceContract sc INNER JOIN Customer c ON c.ID=sc.CustomerID WHERE c.OwnerContractId=1 AND c.Name=@p0", name))
     End Sub
 
+    ' An alert setting of another contract, asked for under this one, is not shown: the default opens instead.
+    <Fact>
+    Public Sub AlertSettingOfAnotherContractIsNotShown()
+        Dim notes = Unique("Note of another contract ")
+        Dim otherContract = CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES (1, 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)"))
+        Dim id = CInt(Scalar("INSERT INTO AutomationServer_Alert2 (ContractID, Category, Item, CreateIssue, CreateIssueDaysInAdvance, DaysInAdvance, AutoCloseIssue, EmailClient, EmailDriver, EmailContractSpecialist, IssuePriority, EmailSubject, EmailBody, Notes)
+            VALUES (@p0, 'Driver', 'DL Expire', 1, 30, 30, 1, 1, 0, 1, 'Medium', 'DL Expire', 'body', @p1); SELECT CAST(SCOPE_IDENTITY() AS int)", otherContract, notes))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+
+        Assert.Equal(HttpStatusCode.OK, web.Get($"/Client/EditAutoServerSetting.aspx?id={id}&cid=1&mid=1").StatusCode)
+
+        Assert.Contains(">DL Expire<", web.Html)
+        Assert.DoesNotContain(notes, web.Html)
+    End Sub
+
     ' The request files the applicant's consent document (bytes) with the driver it adds.
     <Fact>
     Public Sub PreEmploymentMvrRequestFilesTheConsentDocument()
