@@ -234,9 +234,12 @@ Partial Public Class EditRoadsideInspection
         Dim connectionDocs As New SqlConnection(ObvaLin.Database.DocumentMannagerConnectionString(""))
         Dim fullPath As String
         Dim strCat As String = ""
+        Dim strDir As String = ""
+        Dim strZipPath As String = ""
+        Dim strExport As String = "~/Exports/" & ContractID & "/" & CategoryName & "/" & System.Guid.NewGuid().ToString("N")
         Try
-            Dim strDir As String = HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID)
-            Dim strZipPath As String = HttpContext.Current.Server.MapPath("~/Exports/" & CategoryName & "-" & ItemID & ".zip")
+            strDir = HttpContext.Current.Server.MapPath(strExport & "/" & ItemID)
+            strZipPath = HttpContext.Current.Server.MapPath(strExport & ".zip")
             ' The old zip and export folder for this item are removed first, so files from an
             ' earlier export are not packed again.
             If File.Exists(strZipPath) Then
@@ -299,10 +302,10 @@ Partial Public Class EditRoadsideInspection
                 ' commas, ampersands and apostrophes are replaced or removed so it cannot add path
                 ' levels or odd characters.
                 Dim SubCat As String = Trim(myReaderDocs("SubCat").Replace("&", "-").Replace(",", "_").Replace(".", "_").Replace("/", "_").Replace("\", "_").Replace("'", ""))
-                If Not Directory.Exists(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubCat)) Then
-                    Directory.CreateDirectory(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubCat))
+                If Not Directory.Exists(HttpContext.Current.Server.MapPath(strExport & "/" & ItemID & "/" & SubCat)) Then
+                    Directory.CreateDirectory(HttpContext.Current.Server.MapPath(strExport & "/" & ItemID & "/" & SubCat))
                 End If
-                Dim subDir As String = Path.GetFullPath(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & SubCat))
+                Dim subDir As String = Path.GetFullPath(HttpContext.Current.Server.MapPath(strExport & "/" & ItemID & "/" & SubCat))
                 Dim docFileName As String
                 ' InStr > 1 means DocName has a dot after its first character. "report.pdf" is
                 ' kept as is, while "report" with FileType "pdf" becomes "report.pdf"; a name
@@ -334,9 +337,10 @@ Partial Public Class EditRoadsideInspection
                     'MemoryStream object is created from myData
                     Dim ms As New MemoryStream(myData)
                     'write to disk
-                    Dim fs As New FileStream(fullPath, FileMode.Create, FileAccess.Write)
+                    Using fs As New FileStream(fullPath, FileMode.Create, FileAccess.Write)
                     ms.WriteTo(fs)
                     fs.Close()
+                    End Using
                     ms.Close()
                     myData = Nothing
                     ms = Nothing
@@ -370,10 +374,10 @@ Partial Public Class EditRoadsideInspection
                     End While
                     myReaderDocs.Close()
                     If pdfOutput.PageCount > 0 Then
-                        If Not Directory.Exists(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & "Web Application")) Then
-                            Directory.CreateDirectory(HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & "Web Application"))
+                        If Not Directory.Exists(HttpContext.Current.Server.MapPath(strExport & "/" & ItemID & "/" & "Web Application")) Then
+                            Directory.CreateDirectory(HttpContext.Current.Server.MapPath(strExport & "/" & ItemID & "/" & "Web Application"))
                         End If
-                        fullPath = HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/Web Application" & "/" & "AllAppDocs-" & ItemID & ".pdf")
+                        fullPath = HttpContext.Current.Server.MapPath(strExport & "/" & ItemID & "/Web Application" & "/" & "AllAppDocs-" & ItemID & ".pdf")
                         pdfOutput.Save(fullPath)
                     End If
                 End Using
@@ -381,6 +385,7 @@ Partial Public Class EditRoadsideInspection
 
             ' With includeBaseDirectory True, the zip entries sit under a top folder named after
             ' ItemID.
+            Directory.CreateDirectory(strDir)
             ZipFile.CreateFromDirectory(strDir, strZipPath, CompressionLevel.Optimal, True)
 
             With Response
@@ -397,11 +402,19 @@ Partial Public Class EditRoadsideInspection
                 ' the download.
                 .[End]()
             End With
+        Catch ex As System.Threading.ThreadAbortException
+            ' do not catch this one
+            Throw
+
         Catch ex As Exception
+            Dim errorID As Integer = ObvaLin.Error.Log(ex)
+            Response.Redirect("/Error.aspx?id=" & errorID)
 
         Finally
             connection.Close()
             connectionDocs.Close()
+            If strZipPath <> "" AndAlso File.Exists(strZipPath) Then File.Delete(strZipPath)
+            If strDir <> "" AndAlso Directory.Exists(Path.GetDirectoryName(strDir)) Then Directory.Delete(Path.GetDirectoryName(strDir), True)
         End Try
     End Sub
 
