@@ -207,7 +207,7 @@ Public Class EditTraining
         DownloadFiles(contractId, 8, "Training", trainingId)
     End Sub
     ''' <summary>
-    ''' Writes each document into ~/Exports/{ContractID}/{CategoryName}/{ItemID}/{SubCat}/, zips
+    ''' Writes each document into ~/Exports/{ExportID}/{ContractID}/{CategoryName}/{ItemID}/{SubCat}/, zips
     ''' that folder and streams the zip. A CatID or ItemID of 0 means no filter in the query.
     ''' </summary>
     Private Sub DownloadFiles(ContractID As String, CatID As String, CategoryName As String, ItemID As String)
@@ -222,19 +222,20 @@ Public Class EditTraining
         Dim File As String
 
         Dim command = ""
+        Dim exportId = Guid.NewGuid().ToString("N")
         Try
             Dim folder = (
                 System.Web.HttpContext.Current.Server.MapPath(
-                    $"~/Exports/{ContractID}/{CategoryName}/{ItemID}"
+                    $"~/Exports/{exportId}/{ContractID}/{CategoryName}/{ItemID}"
                 )
             )
             Dim zipPath = (
                 System.Web.HttpContext.Current.Server.MapPath(
-                    $"~/Exports/{CategoryName}-{ItemID}.zip"
+                    $"~/Exports/{exportId}/{CategoryName}-{ItemID}.zip"
                 )
             )
 
-            ' Removes the previous export for this item so files from an earlier run do not end up
+            ' Removes any leftover export at these paths so files from an earlier run do not end up
             ' in the new zip.
             If System.IO.File.Exists(zipPath) Then System.IO.File.Delete(zipPath)
             If System.IO.Directory.Exists(folder) Then System.IO.Directory.Delete(folder, True)
@@ -290,11 +291,11 @@ Public Class EditTraining
                 ' becomes "Forms_Cert_". ISNULL in the query supplies "No Category" when a
                 ' document has none.
                 Dim Folder2 As String = Trim(reader("SubCat").Replace("&", "-").Replace(",", "_").Replace(".", "_").Replace("/", "_").Replace("\", "_").Replace("'", ""))
-                If (Not System.IO.Directory.Exists(System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & Folder2))) Then
-                    System.IO.Directory.CreateDirectory(System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & Folder2))
+                If (Not System.IO.Directory.Exists(Path.Combine(folder, Folder2))) Then
+                    System.IO.Directory.CreateDirectory(Path.Combine(folder, Folder2))
                 End If
 
-                Dim docFolder As String = System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & Folder2)
+                Dim docFolder As String = Path.Combine(folder, Folder2)
                 Dim docFileName As String
                 ' InStr is 1-based and returns 0 when there is no dot. A dot after the first
                 ' character means the name already has an extension. Otherwise FileType is
@@ -322,10 +323,11 @@ Public Class EditTraining
 
                     Dim DocumentData As Byte() = reader2("DocBlob")
                     Dim MemoryOfData As New MemoryStream(DocumentData)
-                    Dim monkey As New FileStream(File, FileMode.Create, FileAccess.Write)
+                    Using monkey As New FileStream(File, FileMode.Create, FileAccess.Write)
 
                     MemoryOfData.WriteTo(monkey)
                     monkey.Close()
+                    End Using
                     MemoryOfData.Close()
                     DocumentData = Nothing
                     MemoryOfData = Nothing
@@ -356,11 +358,11 @@ Public Class EditTraining
                     reader.Close()
                     If pdf.PageCount > 0 Then
                         Dim Folder2 As String = "Web Application"
-                        If (Not System.IO.Directory.Exists(System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & Folder2))) Then
-                            System.IO.Directory.CreateDirectory(System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & Folder2))
+                        If (Not System.IO.Directory.Exists(Path.Combine(folder, Folder2))) Then
+                            System.IO.Directory.CreateDirectory(Path.Combine(folder, Folder2))
                         End If
 
-                        File = System.Web.HttpContext.Current.Server.MapPath("~/Exports/" & ContractID & "/" & CategoryName & "/" & ItemID & "/" & Folder2 & "/AllAppDocs-" & ItemID & ".pdf")
+                        File = Path.Combine(folder, Folder2, "AllAppDocs-" & ItemID & ".pdf")
                         pdf.Save(File)
                     End If
                 End Using
@@ -376,18 +378,27 @@ Public Class EditTraining
                 .Cache.SetCacheability(HttpCacheability.NoCache)
                 .ContentType = "application/zip"
                 ' For Training and item 42, the browser gets "CAMS_Training_42.zip", read from
-                ' ~/Exports/Training-42.zip.
+                ' Training-42.zip in this request's export folder.
                 .AddHeader("content-disposition", "inline;filename=" + "CAMS_" & CategoryName & "_" & ItemID & ".zip")
-                .WriteFile(zipPath)
+                .WriteFile(zipPath, True)
                 .Flush()
                 ' Ends the response so no page markup is appended after the zip bytes.
                 .End()
             End With
-        Catch
+        Catch exThread As Threading.ThreadAbortException
+            Throw
+        Catch ex As Exception
+            Dim err = Logic.Error.Log(ex)
+            Response.Redirect($"/Error.aspx?id={err}")
         Finally
             ' con2 is created up front, so closing it works even when no document rows were read.
             con.Close()
             con2.Close()
+            Try
+                Dim exportRoot = System.Web.HttpContext.Current.Server.MapPath($"~/Exports/{exportId}")
+                If System.IO.Directory.Exists(exportRoot) Then System.IO.Directory.Delete(exportRoot, True)
+            Catch exCleanup As IOException
+            End Try
         End Try
 
 
