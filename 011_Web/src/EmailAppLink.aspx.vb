@@ -44,7 +44,7 @@ Public Class EmailAppLink
                 FROM ServiceContract sc LEFT JOIN Customer cust on SC.CustomerID=cust.ID 
                 WHERE sc.ID=@contractId"
             cmd.Parameters.AddWithValue("contractId", contractId)
-            CustomerName = cmd.ExecuteScalar()
+            CustomerName = Convert.ToString(cmd.ExecuteScalar())
         End Using
 
         Dim dictionary As New Dictionary(Of String, String) From {

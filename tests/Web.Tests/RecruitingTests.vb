@@ -70,4 +70,21 @@ Public Class RecruitingTests
         Assert.Contains("Pat Applicant", body)
         Assert.Contains("Driver/StartApplication.aspx?clientId=1", body)
     End Sub
+
+    ' A contract with no customer row still opens Recruiting, and Send link still queues the mail.
+    <Fact>
+    Public Sub SendLinkOfAContractWithNoCustomerQueuesTheMail()
+        Dim contractId = CInt(Scalar("INSERT INTO ServiceContract (Status) VALUES ('Active'); SELECT CAST(SCOPE_IDENTITY() AS int)"))
+        Scalar("INSERT INTO web_ClientContractsMap (clientId, contractId) VALUES (1, @p0)", contractId)
+        Dim email = Unique("applicant") & "@example.test"
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Assert.Equal(HttpStatusCode.OK, web.Get("/Client/Recruiting.aspx?cid=" & contractId).StatusCode)
+
+        web.Post("/Client/EmailAppLink.aspx", {"contractId", CStr(contractId)}, {"driverName", "Pat Applicant"}, {"driverEmail", email})
+
+        Assert.Equal("success", web.Html)
+        Assert.Contains("Pat Applicant", CStr(Scalar("SELECT EmailBody FROM AutomationServer_EmailsSent WHERE EmailTo=@p0", email)))
+        Scalar("DELETE FROM web_ClientContractsMap WHERE contractId=@p0", contractId)
+    End Sub
 End Class
