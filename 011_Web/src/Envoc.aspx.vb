@@ -24,6 +24,10 @@ Public Class Envoc
 
         Dim responseText As String
 
+        If Request.QueryString("command") <> Nothing AndAlso SessionVars.ClientId(Session) = 0 Then
+            Throw New HttpException(401, "Unauthorized")
+        End If
+
         Select Case Request.QueryString("command")
             Case "get_webhooks"
                 responseText = GetWebhooks(_get("page", 1))

@@ -1,3 +1,4 @@
+Imports System.Net
 Imports System.Text.RegularExpressions
 Imports Xunit
 
@@ -7,12 +8,18 @@ Public Class EnvocTests
     <Fact>
     Public Sub EnvocPageAddsAndDeletesAWebhook()
         Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
         web.Get("/Services/Envoc.aspx?command=add_webhook&name=" & Unique("hook") & "&event=DriverFlagged")
         Dim id = Regex.Match(web.Html, """id"": (\d+)").Groups(1).Value
         Assert.NotEqual("", id)
 
         web.Get("/Services/Envoc.aspx?command=delete_webhook&webhookId=" & id)
         Assert.Contains("""success"": true", web.Html)
+    End Sub
+
+    <Fact>
+    Public Sub EnvocPageRefusesWebhookCommandsWithoutSignIn()
+        Assert.NotEqual(HttpStatusCode.OK, New Site().Get("/Services/Envoc.aspx?command=get_webhooks").StatusCode)
     End Sub
 
     <Fact>
