@@ -64,7 +64,7 @@ Public Class ForgotPassword
         Next item
 
         ' prepare an email message
-        Dim mm As New System.Net.Mail.MailMessage(My.Settings.emailForgotPassword, account.email)
+        Using mm As New System.Net.Mail.MailMessage(My.Settings.emailForgotPassword, account.email)
         With mm
             .Subject = "OBDAVIO Online Portal Password Reset"
             .Body = body
@@ -72,10 +72,12 @@ Public Class ForgotPassword
         End With
 
         ' send it!
-        Dim smtp As New System.Net.Mail.SmtpClient
+        Using smtp As New System.Net.Mail.SmtpClient
         ' With no arguments, the client takes its host and port from the mailSettings
         ' configuration.
         smtp.Send(mm)
+        End Using
+        End Using
 
     End Sub
 
