@@ -85,15 +85,17 @@ Public Class ForgotPassword1
         Next
 
 
-        Dim msg As New MailMessage(My.Settings.emailForgotPassword, account.email)
-        With msg
-            .Subject = "OBDAVIO Online Portal Password Reset"
-            .Body = body
-            .IsBodyHtml = True
-        End With
+        Using msg As New MailMessage(My.Settings.emailForgotPassword, account.email)
+            With msg
+                .Subject = "OBDAVIO Online Portal Password Reset"
+                .Body = body
+                .IsBodyHtml = True
+            End With
 
-        Dim smtp As New SmtpClient
-        smtp.Send(msg)
+            Using smtp As New SmtpClient
+                smtp.Send(msg)
+            End Using
+        End Using
     End Sub
 
 End Class
