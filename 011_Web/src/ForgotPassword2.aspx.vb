@@ -60,15 +60,17 @@ Public Class ForgotPassword2
             Dim value = kv.Value
             body = body.Replace(key, value)
         Next
-        Dim email = New MailMessage(My.Settings.emailForgotPassword, account.email)
+        Using email = New MailMessage(My.Settings.emailForgotPassword, account.email)
         With email
             .Subject = "OBDAVIO Online Portal Password Reset"
             .Body = body
             .IsBodyHtml = True
         End With
         ' With no arguments, host and credentials come from the application's mail settings.
-        Dim client = New System.Net.Mail.SmtpClient
+        Using client = New System.Net.Mail.SmtpClient
         client.Send(email)
+        End Using
+        End Using
     End Sub
 
 End Class
