@@ -108,7 +108,7 @@ Public Class GetDriver
                 WHERE app.id = @appId"
             Using reader As SqlDataReader = command.ExecuteReader()
                 reader.Read()
-                driversEmail = CStr(reader(0))
+                If Not IsDBNull(reader(0)) Then driversEmail = CStr(reader(0))
 
                 ' Built as "Last, First Middle Suffix". For example, Smith, Ann with no middle
                 ' name or suffix gives "Smith, Ann  ", and RTrim leaves "Smith, Ann".

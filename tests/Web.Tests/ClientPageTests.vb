@@ -104,6 +104,27 @@ Public Class ClientPageTests
         Assert.Contains("value=""" & agency & """", driver.Html)
     End Sub
 
+    ' Get takes an agency's driver stored with no middle name, suffix or SSN whose application has no driver account.
+    <Fact>
+    Public Sub AgencyDriverWhoseApplicationHasNoAccountIsGot()
+        Dim last = Unique("Agent")
+        Dim agencyId = CInt(Scalar("INSERT INTO Customer (Name) VALUES (@p0); INSERT INTO ServiceContract (CustomerID, Status) VALUES (SCOPE_IDENTITY(), 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("Agency ")))
+        Scalar("INSERT INTO ContractAgencyMap (agencyId, contractId) VALUES (@p0, 1)", agencyId)
+        Dim appId = CInt(Scalar("INSERT INTO web_DriverApplication (clientId, status, canDriverEdit) VALUES (@p0, 'in review', 1); SELECT CAST(SCOPE_IDENTITY() AS int)", agencyId))
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, Terminated, ContractID, WebAppId) VALUES ('Dale', @p0, 0, @p1, @p2); SELECT CAST(SCOPE_IDENTITY() AS int)", last, agencyId, appId))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Dim page = $"/Client/ReviewDriver.aspx?cid=1&id={driverId}"
+        Assert.Equal(HttpStatusCode.OK, web.Get(page).StatusCode)
+        Assert.Contains("value=""" & last & """", web.Html)
+
+        Dim getDriver = web.PostBack(page, "btnGet").Headers.Location.ToString()
+
+        Assert.EndsWith("Recruiting.aspx?cid=1", web.Get(getDriver).Headers.Location.ToString())
+        Assert.Equal(1, CInt(Scalar("SELECT ContractID FROM Driver WHERE ID=@p0", driverId)))
+        Scalar("DELETE FROM ContractAgencyMap WHERE agencyId=@p0", agencyId) ' contract 1 keeps only the agencies others gave it
+    End Sub
+
     ' A training added with a driver chosen from the list (no name typed) is listed under that driver's name.
     <Fact>
     Public Sub TrainingListNamesTheDriverChosen()
