@@ -12,8 +12,10 @@ Public Class GoogleMapWeb
         Dim reqs As String = String.Format(My.Settings.GoogleGeocodeUrl & "?address={0}&key={1}&v=3.47", Uri.EscapeDataString(query), If(key Is Nothing, GAPIKey, key))
 
         Dim req As WebRequest = WebRequest.Create(reqs)
-        Dim res As WebResponse = req.GetResponse()
-        Dim geoData As XDocument = XDocument.Load(res.GetResponseStream())
+        Dim geoData As XDocument
+        Using res As WebResponse = req.GetResponse()
+            geoData = XDocument.Load(res.GetResponseStream())
+        End Using
         Dim xElement As XElement = geoData.Element("GeocodeResponse")
         Dim resType = xElement.Element("status").Value
         Select Case resType
@@ -22,7 +24,7 @@ Public Class GoogleMapWeb
             Case "OK"
                 Dim result As XElement = xElement.Element("result")
                 Dim geoLoc As XElement = result.Element("geometry").Element("location")
-                Return New GeoPosition() With {.Latitude = CDbl(geoLoc.Element("lat").Value), .Longitude = CDbl(geoLoc.Element("lng").Value)}
+                Return New GeoPosition() With {.Latitude = Double.Parse(geoLoc.Element("lat").Value, System.Globalization.CultureInfo.InvariantCulture), .Longitude = Double.Parse(geoLoc.Element("lng").Value, System.Globalization.CultureInfo.InvariantCulture)}
             Case "ZERO_RESULTS"
                 Return New GeoPosition() With {.Latitude = Double.NaN, .Longitude = Double.NaN}
             Case Else
