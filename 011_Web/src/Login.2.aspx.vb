@@ -33,10 +33,11 @@ Public Class Login
             success = False
         Catch eGen As Exception
             Dim id As Integer = Logic.Error.Log(eGen)
+            success = False
             Response.Redirect("/Error.aspx?id=" & id)
         Finally
-            ' Only a failed credential check clears success, which keeps the driver on this page
-            ' with the message shown.
+            ' A failed credential check clears success, which keeps the driver on this page
+            ' with the message shown; an unexpected error also clears it and goes to the error page.
             If success Then Response.Redirect(_GetRedirectTarget())
         End Try
     End Sub
