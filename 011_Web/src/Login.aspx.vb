@@ -37,6 +37,7 @@ Public Class Login1
             success = False
         Catch ex As Exception
             Dim id As Integer = Logic.Error.Log(ex)
+            success = False
             Response.Redirect("/Error.aspx?id=" & id)
         Finally
             ' The redirect sits in Finally, outside the Try body, so its ThreadAbortException
@@ -50,7 +51,7 @@ Public Class Login1
     Private Function _GetRedirectTarget() As String
         Dim sameHost As Func(Of String, Boolean) =
             Function(other As String)
-                Return Uri.Compare(Request.Url, New Uri(other), UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal) = 0
+                Return Uri.Compare(Request.Url, New Uri(Request.Url, other), UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal) = 0
             End Function
 
         Dim url As String = SessionVars.PostLoginUrl(Session)

@@ -26,6 +26,18 @@ Public Class WebTests
         Assert.EndsWith("Default.aspx", r.Headers.Location.ToString())
     End Sub
 
+    ' A sign-in opened with a path of the site to return to goes there once signed in.
+    <Fact>
+    Public Sub ClientSignInReturnsToTheSitePathGiven()
+        Dim web As New Site()
+        web.Get("/Client/Login.aspx?r=" & Uri.EscapeDataString("/Client/Vehicles.aspx?cid=1"))
+
+        Dim r = web.PostBack("/Client/Login.aspx", "btnLogin", {"txtUsername", "client"}, {"txtPassword", "Secret#1"})
+
+        Assert.Equal(HttpStatusCode.Found, r.StatusCode)
+        Assert.EndsWith("/Client/Vehicles.aspx?cid=1", r.Headers.Location.ToString())
+    End Sub
+
     <Fact>
     Public Sub DriverCreatesAnAccountSignsInAndStartsAnApplication()
         Dim email = Unique("driver") & "@example.test"
