@@ -33,6 +33,7 @@ Public Class Login2
             txtPassword.Focus()
             success = False
         Catch ex As Exception
+            success = False
             Dim id As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & id)
         Finally
