@@ -83,7 +83,7 @@ Partial Public Class MoveDriver : Inherits Page
             End Using
 
             'Get driver, contracts
-            cm.CommandText = "SELECT d.LastName+', '+d.FirstName+' '+' '+d.MiddleName+' '+d.Suffix driverName, cust.Name contractName
+            cm.CommandText = "SELECT d.LastName+', '+d.FirstName+' '+' '+ISNULL(d.MiddleName,'')+' '+ISNULL(d.Suffix,'') driverName, cust.Name contractName
                 FROM Driver d LEFT JOIN ServiceContract sc ON sc.ID=d.ContractID LEFT JOIN Customer cust ON cust.ID=sc.CustomerID
                 WHERE d.ID=@driverId"
             Using dr = cm.ExecuteReader

@@ -56,6 +56,22 @@ Public Class ClientPageTests
         Assert.Contains("Driver, Dale", web.Html)
     End Sub
 
+    ' A driver stored with no middle name, suffix or SSN is named on the pages that show one driver.
+    <Fact>
+    Public Sub PagesNameADriverWithNoMiddleNameOrSuffix()
+        Dim last = Unique("Plain")
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, Terminated, ContractID) VALUES ('Lee', @p0, 0, 1); SELECT CAST(SCOPE_IDENTITY() AS int)", last))
+        Dim trainingId = CInt(Scalar("INSERT INTO Training (TrainingDate, ContractID, DriverID) VALUES (GETDATE(), 1, @p0); SELECT CAST(SCOPE_IDENTITY() AS int)", driverId))
+        Dim historyId = CInt(Scalar("INSERT INTO DriverEmploymentHistory (DriverID, CompanyName, EmployedFrom, EmployedTo, ResultReceived) VALUES (@p0, 'Gulf Haulers', '2019-01-01', '2023-06-30', 0); SELECT CAST(SCOPE_IDENTITY() AS int)", driverId))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        For Each page In {$"/Client/MoveDriver.aspx?id={driverId}&cid=1", $"/Client/RemoveTraining.aspx?id={trainingId}&cid=1",
+                          $"/SPHSubmittal.aspx?did={driverId}&pid={historyId}", $"/SPHSubmittalForm.aspx?did={driverId}&pid={historyId}"}
+            Assert.Equal(HttpStatusCode.OK, web.Get(page).StatusCode)
+            Assert.Contains(last & ", Lee", web.Html)
+        Next
+    End Sub
+
     ' Move with no target chosen (the list's blank item) asks for one and leaves the record on its contract.
     <Fact>
     Public Sub MoveWithNoTargetAsksForOneAndMovesNothing()
