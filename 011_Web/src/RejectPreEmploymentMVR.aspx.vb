@@ -52,6 +52,7 @@ Public Class RejectPreEmploymentMVR
             Throw
         Catch ex As Exception
             Dim eventId As Integer = Logic.Error.Log(ex)
+            Response.Redirect("/Error.aspx?id=" & eventId)
         End Try
     End Sub
 
