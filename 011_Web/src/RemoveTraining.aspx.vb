@@ -71,11 +71,11 @@ Public Class RemoveTraining
         Using cn As New SqlConnection(Database.ConnectionString)
             cn.Open()
 
-            ' The LEFT JOINs keep the row when the topic or driver is gone. The combined name is
-            ' NULL if any name part is NULL.
+            ' The LEFT JOINs keep the row when the topic or driver is gone. A missing middle name
+            ' or suffix counts as empty in the combined name.
             Dim cmd As New SqlCommand("SELECT t.TrainingDate,t.Expires,t.ExpireDate,t.TrainingQuiz,t.TrainingQuizDate,
                     t.DriverName,t.SpecificTopic, tp.Name TopicName,
-                    d.LastName+', '+d.FirstName+' '+d.MiddleName+' '+d.Suffix DriverCombinedName
+                    d.LastName+', '+d.FirstName+' '+ISNULL(d.MiddleName,'')+' '+ISNULL(d.Suffix,'') DriverCombinedName
                 FROM Training t
                 LEFT JOIN TrainingTopic tp ON tp.ID=t.TopicID
                 LEFT JOIN Driver d ON d.ID=t.DriverID
