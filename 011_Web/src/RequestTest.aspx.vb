@@ -48,6 +48,9 @@ Public Class RequestTest
         ' Returning here leaves the form visible so validation messages show.
         If Not Page.IsValid Then Return
         Try
+            If testId > 0 AndAlso New DrugAlcoholTest(testId).contractID <> contractId Then
+                Throw New Exception("Drug test not found in contract.")
+            End If
             Using Connection As New SqlClient.SqlConnection(Database.ConnectionString)
                 Connection.Open()
 
@@ -106,14 +109,14 @@ Public Class RequestTest
             End If
         Else
             ' For "First Middle Last", e.g. "John Paul Smith". A single word sets only the first
-            ' name, and a fourth word or more is dropped.
+            ' name, and the words between the second and the last are dropped.
             fullName = Split(test.driverName, " ")
             txtNameFirst.Text = fullName.First()
             If fullName.Length = 2 Then ' no middle name
                 txtNameLast.Text = fullName.Last()
             ElseIf fullName.Length > 2 Then
                 txtNameMiddle.Text = fullName(1)
-                txtNameLast.Text = fullName(2)
+                txtNameLast.Text = fullName.Last()
             End If
         End If
         ddlReason.SelectedValue = test.testTypeID
@@ -142,8 +145,8 @@ Public Class RequestTest
         End If
         Using Connection As New SqlClient.SqlConnection(Database.ConnectionString)
             Connection.Open()
-            ' ISNULL turns a missing i3Name into an empty string rather than DBNull.
-            Dim getDrugTypeId As New SqlCommand("SELECT ISNULL(i3Name,'') FROM DrugAlcoholTestType WHERE ID=@typeId", Connection)
+            ' Reads back the type id, which is what the dropdown items hold as values.
+            Dim getDrugTypeId As New SqlCommand("SELECT ID FROM DrugAlcoholTestType WHERE ID=@typeId", Connection)
             getDrugTypeId.Parameters.AddWithValue("typeId", test.testTypeID)
             ddlReason.SelectedValue = getDrugTypeId.ExecuteScalar()
         End Using
@@ -169,11 +172,11 @@ Public Class RequestTest
             .notes = txtNotes.Text
             .status = "Scheduled"
             .dlNumber = txtDLNumber.Text
-            .dlState = ddlState.SelectedValue
+            .dlState = ddlDLState.SelectedValue
             .obviVioId = response.ProviderReferenceId
         End With
         Try
-            Using Command As New SqlCommand("SELECT Id, ContractID, (FirstName+' '+LTrim(MiddleName+' '+LastName)+' '+Suffix) AS FullName, SSN
+            Using Command As New SqlCommand("SELECT Id, ContractID, (FirstName+' '+LTrim(ISNULL(MiddleName,'')+' '+LastName)+' '+ISNULL(Suffix,'')) AS FullName, SSN
                 FROM Driver WHERE Terminated=0 AND DLNumber=@dlNumber AND ContractId=@contractId", connection)
                 Command.Parameters.AddWithValue("dlNumber", txtDLNumber.Text)
                 Command.Parameters.AddWithValue("contractId", contractId)
