@@ -300,14 +300,19 @@ Public Class RequestTest2
 
             Response = CType(Request.GetResponse(), HttpWebResponse)
 
-            Dim Reader As StreamReader = New StreamReader(Response.GetResponseStream())
+            Using Response
+                Using Reader As StreamReader = New StreamReader(Response.GetResponseStream())
 
-            Dim Data As String
-            Data = Reader.ReadToEnd
+                    Dim Data As String
+                    Data = Reader.ReadToEnd
 
-            ret = Data
+                    ret = Data
+                End Using
+            End Using
 
         Catch e As Exception
+            Dim webEx As WebException = TryCast(e, WebException)
+            If webEx IsNot Nothing AndAlso webEx.Response IsNot Nothing Then webEx.Response.Close()
             ret = "ERROR " + e.ToString
         Finally
 
@@ -419,7 +424,7 @@ Public Class RequestTest2
                 txtNameLast.Text = nameParts.Last
             ElseIf nameParts.Length > 2 Then
                 txtNameMiddle.Text = nameParts(1)
-                txtNameLast.Text = nameParts(2)
+                txtNameLast.Text = nameParts.Last
             End If
         End If
 
@@ -448,7 +453,7 @@ Public Class RequestTest2
 
         Using connection As New SqlConnection(Database.ConnectionString)
             connection.Open()
-            Dim command As New SqlCommand("SELECT ISNULL(i3Name,'') FROM DrugAlcoholTestType WHERE ID=@typeId", connection)
+            Dim command As New SqlCommand("SELECT ID FROM DrugAlcoholTestType WHERE ID=@typeId", connection)
             command.Parameters.AddWithValue("typeId", test.testTypeID)
             ddlReason.SelectedValue = command.ExecuteScalar
         End Using
