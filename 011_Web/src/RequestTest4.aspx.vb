@@ -62,8 +62,9 @@ Public Class RequestTest4
     Private Sub FillData(ID As String)
         Using cn As New SqlConnection(Database.ConnectionString)
             cn.Open()
-            Dim cm2 As New SqlCommand("SELECT * FROM DrugAlcoholTestRequest WHERE ID=@ID", cn)
+            Dim cm2 As New SqlCommand("SELECT * FROM DrugAlcoholTestRequest WHERE ID=@ID AND ContractID=@ContractID", cn)
             cm2.Parameters.AddWithValue("ID", ID)
+            cm2.Parameters.AddWithValue("ContractID", contractId)
             Dim dr As SqlDataReader = cm2.ExecuteReader
             If dr.Read Then
                 ddlTestTypeDrug.SelectedValue = dr("DrugTestType")
@@ -280,14 +281,16 @@ Public Class RequestTest4
             Dim auth As String = Convert.ToBase64String(Text.Encoding.UTF8.GetBytes(i3UserName & ":" & i3UserPW))
             req.Headers.Add("Authorization", "Basic " & auth)
 
-            Dim stream As IO.Stream = req.GetRequestStream()
-            stream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
-            stream.Close()
+            Using stream As IO.Stream = req.GetRequestStream()
+                stream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
+            End Using
 
-            Dim httpResponse As HttpWebResponse = CType(req.GetResponse(), HttpWebResponse)
-            Dim reader As IO.StreamReader = New IO.StreamReader(httpResponse.GetResponseStream())
-            Dim responseData As String = reader.ReadToEnd()
-            result = responseData
+            Using httpResponse As HttpWebResponse = CType(req.GetResponse(), HttpWebResponse)
+                Using reader As IO.StreamReader = New IO.StreamReader(httpResponse.GetResponseStream())
+                    Dim responseData As String = reader.ReadToEnd()
+                    result = responseData
+                End Using
+            End Using
         Catch ex As Exception
             result = "ERROR " & ex.ToString
         Finally
@@ -338,6 +341,10 @@ Public Class RequestTest4
             If CStr(Session("ProviderReferenceId")) <> "" Then
                 'This line populates available collection sites for the specific test.
                 Dim ReturnData As String = GetSiteListFromI3ViaPost(CStr(Session("ProviderReferenceId")), txtMiles.Text, txtZip.Text)
+                If ReturnData.StartsWith("ERROR ") AndAlso ddlTestTypeDrug.SelectedValue <> "None" Then
+                    Dim errId As Integer = Logic.Error.Log(New Exception(ReturnData))
+                    Response.Redirect("/Error.aspx?id=" & errId)
+                End If
                 ProcessSiteData(ReturnData)
             End If
 
@@ -352,7 +359,7 @@ Public Class RequestTest4
 
             Dim milesDistance As Double
 
-            If (Not Double.IsNaN(pos.Latitude)) <> Double.NaN And Double.IsNaN(pos.Longitude) = False Then
+            If Double.IsNaN(pos.Latitude) = False And Double.IsNaN(pos.Longitude) = False Then
                 milesDistance = CDbl(txtMiles.Text) * 1609.34
                 Dim degLat As Double = 0.0174532925199433 * pos.Latitude
                 Dim radiusLat As Double = milesDistance / (111132.92 + (-559.82 * Math.Cos(2 * degLat) + 1.175 * Math.Cos(4 * degLat) - 0.0023 * Math.Cos(6 * degLat)))
@@ -736,7 +743,7 @@ ORDER BY  Sqrt((ABS(Latitude - @latitude) * (111132.92 + -559.82 * Cos(2 * (2 * 
                 txtNameLast.Text = parts.Last
             ElseIf parts.Length > 2 Then
                 txtNameMiddle.Text = parts(1)
-                txtNameLast.Text = parts(2)
+                txtNameLast.Text = parts.Last
             End If
         End If
 
@@ -783,7 +790,7 @@ ORDER BY  Sqrt((ABS(Latitude - @latitude) * (111132.92 + -559.82 * Cos(2 * (2 * 
         End If
         Using connection As New SqlConnection(Database.ConnectionString)
             connection.Open()
-            Dim cmd As New SqlCommand("SELECT ISNULL(i3Name,'') FROM DrugAlcoholTestType WHERE ID=@typeId", connection)
+            Dim cmd As New SqlCommand("SELECT ID FROM DrugAlcoholTestType WHERE ID=@typeId", connection)
             cmd.Parameters.AddWithValue("typeId", test.testTypeID)
             ddlReason.SelectedValue = CStr(cmd.ExecuteScalar)
         End Using
@@ -940,8 +947,12 @@ AND ContractID IN (SELECT @ContractID UNION SELECT ChildID FROM ServiceContractP
                         txtDLNumber.Text = dr("DLNumber")
                     End If
                     ddlDLState.SelectedValue = dr("DLState")
-                    Dim birthDate As Date = dr("DOB")
-                    txtDateBirth.Text = birthDate.FormatForHtml5
+                    If Not IsDBNull(dr("DOB")) Then
+                        Dim birthDate As Date = dr("DOB")
+                        txtDateBirth.Text = birthDate.FormatForHtml5
+                    Else
+                        txtDateBirth.Text = ""
+                    End If
                     txtPhone.Text = dr("Phone1")
                     txtPhone2.Text = dr("Phone2")
                     txtEmail.Text = dr("Email")

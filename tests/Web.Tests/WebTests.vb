@@ -97,6 +97,41 @@ Public Class WebTests
         Assert.Matches("^\d+$", CStr(Scalar("SELECT i3TestIDProvider FROM DrugAlcoholTestRequest WHERE ID=@p0", requestId)))
     End Sub
 
+    ' A test request of a contract the client can't reach shows none of its driver on the request pages of the client's contract.
+    <Fact>
+    Public Sub RequestPagesShowNoRequestOfAnotherContract()
+        Dim last = Unique("Other")
+        Dim otherContract = CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES (1, 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)"))
+        Dim requestId = CInt(Scalar("INSERT INTO DrugAlcoholTestRequest (ContractID, DrugTestType, TestReason, FederalAgency, Observed, DriverFName, DriverMName, DriverLName,
+            DriverDLNumber, DriverDLState, DriverDOB, DriverPhone1, DriverPhone2, DriverEmail1, DriverEmail2, DriverAddress1, DriverCity, DriverState, DriverZip, Notes,
+            ClinicName, ClinicAddress, ClinicPhone, i3CollectionSiteLinkID, i3TestIDProvider, VendorID, ClinicECCF)
+            VALUES (@p0, 'TCDOTU', '1', 'FMCSA', '0', 'Pat', '', @p1, 'D7654321', 'TX', '1980-01-02', '5125550199', '', 'pat@example.test', '', '1 Main St', 'Austin', 'TX', '78701', '',
+            'Clinic', '', '', 0, '0', 0, '0'); SELECT CAST(SCOPE_IDENTITY() AS int)", otherContract, last))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        For Each page In {$"/Client/RequestTest4.aspx?cid=1&rid={requestId}", $"/Client/RequestTestSubmit.aspx?id={requestId}&cid=1"}
+            web.Get(page)
+            Assert.DoesNotContain(last, web.Html)
+        Next
+    End Sub
+
+    ' A driver with no birth date recorded, chosen in the test request, fills the form with the birth date left empty.
+    <Fact>
+    Public Sub DriverWithNoBirthDateIsChosenInRequestTest4()
+        Dim last = Unique("Undated")
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, MiddleName, DLNumberCrypt, DLState, Terminated, ContractID)
+            SELECT 'Pat', @p0, '', DLNumberCrypt, 'TX', 0, 1 FROM Driver WHERE ID=1; SELECT CAST(SCOPE_IDENTITY() AS int)", last))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Const page As String = "/Client/RequestTest4.aspx?cid=1"
+        web.Get(page)
+
+        web.PostChange(page, "ddlDriver", CStr(driverId))
+
+        Assert.Matches("value=""" & last & """ name=""[^""]*txtNameLast""", web.Html)
+        Assert.DoesNotMatch("value=""[^""]+"" name=""[^""]*txtDateBirth""", web.Html)
+    End Sub
+
     ''' <summary>Orders a drug test in the client portal (RequestTest4, a clinic, RequestTestSubmit); answers the request's id.</summary>
     Private Function OrderThroughRequestTest4(first As String, last As String, dlState As String, dlNumber As String) As Integer
         Scalar("UPDATE ServiceContract SET obviVioOrgId='ORG1001', obviVioLocationCode='LOC1', LabAccountNumber='DOT 4455' WHERE ID=1")
