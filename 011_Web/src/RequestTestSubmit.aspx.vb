@@ -58,8 +58,9 @@ Public Class RequestTestSubmit
     Private Sub FillData(ID As String)
         Using DB As New SqlConnection(Database.ConnectionString)
             DB.Open()
-            Dim cmd As New SqlCommand("SELECT * FROM DrugAlcoholTestRequest WHERE ID=@ID", DB)
+            Dim cmd As New SqlCommand("SELECT * FROM DrugAlcoholTestRequest WHERE ID=@ID AND ContractID=@ContractID", DB)
             cmd.Parameters.AddWithValue("ID", ID)
+            cmd.Parameters.AddWithValue("ContractID", contractId)
 
             Dim reader As SqlDataReader = cmd.ExecuteReader()
             If reader.Read() Then
@@ -254,13 +255,16 @@ Public Class RequestTestSubmit
             req.Method = method
             Dim authInfo As String = Convert.ToBase64String(Encoding.UTF8.GetBytes(i3UserName & ":" & i3UserPW))
             req.Headers.Add("Authorization", "Basic " & authInfo)
-            Dim stream = req.GetRequestStream()
-            stream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
-            stream.Close()
-            Dim resp As HttpWebResponse = CType(req.GetResponse(), HttpWebResponse)
-            Dim sr = New System.IO.StreamReader(resp.GetResponseStream())
-            Dim r As String = sr.ReadToEnd()
-            result = r
+            Using stream = req.GetRequestStream()
+                stream.Write(jsonDataBytes, 0, jsonDataBytes.Length)
+                stream.Close()
+            End Using
+            Using resp As HttpWebResponse = CType(req.GetResponse(), HttpWebResponse)
+                Using sr = New System.IO.StreamReader(resp.GetResponseStream())
+                    Dim r As String = sr.ReadToEnd()
+                    result = r
+                End Using
+            End Using
         Catch ex As Exception
             result = "ERROR " + ex.ToString()
         Finally
