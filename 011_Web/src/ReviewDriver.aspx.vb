@@ -71,10 +71,10 @@ Public Class ReviewDriver
             hidAgencyId.Value = dr("ContractID")
             Dim appId = Logic.Conversion.ToInteger(dr("WebAppId"))
             txtFirstName.Text = dr("FirstName")
-            txtMiddleName.Text = dr("MiddleName")
+            txtMiddleName.Text = dr("MiddleName").ToString()
             txtLastName.Text = dr("LastName")
-            txtNameSuffix.Text = dr("Suffix")
-            txtSocial.Value = dr("SSN")
+            txtNameSuffix.Text = dr("Suffix").ToString()
+            txtSocial.Value = dr("SSN").ToString()
             dtBirth.Text = Logic.Conversion.ToNullableDate(dr("DOB")).FormatForHtml
             agencyId = dr("ContractID")
 
