@@ -17,6 +17,8 @@ Public Class SPHSubmittal
                     Response.Redirect("/Error.aspx")
                 End If
             End If
+        Catch tex As Threading.ThreadAbortException
+            Throw
         Catch ex As Exception
             Dim eid As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & eid)
@@ -30,7 +32,7 @@ Public Class SPHSubmittal
     Private Sub _LoadForm()
         Dim strQuery As String = "
             SELECT 
-			Driver.LastName + ', ' + Driver.FirstName + ' ' + driver.MiddleName + ' ' + driver.Suffix AS DriverName,
+			Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName, '') + ' ' + ISNULL(driver.Suffix, '') AS DriverName,
 			Driver.SSN,
 			DriverEmploymentHistory.EmployedFrom,
 			DriverEmploymentHistory.EmployedTo
