@@ -18,6 +18,8 @@ Partial Public Class SPHSubmittalForm
                     Response.Redirect("/Error.aspx")
                 End If
             End If
+        Catch tx As System.Threading.ThreadAbortException
+            Throw
         Catch ex As Exception
             Dim temp As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & temp)
@@ -30,7 +32,7 @@ Partial Public Class SPHSubmittalForm
     Private Sub _LoadForm()
         Dim SQL As String = "
             SELECT 
-			Driver.LastName + ', ' + Driver.FirstName + ' ' + driver.MiddleName + ' ' + driver.Suffix AS DriverName,
+			Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName,'') + ' ' + ISNULL(driver.Suffix,'') AS DriverName,
 			Driver.SSN,
 			DriverEmploymentHistory.EmployedFrom,
 			DriverEmploymentHistory.EmployedTo
@@ -67,12 +69,13 @@ Partial Public Class SPHSubmittalForm
                         ResultReceived=1, ResultReceivedDate=GETDATE(), ResultReceivedMethod=@ResultReceivedMethod, ResultDateCorrect=@ResultDateCorrect, ResultDateComment=@ResultDateComment, 
                         ResultDriverCommercialVehicle=@ResultDriverCommercialVehicle, ResultWasSafe=@ResultWasSafe, ResultAccidents=@ResultAccidents, ResultReasonLeaving=@ResultReasonLeaving, ResultPositiveControlledSubstance=@ResultPositiveControlledSubstance, 
                         ResultAlcohol=@ResultAlcohol, ResultRefusedTest=@ResultRefusedTest, ResultRehab=@ResultRehab, ResultViolatePolicy=@ResultViolatePolicy, ResultComments=@ResultComments, ResultName=@ResultName, ResultTitle=@ResultTitle
-                        WHERE ID=@ID;INSERT INTO DriverEmploymentHistoryWebLinkLog (DriverEmploymentHistoryID,SubmitDate,SubmitBy,SubmitTitle,SubmitIP) VALUES (@ID,GETDATE(),@ResultName,@ResultTitle,@IP);"
+                        WHERE ID=@ID AND DriverID=@DriverId AND ISNULL(ResultReceived,0)=0;INSERT INTO DriverEmploymentHistoryWebLinkLog (DriverEmploymentHistoryID,SubmitDate,SubmitBy,SubmitTitle,SubmitIP) VALUES (@ID,GETDATE(),@ResultName,@ResultTitle,@IP);"
             Using CN As New SqlConnection(Database.ConnectionString)
                 CN.Open()
                 Dim CM As New SqlCommand(SQL, CN)
                 With CM.Parameters
                     .AddWithValue("ID", prevEmpID)
+                    .AddWithValue("DriverId", driverId)
                     .AddWithValue("ResultReceivedMethod", "Email")
                     .AddWithValue("ResultDateCorrect", IIf(yn1.Checked, "Yes", "No"))
                     .AddWithValue("ResultDateComment", txtEmploymentDatesCorrected.Text)
@@ -108,7 +111,7 @@ Partial Public Class SPHSubmittalForm
     End Sub
 
     Private Sub SendEmail()
-        Dim CN As New SqlConnection(Database.ConnectionString)
+        Using CN As New SqlConnection(Database.ConnectionString)
         Dim CM As New SqlCommand
         Dim DR As SqlDataReader
 
@@ -119,7 +122,7 @@ Partial Public Class SPHSubmittalForm
             FROM Company c LEFT JOIN CompanyEmails e ON e.id=c.emailSPHResponseReviewFromId", CN)
         CN.Open()
         Using DRF As SqlDataReader = CMF.ExecuteReader
-            If DRF.Read AndAlso Not String.IsNullOrEmpty(DRF(0)) Then
+            If DRF.Read AndAlso Not IsDBNull(DRF(0)) AndAlso Not String.IsNullOrEmpty(DRF(0)) Then
                 EmailFrom = DRF(0)
                 EmailSubject = DRF(1)
                 EmailBody = DRF(2)
@@ -134,13 +137,13 @@ Partial Public Class SPHSubmittalForm
         Dim webSphSignatureId As Long = 0
 
         Dim CMP As New SqlCommand("SELECT 
-			Driver.LastName + ', ' + Driver.FirstName + ' ' + driver.MiddleName + ' ' + driver.Suffix AS DriverName,
+			Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName,'') + ' ' + ISNULL(driver.Suffix,'') AS DriverName,
 			Driver.SSN,
 			DriverEmploymentHistory.EmployedFrom,
 			DriverEmploymentHistory.EmployedTo,
 			DriverEmploymentHistory.CompanyName,DriverEmploymentHistory.Address,DriverEmploymentHistory.City,DriverEmploymentHistory.State,DriverEmploymentHistory.zip,DriverEmploymentHistory.Phone,DriverEmploymentHistory.fax
 			,web_DriverApplication.CheckDrivingRecordSignatureId,web_DriverApplication.dateSubmitted
-			,Customer.Name AS ProsName
+			,ISNULL(Customer.Name,'') AS ProsName
             ,ISNULL(DriverEmploymentHistory.webAppSafetyHistoryReleaseSignatureID,0) AS webAppSafetyHistoryReleaseSignatureID
             ,ISNULL(ServiceContract.emailSPHResponsesEmail,'') AS emailSPHResponsesEmail, ISNULL(ServiceContract.emailSPHResponsesName,'') AS emailSPHResponsesName
             FROM DriverEmploymentHistory LEFT JOIN Driver ON DriverEmploymentHistory.DriverID=Driver.ID LEFT JOIN Employer ON DriverEmploymentHistory.EmployerID=Employer.ID
@@ -198,5 +201,6 @@ Partial Public Class SPHSubmittalForm
             CrystalReportsEmail.EmailAttachmentLength = bytes.Item1
             CrystalReportsEmail.Create(CN)   'Sends the email
         End If
+        End Using
     End Sub
 End Class

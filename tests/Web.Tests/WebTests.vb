@@ -214,6 +214,29 @@ Public Class WebTests
         Assert.Equal("Morgan Safety", Scalar("SELECT SubmitBy FROM DriverEmploymentHistoryWebLinkLog WHERE DriverEmploymentHistoryID=@p0", historyId))
     End Sub
 
+    ' The form mailed to a previous employer is saved once: an answer with accidents is mailed for review (here for a
+    ' driver with no middle name or suffix on no contract), and the form posted again from a second window changes nothing.
+    <Fact>
+    Public Sub PreviousEmployerAnswersTheMailedFormOnce()
+        Dim last = Unique("Driver")
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (FirstName, LastName, SSN, Terminated) VALUES ('Lee', @p0, '123456789', 0); SELECT CAST(SCOPE_IDENTITY() AS int)", last))
+        Dim historyId = CInt(Scalar("INSERT INTO DriverEmploymentHistory (DriverID, CompanyName, EmployedFrom, EmployedTo, ResultReceived) VALUES (@p0, 'Gulf Haulers', '2019-01-01', '2023-06-30', 0); SELECT CAST(SCOPE_IDENTITY() AS int)", driverId))
+        Dim page = $"/SPHSubmittalForm.aspx?did={driverId}&pid={historyId}"
+        Dim answers = Function(accidents As String, reason As String) {({"yn1$rbAnswer", "1"}), ({"yn2$rbAnswer", "1"}), ({"yn3$rbAnswer", "1"}), ({"yn4$rbAnswer", accidents}),
+            ({"yn6$rbAnswer", "0"}), ({"yn7$rbAnswer", "0"}), ({"yn8$rbAnswer", "0"}), ({"yn10$rbAnswer", "0"}), ({"ddlReasonLeft", reason}), ({"ddl9", "N/A"}),
+            ({"txtByName", "Morgan Safety"}), ({"txtByTitle", "Safety Director"})}
+        Dim web As New Site(), second As New Site()
+        web.Get(page)
+        second.Get(page)
+
+        Dim r = web.PostBack(page, "btnSave", answers("1", "Resignation"))
+        second.PostBack(page, "btnSave", answers("0", "Termination"))
+
+        Assert.Contains("SPHSubmittalComplete.aspx", r.Headers.Location.ToString())
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject LIKE @p0", "%" & last & "%")))
+        Assert.Equal("Resignation", Scalar("SELECT ResultReasonLeaving FROM DriverEmploymentHistory WHERE ID=@p0", historyId))
+    End Sub
+
     <Fact>
     Public Sub SendApplicationQueuesTheRequestPdfForStatusUpdates()
         Dim last = Unique("Applicant")
