@@ -236,7 +236,7 @@ Partial Public Class SendPreEmploymentMVR
 
                 ' save second half of the file
                 Database.IsTestDB = False
-                Dim dbc As New SqlConnection(Database.DocumentMannagerConnectionString("Driver"))
+                Using dbc As New SqlConnection(Database.DocumentMannagerConnectionString("Driver"))
                 Dim docCmd As New SqlCommand()
                 dbc.Open()
                 docCmd.Connection = dbc
@@ -269,7 +269,7 @@ Partial Public Class SendPreEmploymentMVR
                 docCmd.Parameters("@DocumentID").Value = docId
                 docCmd.Parameters("@FileType").Value = "pdf"
                 docCmd.ExecuteNonQuery()
-                dbc.Close()
+                End Using
 
                 cmd.CommandText = "UPDATE DriverPreEmploymentMVR SET Submitted=1,SubmittedDate=GETDATE(),SubmittedBy=@SubmittedBy WHERE id=@PreEmploymentMVRID"
                 cmd.Parameters.AddWithValue("SubmittedBy", Master.CurrentClient.username)
