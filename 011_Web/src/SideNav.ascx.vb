@@ -117,13 +117,12 @@ Public Class SideNav
 
     Public Function GetPercent() As String
         Dim pct = "0% Complete"
-        ' With 6 steps and the third selected (i=2), this gives 2/4*100 = "50% Complete". The
-        ' second-to-last step reads 100%. The last step is never checked, so it keeps "0%
-        ' Complete".
-        For i = 0 To _links.Count - 2
+        ' With 6 steps and the third selected (i=2), this gives 2/5*100 = "40% Complete". The
+        ' last step reads 100%.
+        For i = 0 To _links.Count - 1
             Dim nav = CType(list.Controls(i), SideNavItem)
             If nav.selected Then
-                pct = Math.Round((i / (_links.Count - 2)) * 100, 0) & "% Complete"
+                pct = Math.Round((i / Math.Max(_links.Count - 1, 1)) * 100, 0) & "% Complete"
                 Exit For
             End If
         Next
