@@ -100,7 +100,7 @@ Public Class Signature
                 If Not TypeOf sig Is DBNull AndAlso (sig <> EmptyData) Then
                     txtData.Text = sig
                     imgPreview.ImageUrl = "data:" & sig
-                    litTimestamp.Text = <p class="timestamp">Digitally signed on <%= sDate.ToString("M/d/yyyy") %> at <%= sDate.ToString("H:mm:ss tt") %>.</p>.ToString
+                    litTimestamp.Text = <p class="timestamp">Digitally signed on <%= sDate.ToString("M/d/yyyy") %> at <%= sDate.ToString("h:mm:ss tt") %>.</p>.ToString
                 End If
             End If
         End Using
