@@ -47,6 +47,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 Report.PrintToPrinter(1, True, 0, 0)
+                Report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ds
@@ -221,6 +222,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Not Preview Then
             Report.PrintToPrinter(1, True, 0, 0)
+            Report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -299,6 +301,7 @@ Partial Public Class Reporting
             'Display or Print the report...
             If ReturnObject = 0 And Not Preview Then
                 Report.PrintToPrinter(1, True, 0, 0)
+                Report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return ds
