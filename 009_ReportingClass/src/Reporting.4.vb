@@ -123,6 +123,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Preview = False Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             Else
                 If ReturnObject = 1 Then
@@ -212,6 +213,7 @@ Partial Public Class Reporting
             'Output the report
             If returnObject = 0 And preview = False Then
                 report.PrintToPrinter(1, True, 0, 0)
+                report.Dispose()
                 Return Nothing
             ElseIf returnObject = 1 Then
                 Return dataTable
@@ -249,6 +251,7 @@ Partial Public Class Reporting
             rpt.ReadRecords()
             If ReturnObject = 0 And Preview = False Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             Else
                 If ReturnObject = 1 Then
@@ -287,6 +290,7 @@ Partial Public Class Reporting
         CType(rpt.ReportDefinition.ReportObjects("txtHeader4"), TextObject).Text = Setup.Header4
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -333,6 +337,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -373,6 +378,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -404,6 +410,7 @@ Partial Public Class Reporting
         SetPictureToLogo(rpt.ReportDefinition.ReportObjects("Picture1"), rpt.DataDefinition.FormulaFields("LogoPath"), 4860)
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
