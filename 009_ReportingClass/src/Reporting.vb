@@ -290,6 +290,7 @@ Partial Public Class Reporting
         rpt.SetDataSource(ds)
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
@@ -325,6 +326,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
@@ -376,6 +378,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
@@ -436,6 +439,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
@@ -468,6 +472,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
@@ -499,6 +504,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
@@ -531,6 +537,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
@@ -557,6 +564,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
@@ -582,6 +590,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview = False Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         End If
         If ReturnObject = 1 Then Return ds
