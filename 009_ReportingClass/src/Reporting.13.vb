@@ -22,6 +22,7 @@ Partial Public Class Reporting
         'If preview it always, otherwise print it
         If ReturnObject = 0 And Preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -123,6 +124,7 @@ Partial Public Class Reporting
             SetPictureToClientLogo(CType(reportByState.ReportDefinition.ReportObjects("Picture1"), PictureObject), reportByState.DataDefinition.FormulaFields("LogoPath"), CInt(customerId), 3500)
             If returnObject = 0 And preview = False Then
                 reportByState.PrintToPrinter(1, True, 0, 0)
+                reportByState.Dispose()
                 Return Nothing
             ElseIf returnObject = 1 Then
                 Return Nothing
@@ -140,6 +142,7 @@ Partial Public Class Reporting
             reportByState.SetDataSource(ds)
             If returnObject = 0 And preview = False Then
                 reportByState.PrintToPrinter(1, True, 0, 0)
+                reportByState.Dispose()
                 Return Nothing
             ElseIf returnObject = 1 Then
                 Return Nothing
@@ -243,6 +246,7 @@ Partial Public Class Reporting
             SetPictureToClientLogo(CType(report.ReportDefinition.ReportObjects("Picture1"), PictureObject), report.DataDefinition.FormulaFields("LogoPath"), CInt(customerId), 3500)
             If returnObject = 0 And preview = False Then
                 report.PrintToPrinter(1, True, 0, 0)
+                report.Dispose()
                 Return Nothing
             ElseIf returnObject = 1 Then
                 Return Nothing
@@ -260,6 +264,7 @@ Partial Public Class Reporting
             report.SetDataSource(ds)
             If returnObject = 0 And preview = False Then
                 report.PrintToPrinter(1, True, 0, 0)
+                report.Dispose()
                 Return Nothing
             ElseIf returnObject = 1 Then
                 Return Nothing
@@ -295,6 +300,7 @@ Partial Public Class Reporting
         'Only print to printer if to print the report
         If returnObject = 0 And preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf returnObject = 1 Then
             Return Nothing
@@ -331,6 +337,7 @@ Partial Public Class Reporting
         'Only print to printer if to print the report
         If returnObject = 0 And preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf returnObject = 1 Then
             Return Nothing
@@ -379,6 +386,7 @@ Partial Public Class Reporting
         'Only print to printer if to print the report
         If ReturnObject = 0 And Preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             'modularity principles, each routine only does one thing
@@ -456,6 +464,7 @@ Partial Public Class Reporting
             'Only print to printer if to print the report
             If ReturnObject = 0 And Preview = False Then
                 report.PrintToPrinter(1, True, 0, 0)
+                report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 'modularity principles, each routine only does one thing
@@ -510,6 +519,7 @@ Partial Public Class Reporting
             'Only print to printer if to print the report
             If ReturnObject = 0 And Preview = False Then
                 report.PrintToPrinter(1, True, 0, 0)
+                report.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 'modularity principles, each routine only does one thing
@@ -554,6 +564,7 @@ Partial Public Class Reporting
         'Only print to printer if to print the report
         If ReturnObject = 0 And Preview = False Then
             report.PrintToPrinter(1, True, 0, 0)
+            report.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             'modularity principles, each routine only does one thing
