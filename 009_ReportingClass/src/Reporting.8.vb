@@ -139,6 +139,7 @@ AND NOT (ISNULL(DrugAlcoholTestStatus.Name,'') IN ('Cancelled','Refusal','Not Te
 
             If ReturnObject = 0 And Not Preview Then
                 rptDoc.PrintToPrinter(1, True, 0, 0)
+                rptDoc.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return (dt)
