@@ -83,6 +83,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Preview <> True Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return TempTable
@@ -121,6 +122,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview <> True Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return TempDS
@@ -160,6 +162,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview <> True Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return TempDS
@@ -199,6 +202,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview <> True Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return TempDS
@@ -237,6 +241,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Preview <> True Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return TempDS
@@ -315,6 +320,7 @@ LEFT JOIN ContractServiceMap CSM_Offsite ON ServiceContract.ID=CSM_Offsite.Servi
 
             If ReturnObject = 0 And Preview <> True Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return TempTable
@@ -357,6 +363,7 @@ LEFT JOIN ContractServiceMap CSM_Offsite ON ServiceContract.ID=CSM_Offsite.Servi
 
         If ReturnObject = 0 And Preview <> True Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -394,6 +401,7 @@ LEFT JOIN ContractServiceMap CSM_Offsite ON ServiceContract.ID=CSM_Offsite.Servi
 
         If ReturnObject = 0 And Preview <> True Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return TempDS
@@ -425,6 +433,7 @@ LEFT JOIN ContractServiceMap CSM_Offsite ON ServiceContract.ID=CSM_Offsite.Servi
 
         If ReturnObject = 0 And Preview <> True Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return TempDS
@@ -463,6 +472,7 @@ LEFT JOIN ContractServiceMap CSM_Offsite ON ServiceContract.ID=CSM_Offsite.Servi
 
         If ReturnObject = 0 And Preview <> True Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return TempDS
