@@ -23,6 +23,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Not Preview Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -56,6 +57,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Not Preview Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -99,6 +101,7 @@ Partial Public Class Reporting
 
         If ReturnObject = 0 And Not Preview Then
             rpt.PrintToPrinter(1, True, 0, 0)
+            rpt.Dispose()
             Return Nothing
         ElseIf ReturnObject = 1 Then
             Return ds
@@ -140,6 +143,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return dt
@@ -211,6 +215,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return dt
@@ -282,6 +287,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return dt
@@ -363,6 +369,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return dt
@@ -431,6 +438,7 @@ Partial Public Class Reporting
 
             If ReturnObject = 0 And Not Preview Then
                 rpt.PrintToPrinter(1, True, 0, 0)
+                rpt.Dispose()
                 Return Nothing
             ElseIf ReturnObject = 1 Then
                 Return dt
