@@ -84,7 +84,7 @@ Partial Public Class Reporting
         Company.Text = Setup.Header3
         Company = Report.ReportDefinition.ReportObjects("PrintDateTime")
         Company.Text = User.current.username & " - " & Now
-        Company.Text = StartDate & " - " & EndDate
+        Company.Text &= " | " & StartDate & " - " & EndDate
         Dim CrFormulaField As FormulaFieldDefinition = Report.DataDefinition.FormulaFields("HidePricing")
         CrFormulaField.Text = """" & If(HidePricing = True, "1", "0") & """"
 
@@ -284,7 +284,7 @@ Partial Public Class Reporting
 
             ReportTextBox = Report.ReportDefinition.ReportObjects("PrintDateTime")
             ReportTextBox.Text = User.current.username & " - " & Now
-            ReportTextBox.Text = VisitStart & " - " & VisitEnd
+            ReportTextBox.Text &= " | " & VisitStart & " - " & VisitEnd
 
             Dim CrFormulaField As FormulaFieldDefinition = Report.DataDefinition.FormulaFields("HidePricing")
             CrFormulaField.Text = """" & If(HidePricing = True, "1", "0") & """"
