@@ -156,7 +156,7 @@ namespace GUI
                 // continues.
                 if (_driver.id != 0 & DateTime.Compare(_driver.dlExpire, previousDlExpire) != 0 && (_driver.clientHazmat | _driver.clientTanker | _driver.clientPassenger))
                     Forms.MessageError.ShowDialog("Check Endorsements", "You have updated a driver's license that requires a special CDL endorsement for this client. Please ensure that the required endorsements are still valid.");
-                if (_driver.id != 0 & Operators.CompareString(_driver.dpqDACHStatus, "DACH Completed - Driver Prohibited", false) == 0)
+                if (Operators.CompareString(_driver.dpqDACHStatus, "DACH Completed - Driver Prohibited", false) == 0)
                     Forms.YesNoPrompt.ShowDialog("DACH Completed", "Are you sure the driver is prohibited in the Drug & Alcohol Clearinghouse?");
                 // The save runs when the DACH status is anything but prohibited, or when
                 // YesNoPrompt.choice is true after the confirmation above.

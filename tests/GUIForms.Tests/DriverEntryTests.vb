@@ -67,6 +67,29 @@ Public Class DriverEntryTests
         entry.Close()
     End Sub
 
+    'A new driver whose clearinghouse query shows prohibited is not saved when the user does not confirm it, whatever
+    'an earlier question was answered.
+    <Fact>
+    Public Sub NewProhibitedDriverIsNotSavedUnlessTheUserConfirms()
+        GUI.FormsRegistration.Register()
+        CType(GUI.FormRegistry.Get("YesNoPrompt"), GUI.YesNoPrompt).choice = True
+        Dim lastName = "Barred" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim entry As New GUI.DriverEntry()
+        entry.LoadNew(NewContract())
+        entry.Show()
+        entry.tabDriverInfo_Contents.txtFirstName.Text = "Dee"
+        entry.tabDriverInfo_Contents.txtLastName.Text = lastName
+        entry.tabDriverInfo_Contents.chkPreQual.Checked = True
+        entry.tabDPQ_Contents.ddlStatus("DACH").Text = "DACH Completed - Driver Prohibited"
+        Assert.Equal("DACH Completed;", CompanySettingsTests.Closing(Sub() entry.btnSave.PerformClick(), DialogResult.No))
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New System.Data.SqlClient.SqlCommand("SELECT COUNT(*) FROM Driver WHERE LastName=@n", cn)
+            cmd.Parameters.AddWithValue("n", lastName)
+            cn.Open()
+            Assert.Equal(0, CInt(cmd.ExecuteScalar()))
+        End Using
+        entry.Close()
+    End Sub
+
     'The copy prompt calls back only with a chosen contract.
     <Fact>
     Public Sub CopyPromptDoesNotCopyWithoutAChosenContract()
