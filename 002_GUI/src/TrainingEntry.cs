@@ -75,7 +75,7 @@ namespace GUI
 			// otherwise it is three years after the training date.
 			if (chkExpires.Checked)
 				if (DateTime.Compare(dtTraining.Value, new DateTime(3154334400000000000L)) > 0)
-					dtExpires.Value = new DateTime(Microsoft.VisualBasic.DateAndTime.Today.Year + 3, Microsoft.VisualBasic.DateAndTime.Today.Month, Microsoft.VisualBasic.DateAndTime.Today.Day);
+					dtExpires.Value = Microsoft.VisualBasic.DateAndTime.Today.AddYears(3);
 				else
 				{
 					dtExpires.Value = dtTraining.Value.AddYears(3);
