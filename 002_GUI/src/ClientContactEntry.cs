@@ -29,8 +29,7 @@ namespace GUI
                     // checks the same condition again.
                     btnSave.Enabled = !validator.HasErrors();
                 };
-            // Without the permission this calls Close during construction, before the form has
-            // ever been shown.
+            // Without the permission the form closes as soon as it is shown.
             UpdatePerPermissions(Logic.User.current.GeneratePermissionFunc());
             _monitor = new SaveMonitor(this, null);
         }
@@ -105,7 +104,7 @@ namespace GUI
         {
             if (!permFunc("Client Contact Entry/Edit"))
             {
-                Close();
+                if (IsHandleCreated) Close(); else Shown += (s, e) => Close();
             }
             else
             {
