@@ -142,7 +142,7 @@ Public Class ClientContactTypeEntry
 
     Public Sub UpdatePerPermissions(ByVal permFunc As Func(Of String, Boolean))
         If Not permFunc.Invoke("Administrative Item Entry/Edit") Then
-            Me.Close()
+            If IsHandleCreated Then Me.Close() Else AddHandler Me.Shown, Sub(s, ev) Me.Close()
         Else
 
         End If
