@@ -283,7 +283,7 @@ Public Class LookupEntry
 
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
         If Not permFunc("Administrative Item Entry/Edit") Then
-            Me.Close()
+            If IsHandleCreated Then Me.Close() Else AddHandler Me.Shown, Sub(s, ev) Me.Close()
         End If
     End Sub
 
