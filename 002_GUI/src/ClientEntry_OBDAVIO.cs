@@ -518,7 +518,7 @@ namespace GUI
         public void UpdatePerPermissions(Func<string, bool> permFunc)
         {
             // exit if no permissions
-            if (!permFunc("Client Entry/Edit") & !permFunc("Client View")) Close();
+            if (!permFunc("Client Entry/Edit") & !permFunc("Client View")) { if (IsHandleCreated) Close(); else Shown += (s, e) => Close(); }
             else
             {
                 // set button permissions
