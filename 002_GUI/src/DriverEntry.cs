@@ -55,8 +55,7 @@ namespace GUI
                 btnCopy.Enabled = !(validator.HasErrors());
                 btnSave.Enabled = !(validator.HasErrors());
             };
-            // This may call Close from inside the constructor when the user lacks Driver
-            // Entry/Edit.
+            // Without Driver Entry/Edit the form closes as soon as it is shown.
             UpdatePerPermissions(Logic.User.current.GeneratePermissionFunc());
             _monitor = new SaveMonitor(this);
         }
@@ -208,7 +207,7 @@ namespace GUI
         {
             if (!(permFunc("Driver Entry/Edit")))
             {
-                Close();
+                if (IsHandleCreated) Close(); else Shown += (s, e) => Close();
                 return;
             }
 
