@@ -68,7 +68,7 @@ namespace GUI
         public void UpdatePerPermissions(Func<string, bool> permFunc)
         {
             if (!permFunc("Log Book Tracker - Mass Update"))
-                Close();
+                { if (IsHandleCreated) Close(); else Shown += (s, e) => Close(); }
             else
             {
                 btnDeleteTerminated.HasPermission = permFunc("Log Book Tracker - Mass Delete Terminated");
