@@ -1622,7 +1622,7 @@ namespace GUI
         {
             if (!permFunc("Safety Score Entry/Edit"))
             {
-                this.Close();
+                if (IsHandleCreated) Close(); else Shown += (s, e) => Close();
             }
         }
 
