@@ -101,9 +101,9 @@ namespace GUI
 
         public void UpdatePerPermissions(Func<string, bool> permfunc)
         {
-            // Users who have neither contract permission get the form closed during construction.
+            // Users who have neither contract permission get the form closed as soon as it is shown.
             if (!(permfunc("Service Contract Entry/Edit") | permfunc("Service Contract View")))
-                Close();
+                { if (IsHandleCreated) Close(); else Shown += (s, e) => Close(); }
             else if (!CompanySettings.LoadCached().isOBDAVIO)
             {
                 chkPositiveTest.Left = chkEmployeeTime.Left;
