@@ -719,10 +719,10 @@ namespace GUI
 
         public void UpdatePerPermissions(Func<string, bool> permFunc)
         {
-            // Without entry/edit permission the form closes at once. This can happen inside the
-            // constructor.
+            // Without entry/edit permission the form closes, inside the constructor as soon as
+            // it is shown.
             if (!permFunc.Invoke("Vehicle Service Item Entry/Edit"))
-                Close();
+                { if (IsHandleCreated) Close(); else Shown += (s, e) => Close(); }
             else
             {
                 // Save and New are governed by the same permission, so both always get the same
