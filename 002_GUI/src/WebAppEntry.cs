@@ -881,7 +881,7 @@ namespace GUI
         {
             // Close if we have no permission
             if (!(permFunc("Web Application View") | permFunc("Web Application Edit")))
-                Close();
+                { if (IsHandleCreated) Close(); else Shown += (s, e) => Close(); }
             else
             {
                 btnConvert.HasPermission = permFunc("Web Application Edit") & permFunc("Driver Entry/Edit");
