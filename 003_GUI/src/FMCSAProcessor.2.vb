@@ -17,7 +17,7 @@ Partial Public Class FMCSAProcessor
         Dim intCountTotal As Long = 0
         Dim intCountChanged As Long = 0
 
-        Dim sdrFileStuff As StreamReader
+        Dim sdrFileStuff As StreamReader = Nothing
         Dim strNextLine As String
         Dim aNextLine() As String
 
@@ -95,11 +95,12 @@ Partial Public Class FMCSAProcessor
                 Do Until sdrFileStuff.EndOfStream
 
                     strNextLine = sdrFileStuff.ReadLine
-                    aNextLine = strNextLine.Split(","c)
+                    aNextLine = SplitQuoted(strNextLine)
 
                     intCountTotal = intCountTotal + 1
+                    If aNextLine.Length < 14 Then Continue Do
 
-                    strReportNo = Trim(aNextLine(0))
+                    strReportNo = Replace(Trim(aNextLine(0)), Chr(34), "")
                     tempvio = Replace(Trim(aNextLine(2)), Chr(34), "")
                     lngContractId = GetContractID(tempvio)
 
@@ -139,6 +140,7 @@ Partial Public Class FMCSAProcessor
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
             Finally
+                If sdrFileStuff IsNot Nothing Then sdrFileStuff.Dispose()
                 conn.Close()
             End Try
 
@@ -161,7 +163,7 @@ Partial Public Class FMCSAProcessor
         Dim intCountTotal As Long = 0
         Dim intCountChanged As Long = 0
 
-        Dim sdrFileStuff As StreamReader
+        Dim sdrFileStuff As StreamReader = Nothing
         Dim strNextLine As String
         Dim aNextLine() As String
 
@@ -242,10 +244,10 @@ Partial Public Class FMCSAProcessor
                 Do Until sdrFileStuff.EndOfStream
 
                     strNextLine = sdrFileStuff.ReadLine
-                    aNextLine = strNextLine.Split(","c)
+                    aNextLine = SplitQuoted(strNextLine)
 
                     intCountTotal = intCountTotal + 1
-                    If IsDate(Replace(Trim(aNextLine(3)), Chr(34), "")) Then
+                    If aNextLine.Length > 21 AndAlso IsDate(Replace(Trim(aNextLine(3)), Chr(34), "")) Then
                         strReportNo = Replace(Trim(aNextLine(0)), Chr(34), "")
                         strReportSeqNo = Replace(Trim(aNextLine(1)), Chr(34), "")
                         strDesc = Replace(Trim(aNextLine(2)), Chr(34), "")
@@ -306,6 +308,7 @@ Partial Public Class FMCSAProcessor
             Catch ex As Exception
                 MessageBox.Show(ex.ToString)
             Finally
+                If sdrFileStuff IsNot Nothing Then sdrFileStuff.Dispose()
                 conn.Close()
             End Try
 
