@@ -93,6 +93,11 @@ Public Class ControlTests
             dlg.ClientSize = New Drawing.Size(dlg.ClientSize.Width, dlg.ClientSize.Height + 40)
             Assert.Equal(before + 40, dlg.lblMessage.Height)
         End Using
+        Using dlg As New GUI.MessageError()
+            Dim before = dlg.lblMessage.Height
+            dlg.ClientSize = New Drawing.Size(dlg.ClientSize.Width, dlg.ClientSize.Height + 40)
+            Assert.Equal(before + 40, dlg.lblMessage.Height)
+        End Using
     End Sub
 
     'A key typed into the box as a user would, through the box's own key handling.
