@@ -88,7 +88,11 @@ namespace GUI
                 // gvCopy stays hidden and serves only as a copy buffer. Its ClipboardCopyMode puts
                 // the header row first. Passing true keeps the clipboard data after the program
                 // exits.
-                Clipboard.SetDataObject(gvCopy.GetClipboardContent(), true);
+                var content = gvCopy.GetClipboardContent();
+                if (content == null)
+                    Clipboard.Clear();
+                else
+                    Clipboard.SetDataObject(content, true);
             }
             catch (Exception ex)
             {
