@@ -1171,7 +1171,7 @@ namespace GUI
                 ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score10Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold10"]), "]): "), Math.Round(JR.GetValue(Conversions.ToString(mReadDataSS["Score10"])), 1)), "\r\n")));
                 ssData = Conversions.ToString(Operators.AddObject(ssData, Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(mReadDataSS["Score11Name"], " (Intervention Threshold ["), mReadDataSS["ScoreThreshold11"]), "]): "), Math.Round(JR.GetValue(Conversions.ToString(mReadDataSS["Score11"])), 1)), "\r\n")));
                 // #CUSTOMERNAME# is the only placeholder filled in the subject.
-                mBodySubject = mBodySubject.Replace("#CUSTOMERNAME#", Conversions.ToString(mReadDataSS["CustomerName"]));
+                mBodySubject = mBodySubject.Replace("#CUSTOMERNAME#", Convert.ToString(mReadDataSS["CustomerName"]));
             }
 
             // Get Email Addresses
