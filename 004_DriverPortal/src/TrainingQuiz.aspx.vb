@@ -14,6 +14,7 @@ Public Class TrainingQuiz
             TrainingID = Request.Params("id")
             If driverId > 0 Then
                 CurrentDriver = New Logic.DriverAccount(driverId)
+                If TrainingID <> 0 AndAlso New Logic.Training(TrainingID).driverID <> CurrentDriver.DriverID Then TrainingID = 0
             Else
                 If String.IsNullOrEmpty(SessionVars.PostLoginUrl(Session)) Then
                     SessionVars.PostLoginUrl(Session) = Request.Url.ToString
