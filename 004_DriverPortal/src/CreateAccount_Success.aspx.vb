@@ -22,12 +22,13 @@ Public Class CreateAccount_Success
 
     ' Helper - same origin check for two urls.
     Private Function _IsSameOrigin(other As String) As Boolean
-        Dim u As New Uri(other, UriKind.RelativeOrAbsolute)
+        Dim u As Uri = Nothing
+        If Not Uri.TryCreate(other, UriKind.RelativeOrAbsolute, u) Then Return False
         If Not u.IsAbsoluteUri Then
             ' Uri class is super-picky. No way to define a relative Uri for
             ' purposes of comparisons. Prepending a well-known site for this purpose.
             other = My.Settings.baseUrl & other
-            u = New Uri(other)
+            If Not Uri.TryCreate(other, UriKind.Absolute, u) Then Return False
         End If
         Return Uri.Compare(Request.Url, u, UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal) = 0
     End Function
