@@ -41,7 +41,8 @@ Public Class YesNoPicker
     ''' <summary>Proxies to rbAnswer data-undefined attribute</summary>
     Public Property UndefinedValue() As Boolean
         Get
-            Return CBool(rbAnswer.Attributes("data-undefined"))
+            Dim raw As String = rbAnswer.Attributes("data-undefined")
+            Return Not String.IsNullOrEmpty(raw) AndAlso CBool(raw)
         End Get
         Set(ByVal value As Boolean)
             ' The Boolean is stored as the attribute text "True" or "False" and parsed back by
