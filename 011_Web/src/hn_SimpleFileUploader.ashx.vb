@@ -3,7 +3,7 @@ Imports System.Web.SessionState
 Imports System.IO
 
 Public Class hn_SimpleFileUploader
-    Implements System.Web.IHttpHandler, IReadOnlySessionState
+    Implements System.Web.IHttpHandler, IRequiresSessionState
 
     Sub ProcessRequest(ByVal context As HttpContext) Implements IHttpHandler.ProcessRequest
         context.Response.ContentType = "text/plain"
@@ -27,7 +27,7 @@ Public Class hn_SimpleFileUploader
             Dim vSize As String = File.ContentLength
 
             'Ignore the blank, could not get the file's information.
-            If sFile Is DBNull.Value Then Continue For
+            If String.IsNullOrEmpty(sFile) Then Continue For
 
             'Get the file's extension.
             vType = Path.GetExtension(sFile)
@@ -35,7 +35,7 @@ Public Class hn_SimpleFileUploader
             If k < 1 Then k = CShort(Len(sFile))
 
             'Get the file name of file.
-            ShortenFileName = Mid(sFile, 1, k) + "_" & FileNum.ToString & vType
+            ShortenFileName = Mid(sFile, 1, k) + "_" & Guid.NewGuid().ToString("N") & vType
 
             'Set path.
             Dim sPath As String = HttpContext.Current.Server.MapPath("~/DocUploads/") + ShortenFileName
