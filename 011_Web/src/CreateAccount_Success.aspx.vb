@@ -21,9 +21,11 @@ Public Class CreateAccount_Success
     End Sub
 
     Private Function _IsSameOrigin(other As String) As Boolean
-        Dim url As New Uri(other, UriKind.RelativeOrAbsolute)
+        Dim url As Uri = Nothing
+        If Not Uri.TryCreate(other, UriKind.RelativeOrAbsolute, url) Then Return False
         ' A relative path such as "/Apply.aspx" is judged against baseUrl, not the request host.
         If Not url.IsAbsoluteUri Then other = My.Settings.baseUrl & other
-        Return (Compare(Request.Url, New Uri(other), UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal) = 0)
+        If Not Uri.TryCreate(other, UriKind.Absolute, url) Then Return False
+        Return (Compare(Request.Url, url, UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal) = 0)
     End Function
 End Class
