@@ -170,7 +170,7 @@ Partial Public Class SPHSubmittalForm
         Dim CMC As New SqlClient.SqlCommand("SELECT name,address1,city,state,zip,phone FROM Company", CN)
         Dim DRC As SqlClient.SqlDataReader = CMC.ExecuteReader()
         DRC.Read()
-        Dim i3CrystalReportClass As New SetupClass(Database.ConnectionString, CStr(DRC("name")), CStr(DRC("address1")), CStr(CStr(DRC("city")) & ", " & DRC("state") & CStr(DRC("zip")).TrimEnd({"-"c, " "c})), CStr(DRC("phone")))
+        Dim i3CrystalReportClass As New SetupClass(Database.ConnectionString, CStr(DRC("name")), CStr(DRC("address1")), CStr(CStr(DRC("city")) & ", " & DRC("state") & " " & CStr(DRC("zip")).TrimEnd({"-"c, " "c})), CStr(DRC("phone")))
         DRC.Close()
         Dim bytes = Reporting.SPHResponseReportSave(i3CrystalReportClass, prevEmpID, webSphSignatureId, False)
 
