@@ -101,7 +101,7 @@ Partial Public Class RequestTest3
                     Dim setupCmd As New SqlCommand("SELECT name,address1,city,state,zip,phone FROM Company", Connection)
                     Dim setupReader As SqlDataReader = setupCmd.ExecuteReader
                     setupReader.Read()
-                    Dim companySetup As New ReportingClass.SetupClass(Database.ConnectionString, CStr(setupReader("name")), CStr(setupReader("address1")), CStr(CStr(setupReader("city")) & ", " & setupReader("state") & CStr(setupReader("zip")).TrimEnd({"-"c, " "c})), CStr(setupReader("phone")))
+                    Dim companySetup As New ReportingClass.SetupClass(Database.ConnectionString, CStr(setupReader("name")), CStr(setupReader("address1")), CStr(CStr(setupReader("city")) & ", " & setupReader("state") & " " & CStr(setupReader("zip")).TrimEnd({"-"c, " "c})), CStr(setupReader("phone")))
                     setupReader.Close()
                     pdfData = ReportingClass.Reporting.DrugAlcoholTestRequestReportPrint(companySetup, CLng(RequestID))
                     AlcoholDrugTestPresent = True
