@@ -144,7 +144,7 @@ Public Class RequestTestSubmit
                     Dim setup As New SetupClass(
                         Database.ConnectionString, CStr(creader("name")),
                         CStr(creader("address1")),
-                        CStr(CStr(creader("city")) & ", " & creader("state") & CStr(creader("zip")).TrimEnd("-"c, " "c)),
+                        CStr(CStr(creader("city")) & ", " & creader("state") & " " & CStr(creader("zip")).TrimEnd("-"c, " "c)),
                         CStr(creader("phone")))
                     creader.Close()
 
