@@ -181,7 +181,7 @@ Public Class RequestTest2
                     reCompany.Read()
                     Dim OurCompanyInfo As New ReportingClass.SetupClass(Database.ConnectionString, reCompany("name"),
                                                           reCompany("address1"),
-                                                          CStr(reCompany("city")) & ", " & reCompany("state") & CStr(reCompany("zip")).TrimEnd("-"c, " "c),
+                                                          CStr(reCompany("city")) & ", " & reCompany("state") & " " & CStr(reCompany("zip")).TrimEnd("-"c, " "c),
                                                           reCompany("phone"))
                     reCompany.Close()
                     rptOut = Reporting.DrugAlcoholTestRequestReportPrint(OurCompanyInfo, testsReqID)
