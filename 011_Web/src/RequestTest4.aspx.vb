@@ -171,7 +171,7 @@ Public Class RequestTest4
                     cmReport = New SqlClient.SqlCommand("SELECT name,address1,city,state,zip,phone FROM Company", cn)
                     drCompany = cmReport.ExecuteReader
                     drCompany.Read()
-                    Dim setup As New ReportingClass.SetupClass(Database.ConnectionString(), drCompany("name"), drCompany("address1"), drCompany("city") & ", " & drCompany("state") & CStr(drCompany("zip")).TrimEnd("-"c, " "c), drCompany("phone"))
+                    Dim setup As New ReportingClass.SetupClass(Database.ConnectionString(), drCompany("name"), drCompany("address1"), drCompany("city") & ", " & drCompany("state") & " " & CStr(drCompany("zip")).TrimEnd("-"c, " "c), drCompany("phone"))
                     drCompany.Close()
                     ReportBytes = ReportingClass.Reporting.DrugAlcoholTestRequestReportPrint2(setup, CLng(testRequestId))
                     attachReport = True
