@@ -249,7 +249,7 @@ ORDER BY TrainingStatus DESC,Training.TrainingAssignedDate,TrainingTopic.Name
         Dim sqlCmdSetup As New SqlCommand("SELECT name,address1,city,state,zip,phone FROM Company", sql)
         Dim sqlDR2 = sqlCmdSetup.ExecuteReader
         sqlDR2.Read()
-        Dim cSetup As New ReportingClass.SetupClass(Database.ConnectionString, sqlDR2("name"), sqlDR2("address1"), CStr(sqlDR2("city")) & ", " & sqlDR2("state") & CStr(sqlDR2("zip")).TrimEnd("-", " "), sqlDR2("phone"))
+        Dim cSetup As New ReportingClass.SetupClass(Database.ConnectionString, sqlDR2("name"), sqlDR2("address1"), CStr(sqlDR2("city")) & ", " & sqlDR2("state") & " " & CStr(sqlDR2("zip")).TrimEnd("-", " "), sqlDR2("phone"))
         sqlDR2.Close()
 
         Dim cResults = ReportingClass.Reporting.TrainingQuizCertificateReportPrint(cSetup, 4, TrainingID, False)
