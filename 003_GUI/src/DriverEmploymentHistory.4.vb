@@ -274,7 +274,7 @@ Partial Public Class DriverEmploymentHistory
             sqlConnection.Open()
             Dim sqlDataReader As SqlDataReader = New SqlCommand("SELECT name,address1,city,state,zip,phone FROM Company", sqlConnection).ExecuteReader()
             sqlDataReader.Read()
-            JR = New ReportingClass.SetupClass(Database.ConnectionString, CStr(sqlDataReader("name")), CStr(sqlDataReader("address1")), CStr(CStr(sqlDataReader("city")) & ", " & sqlDataReader("state") & CStr(sqlDataReader("zip")).TrimEnd("-"c, " "c)), CStr(sqlDataReader("phone")))
+            JR = New ReportingClass.SetupClass(Database.ConnectionString, CStr(sqlDataReader("name")), CStr(sqlDataReader("address1")), CStr(CStr(sqlDataReader("city")) & ", " & sqlDataReader("state") & " " & CStr(sqlDataReader("zip")).TrimEnd("-"c, " "c)), CStr(sqlDataReader("phone")))
         End Using
         Dim JR2 As Object = ReportingClass.Reporting.SPHRecordReport(JR, 2, ID, True, str)
         Dim result As Byte() = ReportingClass.Reporting.StreamToByteArray(CType(JR2, CrystalDecisions.CrystalReports.Engine.ReportClass))
