@@ -224,7 +224,7 @@ Public Class MVREmailClientStaff
             Dim command As New SqlCommand("SELECT name,address1,city,state,zip,phone FROM Company", conn)
             Dim reader As SqlDataReader = command.ExecuteReader()
             reader.Read()
-            mySetup = New ReportingClass.SetupClass(Database.ConnectionString, CStr(reader("name")), CStr(reader("address1")), CStr(CStr(reader("city")) & ", " & reader("state") & CStr(reader("zip")).TrimEnd("-"c, " "c)), CStr(reader("phone")))
+            mySetup = New ReportingClass.SetupClass(Database.ConnectionString, CStr(reader("name")), CStr(reader("address1")), CStr(CStr(reader("city")) & ", " & reader("state") & " " & CStr(reader("zip")).TrimEnd("-"c, " "c)), CStr(reader("phone")))
         End Using
 
         Dim report1 As Object = ReportingClass.Reporting.MvrReportPrint(mySetup, 2, report.reportId, True)
