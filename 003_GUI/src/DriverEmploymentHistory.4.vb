@@ -127,7 +127,7 @@ Partial Public Class DriverEmploymentHistory
         Dim [date] As Date = Now.Date
         Dim body As String = ""
         Dim command As New SqlCommand("SELECT 
-			Driver.LastName + ', ' + Driver.FirstName + ' ' + driver.MiddleName + ' ' + driver.Suffix AS DriverName,
+			Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName,'') + ' ' + ISNULL(driver.Suffix,'') AS DriverName,
 			Driver.SSN,
 			DriverEmploymentHistory.EmployedFrom,
 			DriverEmploymentHistory.EmployedTo,
