@@ -116,7 +116,7 @@ Partial Public Class DriverEmploymentHistory
         Dim emailBody As String
         Using sqlDataReader As SqlDataReader = New SqlCommand("SELECT e.Address,c.emailSPHRequestSubject,emailSPHRequestBody
             FROM Company c LEFT JOIN CompanyEmails e ON e.id=c.emailSPHRequestFromId", connection).ExecuteReader()
-            If Not sqlDataReader.Read() OrElse String.IsNullOrEmpty(CStr(sqlDataReader(0))) Then Return
+            If Not sqlDataReader.Read() OrElse IsDBNull(sqlDataReader(0)) OrElse String.IsNullOrEmpty(CStr(sqlDataReader(0))) Then Return
             emailFrom = CStr(sqlDataReader(0))
             emailSubject = CStr(sqlDataReader(1))
             emailBody = CStr(sqlDataReader(2))
