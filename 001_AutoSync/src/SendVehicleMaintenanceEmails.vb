@@ -166,7 +166,7 @@ Public Class SendVehicleMaintenanceEmails
 
         'Get default fields
         Using rdrTemplate As SqlDataReader = cmdTemplate.ExecuteReader()
-            If Not rdrTemplate.Read OrElse String.IsNullOrEmpty(rdrTemplate(0)) Then Return Nothing
+            If Not rdrTemplate.Read OrElse IsDBNull(rdrTemplate(0)) OrElse String.IsNullOrEmpty(rdrTemplate(0)) Then Return Nothing
             EmailFrom = rdrTemplate(0)
             EmailSubject = rdrTemplate(1)
             EmailBody = rdrTemplate(2)
