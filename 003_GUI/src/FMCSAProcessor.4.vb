@@ -17,7 +17,7 @@ Partial Public Class FMCSAProcessor
         Dim commandEmails As New SqlClient.SqlCommand("SELECT e.Address,c.emailFMCSASSPostedSubject,emailFMCSASSPostedBody,emailFMCSASSPostedisHTML
              FROM Company c LEFT JOIN CompanyEmails e ON e.id=c.emailFMCSASSPostedFromId", connection)
         Using reader As SqlClient.SqlDataReader = commandEmails.ExecuteReader()
-            If reader.Read() AndAlso Not String.IsNullOrEmpty(reader(0)) Then
+            If reader.Read() AndAlso Not IsDBNull(reader(0)) AndAlso Not String.IsNullOrEmpty(reader(0)) Then
                 EmailFrom = reader(0)
                 EmailSubjectFMCSASSPosted = reader(1)
                 EmailBodyFMCSASSPosted = reader(2)
