@@ -232,7 +232,7 @@ Public Class RequestTest
         End Using
         Command.CommandText = "SELECT Name FROM ServiceContract sc LEFT JOIN Customer cust ON cust.ID=sc.CustomerID WHERE sc.ID=@contractId"
         Command.Parameters.AddWithValue("contractId", contractId)
-        Dim customerName As String = Command.ExecuteScalar
+        Dim customerName As String = Convert.ToString(Command.ExecuteScalar)
         '----------------------------------------------------------------------------------
         'Step 2: Replace placeholders with values
         '----------------------------------------------------------------------------------
