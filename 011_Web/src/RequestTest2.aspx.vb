@@ -205,7 +205,7 @@ Public Class RequestTest2
                 End Using
 
                 command.CommandText = "SELECT Name FROM ServiceContract sc LEFT JOIN Customer cust ON cust.ID=sc.CustomerID WHERE sc.ID=@contractId"
-                Dim emlCustomerName As String = command.ExecuteScalar
+                Dim emlCustomerName As String = Convert.ToString(command.ExecuteScalar)
 
                 Dim emailTokens As New Dictionary(Of String, String) From {
                         {"CONTRACTID", contractId},
