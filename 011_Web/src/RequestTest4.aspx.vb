@@ -192,7 +192,7 @@ Public Class RequestTest4
 
                 cmUpdate.CommandText = "SELECT Name FROM ServiceContract sc LEFT JOIN Customer cust ON cust.ID=sc.CustomerID WHERE sc.ID=@contractId"
                 cmUpdate.Parameters.AddWithValue("contractId", contractId)
-                Dim customerName As String = cmUpdate.ExecuteScalar
+                Dim customerName As String = Convert.ToString(cmUpdate.ExecuteScalar)
 
                 Dim replacements As New Dictionary(Of String, String) From {
                     {"CONTRACTID", CStr(contractId)},
