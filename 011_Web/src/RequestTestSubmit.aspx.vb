@@ -166,7 +166,7 @@ Public Class RequestTestSubmit
                 End Using
                 cmd.CommandText = "SELECT Name FROM ServiceContract sc LEFT JOIN Customer cust ON cust.ID=sc.CustomerID WHERE sc.ID=@contractId"
                 cmd.Parameters.AddWithValue("contractId", contractId)
-                Dim ContractName As String = CStr(cmd.ExecuteScalar())
+                Dim ContractName As String = Convert.ToString(cmd.ExecuteScalar())
                 ' Create a Dictionary of "Replacement" variables
                 Dim replacements = New Dictionary(Of String, String) From {
                         {"CONTRACTID", CStr(contractId)},
