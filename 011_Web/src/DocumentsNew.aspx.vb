@@ -143,7 +143,7 @@ Public Class DocumentsNew
                 ISNULL(CASE 
                 WHEN DocumentsNew.CategoryId=1 AND ISNULL(DocumentsNew.ItemID,0)>0 THEN ISNULL(Accident.DriverName,'') + '  -  ' + FORMAT(Accident.AccidentDate,'yyyy/MM/dd')
                 When DocumentsNew.CategoryId=2 Then 'NO ITEMS'
-                WHEN DocumentsNew.CategoryId=3 AND ISNULL(DocumentsNew.ItemID,0)>0 THEN Driver.LastName + ', ' + Driver.FirstName + ' ' + Driver.MiddleName + ' ' + Driver.Suffix 
+                WHEN DocumentsNew.CategoryId=3 AND ISNULL(DocumentsNew.ItemID,0)>0 THEN Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.MiddleName,'') + ' ' + ISNULL(Driver.Suffix,'') 
                 When DocumentsNew.CategoryId=4 AND ISNULL(DocumentsNew.ItemID,0)>0 Then ISNULL(DrugAlcoholTest.DriverName,'') + ' - ' + FORMAT(DrugAlcoholTest.TestDate,'yyyy/MM/dd') + ' - ' + ISNULL(DrugAlcoholTestType.Name,'')
                 WHEN DocumentsNew.CategoryId=5 THEN 'NO ITEMS'
                 When DocumentsNew.CategoryId=6 AND ISNULL(DocumentsNew.ItemID,0)>0 Then RegistrationDocType.Name + ' - ' + CAST(RegistrationDoc.ID AS VARCHAR)
@@ -212,7 +212,7 @@ Public Class DocumentsNew
             Rs.Close()
             If CatID = 3 Then
                 Using outputDoc As New PdfDocument()
-                    Cmd.CommandText = " Select Driver.ID, Driver.LastName + ', ' + Driver.FirstName + ' ' + Driver.MiddleName + ' ' + Driver.Suffix AS ItemName,pdf.pdfData 
+                    Cmd.CommandText = " Select Driver.ID, Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.MiddleName,'') + ' ' + ISNULL(Driver.Suffix,'') AS ItemName,pdf.pdfData 
                         FROM Driver LEFT JOIN web_DriverApplication app On Driver.webAppID=app.ID LEFT JOIN web_DriverApplicationPDF pdf On app.id=pdf.appId 
                         WHERE Not pageFileName Like '%/%' AND Driver.ContractID=@ContractID AND (@ItemID=0 OR Driver.ID=@ItemID) ORDER BY Driver.ID,pdf.id"
                     Rs = Cmd.ExecuteReader
@@ -342,13 +342,13 @@ Public Class DocumentsNew
                     Master.SetParentPage("Drivers.aspx?cid=" & contractId)
                     Me.litContext.Text = "Driver"
 
-                    cmd.CommandText = "SELECT LastName+', '+FirstName+' '+MiddleName+(CASE WHEN Suffix='' THEN '' ELSE ', ' END + Suffix) FROM Driver WHERE ID=@itemId"
+                    cmd.CommandText = "SELECT LastName+', '+FirstName+' '+ISNULL(MiddleName,'')+(CASE WHEN ISNULL(Suffix,'')='' THEN '' ELSE ', '+Suffix END) FROM Driver WHERE ID=@itemId"
                 Case "DriverDPQ"
                     If itemId > 0 Then
                         Master.SetParentPage("Recruiting.aspx?cid=" & contractId)
                         Me.litContext.Text = "Driver"
 
-                        cmd.CommandText = "SELECT LastName+', '+FirstName+' '+MiddleName+(CASE WHEN Suffix='' THEN '' ELSE ', ' END + Suffix) FROM Driver WHERE ID=@itemId"
+                        cmd.CommandText = "SELECT LastName+', '+FirstName+' '+ISNULL(MiddleName,'')+(CASE WHEN ISNULL(Suffix,'')='' THEN '' ELSE ', '+Suffix END) FROM Driver WHERE ID=@itemId"
                     Else
                         Master.SetParentPage("Recruiting.aspx?cid=" & contractId)
                         Me.litContext.Text = "Driver"
@@ -387,7 +387,7 @@ Public Class DocumentsNew
                     Master.SetParentPage("Training.aspx?cid=" & contractId)
                     Me.litContext.Text = "Training"
 
-                    cmd.CommandText = "SELECT tt.Name+' - '+d.LastName+', '+d.FirstName+' '+d.MiddleName+(CASE WHEN Suffix='' THEN '' ELSE ', ' END + Suffix) FROM Training t LEFT JOIN TrainingTopic tt ON t.TopicID=tt.ID LEFT JOIN Driver d ON t.DriverID=d.ID WHERE t.ID=@itemId"
+                    cmd.CommandText = "SELECT tt.Name+' - '+d.LastName+', '+d.FirstName+' '+ISNULL(d.MiddleName,'')+(CASE WHEN ISNULL(Suffix,'')='' THEN '' ELSE ', '+Suffix END) FROM Training t LEFT JOIN TrainingTopic tt ON t.TopicID=tt.ID LEFT JOIN Driver d ON t.DriverID=d.ID WHERE t.ID=@itemId"
                 Case "Vehicle"
                     Master.SetParentPage("Vehicles.aspx?cid=" & contractId)
                     Me.litContext.Text = "Vehicle"
