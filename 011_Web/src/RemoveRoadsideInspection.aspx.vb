@@ -56,7 +56,7 @@ Public Class RemoveRoadsideInspection
 		Using conn As New SqlClient.SqlConnection(Logic.Database.ConnectionString)
 			conn.Open()
 			Dim cmd As New SqlClient.SqlCommand("SELECT i.InspectionDate,i.LevelOfInspection,i.Jurisdiction,i.EvidenceOfRepair,i.ViolationDiscovered,i.HaveCopy,
-	                d.LastName+', '+d.FirstName+' '+d.MiddleName+' '+d.Suffix DriverName,
+	                d.LastName+', '+d.FirstName+' '+ISNULL(d.MiddleName,'')+' '+ISNULL(d.Suffix,'') DriverName,
 	                v1.Unit Vehicle1, v2.Unit Vehicle2, v3.Unit Vehicle3
                 FROM RoadSideInspection i
                 LEFT JOIN Vehicle v1 ON v1.ID=i.Vehicle1ID
