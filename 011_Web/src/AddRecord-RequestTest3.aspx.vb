@@ -300,7 +300,7 @@ Partial Public Class RequestTest3
             'Determine the latitude and longitude of zip code
             Dim VendorZipCode As String = Left(txtZip.Text, 5)
             Dim loc As GoogleMapWeb.GeoPosition = GoogleMapWeb.GetLocation(VendorZipCode, Nothing)
-            If Not (Not Double.IsNaN(loc.Latitude)) = Double.NaN And Not Double.IsNaN(loc.Longitude) Then
+            If Not Double.IsNaN(loc.Latitude) And Not Double.IsNaN(loc.Longitude) Then
                 Dim meterRadius As Double = CDbl(txtMiles.Text) * 1609.34
                 Dim latRadians As Double = ((Math.PI / 180) * loc.Latitude)
                 Dim deltaLat As Double = meterRadius / (111132.92 + (-559.82 * Math.Cos(2 * latRadians)) + (1.175 * Math.Cos(4 * latRadians)) + (-0.0023 * Math.Cos(6 * latRadians)))
@@ -627,7 +627,7 @@ Partial Public Class RequestTest3
                 txtNameLast.Text = names.Last()
             ElseIf names.Length > 2 Then
                 txtNameMiddle.Text = names(1)
-                txtNameLast.Text = names(2)
+                txtNameLast.Text = names.Last()
             End If
         End If
 
