@@ -86,7 +86,7 @@ Public Class EmailMvrReport
                 End Using
 
                 cmd.CommandText = "SELECT ViolSusDate[Date],ISNULL(StateDescription,'') FROM SuperVision_Incident WHERE reportId=@reportId
-                    UNION ALL SELECT Date,Description FROM SuperVision_AdditionalAlert WHERE reportId=@reportId
+                    UNION ALL SELECT Date,ISNULL(Description,'') FROM SuperVision_AdditionalAlert WHERE reportId=@reportId
                     ORDER BY Date DESC"
                 Using dbrActivity As SqlDataReader = cmd.ExecuteReader()
                     While dbrActivity.Read()
