@@ -177,7 +177,7 @@ Public Class ClientWebAccountEntry
                 contract = New ContractData
                 contract.id = CType(reader(0), Integer)
                 contract.parentId = CType(reader(2), Integer)
-                node = New TreeNode(CType(reader(1), String)) With {.Tag = contract}
+                node = New TreeNode(Convert.ToString(reader(1))) With {.Tag = contract}
                 contractNodes.Add(contract.id, node) 'add to contractNodes dictionary
 
                 If contract.parentId > 0 Then
