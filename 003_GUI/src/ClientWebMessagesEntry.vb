@@ -149,7 +149,7 @@ Public Class ClientWebMessagesEntry
             Dim reader As SqlDataReader = cmd.ExecuteReader()
 
             While reader.Read()
-                ddlContracts.AddItem(CInt(reader(0)), CStr(reader(1)))
+                ddlContracts.AddItem(CInt(reader(0)), Convert.ToString(reader(1)))
             End While
         End Using
 
