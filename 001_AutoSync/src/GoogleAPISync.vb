@@ -84,16 +84,7 @@ Public Class GoogleAPISync
             Return $"Google API Sync.  {count} Employees Processed."
 
         Catch ex As Exception
-            Try
-                If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
-                cmd.Parameters.Clear()
-                strSQL = "INSERT INTO GoogleAPISyncLog (LogDate,Result,ErrorText) VALUES (GETDATE(),@Result,@ErrorText)"
-                cmd.Parameters.Add(New SqlParameter("@Result", SqlDbType.VarChar)).Value = "ERROR"
-                cmd.Parameters.Add(New SqlParameter("@ErrorText", SqlDbType.VarChar)).Value = ex.ToString
-                cmd.CommandText = strSQL
-                cmd.ExecuteNonQuery()
-            Catch
-            End Try
+            LogSyncError(ex.ToString)
             Return $"Google API Sync.  {count} Employees Processed before an error."
         Finally
             connection.Close()
