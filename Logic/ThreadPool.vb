@@ -4,7 +4,8 @@ Imports System.Windows.Forms
 ''' <summary>
 ''' Background work for a form. Enqueue collects tasks and StartAll runs each on its own thread; Start runs
 ''' one task at once. onBusy runs when work starts, onNotBusy when the last task has finished, onError for
-''' a task's exception; all three run on the worker thread. The defaults show and reset the form's wait cursor.
+''' a task's exception; all three run on the worker thread, but after Abort onNotBusy runs on Abort's caller.
+''' The defaults show and reset the form's wait cursor.
 ''' </summary>
 Public Class ThreadPool
     Public Delegate Sub TaskDelegate()
@@ -95,8 +96,7 @@ Public Class ThreadPool
         Finally
             Dim nowIdle As Boolean
             SyncLock _lock
-                _running.Remove(Thread.CurrentThread)
-                nowIdle = _running.Count = 0
+                nowIdle = _running.Remove(Thread.CurrentThread) AndAlso _running.Count = 0
             End SyncLock
             If nowIdle Then onNotBusy?.Invoke()
         End Try
@@ -125,13 +125,18 @@ Public Class ThreadPool
     ''' <summary>Stops the running tasks and drops the queued ones.</summary>
     Public Sub Abort()
         Dim threads As List(Of Thread)
+        Dim nowIdle As Boolean
         SyncLock _lock
             _queue.Clear()
-            threads = New List(Of Thread)(_running)
+            threads = _running.Where(Function(t) t IsNot Thread.CurrentThread).ToList()
+            ' A thread aborted before its task begins never reaches _Run's Finally, so it stops counting here.
+            _running.RemoveAll(Function(t) threads.Contains(t))
+            nowIdle = threads.Count > 0 AndAlso _running.Count = 0
         End SyncLock
         For Each thread In threads
-            If thread IsNot Thread.CurrentThread Then thread.Abort()
+            thread.Abort()
         Next
+        If nowIdle Then onNotBusy?.Invoke()
     End Sub
 
     ''' <summary>
