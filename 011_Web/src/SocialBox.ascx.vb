@@ -1,4 +1,6 @@
+Imports System.Text
 Imports System.Text.RegularExpressions
+Imports System.Web.Security
 
 ''' <summary>
 ''' Validators read Value, so an empty or non-matching entry validates as "".
@@ -12,14 +14,14 @@ Public Class SocialBox
             ' An asterisk means the masked text was never retyped, so the full number comes from
             ' the hidden field; any edit replaces the mask and is parsed instead.
             If txtDisplayed.Text.Contains("*") Then
-                Return _GetSanitizedSocial(txtValue.Value)
+                Return _GetSanitizedSocial(_UnprotectValue(txtValue.Value))
             Else
                 Return _GetFormattedSocial(txtDisplayed.Text)
             End If
         End Get
         Set(value As String)
-            ' The full value goes to the hidden field and only the masked form is displayed.
-            txtValue.Value = value
+            ' A protected copy of the full value goes to the hidden field and only the masked form is displayed.
+            txtValue.Value = _ProtectValue(value)
             txtDisplayed.Text = _GetMaskedSocial(value)
         End Set
     End Property
@@ -45,6 +47,18 @@ Public Class SocialBox
         Else
             Return ""
         End If
+    End Function
+
+    Private Function _ProtectValue(src As String) As String
+        Return Convert.ToBase64String(MachineKey.Protect(Encoding.UTF8.GetBytes(If(src, "")), "SocialBox"))
+    End Function
+
+    Private Function _UnprotectValue(src As String) As String
+        Try
+            Return Encoding.UTF8.GetString(MachineKey.Unprotect(Convert.FromBase64String(src), "SocialBox"))
+        Catch ex As Exception
+            Return ""
+        End Try
     End Function
 
     Private Function _GetSanitizedSocial(src As String) As String
