@@ -26,7 +26,7 @@ Public Class Test
         ' the other three properties stay Nothing.
         If data.Contains("<status>failure") Then
             '-- Get failure reason(s)
-            ErrorReason = Regex.Match(data, "<reason>(.*?)</reason>").Captures.Item(0).Value
+            ErrorReason = Regex.Match(data, "<reason>(.*?)</reason>").Groups(1).Value
             Return
         End If
 
