@@ -156,7 +156,7 @@ ORDER BY Customer.Name,ServiceContract.ID,Driver.LastName,Driver.FirstName,Drive
                         dgItems.Rows[(int)indexTemp].Cells[8].Value = rs["HireDate"];
                         // A terminated driver shows the term date. The query admits terminated
                         // drivers only when TermDate falls between the start and end dates.
-                        if (Conversions.ToBoolean(rs["Terminated"]))
+                        if (!Convert.IsDBNull(rs["Terminated"]) && Conversions.ToBoolean(rs["Terminated"]))
                             dgItems.Rows[(int)indexTemp].Cells[9].Value = rs["TermDate"];
                         else
                         {
