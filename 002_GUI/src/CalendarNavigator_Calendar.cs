@@ -146,10 +146,24 @@ namespace GUI
                 string type = Conversions.ToString(currentRow.Cells[3].Value);
                 switch (type ?? "")
                 {
-                    case "Contact":
                     // For Client Hazmat Exp the query puts the service contract ID in ItemID, and
-                    // this case passes it to ClientContactEntry.LoadById.
+                    // this case opens that contract.
                     case "Client Hazmat Exp":
+                        {
+                            if (User.current.HasPermission("Service Contract Entry/Edit") | User.current.HasPermission("Service Contract View"))
+                            {
+                                My.MyProject.Forms.ServiceContractEntry_OBDAVIO.LoadById(itemId, "");
+                                My.MyProject.Forms.ServiceContractEntry_OBDAVIO.ShowDefault();
+                            }
+                            else
+                            {
+                                My.MyProject.Forms.MessageError.ShowDialog("Insufficient Permissions", "You do not have permission to view this record.");
+                            }
+
+                            break;
+                        }
+
+                    case "Contact":
                         {
                             if (User.current.HasPermission("Client Contact Entry/Edit"))
                             {
@@ -520,7 +534,7 @@ namespace GUI
             Driver.LastName + ', ' + Driver.FirstName AS LongDesc
             FROM Driver LEFT JOIN ServiceContract ON Driver.ContractID = ServiceContract.ID
             LEFT JOIN Customer ON ServiceContract.CustomerID = Customer.ID
-            WHERE Driver.Terminated=0 AND Driver.H=1 AND CAST(Driver.PassportExpiration AS DATE) >= @StartDate AND CAST(Driver.PassportExpiration AS DATE) <= @EndDate
+            WHERE Driver.Terminated=0 AND Driver.H=1 AND CAST(Driver.HazmatTrainingExpiration AS DATE) >= @StartDate AND CAST(Driver.HazmatTrainingExpiration AS DATE) <= @EndDate
             AND ContractID IN (SELECT ItemID FROM CalendarFilter WHERE FilterType = 'Contracts' AND EmployeeID = @UserId)
             AND ServiceContract.ID IN (SELECT DISTINCT ServiceContractID FROM ContractServiceMap WHERE Checked=1 AND ServiceItemID IN (SELECT ItemID FROM CalendarFilter WHERE FilterType = 'Service Items' AND EmployeeID = @UserId))
             AND 12 IN (SELECT ItemID FROM CalendarFilter WHERE FilterType = 'Items' AND EmployeeID = @UserId)
@@ -620,7 +634,7 @@ namespace GUI
 		            + CASE WHEN ExpirationMonth=0 THEN 10 ELSE ExpirationMonth END * 100  
 		            + 1 AS VARCHAR) AS DATE)
 	            ELSE '12/12/2018' END
-		        BETWEEN '12/12/2018' AND '12/13/2018')
+		        BETWEEN @StartDate AND @EndDate)
 	        UNION ALL
         -- Registration Doc Expire
             (SELECT Customer.Name AS CustomerName,ContractID,RegistrationDoc.ID AS ItemID, 
@@ -773,7 +787,7 @@ namespace GUI
             LEFT JOIN Driver ON Training.DriverID=Driver.ID
             LEFT JOIN ServiceContract ON Training.ContractID=ServiceContract.ID
             LEFT JOIN Customer ON ServiceContract.CustomerID = Customer.ID
-            WHERE Expires=@userId AND ExpireDate BETWEEN @StartDate AND @EndDate
+            WHERE Expires=1 AND ExpireDate BETWEEN @StartDate AND @EndDate
             AND Training.ContractID IN (SELECT ItemID FROM CalendarFilter WHERE FilterType='Contracts' AND EmployeeID=@userId)
             AND ServiceContract.ID IN (SELECT DISTINCT ServiceContractID FROM ContractServiceMap WHERE Checked=1 AND ServiceItemID IN (SELECT ItemID FROM CalendarFilter WHERE FilterType = 'Service Items' AND EmployeeID = @userId))
             AND ((ServiceContract.ContractManagerID = @userId) OR (@userId IN (SELECT EmployeeID FROM ServiceContractSpecialist WHERE ServiceContractID = ServiceContract.ID)))
