@@ -210,10 +210,13 @@ namespace GUI
 
             // Must come before the selection change below. See the note there.
             _settings = settings;
+            // Forget the template shown before, so its controls are not saved into these settings.
+            _previousName = "";
+            lstTemplates.SelectedIndex = -1;
             // This assignment raises SelectedIndexChanged, which loads the first template into the
             // controls. That is why _settings must be assigned just above it: _LoadEmail reads
-            // from _settings and would throw on null. If another template was showing before, the
-            // handler first saves the controls into the settings object just passed in.
+            // from _settings and would throw on null. The handler saves nothing first, because
+            // the selection was cleared just above.
             lstTemplates.SelectedIndex = 0;
         }
 
