@@ -55,8 +55,7 @@ namespace GUI
 
         private void ContractLoadReportScreen_Load(object sender, EventArgs e)
         {
-            // This January 1 default survives only if loading the specialists throws, because the
-            // start date is set to today later in the try block.
+            // This January 1 default is in place whether or not loading the specialists throws.
             dtStart.Value = Conversions.ToDate("1/1/" + Conversions.ToString(DateAndTime.Now.Year));
 
             try
@@ -66,7 +65,6 @@ namespace GUI
                 // other entries use each specialist's key as the id and its value as the text.
                 ddlSpecialist.Items.AddRange(new[] { new ListItem("*** All Specialists ***", 0) }.Concat(User.ListContractSpecialists().Select(specialist => new ListItem(specialist.Value, specialist.Key))).ToArray());
                 ddlSpecialist.SelectedIndex = 0;
-                dtStart.Value = DateAndTime.Today;
                 dtEnd.Value = DateAndTime.Today;
             }
             catch (Exception ex)
