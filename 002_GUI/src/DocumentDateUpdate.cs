@@ -102,6 +102,7 @@ namespace GUI
                     // fill in and the year check below never sees DBNull.
                     cmd.CommandText = "Select ISNULL(" + DBField + ",GETDATE()) AS " + DBField + " from " + DBTable + " where id=@ItemID ";
                     Reader = cmd.ExecuteReader();
+                    bool dateFound = Reader.HasRows;
                     while (Reader.Read())
                     {
                         // The table and field names are stored only when a row is found. With no
@@ -130,9 +131,9 @@ namespace GUI
                     Label1.Text = IDLabel;
                     Label3.Text = DateLabel + " Current:";
                     Label2.Text = DateLabel + " New:";
-                    // btnSave_Click checks Enabled to decide whether to write the date, so Enabled
-                    // must match Visible here.
-                    dtNewDate.Enabled = true;
+                    // btnSave_Click checks Enabled to decide whether to write the date, so it is
+                    // enabled only when a row was found for the Id.
+                    dtNewDate.Enabled = dateFound;
                 }
 
                 else
@@ -150,6 +151,7 @@ namespace GUI
                     // never gets DBNull.
                     cmd.CommandText = "Select ISNULL(" + DBFieldDoc + ",0) AS " + DBFieldDoc + " from " + DBTableDoc + " where id=@ItemID ";
                     Reader = cmd.ExecuteReader();
+                    bool docFound = Reader.HasRows;
                     while (Reader.Read())
                     {
                         if (Conversions.ToBoolean(Reader[DBFieldDoc]))
@@ -167,7 +169,7 @@ namespace GUI
                     Label4.Text = DocLabel;
                     // Enabling the combo box is what lets btnSave_Click write the flag. When it is
                     // hidden, only the date is saved.
-                    cmbDoc.Enabled = true;
+                    cmbDoc.Enabled = docFound;
                 }
 
                 else
