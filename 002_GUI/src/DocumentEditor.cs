@@ -49,6 +49,8 @@ namespace GUI
         private static extern int SendMessage(HandleRef hWnd, int msg, int wParam, ref int lparam);
         [DllImport("gdiplus.dll")]
         private static extern uint GdipEmfToWmfBits(IntPtr hEmf, uint bufferSize, byte[] buffer, int mappingMode, int flags);
+        [DllImport("gdi32.dll")]
+        private static extern bool DeleteEnhMetaFile(IntPtr hemf);
 
         private RichTextBox _doc;
         internal virtual RichTextBox doc
@@ -1029,10 +1031,11 @@ namespace GUI
             {
                 cbSize = Marshal.SizeOf(typeof(CHARFORMAT)),
                 dwMask = CFM_FACE,
-                szFaceName = new byte[33]
+                szFaceName = new byte[32]
             };
 
-            Encoding.ASCII.GetBytes(this.ddlFontFace.Text).CopyTo(cf.szFaceName, 0);
+            var faceName = Encoding.ASCII.GetBytes(this.ddlFontFace.Text);
+            Array.Copy(faceName, cf.szFaceName, Math.Min(faceName.Length, 31));
             DocumentEditor.SendMessage(new HandleRef(doc, doc.Handle), DocumentEditor.EM_SETCHARFORMAT, SCF_SELECTION, ref cf);
         }
 
@@ -1157,6 +1160,8 @@ namespace GUI
                 uint bufferSize = GdipEmfToWmfBits(emf, 0, null, MM_ANISOTROPIC, 0);
                 byte[] buffer = new byte[bufferSize + 1];
                 GdipEmfToWmfBits(emf, bufferSize, buffer, MM_ANISOTROPIC, 0);
+                DeleteEnhMetaFile(emf);
+                mf.Dispose();
 
                 // Every byte of the buffer is emitted, including the last element.
                 for (int i = 0, loopTo = buffer.Length - 1; i <= loopTo; i++)
