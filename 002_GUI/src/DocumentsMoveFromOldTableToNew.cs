@@ -307,6 +307,10 @@ namespace GUI
                 {
                     conMaster.Close();
                     conMaster1.Close();
+                    if (conNew != null)
+                    {
+                        conNew.Close();
+                    }
                 }
             }
             btnMoveDocs.Enabled = true;
