@@ -202,8 +202,19 @@ namespace GUI
                             ID = Conversions.ToLong(cmdInsert.ExecuteScalar());
 
                             // The PDF is stored before the driver is updated. If report generation
-                            // or storage throws, the driver's expiry is not extended.
-                            AttachReportNewDocMgr(ID);
+                            // or storage throws, the driver's expiry is not extended and the review
+                            // row just inserted is deleted again, so the review can be redone.
+                            try
+                            {
+                                AttachReportNewDocMgr(ID);
+                            }
+                            catch
+                            {
+                                cmdInsert.CommandText = "DELETE FROM DriverAnnualReview WHERE ID=@ID";
+                                cmdInsert.Parameters.AddWithValue("ID", ID);
+                                cmdInsert.ExecuteNonQuery();
+                                throw;
+                            }
 
                             if (_driverId > 0)
                             {
@@ -243,9 +254,14 @@ namespace GUI
             long MyId = 0;
 
             SqlConnection conn = new SqlConnection(Database.ConnectionString);
+            SqlConnection dconn = null;
+            try
+            {
             conn.Open();
+            SqlTransaction tran = conn.BeginTransaction();
 
             cmd.Connection = conn;
+            cmd.Transaction = tran;
 
             // The document is entered as already reviewed by the current user, with the same
             // timestamp for entered, edited and reviewed.
@@ -270,7 +286,7 @@ namespace GUI
             MyId = Conversions.ToLong(cmd.ExecuteScalar());
 
             // DOC CONNECTION
-            SqlConnection dconn = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Driver")));
+            dconn = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Driver")));
             dconn.Open();
             cmdDoc.Connection = dconn;
             cmdDoc.Parameters.Add(new SqlParameter("@DocBlob", SqlDbType.VarBinary)).Value = fileBuffer;
@@ -281,9 +297,15 @@ namespace GUI
             query = "INSERT INTO Documents (DocumentID,DocBlob,DocSize,FileType) VALUES (@DocumentID,@DocBlob,@DocSize,@FileType)";
             cmdDoc.CommandText = query;
             cmdDoc.ExecuteNonQuery();
-
-            conn.Close();
-            dconn.Close();
+            tran.Commit();
+            }
+            finally
+            {
+            conn.Dispose();
+            if (dconn != null) dconn.Dispose();
+            cmd.Dispose();
+            cmdDoc.Dispose();
+            }
         }
 
         /// <summary>
@@ -302,9 +324,9 @@ namespace GUI
 
                 data.Read();
 
-                // The third line of the address is "city, state" followed by the zip, with
+                // The third line of the address is "city, state zip", the zip with
                 // trailing dashes and spaces trimmed. For example, "98101-" becomes "98101".
-                _rptSetup = new SetupClass(Database.ConnectionString, Conversions.ToString(data["name"]), Conversions.ToString(data["address1"]), Conversions.ToString(data["city"]) + ", " + Conversions.ToString(data["state"]) + Conversions.ToString(data["zip"]).TrimEnd(new[] { '-', ' ' }), Conversions.ToString(data["phone"]));
+                _rptSetup = new SetupClass(Database.ConnectionString, Conversions.ToString(data["name"]), Conversions.ToString(data["address1"]), Conversions.ToString(data["city"]) + ", " + Conversions.ToString(data["state"]) + " " + Conversions.ToString(data["zip"]).TrimEnd(new[] { '-', ' ' }), Conversions.ToString(data["phone"]));
             }
 
             object report = Reporting.AnnualReviewReportPrint(_rptSetup, 2, ID, true);
