@@ -175,7 +175,7 @@ public partial class DriverDocuments : UserControl
 				SqlDataReader sqlDataReader = sqlCommand.ExecuteReader();
 				if (sqlDataReader.Read())
 				{
-					txtDocID.Text = Conversions.ToString(sqlDataReader["ID"]);
+					txtDocID.Text = "";
 					// Web-application pages are written as ID.pdf in the same temp folder as
 					// stored documents, so the two ID ranges can share file names.
 					string text = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(System.IO.Path.GetTempPath(), sqlDataReader["ID"]), ".pdf"));
@@ -272,6 +272,7 @@ public partial class DriverDocuments : UserControl
 					// one PDF.
 					if (Conversions.ToDouble(name) == 0.0)
 					{
+						txtDocID.Text = "";
 						LoadDocumentWebApp_All();
 					}
 					else
