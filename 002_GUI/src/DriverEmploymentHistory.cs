@@ -42,13 +42,13 @@ namespace GUI
 				// combos emptied and NotSaved reset.
 				if (sqlDataReader.Read())
 				{
-					// Conversions.ToLong throws on DBNull, so a history row whose DriverID has no
-					// matching Driver still loads here, but a null ContractID or LastName from the
-					// left join would send the whole load to the catch block.
+					// Conversions.ToLong throws on DBNull, so the ContractID and LastName that the
+					// left join leaves null are checked first; a history row whose DriverID has no
+					// matching Driver still loads here.
 					DriverID = Conversions.ToLong(sqlDataReader["DriverID"]);
 					driverWAID2 = Conversions.ToLong(sqlDataReader["WebAppID"]);
-					ContractID = Conversions.ToLong(sqlDataReader["ContractID"]);
-					DriverLastName = Conversions.ToString(sqlDataReader["LastName"]);
+					ContractID = Information.IsDBNull(sqlDataReader["ContractID"]) ? 0L : Conversions.ToLong(sqlDataReader["ContractID"]);
+					DriverLastName = sqlDataReader["LastName"].ToString();
 					txtID.Text = Conversions.ToString(sqlDataReader["ID"]);
 					if (Information.IsDBNull(sqlDataReader["EmployerID"]))
 					{
@@ -389,6 +389,7 @@ namespace GUI
 				// The connection is closed on both success and failure; the reader is only closed
 				// on the success path, which is fine because closing the connection ends it too.
 				sqlConnection.Close();
+				LoadingHistory = false;
 			}
 		}
 
@@ -530,28 +531,28 @@ namespace GUI
 				sqlDataReader = sqlCommand.ExecuteReader();
 				if (sqlDataReader.Read())
 				{
-					txtDBAName.Text = Conversions.ToString(sqlDataReader["DBAName"]);
-					txtAddress1.Text = Conversions.ToString(sqlDataReader["Address1"]);
-					txtCity.Text = Conversions.ToString(sqlDataReader["City"]);
-					cmbState.Text = Conversions.ToString(sqlDataReader["State"]);
-					txtZip.Text = Conversions.ToString(sqlDataReader["Zip"]);
-					txtPhone1.Text = Conversions.ToString(sqlDataReader["Phone1"]);
-					txtFax.Text = Conversions.ToString(sqlDataReader["Fax"]);
-					txtContact.Text = Conversions.ToString(sqlDataReader["PrimaryContact"]);
+					txtDBAName.Text = sqlDataReader["DBAName"].ToString();
+					txtAddress1.Text = sqlDataReader["Address1"].ToString();
+					txtCity.Text = sqlDataReader["City"].ToString();
+					cmbState.Text = sqlDataReader["State"].ToString();
+					txtZip.Text = sqlDataReader["Zip"].ToString();
+					txtPhone1.Text = sqlDataReader["Phone1"].ToString();
+					txtFax.Text = sqlDataReader["Fax"].ToString();
+					txtContact.Text = sqlDataReader["PrimaryContact"].ToString();
 					if (!Information.IsDBNull(sqlDataReader["Title"]))
 					{
 						txtTitle.Text = Conversions.ToString(sqlDataReader["Title"]);
 					}
-					txtAddress2.Text = Conversions.ToString(sqlDataReader["Address2"]);
-					txtPhone2.Text = Conversions.ToString(sqlDataReader["Phone2"]);
+					txtAddress2.Text = sqlDataReader["Address2"].ToString();
+					txtPhone2.Text = sqlDataReader["Phone2"].ToString();
 					if (!Information.IsDBNull(sqlDataReader["Fax2"]))
 					{
 						txtFax2.Text = Conversions.ToString(sqlDataReader["Fax2"]);
 					}
-					txtEmail.Text = Conversions.ToString(sqlDataReader["Email"]);
-					txtWebsite.Text = Conversions.ToString(sqlDataReader["Website"]);
-					txtPrefContactMethod.Text = Conversions.ToString(sqlDataReader["PreferredContactMethod"]);
-					txtThirdParty.Text = Conversions.ToString(sqlDataReader["ThirdPartyProviderSource"]);
+					txtEmail.Text = sqlDataReader["Email"].ToString();
+					txtWebsite.Text = sqlDataReader["Website"].ToString();
+					txtPrefContactMethod.Text = sqlDataReader["PreferredContactMethod"].ToString();
+					txtThirdParty.Text = sqlDataReader["ThirdPartyProviderSource"].ToString();
 				}
 				// If no Employer row has the ID, the fields keep their previous values rather than
 				// being cleared.
