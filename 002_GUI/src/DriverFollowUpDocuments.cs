@@ -410,9 +410,15 @@ namespace GUI
                         var arrDoc = (byte[])dr["DocBlob"];
                         var fs = new MemoryStream(arrDoc);
                         var fw = new FileStream(strFile, FileMode.Create, FileAccess.Write);
-                        fs.WriteTo(fw);
-                        fw.Close();
-                        fs.Close();
+                        try
+                        {
+                            fs.WriteTo(fw);
+                        }
+                        finally
+                        {
+                            fw.Close();
+                            fs.Close();
+                        }
                         arrDoc = null;
                         fs = null;
                         fw = null;
@@ -469,9 +475,15 @@ namespace GUI
                         var arrDoc = (byte[])dr["pdfData"];
                         var fs = new MemoryStream(arrDoc);
                         var fw = new FileStream(strFile, FileMode.Create, FileAccess.Write);
-                        fs.WriteTo(fw);
-                        fw.Close();
-                        fs.Close();
+                        try
+                        {
+                            fs.WriteTo(fw);
+                        }
+                        finally
+                        {
+                            fw.Close();
+                            fs.Close();
+                        }
                         arrDoc = null;
                         fs = null;
                         fw = null;
