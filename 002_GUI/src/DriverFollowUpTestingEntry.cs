@@ -883,9 +883,9 @@ namespace GUI
 
                 // Close Reader
                 dr.Close();
-                // The test grid is filled with the DriverID argument, not the driver ID read from
-                // the record.
-                _RefreshGridView(DriverID);
+                // The test grid is filled with the driver ID read from the record, not the
+                // DriverID argument.
+                _RefreshGridView(Conversions.ToLong(txtDriverID.Text));
                 // This must come after the reader fills txtDriverID and txtContractID. Both boxes
                 // are converted to long, so an empty box raises an error that goes to the catch
                 // below.
