@@ -773,8 +773,13 @@ namespace GUI
                 if (gvPools.CurrentCell is null)
                     return;
 
-                var poolId = Conversions.ToInteger(gvPools.CurrentCell.OwningRow.Cells[0].Value);
+                var row = gvPools.CurrentCell.OwningRow;
+                var poolId = Conversions.ToInteger(row.Cells[0].Value);
                 _DeletePool(poolId);
+                // _DeletePool returns normally after a confirmed delete has committed, so the row
+                // is removed from the grid and the tabs follow the new current row.
+                if (MyProject.Forms.YesNoPrompt.choice)
+                    gvPools.Rows.Remove(row);
             }
             catch (Exception ex)
             {
