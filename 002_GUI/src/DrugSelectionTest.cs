@@ -200,8 +200,8 @@ namespace GUI
                 while (rdr.Read())
                     info.Add(Conversions.ToInteger(rdr[2]), new DriverInfo()
                     {
-                        ContractId = Conversions.ToInteger(rdr[0]),
-                        ContractName = Conversions.ToString(rdr[1]),
+                        ContractId = rdr.IsDBNull(0) ? default(int) : Conversions.ToInteger(rdr[0]),
+                        ContractName = rdr.IsDBNull(1) ? string.Empty : Conversions.ToString(rdr[1]),
                         DriverName = Conversions.ToString(rdr[3])
                     });
             }
