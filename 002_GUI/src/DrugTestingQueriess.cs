@@ -27,6 +27,8 @@ namespace GUI
             {
                 // Columns are configured by position, so index 0, 1 and 2 must match the column
                 // order the grid actually has.
+                if (dgItems.Columns.Count >= 3)
+                {
                 dgItems.Columns[0].HeaderText = "ProFileId";
                 dgItems.Columns[0].SortMode = DataGridViewColumnSortMode.NotSortable;
                 dgItems.Columns[0].DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter;
@@ -41,6 +43,7 @@ namespace GUI
                 dgItems.Columns[2].SortMode = DataGridViewColumnSortMode.NotSortable;
                 dgItems.Columns[2].DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleLeft;
                 dgItems.Columns[2].ReadOnly = true;
+                }
 
                 // The using block closes the connection even if the query throws.
                 using (SqlConnection conMaster = new SqlConnection(Logic.Database.ConnectionString))
@@ -60,8 +63,9 @@ namespace GUI
                     }
                 }
             }
-            catch (Exception)
+            catch (Exception ex)
             {
+                MessageBox.Show(ex.Message);
             }
         }
     }
