@@ -224,7 +224,7 @@ namespace GUI
                     var reminder = new EventReminder() { Method = "popup", Minutes = 60 };
                     eventCustomer.Reminders.Overrides = new List<EventReminder>();
                     eventCustomer.Reminders.Overrides.Add(reminder);
-                    eventCustomer.Reminders = new Event.RemindersData() { UseDefault = false };
+                    eventCustomer.Reminders.UseDefault = false;
                     // Each event is written to the user's primary calendar. Its id is stored back
                     // on the contact at once, so a failure part way leaves the visits already sent
                     // marked and excluded next time.
@@ -381,9 +381,9 @@ namespace GUI
                         // start and end time of the contact.
                         var GoogleDT = dtIN - new TimeSpan(5, 0, 0);
 
-                        // Only the first label decides the direction. A message whose first label
-                        // is not SENT is treated as received.
-                        if (Operators.CompareString(email.LabelIds[0].ToString(), "SENT", false) == 0)
+                        // A message carrying the SENT label is treated as sent. Any other message
+                        // is treated as received.
+                        if (email.LabelIds != null && email.LabelIds.Contains("SENT"))
                         {
                             // *************** Sent Items
                             string[] ToEmailAddresses = ExtractEmailAddressesFromString(strTo);
@@ -563,7 +563,7 @@ namespace GUI
                     }
                     else
                     {
-                        return GetNestedBodyParts(parts.Parts, str);
+                        str = GetNestedBodyParts(parts.Parts, str);
                     }
                 }
 
@@ -641,6 +641,10 @@ namespace GUI
                 txtResults.Text = txtResults.Text + "\r\n" + EX.ToString();
                 ProjectData.ClearProjectError();
             }
+            finally
+            {
+                conCustomer.Close();
+            }
         }
 
         private void btnSycnCalendar_Click(object sender, EventArgs e)
@@ -694,6 +698,10 @@ namespace GUI
                 txtResults.Text = txtResults.Text + "\r\n" + EX.ToString();
                 ProjectData.ClearProjectError();
             }
+            finally
+            {
+                conUpdate.Close();
+            }
         }
 
         private void UpdateLastSyncEmail(string EmployeeID)
@@ -719,6 +727,10 @@ namespace GUI
                 var EX = ex;
                 txtResults.Text = txtResults.Text + "\r\n" + EX.ToString();
                 ProjectData.ClearProjectError();
+            }
+            finally
+            {
+                conUpdate.Close();
             }
         }
     }
