@@ -346,7 +346,6 @@ namespace GUI
                 newReminder.Minutes = 60;
                 newEvent.Reminders.Overrides = new List<EventReminder>();
                 newEvent.Reminders.Overrides.Add(newReminder);
-                newEvent.Reminders = new Event.RemindersData();
                 newEvent.Reminders.UseDefault = false;
 
                 // The event is inserted into the primary calendar of whoever authorized the
