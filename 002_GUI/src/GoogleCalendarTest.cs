@@ -187,8 +187,9 @@ namespace GUI
 
         private void btnResetPerms_Click(object sender, EventArgs e)
         {
-            String dirPath = GUI.My.MyProject.Application.Info.DirectoryPath + "\\token.json.calendar." + Logic.User.current.username;
-            Directory.Delete(dirPath, true);
+            String dirPath = "token.json." + Logic.User.current.username;
+            if (Directory.Exists(dirPath))
+                Directory.Delete(dirPath, true);
         }
 
         private UserCredential credential;
