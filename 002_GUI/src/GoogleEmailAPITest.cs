@@ -73,9 +73,9 @@ namespace GUI
 
         private void btnResetPerms_Click(object sender, global::System.EventArgs e)
         {
-            // This folder name differs from the one btnConnect_Click uses, which adds a trailing
+            // This folder name matches the one btnConnect_Click uses, which adds a trailing
             // "2" and is relative to the working directory.
-            var credPath = global::GUI.My.MyProject.Application.Info.DirectoryPath + @"\token.json.email." + global::Logic.User.current.username;
+            var credPath = "token.json.email." + global::Logic.User.current.username + "2";
             if (global::System.IO.Directory.Exists(credPath))
                 global::System.IO.Directory.Delete(credPath, true);
         }
@@ -172,7 +172,7 @@ namespace GUI
                         // Parts. A multipart message has Parts and is walked recursively instead.
                         // The non-short-circuit & evaluates both sides, and the result only
                         // decides which branch runs.
-                        if (prtMessage.Payload.Parts is null & prtMessage.Payload.Body is not null)
+                        if (prtMessage.Payload.Parts is null & prtMessage.Payload.Body?.Data is not null)
                         {
                             string argData = prtMessage.Payload.Body.Data;
                             strBody = DecodeBase64String(ref argData);
@@ -186,7 +186,7 @@ namespace GUI
                         TextBox _with6 = txtResults;
                         _with6.Text = _with6.Text + "\r\n" + "++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++";
                         TextBox _with7 = txtResults;
-                        _with7.Text = _with7.Text + prtMessage.LabelIds[0].ToString();
+                        _with7.Text = _with7.Text + (prtMessage.LabelIds is not null && prtMessage.LabelIds.Count > 0 ? prtMessage.LabelIds[0] : "");
                         TextBox _with8 = txtResults;
                         _with8.Text = _with8.Text + "\r\n" + message.Id + " - " + strDate + " - " + strFrom + " - " + strSubject;
 
@@ -197,11 +197,10 @@ namespace GUI
                         // daylight saving adjustment is applied, and this shifted time is what
                         // gets stored as the contact's start and end time.
                         var estDate = newDate - new global::System.TimeSpan(5, 0, 0);
-                        // Only the first label decides the direction. A message whose first label
-                        // is SENT is recorded as SEND, and every other message, including spam and
-                        // trash, is recorded as RECEIVE. An empty LabelIds list throws here, which
-                        // ends the whole loop through the catch below.
-                        if (Operators.CompareString(prtMessage.LabelIds[0].ToString(), "SENT", false) == 0)
+                        // A message carrying the SENT label is recorded as SEND, and every other
+                        // message, including spam and trash, is recorded as RECEIVE. A message
+                        // without labels is recorded as RECEIVE.
+                        if (prtMessage.LabelIds is not null && prtMessage.LabelIds.Contains("SENT"))
                         {
                             CreateClientContact(message.Id, strFrom, strTo, estDate, strSubject, strBody, "SEND");
                         }
@@ -265,7 +264,7 @@ namespace GUI
                 dbComInsert.Parameters.Add(new global::System.Data.SqlClient.SqlParameter("@SendReceive", global::System.Data.SqlDbType.VarChar)).Value = SendReceive;
                 if (Operators.CompareString(mID, "", false) != 0 & Operators.CompareString(mTo, "", false) != 0 & Operators.CompareString(mFrom, "", false) != 0)
                 {
-                    strSQL = "SELECT ServiceContract.ID FROM ClientStaff LEFT JOIN ServiceContract ON ClientStaff.ContractID=ServiceContract.ID " +
+                    strSQL = "SELECT DISTINCT ServiceContract.ID FROM ClientStaff LEFT JOIN ServiceContract ON ClientStaff.ContractID=ServiceContract.ID " +
                     "WHERE CHARINDEX(ClientStaff.Email,@EmailList)>0 " +
                     "AND LEN(ClientStaff.Email)>3 " +
                     "AND ClientStaff.CategoryID<>@ClientStaffOBDAVIOCategoryID " +
@@ -462,9 +461,9 @@ namespace GUI
         }
 
         /// <summary>
-        /// Appends the decoded text of leaf parts to curr. When a part has children, the method
-        /// returns straight away with that subtree, so sibling parts after a nested one are not
-        /// read. A leaf with no body data is skipped.
+        /// Appends the decoded text of leaf parts to curr. When a part has children, that subtree
+        /// is read in place and the sibling parts after it are read as well. A leaf with no body
+        /// data is skipped.
         /// </summary>
         private string GetNestedBodyParts(global::System.Collections.Generic.IList<MsgPart> part, string curr)
         {
@@ -491,7 +490,7 @@ namespace GUI
                     }
                     else
                     {
-                        return GetNestedBodyParts(parts.Parts, strL);
+                        strL = GetNestedBodyParts(parts.Parts, strL);
                     }
                 }
 
@@ -537,7 +536,7 @@ namespace GUI
                             dbCom.Connection = argconn;
                             string strSQL = "SELECT ISNULL(GoogleAPICredentials,'') AS GoogleAPICredentials FROM Employee WHERE ID=@UserID";
                             // A typed employee name that is not in the list leaves SelectedItem
-                            // null, and the cast then throws into the outer catch.
+                            // null; reading its Value then throws into the catch below, which ends the connect.
                             dbCom.Parameters.Add(new global::System.Data.SqlClient.SqlParameter("@UserID", global::System.Data.SqlDbType.BigInt)).Value = ((ListItem)ddlEmployee.SelectedItem).Value.ToString();
                             dbCom.CommandText = strSQL;
                             strEmployeeCredentials = Conversions.ToString(dbCom.ExecuteScalar());
@@ -549,6 +548,7 @@ namespace GUI
                             TextBox _with13 = txtResults;
                             _with13.Text = _with13.Text + "\r\n" + Conversions.ToString(global::Microsoft.VisualBasic.DateAndTime.Now) + " - " + Exc.ToString();
                             ProjectData.ClearProjectError();
+                            return;
                         }
                         finally
                         {
