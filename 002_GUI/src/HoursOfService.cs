@@ -345,16 +345,21 @@ namespace GUI
                     form.Focus();
                     form.Refresh();
                     Thread.Sleep(250);
-                    var graphics = CreateGraphics();
-                    memoryImage = new Bitmap(form.Width, form.Height, graphics);
-                    var memoryGraphics = Graphics.FromImage(memoryImage);
-                    memoryGraphics.CopyFromScreen(
-                        (int)Math.Round(form.Location.X + borderThickness), 
-                        (int)Math.Round(form.Location.Y + titlebarThickness), 
-                        0, 
-                        0, 
-                        new Size((int)Math.Round(form.Width - borderThickness * 2), (int)Math.Round(form.Height - borderThickness * 2 - titlebarThickness))
-                    );
+                    using (var graphics = CreateGraphics())
+                    {
+                        memoryImage?.Dispose();
+                        memoryImage = new Bitmap(form.Width, form.Height, graphics);
+                    }
+                    using (var memoryGraphics = Graphics.FromImage(memoryImage))
+                    {
+                        memoryGraphics.CopyFromScreen(
+                            (int)Math.Round(form.Location.X + borderThickness), 
+                            (int)Math.Round(form.Location.Y + titlebarThickness), 
+                            0, 
+                            0, 
+                            new Size((int)Math.Round(form.Width - borderThickness * 2), (int)Math.Round(form.Height - borderThickness * 2 - titlebarThickness))
+                        );
+                    }
                     Controls.Add(gvSchedule);
                     gvSchedule.Location = bounds.Location;
                     gvSchedule.Size = bounds.Size;
@@ -446,10 +451,10 @@ namespace GUI
 
             var headerStyle2 = header.Style;
             var fHeader = headerStyle2.Font ?? gvSchedule.Font;
-            var headerFormat = new StringFormat() {Alignment = StringAlignment.Center, LineAlignment = StringAlignment.Center};
             string txtHeader = header.Value?.ToString() ?? "";
 
             // Redraw the header text centered (horizontal & vertical) in the header cell group.
+            using (var headerFormat = new StringFormat() {Alignment = StringAlignment.Center, LineAlignment = StringAlignment.Center})
             using (var b = new SolidBrush(cBorder))
                 e.Graphics.DrawString(txtHeader, fHeader, b, bounds, headerFormat);
             e.Handled = true; // We have painted everything we need to.
@@ -509,7 +514,7 @@ namespace GUI
                         var hired = Conversion.ToNullableDate(reader["HireDate"]);
                         bool terminated = Conversion.ToBoolean(reader["Terminated"]);
                         bool suspended = Conversion.ToBoolean(reader["Suspended"]);
-                        int row_index = gvSchedule.Rows.Add(new object[] { sDriver + (terminated ? " (Terminated)" : suspended ? " (Suspended)" : ""), (hired.HasValue ? hired.Value.ToString("d") : "") + " - " + (terminated ? ((DateTime)reader["TermDate"]).ToString("d") : ""), exempt ? "Exempt" : "Logs" });
+                        int row_index = gvSchedule.Rows.Add(new object[] { sDriver + (terminated ? " (Terminated)" : suspended ? " (Suspended)" : ""), (hired.HasValue ? hired.Value.ToString("d") : "") + " - " + (terminated ? (Conversion.ToNullableDate(reader["TermDate"])?.ToString("d") ?? "") : ""), exempt ? "Exempt" : "Logs" });
                         for (int i = 0; i <= 2; i++)
                             gvSchedule.Rows[row_index].Cells[i].Tag = new ExtendedCellProperties() { IsHeader = true };
                         driver_ids.Enqueue(Convert.ToInt32(reader["ID"]));
