@@ -171,9 +171,9 @@ namespace GUI
                     Thread.Sleep(250);
 
                     // Capture the print screen
-                    Graphics memoryGraphics = CreateGraphics();
-                    memoryImage = new Bitmap(print.Width, print.Height, memoryGraphics);
-                    Graphics mg = Graphics.FromImage(memoryImage);
+                    using (Graphics memoryGraphics = CreateGraphics())
+                        memoryImage = new Bitmap(print.Width, print.Height, memoryGraphics);
+                    using (Graphics mg = Graphics.FromImage(memoryImage))
                     // Copy starts past the left border and title bar so only the client area lands
                     // in the bitmap.
                     mg.CopyFromScreen((int)Math.Round(print.Location.X + borderWidth), (int)Math.Round(print.Location.Y + titleHeight),
@@ -233,15 +233,15 @@ namespace GUI
                 using (var conn = new SqlConnection(Logic.Database.ConnectionString))
                 {
                     conn.Open();
+                    var tran = conn.BeginTransaction();
                     // Delete then insert replaces any existing row for this driver and day, so a
-                    // driver has at most one entry per date. Both statements run in one batch but
-                    // not in an explicit transaction, so a failed insert can leave the day with no
-                    // row.
+                    // driver has at most one entry per date. Both statements run in one
+                    // transaction, so a failed insert leaves the existing row in place.
                     string @sql = @"
                     DELETE FROM DriverLogBook WHERE DriverID=@driverId AND LogDate=@logDate;
                     INSERT INTO DriverLogBook (DriverID, LogDate, EnteredDate, EnteredBy, Good, Error1, Error2, Error3, Error4, Error5, Error6, Error7, Error8, Error9, Error10, Location)
                     VALUES (@driverId, @logDate, GETDATE(), @enteredBy, @good, @error1, @error2, @error3, @error4, @error5, @error6, @error7, @error8, @error9, @error10, @location);";
-                    var insert = new SqlCommand(@sql, conn);
+                    var insert = new SqlCommand(@sql, conn, tran);
                     var _with5 = insert.Parameters;
                     _with5.AddWithValue("enteredBy", Logic.User.current.username);
                     // Driver id comes from the first column of the selected row; the date is
@@ -261,6 +261,7 @@ namespace GUI
                     _with5.AddWithValue("error10", data.Error10);
                     _with5.AddWithValue("location", data.Location);
                     insert.ExecuteNonQuery();
+                    tran.Commit();
                 }
 
                 // Update the data
