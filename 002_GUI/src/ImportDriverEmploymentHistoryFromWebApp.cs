@@ -72,6 +72,7 @@ namespace GUI
                 {
                     conn.Open();
                     cmd.Connection = conn;
+                    cmd.Transaction = conn.BeginTransaction();
 
                     // Only rows tagged 'App Import' are removed, so manually entered history for
                     // these drivers is kept. Edits made to earlier imported rows are lost, as the
@@ -166,6 +167,7 @@ namespace GUI
 
                     cmd.CommandText = strclient;
                     cmd.ExecuteNonQuery();
+                    cmd.Transaction.Commit();
                 }
                 catch (Exception ex)
                 {
