@@ -865,7 +865,7 @@ namespace GUI
 
                     // save report
                     cmd.Parameters.AddWithValue("reportId", _reportId);
-                    cmd.Parameters.AddWithValue("driverId", ddlDriver.SelectedId());
+                    cmd.Parameters.AddWithValue("driverId", _driverId > 0 ? _driverId : ddlDriver.SelectedId());
                     // A contract that is already matched is never overwritten; only the driver is
                     // written.
                     if (_contractId > 0)
@@ -902,6 +902,7 @@ namespace GUI
             catch (Exception ex)
             {
                 this.HandleException("Unable to save MVR.", ex);
+                return;
             }
 
             // refresh
