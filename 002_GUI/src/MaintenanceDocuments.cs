@@ -113,6 +113,7 @@ namespace GUI
             SqlCommand cmd = new SqlCommand();
             SqlDataReader DR;
             var Conn = new SqlConnection(Conversions.ToString(Logic.Database.DocumentMannagerConnectionString("Maintenance")));
+            txtDocID.Text = "";
             Conn.Open();
             try
             {
