@@ -260,7 +260,7 @@ namespace GUI
             Panel1.Controls.Add(Label2);
             Panel1.Controls.Add(ddlContract);
             Panel1.Controls.Add(Label3);
-            Panel1.Cursor = System.Windows.Forms.Cursors.PanWest;
+            Panel1.Cursor = System.Windows.Forms.Cursors.Default;
             Panel1.Location = new System.Drawing.Point(0, 12);
             Panel1.Name = "Panel1";
             Panel1.Size = new System.Drawing.Size(368, 131);
