@@ -432,9 +432,9 @@ namespace GUI
                         withBlock.AddWithValue("dlNumber", txtDLNumber.Text);
                         withBlock.AddWithValue("dlState", ddlState.Text);
                         withBlock.AddWithValue("cdl", chkCDL.Checked);
-                        // For states other than "LA" this is whatever text is left in the disabled
-                        // box, possibly empty.
-                        withBlock.AddWithValue("dlClass", txtDlClass.Text);
+                        // For states other than "LA" this is an empty string, whatever text is
+                        // left in the disabled box.
+                        withBlock.AddWithValue("dlClass", ddlState.Text == "LA" ? txtDlClass.Text : "");
                         // Stays 0 unless LoadForContractId ran before Request was pressed.
                         withBlock.AddWithValue("contractId", _contractId);
                         withBlock.AddWithValue("emailAfterReceipt", Logic.User.current.email);
