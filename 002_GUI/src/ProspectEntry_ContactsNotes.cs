@@ -184,6 +184,7 @@ namespace GUI
             btnEdit.HasPermission = permFunc("Prospect Contact Entry/Edit");
 
             // Remove the old event handler incase permissions were changed
+            gvContacts.CellDoubleClick -= _gvContacts_CellDoubleClick;
             if (permFunc("Prospect Contact Entry/Edit"))
                 gvContacts.CellDoubleClick += _gvContacts_CellDoubleClick;
             else
