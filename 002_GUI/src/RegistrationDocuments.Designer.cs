@@ -50,6 +50,8 @@ namespace GUI
             finally
             {
                 base.Dispose(disposing);
+                if (disposing)
+                    DeleteLastTempFile();
             }
         }
 
@@ -300,6 +302,25 @@ namespace GUI
         // Required by the Windows Form Designer
         private System.ComponentModel.IContainer components;
 
+        private string _lastTempFile;
+
+        private void DeleteLastTempFile()
+        {
+            if (_lastTempFile == null)
+                return;
+            try
+            {
+                File.Delete(_lastTempFile);
+                _lastTempFile = null;
+            }
+            catch (IOException)
+            {
+            }
+            catch (UnauthorizedAccessException)
+            {
+            }
+        }
+
         private void RegistrationDocuments_Load(object sender, EventArgs e)
         {
             LoadDocuments();
@@ -370,9 +391,9 @@ namespace GUI
             var command = new SqlCommand();
             SqlDataReader reader;
             var connection = new SqlConnection(Conversions.ToString(Logic.Database.DocumentMannagerConnectionString("Carrier Registration & Permits")));
-            connection.Open();
             try
             {
+                connection.Open();
                 Cursor.Current = Cursors.WaitCursor;
                 command.Connection = connection;
                 wbDoc.Hide();
@@ -382,6 +403,7 @@ namespace GUI
                     Application.DoEvents();
                     System.Threading.Thread.Sleep(100);
                 }
+                DeleteLastTempFile();
                 wbDoc.Show();
                 if (Operators.CompareString(DocID, "", false) != 0)
                 {
@@ -399,6 +421,7 @@ namespace GUI
                         memoryStream.WriteTo(fileStream);
                         fileStream.Close();
                         memoryStream.Close();
+                        _lastTempFile = tempFile;
                         wbDoc.Navigate(tempFile);
                     }
                     reader.Close();
