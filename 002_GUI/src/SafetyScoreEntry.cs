@@ -1726,6 +1726,10 @@ namespace GUI
             if (this.txtScore6.Text.Length == 0) this.validator.SetError(this.txtScore6, "required");
             if (this.txtScore7.Text.Length == 0) this.validator.SetError(this.txtScore7, "required");
             if (this.txtScore8.Text.Length == 0) this.validator.SetError(this.txtScore8, "required");
+            if (this.txtScore9.Text.Length == 0) this.validator.SetError(this.txtScore9, "required");
+            if (this.txtScore10.Text.Length == 0) this.validator.SetError(this.txtScore10, "required");
+            if (this.txtScore11.Text.Length == 0) this.validator.SetError(this.txtScore11, "required");
+            if (this.txtScore12.Text.Length == 0) this.validator.SetError(this.txtScore12, "required");
             this.btnSave.Enabled = this.validator.HasErrors() == false;
             return this.validator.HasErrors() == false;
         }
