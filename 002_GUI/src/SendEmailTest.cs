@@ -31,11 +31,12 @@ namespace GUI
         public string SendEmailWithAttachment(string strEmailHost, string strEmailHostPort, string strEmailFrom, string strEmailFromName, string strEmailFromPW, string strEmailTo, string strSubject, string strBody, string AttachLocation)
         {
             System.Net.Mail.Attachment attachment = null;
+            MailMessage message = null;
             string result = "";
 
             try
             {
-               MailMessage message = new MailMessage();
+               message = new MailMessage();
                 if (!String.Equals(AttachLocation, "", StringComparison.OrdinalIgnoreCase))
                     attachment = new System.Net.Mail.Attachment(AttachLocation);
                 // Commas and semicolons both separate addresses, and blank entries are skipped.
@@ -49,7 +50,7 @@ namespace GUI
                         message.To.Add(new MailAddress(EmailAddresses[i].ToString().Trim()));
                 }
 
-                message.From = new MailAddress(strEmailFrom);
+                message.From = new MailAddress(strEmailFrom, strEmailFromName);
                 message.Subject = strSubject;
                 message.Body = strBody;
                 message.IsBodyHtml = true;
@@ -74,6 +75,13 @@ namespace GUI
                 Exception projectError = ex2;
                 result = projectError.ToString();
                 ProjectData.ClearProjectError();
+            }
+            finally
+            {
+                if (message != null)
+                    message.Dispose();
+                if (attachment != null)
+                    attachment.Dispose();
             }
             return result;
         }
@@ -163,7 +171,7 @@ namespace GUI
                             if (String.Equals(return_data, "Success", StringComparison.OrdinalIgnoreCase))
                             {
                                 // All rows merged into the message are marked sent together.
-                                sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + Conversions.ToString(DateAndTime.Now) + "' WHERE ID IN (" + text7 + ")";
+                                sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (" + text7 + ")";
                             }
                             else
                             {
@@ -172,7 +180,7 @@ namespace GUI
                                 sqlCommand2.Parameters.Clear();
                                 // On failure, the rows stay unsent, so they are read again on the
                                 // next run. The error text is stored.
-                                sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + Conversions.ToString(DateAndTime.Now) + "',ErrorMessage=@ErrorMessage WHERE ID IN (" + text7 + ")";
+                                sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + DateAndTime.Now.ToString("s") + "',ErrorMessage=@ErrorMessage WHERE ID IN (" + text7 + ")";
                                 sqlCommand2.Parameters.AddWithValue("@ErrorMessage", return_data);
                             }
 
@@ -217,12 +225,12 @@ namespace GUI
                         string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, textfiles, text11, text14);
                         if (String.Equals(return_data, "Success", StringComparison.OrdinalIgnoreCase))
                         {
-                            sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + Conversions.ToString(DateAndTime.Now) + "' WHERE ID IN (", SR["ID"]), ")"));
+                            sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (", SR["ID"]), ")"));
                         }
                         else
                         {
                             sqlCommand2.Parameters.Clear();
-                            sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + Conversions.ToString(DateAndTime.Now) + "',ErrorMessage=@ErrorMessage WHERE ID IN (", SR["ID"]), ")"));
+                            sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + DateAndTime.Now.ToString("s") + "',ErrorMessage=@ErrorMessage WHERE ID IN (", SR["ID"]), ")"));
                             sqlCommand2.Parameters.AddWithValue("@ErrorMessage", return_data);
                         }
 
@@ -242,12 +250,12 @@ namespace GUI
                         string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, textfiles, text11, text14);
                         if (String.Equals(return_data, "Success", StringComparison.OrdinalIgnoreCase))
                         {
-                            sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + Conversions.ToString(DateAndTime.Now) + "' WHERE ID IN (", SR["ID"]), ")"));
+                            sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (", SR["ID"]), ")"));
                         }
                         else
                         {
                             sqlCommand2.Parameters.Clear();
-                            sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + Conversions.ToString(DateAndTime.Now) + "',ErrorMessage=@ErrorMessage WHERE ID IN (", SR["ID"]), ")"));
+                            sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + DateAndTime.Now.ToString("s") + "',ErrorMessage=@ErrorMessage WHERE ID IN (", SR["ID"]), ")"));
                             sqlCommand2.Parameters.AddWithValue("@ErrorMessage", return_data);
                         }
 
@@ -285,11 +293,11 @@ namespace GUI
                     text14 = "";
                     string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, subject, emailBody, text14);
                     if (String.Equals(return_data, "Success", StringComparison.OrdinalIgnoreCase))
-                        sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + Conversions.ToString(DateAndTime.Now) + "' WHERE ID IN (" + text7 + ")";
+                        sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (" + text7 + ")";
                     else
                     {
                         sqlCommand2.Parameters.Clear();
-                        sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + Conversions.ToString(DateAndTime.Now) + "',ErrorMessage=@ErrorMessage WHERE ID IN (" + text7 + ")";
+                        sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + DateAndTime.Now.ToString("s") + "',ErrorMessage=@ErrorMessage WHERE ID IN (" + text7 + ")";
                         sqlCommand2.Parameters.AddWithValue("@ErrorMessage", return_data);
                     }
                     sqlCommand2.ExecuteNonQuery();
