@@ -66,6 +66,7 @@ namespace GUI
             // Double-click opens the editor, so it follows the same permission as the Edit button.
             // Removing a handler that was never added does nothing, so repeated calls stay
             // balanced through the single stored delegate.
+            gvMaintenance.CellDoubleClick -= _gvMaintenance_CellDoubleClick;
             if (permFunc("Maintenance Schedule Entry/Edit"))
                 gvMaintenance.CellDoubleClick += _gvMaintenance_CellDoubleClick;
             else
