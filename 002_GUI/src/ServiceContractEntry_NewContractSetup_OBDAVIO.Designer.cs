@@ -1480,7 +1480,6 @@ namespace GUI
 				if (temp is not null)
 				{
 					temp.CheckedChanged += __chk_3CheckedChangedEventHandler;
-					temp.CheckedChanged += chk3ChkCheckedChangedEventHandler;
 					temp.CheckedChanged += valueEventHandler;
 				}
 			}
