@@ -33,7 +33,7 @@ namespace GUI
 				var itemComplete = _GetCompleted(titleId);
 				var itemComment = _GetComments(titleId);
 				var itemStaffID = _GetStaffID(titleId);
-				// _GetNA only covers steps that have an N/A box. For any other id it throws.
+				// _GetNA reports false for steps that have no N/A box.
 				var itemNA = _GetNA(titleId);
 				Checklist.UpdateItem(titleId, itemComplete, itemComment, itemStaffID,itemNA);
 			}
@@ -1056,7 +1056,8 @@ namespace GUI
 		}
 
 		/// <summary>
-		/// Only steps 3, 6 to 11, 13, 14 and 16 to 18 have an N/A box. Any other id throws.
+		/// Only steps 3, 6 to 11, 13, 14 and 16 to 18 have an N/A box. Steps 1, 2, 4, 5, 12 and 15
+		/// give false. Ids outside 1 to 18 throw.
 		/// </summary>
 		private bool _GetNA(int titleId)
 		{
@@ -1120,6 +1121,16 @@ namespace GUI
 				case 18:
 					{
 						return chkNA18.Checked;
+					}
+
+				case 1:
+				case 2:
+				case 4:
+				case 5:
+				case 12:
+				case 15:
+					{
+						return false;
 					}
 
 				default:
@@ -1444,7 +1455,7 @@ namespace GUI
 
 		private void ddlClientGivenAccess_SelectedIndexChanged(object sender, EventArgs e)
 		{
-			_pendingUpdates.Add(16);
+			_pendingUpdates.Add(15);
 		}
         private void ddlClientSetupQB_SelectedIndexChanged(object sender, EventArgs e)
         {
