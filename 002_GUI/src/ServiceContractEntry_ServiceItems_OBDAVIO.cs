@@ -35,7 +35,11 @@ public partial class ServiceContractEntry_ServiceItems_OBDAVIO
         {
             var specialists = Employee.ListContractSpecialists().Select(specialist => new ListItem(specialist.Value, specialist.Key))
                 .ToArray();
-            Invoke(() => { cblContractSpecialist.Items.AddRange(specialists); });
+            Invoke(() =>
+            {
+                cblContractSpecialist.Items.AddRange(specialists);
+                if (_contract != null) cblContractSpecialist.SelectIds(_contract.specialistIds);
+            });
         });
     }
 
