@@ -481,7 +481,7 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 	private void _Remove(int vendorId)
 	{
 		string text = "\r\n            DELETE FROM ServiceContractVendors\r\n            WHERE ContractId=@contractId AND VendorId=@vendorId;\r\n            DELETE FROM VendorClient\r\n            WHERE ContractID=@contractId AND VendorID=@vendorId";
-		string text2 = "\r\n            UPDATE ServiceContract\r\n            SET ClinicName='', EditedBy=@username, EditedDate=GETDATE()";
+		string text2 = "\r\n            UPDATE ServiceContract\r\n            SET ClinicName='', EditedBy=@username, EditedDate=GETDATE()\r\n            WHERE ID=@contractId";
 		string cmdString = (vendorId == 0) ? text2 : text;
 		using SqlConnection sqlConnection = new SqlConnection(Logic.Database.ConnectionString);
 		sqlConnection.Open();
