@@ -1015,7 +1015,7 @@ namespace GUI
             // Clearing first drops errors set by the change handlers, so only the rules below
             // decide the result.
             validator.Clear();
-            if (lstMaintenanceSchedules.SelectedIds().Count < 0)
+            if (lstMaintenanceSchedules.SelectedIds().Count == 0)
                 validator.SetError(lstMaintenanceSchedules, "required");
             if (IsNextServiceDateRequired() && (DateTime.Compare(dtNextService.Value, new DateTime(3154965120000000000L)) == 0))
                 validator.SetError(dtNextService, "required");
