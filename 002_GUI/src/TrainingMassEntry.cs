@@ -16,6 +16,7 @@ namespace GUI
 	public partial class TrainingMassEntry
 	{
 		private Logic.ThreadPool _threadPool;
+		private bool _runFailed;
 
 		public TrainingMassEntry()
 		{
@@ -29,16 +30,21 @@ namespace GUI
 
 		    InitializeComponent();
 
-		    // On error the success dialog is swapped out for the default not-busy handler, so a
+		    // On error the success dialog is skipped for that run, so a
 		    // failed run shows only the error and not "Update Complete".
 		    _threadPool.onError = delegate (Exception ex)
 		    {
-		        _threadPool.onNotBusy = _threadPool.onNotBusy_Default;
+		        _runFailed = true;
 		        BeginInvoke((MethodInvoker)delegate { this.HandleException("Error updating.", ex); });
 		    };
 		    _threadPool.onNotBusy = delegate
 		    {
 		        _threadPool.onNotBusy_Default();
+		        if (_runFailed)
+		        {
+		            _runFailed = false;
+		            return;
+		        }
 		        BeginInvoke((MethodInvoker)delegate
 		        {
 		            MyProject.Forms.MessageSuccess.ShowDialog("Update Complete", "Update Completed.");
