@@ -363,7 +363,7 @@ namespace GUI
                         // are spliced into the SQL text; the values go in as parameters.
                         string query = @"SELECT Customer.Name, VehicleType.Name AS TypeName, Vehicle.*
                     FROM Vehicle LEFT JOIN VehicleType ON Vehicle.TypeID=VehicleType.ID LEFT JOIN ServiceContract ON Vehicle.ContractID=ServiceContract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID
-                    WHERE Vehicle.ContractID IN (@contractIds) AND NotInService=0
+                    WHERE Vehicle.ContractID IN (@contractIds)
                     ORDER BY Customer.Name, Vehicle.Unit, Vehicle.ID".Replace("@contractIds", string.Join(",", contractIds.Select((id, index) => "@contractId" + index)));
                         var command = new System.Data.SqlClient.SqlCommand(query, connection);
                         // int.Parse throws on any value that is not an integer. The exception then
@@ -372,7 +372,7 @@ namespace GUI
                             command.Parameters.AddWithValue("@contractId" + index, int.Parse(contractIds[index]));
                         var reader = command.ExecuteReader();
                         while (reader.Read())
-                            gvCopy.Rows.Add(reader["Name"], reader["Unit"], reader["UnitYear"], reader["Make"], reader["Model"], reader["VIN"], reader["PAIDue"], reader["TagNumber"], reader["TagExpiration"], reader["TireSize"], reader["TypeName"], reader["Location"], Conversions.ToBoolean(reader["NotInService"]) ? reader["NotInServiceDate"] : "", Conversions.ToBoolean(reader["Suspended"]) ? reader["SuspendedDate"] : "", reader["OwnedLeased"], reader["Notes"], reader["gvwr"]);
+                            gvCopy.Rows.Add(reader["Name"], reader["Unit"], reader["UnitYear"], reader["Make"], reader["Model"], reader["VIN"], reader["PAIDue"], reader["TagNumber"], reader["TagExpiration"], reader["TireSize"], reader["TypeName"], reader["Location"], Logic.Conversion.ToBoolean(reader["NotInService"]) ? reader["NotInServiceDate"] : "", Conversions.ToBoolean(reader["Suspended"]) ? reader["SuspendedDate"] : "", reader["OwnedLeased"], reader["Notes"], reader["gvwr"]);
                     }
 
                     // GetClipboardContent only includes selected cells. ClipboardCopyMode adds the
