@@ -302,10 +302,11 @@ namespace GUI
             SqlDataReader loReader;
             // Documents are read from the document manager database, not the main one used by
             // LoadDocuments.
-            var conn = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Vehicle")));
-            conn.Open();
+            SqlConnection conn = null;
             try
             {
+                conn = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Vehicle")));
+                conn.Open();
                 Cursor.Current = Cursors.WaitCursor;
                 cmd.Connection = conn;
                 // The viewer is taken to a blank page, and the loop pumps messages until it
@@ -354,7 +355,8 @@ namespace GUI
             }
             finally
             {
-                conn.Close();
+                if (conn != null)
+                    conn.Close();
             }
         }
 
