@@ -885,7 +885,7 @@ namespace GUI
             else
             {
                 btnConvert.HasPermission = permFunc("Web Application Edit") & permFunc("Driver Entry/Edit");
-                btnSave.HasPermission = permFunc("Web Application View") | permFunc("Web Application Edit");
+                btnSave.HasPermission = permFunc("Web Application Edit");
                 btnDelete.HasPermission = permFunc("Web Application Edit") & permFunc("Web Application Delete");
                 btnChangeContract.HasPermission = permFunc("Web Application Edit") & permFunc("Web Application Change Contract");
             }
@@ -953,13 +953,13 @@ namespace GUI
                         }
 
                         // Conversion always clears canDriverEdit, so the log row is written only
-                        // when it was true before. The new value is read from the checkbox, not
-                        // from the false that was saved.
+                        // when it was true before. The new value logged is the false that was
+                        // saved.
                         if (_app.canDriverEdit == true)
                         {
                             cmd.Parameters["FieldName"].Value = "canDriverEdit";
                             cmd.Parameters["OldValue"].Value = _app.canDriverEdit.ToString();
-                            cmd.Parameters["NewValue"].Value = chkDriverCanEdit.Checked.ToString();
+                            cmd.Parameters["NewValue"].Value = false.ToString();
                             cmd.ExecuteNonQuery();
                         }
 
@@ -1189,9 +1189,10 @@ web_DriverApplicationEmploymentHistory.id
             }
             catch (Exception ex)
             {
-                // A failed save still falls through to SignalSave and a reload, which brings back
-                // the stored values.
+                // A failed save returns before SignalSave and the reload, so the edits stay on
+                // screen.
                 this.HandleException("Unable to save Web Application.", ex);
+                return;
             }
 
             _monitor.SignalSave(btnSave);
@@ -1383,9 +1384,9 @@ web_DriverApplicationEmploymentHistory.id
                 connection.Open();
                 // Row id 0 is a synthetic "Complete Application" entry sorted first with pageOrder
                 // 0; the view handlers treat id 0 as "merge all pages". The first SELECT gives its
-                // title and file name in the opposite order to the columns the UNION lines up
+                // title and file name in the same order as the columns the UNION lines up
                 // with.
-                var cmd = new SqlCommand(@"SELECT 0 id, 'Complete Application' pageFileName, 'completeapplication' pageTitle,0 as pageOrder
+                var cmd = new SqlCommand(@"SELECT 0 id, 'Complete Application' pageTitle, 'completeapplication' pageFileName,0 as pageOrder
                 UNION
                 SELECT id,pageTitle,pageFileName,isnull(pageOrder,1) as pageOrder 
                 FROM web_DriverApplicationPdf WHERE appId=@appId
