@@ -142,9 +142,9 @@ namespace GUI
                 }
 
                 // Blocks the save when the driver is active (neither terminated nor PreQual) and
-                // the day count from hire date to today is zero or less. A hire date of tomorrow
+                // the day count from hire date to today is less than zero. A hire date of tomorrow
                 // gives -1 and stops the save.
-                if (!_driver.terminated & !_driver.preQual & DateAndTime.DateDiff(DateInterval.Day, _driver.hireDate, DateAndTime.Now.Date) <= 0L)
+                if (!_driver.terminated & !_driver.preQual & DateAndTime.DateDiff(DateInterval.Day, _driver.hireDate, DateAndTime.Now.Date) < 0L)
                 {
                     Forms.MessageError.ShowDialog("Check Hire Date", "If Driver is not PreQual and/or terminated, hire date must be on or before current date. Driver has not been saved.");
                     return;
@@ -248,7 +248,7 @@ namespace GUI
                     var latestPositive = cmd.ExecuteScalar();
                     // MAX over no matching rows returns NULL, which arrives as DBNull and hides
                     // the banner. For a new driver (id 0) the query is skipped and the banner
-                    // keeps its previous state.
+                    // is hidden.
                     if (latestPositive is DBNull)
                         txtDrugPositive.Visible = false;
                     else
@@ -258,6 +258,8 @@ namespace GUI
                     }
                 }
             }
+            else
+                txtDrugPositive.Visible = false;
 
             // Every tab is given the same Driver instance, so edits written back by GetUserEdits
             // land on _driver.
