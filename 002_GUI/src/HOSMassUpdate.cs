@@ -26,16 +26,22 @@ namespace GUI
 
             InitializeComponent();
 
+            bool updateFailed = false;
             _threadPool.onError = (err) =>
             {
-                // After an error, the success message must not appear, so the completion handler
-                // is reset to the default one before the error is reported.
-                _threadPool.onNotBusy = _threadPool.onNotBusy_Default;
+                // After an error, the success message must not appear, so the failure is noted
+                // before the error is reported.
+                updateFailed = true;
                 BeginInvoke(new Action(() => this.HandleException("Error updating.", err)));
             };
             _threadPool.onNotBusy = () =>
             {
                 _threadPool.onNotBusy_Default();
+                if (updateFailed)
+                {
+                    updateFailed = false;
+                    return;
+                }
                 // Pool callbacks may arrive off the UI thread, so the dialog is marshalled onto
                 // the form with BeginInvoke.
                 BeginInvoke(new Action(() =>
@@ -270,7 +276,8 @@ namespace GUI
                 using (SqlConnection conn = new SqlConnection(Database.ConnectionString))
                 {
                     conn.Open();
-                    SqlCommand cmd = new SqlCommand("", conn);
+                    SqlTransaction tran = conn.BeginTransaction();
+                    SqlCommand cmd = new SqlCommand("", conn, tran);
                     var cmdParams = cmd.Parameters;
                     cmdParams.AddWithValue("driverId", 0);
                     cmdParams.AddWithValue("dateStart", dtStart);
@@ -322,6 +329,7 @@ namespace GUI
                         _threadPool.IndicateStep();
                         current = current.AddDays(1d);
                     }
+                    tran.Commit();
                 }
             }));
 
