@@ -114,9 +114,9 @@ namespace GUI
             SqlDataReader DR;
             var Conn = new SqlConnection(Conversions.ToString(Logic.Database.DocumentMannagerConnectionString("Maintenance")));
             txtDocID.Text = "";
-            Conn.Open();
             try
             {
+                Conn.Open();
                 Cursor.Current = Cursors.WaitCursor;
                 cmd.Connection = Conn;
                 wbDoc.Hide();
@@ -149,9 +149,15 @@ namespace GUI
                         byte[] byteArray = (byte[])DR["DocBlob"];
                         var memStream = new MemoryStream(byteArray);
                         var ADoc = new FileStream(TempFile, FileMode.Create, FileAccess.Write);
-                        memStream.WriteTo(ADoc);
-                        ADoc.Close();
-                        memStream.Close();
+                        try
+                        {
+                            memStream.WriteTo(ADoc);
+                        }
+                        finally
+                        {
+                            ADoc.Close();
+                            memStream.Close();
+                        }
                         wbDoc.Navigate(TempFile);
                     }
 
