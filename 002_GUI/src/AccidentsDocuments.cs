@@ -120,11 +120,10 @@ namespace GUI
             SqlClient.SqlDataReader opnCmd;
             // Open connection
             var cnn = new SqlClient.SqlConnection(Conversions.ToString(Logic.Database.DocumentMannagerConnectionString("Accident")));
-            // The connection is opened before the try, so a failure to connect reaches the caller
-            // instead of HandleException.
-            cnn.Open();
+            txtDocID.Text = "";
             try
             {
+                cnn.Open();
                 Cursor.Current = Cursors.WaitCursor;
                 cmd.Connection = cnn;
 
@@ -160,9 +159,15 @@ namespace GUI
                         // FileMode.Create overwrites any earlier copy of the same document in the
                         // temp folder.
                         var fs = new FileStream(TmpFileName, FileMode.Create, FileAccess.Write);
-                        ms.WriteTo(fs);
-                        fs.Close();
-                        ms.Close();
+                        try
+                        {
+                            ms.WriteTo(fs);
+                        }
+                        finally
+                        {
+                            fs.Close();
+                            ms.Close();
+                        }
 
                         // Show the file in the browser
                         wbDoc.Navigate(TmpFileName);
