@@ -286,9 +286,10 @@ namespace GUI
             var cm = new SqlClient.SqlCommand();
             SqlClient.SqlDataReader dr;
             var cnSPR = new SqlClient.SqlConnection(Conversions.ToString(Logic.Database.DocumentMannagerConnectionString("Billing")));
-            cnSPR.Open();
+            txtDocID.Text = "";
             try
             {
+                cnSPR.Open();
                 Cursor.Current = Cursors.WaitCursor;
                 cm.Connection = cnSPR;
                 wbDoc.Hide();
@@ -312,9 +313,15 @@ namespace GUI
                         var Blob = (byte[])dr["DocBlob"];
                         var msFile = new System.IO.MemoryStream(Blob);
                         var fsFile = new System.IO.FileStream(s, System.IO.FileMode.Create, System.IO.FileAccess.Write);
-                        msFile.WriteTo(fsFile);
-                        fsFile.Close();
-                        msFile.Close();
+                        try
+                        {
+                            msFile.WriteTo(fsFile);
+                        }
+                        finally
+                        {
+                            fsFile.Close();
+                            msFile.Close();
+                        }
                         wbDoc.Navigate(s);
                     }
 
