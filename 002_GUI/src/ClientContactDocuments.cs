@@ -103,13 +103,12 @@ namespace GUI
         {
             var DocCmd = new System.Data.SqlClient.SqlCommand();
             System.Data.SqlClient.SqlDataReader DocRdr;
-            // The connection is opened before the try, so an open failure is not reported through
-            // HandleException.
             var dbConn = new System.Data.SqlClient.SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Client Contact")));
-            dbConn.Open();
+            txtDocID.Text = "";
 
             try
             {
+                dbConn.Open();
                 Cursor.Current = Cursors.WaitCursor;
                 DocCmd.Connection = dbConn;
                 wbDoc.Hide();
@@ -142,9 +141,15 @@ namespace GUI
                         byte[] b = (byte[])DocRdr["DocBlob"];
                         var DocStream = new System.IO.MemoryStream(b);
                         var FileTemp = new System.IO.FileStream(FilePath, System.IO.FileMode.Create, System.IO.FileAccess.Write);
-                        DocStream.WriteTo(FileTemp);
-                        FileTemp.Close();
-                        DocStream.Close();
+                        try
+                        {
+                            DocStream.WriteTo(FileTemp);
+                        }
+                        finally
+                        {
+                            FileTemp.Close();
+                            DocStream.Close();
+                        }
                         wbDoc.Navigate(FilePath);
                     }
 
