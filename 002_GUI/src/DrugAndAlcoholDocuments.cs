@@ -319,9 +319,10 @@ namespace GUI
             // Document bodies are read from a separate connection string chosen by the "Drug And
             // Alcohol" name, not from the main database used for the tree.
             var connection = new SqlConnection(Conversions.ToString(Logic.Database.DocumentMannagerConnectionString("Drug And Alcohol")));
-            connection.Open();
+            txtDocID.Text = "";
             try
             {
+                connection.Open();
                 Cursor.Current = Cursors.WaitCursor;
                 cmd.Connection = connection;
 
@@ -359,9 +360,15 @@ namespace GUI
 
                         // FileMode.Create overwrites an earlier copy of the same document.
                         FileStream FILE = new FileStream(strFile, FileMode.Create, FileAccess.Write);
-                        target.WriteTo(FILE);
-                        FILE.Close();
-                        target.Close();
+                        try
+                        {
+                            target.WriteTo(FILE);
+                        }
+                        finally
+                        {
+                            FILE.Close();
+                            target.Close();
+                        }
 
                         wbDoc.Navigate(strFile);
 
