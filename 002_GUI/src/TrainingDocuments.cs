@@ -126,9 +126,10 @@ public partial class TrainingDocuments : UserControl
         var docConn = Logic.Database.DocumentMannagerConnectionString("Training");
 
         var conn = new System.Data.SqlClient.SqlConnection((string)(docConn));
-        conn.Open();
+        txtDocID.Text = "";
         try
         {
+            conn.Open();
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor;
 
             var cmd = new System.Data.SqlClient.SqlCommand();
@@ -168,9 +169,15 @@ public partial class TrainingDocuments : UserControl
 
                     var ms = new MemoryStream(doc);
                     var fs = new FileStream(DocName, FileMode.Create, FileAccess.Write);
-                    ms.WriteTo(fs);
-                    fs.Close();
-                    ms.Close();
+                    try
+                    {
+                        ms.WriteTo(fs);
+                    }
+                    finally
+                    {
+                        fs.Close();
+                        ms.Close();
+                    }
 
                     wbDoc.Navigate(DocName);
                 }
