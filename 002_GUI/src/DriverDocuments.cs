@@ -95,9 +95,10 @@ public partial class DriverDocuments : UserControl
 	{
 		SqlCommand sqlCommand = new SqlCommand();
 		using SqlConnection sqlConnection = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Driver")));
-		sqlConnection.Open();
+		txtDocID.Text = "";
 		try
 		{
+			sqlConnection.Open();
 			Cursor.Current = Cursors.WaitCursor;
 			sqlCommand.Connection = sqlConnection;
 			wbDoc.Hide();
@@ -126,9 +127,15 @@ public partial class DriverDocuments : UserControl
 					byte[] array = (byte[])sqlDataReader["DocBlob"];
 					System.IO.MemoryStream memoryStream = new System.IO.MemoryStream(array);
 					System.IO.FileStream fileStream = new System.IO.FileStream(text, System.IO.FileMode.Create, System.IO.FileAccess.Write);
-					memoryStream.WriteTo(fileStream);
-					fileStream.Close();
-					memoryStream.Close();
+					try
+					{
+						memoryStream.WriteTo(fileStream);
+					}
+					finally
+					{
+						fileStream.Close();
+						memoryStream.Close();
+					}
 					array = null;
 					memoryStream = null;
 					fileStream = null;
@@ -182,9 +189,15 @@ public partial class DriverDocuments : UserControl
 					byte[] array = (byte[])sqlDataReader["pdfData"];
 					System.IO.MemoryStream memoryStream = new System.IO.MemoryStream(array);
 					System.IO.FileStream fileStream = new System.IO.FileStream(text, System.IO.FileMode.Create, System.IO.FileAccess.Write);
-					memoryStream.WriteTo(fileStream);
-					fileStream.Close();
-					memoryStream.Close();
+					try
+					{
+						memoryStream.WriteTo(fileStream);
+					}
+					finally
+					{
+						fileStream.Close();
+						memoryStream.Close();
+					}
 					array = null;
 					memoryStream = null;
 					fileStream = null;
