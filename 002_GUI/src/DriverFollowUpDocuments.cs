@@ -376,11 +376,10 @@ namespace GUI
             var cmd = new SqlCommand();
             SqlDataReader dr;
             var conn = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Driver")));
-            // The connection is opened outside the try, so a failure to open goes to the caller
-            // instead of HandleException.
-            conn.Open();
+            txtDocID.Text = "";
             try
             {
+                conn.Open();
                 Cursor.Current = Cursors.WaitCursor;
                 cmd.Connection = conn;
                 wbDoc.Hide();
@@ -449,6 +448,7 @@ namespace GUI
             var cmd = new SqlCommand();
             SqlDataReader dr;
             var conn = new SqlConnection(Logic.Database.ConnectionString);
+            txtDocID.Text = "";
             conn.Open();
             try
             {
