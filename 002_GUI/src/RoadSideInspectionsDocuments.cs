@@ -236,11 +236,12 @@ namespace GUI
             // Documents are read through the document manager's connection instead of the main one
             // used by LoadDocuments.
             SqlConnection connection = new SqlConnection(Conversions.ToString(Logic.Database.DocumentMannagerConnectionString("Roadside Inspection")));
-            connection.Open();
+            txtDocID.Text = "";
             try
             {
                 try
                 {
+                    connection.Open();
                     Cursor.Current = Cursors.WaitCursor;
                     command.Connection = connection;
                     wbDoc.Hide();
@@ -268,9 +269,15 @@ namespace GUI
                             byte[] blob = (byte[])reader["DocBlob"];
                             MemoryStream memoryStream = new MemoryStream(blob);
                             FileStream fileStream = new FileStream(fileName, FileMode.Create, FileAccess.Write);
-                            memoryStream.WriteTo(fileStream);
-                            fileStream.Close();
-                            memoryStream.Close();
+                            try
+                            {
+                                memoryStream.WriteTo(fileStream);
+                            }
+                            finally
+                            {
+                                fileStream.Close();
+                                memoryStream.Close();
+                            }
                             wbDoc.Navigate(fileName);
                         }
                         reader.Close();
