@@ -303,6 +303,7 @@ namespace GUI
             // Documents are read from the document manager database, not the main one used by
             // LoadDocuments.
             SqlConnection conn = null;
+            txtDocID.Text = "";
             try
             {
                 conn = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Vehicle")));
