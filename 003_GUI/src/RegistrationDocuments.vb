@@ -24,6 +24,7 @@ Public Class RegistrationDocuments
             End If
         Finally
             MyBase.Dispose(disposing)
+            If disposing Then DeleteLastTempFile()
         End Try
     End Sub
 
@@ -133,6 +134,18 @@ Public Class RegistrationDocuments
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
+    Private _lastTempFile As String
+
+    Private Sub DeleteLastTempFile()
+        If _lastTempFile Is Nothing Then Return
+        Try
+            File.Delete(_lastTempFile)
+            _lastTempFile = Nothing
+        Catch ex As IOException
+        Catch ex As UnauthorizedAccessException
+        End Try
+    End Sub
+
     Private Sub RegistrationDocuments_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         LoadDocuments()
     End Sub
@@ -191,8 +204,9 @@ Public Class RegistrationDocuments
         Dim command As New SqlCommand()
         Dim reader As SqlDataReader
         Dim connection As New SqlConnection(CStr(Logic.Database.DocumentMannagerConnectionString("Carrier Registration & Permits")))
-        connection.Open()
+        txtDocID.Text = ""
         Try
+            connection.Open()
             Cursor.Current = Cursors.WaitCursor
             command.Connection = connection
             wbDoc.Hide()
@@ -201,6 +215,7 @@ Public Class RegistrationDocuments
                 Application.DoEvents()
                 System.Threading.Thread.Sleep(100)
             End While
+            DeleteLastTempFile()
             wbDoc.Show()
             If DocID <> "" Then
                 command.CommandText = "SELECT * FROM Documents WHERE DocumentID=@ID"
@@ -212,9 +227,13 @@ Public Class RegistrationDocuments
                     Dim docBlob As Byte() = CType(reader("DocBlob"), Byte())
                     Dim memoryStream As New MemoryStream(docBlob)
                     Dim fileStream As New FileStream(tempFile, FileMode.Create, FileAccess.Write)
-                    memoryStream.WriteTo(fileStream)
-                    fileStream.Close()
-                    memoryStream.Close()
+                    Try
+                        memoryStream.WriteTo(fileStream)
+                    Finally
+                        fileStream.Close()
+                        memoryStream.Close()
+                    End Try
+                    _lastTempFile = tempFile
                     wbDoc.Navigate(tempFile)
                 End If
                 reader.Close()
