@@ -216,4 +216,24 @@ Public Class ApplicationStepsTests
             Assert.DoesNotContain("Dale Removed", Text.Encoding.GetEncoding(1252).GetString(pdf))
         Next
     End Sub
+
+    ' The stored social security number reaches the driver's browser masked only, and posting the step keeps it.
+    <Fact>
+    Public Sub CriminalBackgroundStepSendsTheSocialMaskedAndKeepsIt()
+        Dim contractId = Convert.ToInt32(Db.Scalar("INSERT INTO ServiceContract (CustomerID, Status, DbaName, UsesCBC) VALUES (1, 'Active', 'Checked yard', 1); SELECT CAST(SCOPE_IDENTITY() AS int);"))
+        Dim appId = Convert.ToInt32(Db.Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, canDriverEdit, currentFile, CBCSocial) VALUES (1, @p0, 'incomplete', 1, 'CBCRelease.aspx', '123-45-6789'); SELECT CAST(SCOPE_IDENTITY() AS int);", contractId))
+        Dim page = "/Driver/CBCRelease.aspx?appId=" & appId
+        Dim driver As New Wizard(Web)
+        driver.Get(page)
+        driver.SignIn("/Driver/Login.aspx")
+        driver.Get(page)
+
+        Assert.Contains("***-**-6789", driver.Html)
+        Assert.DoesNotContain("123-45-6789", driver.Html)
+        Dim answers = driver.GoodAnswers()
+        answers("txtDisplayed") = "***-**-6789"
+        driver.PostBack(page, "btnNext", answers)
+
+        Assert.Equal("123-45-6789", Db.Column(appId, "CBCSocial"))
+    End Sub
 End Class
