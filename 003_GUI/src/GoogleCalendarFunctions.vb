@@ -45,7 +45,8 @@ Public Module GoogleCalendarFunctions
                 Dim created = service.Events.Insert(New [Event] With {
                     .Start = New EventDateTime With {.DateTime = CDate(row("NextVisit"))}, .End = New EventDateTime With {.DateTime = CDate(row("EndTime"))},
                     .Summary = row("ClientName") & " - " & row("ContractID") & " (" & row("Location") & ") - " & row("ShortDescription"),
-                    .Description = row("Description") & " (ID:" & row("ContactID") & ")", .Reminders = New [Event].RemindersData With {.UseDefault = False}}, "primary").Execute()
+                    .Description = row("Description") & " (ID:" & row("ContactID") & ")", .Reminders = New [Event].RemindersData With {.UseDefault = False,
+                    .Overrides = New List(Of EventReminder) From {New EventReminder With {.Method = "popup", .Minutes = 60}}}}, "primary").Execute()
                 _Table("UPDATE CustomerContact SET GoogleCalendarID=@googleId WHERE ID=@id", New SqlParameter("googleId", created.Id), New SqlParameter("id", row("ContactID")))
             Next
             Return True
