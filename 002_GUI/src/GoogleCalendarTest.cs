@@ -140,7 +140,6 @@ namespace GUI
                 NewEvent.Reminders.Overrides = new List<EventReminder>();
                 NewEvent.Reminders.Overrides.Add(Reminder);
 
-                NewEvent.Reminders = new CalendarEvent.RemindersData();
                 NewEvent.Reminders.UseDefault = false;
 
                 // "primary" is the main calendar of the account that authorized in Connect.
