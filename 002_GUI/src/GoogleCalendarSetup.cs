@@ -263,7 +263,7 @@ namespace GUI
     {
         // Deleting the token folder forces the next authorization to ask the user for consent
         // again. The Exists check keeps a first-time reset from throwing.
-        string credPath = MyProject.Application.Info.DirectoryPath + "\\token.json.calendar." + User.current.username;
+        string credPath = "token.json." + User.current.username;
         if (Directory.Exists(credPath))
             Directory.Delete(credPath, true);
         txtResults.Text = txtResults.Text + "\r\n" + Conversions.ToString(DateAndTime.Now) + " - Perms Reset";
