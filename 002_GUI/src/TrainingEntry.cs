@@ -136,9 +136,11 @@ namespace GUI
 
 		public void UpdatePerPermissions(Func<string, bool> permFunc)
 		{
-			// Without the permission the window closes from inside its own constructor.
+			// Without the permission the window closes as soon as it is shown.
 			if (!permFunc("Training Entry/Edit"))
-				Close();
+			{
+				if (IsHandleCreated) Close(); else Shown += (s, e) => Close();
+			}
 			else
 			{
 				if (!Logic.CompanySettings.LoadCached().isOBDAVIO)
