@@ -78,8 +78,8 @@ namespace GUI
             btnEditServiceItem.HasPermission = permFunc.Invoke("Vehicle Service Item Entry/Edit");
 
             // The handler is held in a field so the same delegate instance is added and removed; a
-            // fresh delegate would never be removed. Calling this twice with permission grants
-            // adds the handler twice, so one double click opens the editor twice.
+            // fresh delegate would never be removed. It is removed first, so repeated calls add it once.
+            this.gvServiceItems.CellDoubleClick -= this._gvServiceItems_CellDoubleClick;
             if (permFunc.Invoke("Vehicle Service Item Entry/Edit"))
                 this.gvServiceItems.CellDoubleClick += this._gvServiceItems_CellDoubleClick;
             else
