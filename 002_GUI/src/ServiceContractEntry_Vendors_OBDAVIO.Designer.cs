@@ -349,6 +349,7 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 	public void UpdatePerPermissions(Func<string, bool> permFunc)
 	{
 		btnEdit.HasPermission = permFunc.Invoke("Vendor Entry/Edit");
+		gvVendors.CellDoubleClick -= _gvVendors_CellDoubleClick;
 		if (permFunc.Invoke("Vendor Entry/Edit"))
 		{
 			gvVendors.CellDoubleClick += _gvVendors_CellDoubleClick;
