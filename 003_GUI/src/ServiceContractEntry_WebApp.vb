@@ -154,6 +154,14 @@ Partial Public Class ServiceContractEntry_WebApp
 #Region "UpdatePerPerm, Visible, Resized"
 
     Public Sub UpdatePerPermissions(permFunc As Func(Of String, Boolean))
+        RemoveHandler gvApps.CellDoubleClick, _gvApp_CellDoubleClick
+        RemoveHandler gvInc.CellDoubleClick, _gvInc_CellDoubleClick
+        RemoveHandler gvSub.CellDoubleClick, _gvSub_CellDoubleClick
+        RemoveHandler gvOBDAVIO.CellDoubleClick, _gvOBDAVIO_CellDoubleClick
+        RemoveHandler gvDPQ.CellDoubleClick, _gvDPQ_CellDoubleClick
+        RemoveHandler gvHired.CellDoubleClick, _gvHired_CellDoubleClick
+        RemoveHandler gvNotHired.CellDoubleClick, _gvNotHired_CellDoubleClick
+        RemoveHandler gvTxfr.CellDoubleClick, _gvTxfr_CellDoubleClick
         If permFunc("Web Application View") Or permFunc("Web Application Edit") Then
             btnEdit.HasPermission = True
             AddHandler gvApps.CellDoubleClick, _gvApp_CellDoubleClick
@@ -166,14 +174,6 @@ Partial Public Class ServiceContractEntry_WebApp
             AddHandler gvTxfr.CellDoubleClick, _gvTxfr_CellDoubleClick
         Else
             btnEdit.HasPermission = False
-            RemoveHandler gvApps.CellDoubleClick, _gvApp_CellDoubleClick
-            RemoveHandler gvInc.CellDoubleClick, _gvInc_CellDoubleClick
-            RemoveHandler gvSub.CellDoubleClick, _gvSub_CellDoubleClick
-            RemoveHandler gvOBDAVIO.CellDoubleClick, _gvOBDAVIO_CellDoubleClick
-            RemoveHandler gvDPQ.CellDoubleClick, _gvDPQ_CellDoubleClick
-            RemoveHandler gvHired.CellDoubleClick, _gvHired_CellDoubleClick
-            RemoveHandler gvNotHired.CellDoubleClick, _gvNotHired_CellDoubleClick
-            RemoveHandler gvTxfr.CellDoubleClick, _gvTxfr_CellDoubleClick
         End If
     End Sub
 
