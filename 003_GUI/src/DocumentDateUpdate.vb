@@ -117,12 +117,12 @@ Public Class DocumentDateUpdate
                     End If
 
                 End While
+                dtNewDate.Enabled = reader.HasRows
                 reader.Close()
                 txtAddSQLUpdate.Text = AddSQLUpdate
                 Label1.Text = IDLabel
                 Label3.Text = DateLabel + " Current:"
                 Label2.Text = DateLabel + " New:"
-                dtNewDate.Enabled = True
             Else
                 dtNewDate.Visible = False
                 dtOldDate.Visible = False
@@ -149,10 +149,10 @@ Public Class DocumentDateUpdate
                     txtTableToUpdateDoc.Text = DBTableDoc
                     txtFieldToUpdateDoc.Text = DBFieldDoc
                 End While
+                cmbDoc.Enabled = reader.HasRows
                 reader.Close()
                 Label4.Text = DocLabel
                 txtAddSQLUpdate.Text = AddSQLUpdate
-                cmbDoc.Enabled = True
             Else
                 cmbDoc.Visible = False
                 Label4.Visible = False
