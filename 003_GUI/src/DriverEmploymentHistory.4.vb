@@ -235,9 +235,12 @@ Partial Public Class DriverEmploymentHistory
         Dim text As String = "Insert Into DocumentsNew (ContractId,ItemID,CategoryID,SubCategoryId,FileType,DocName,DocSize,EnteredDate,EnteredBy,EditedDate,EditedBy,UploadNotes,DocReviewed,DocReviewedDate,DocReviewedBy) "
         text &= " VALUES(@ContractId,@ItemID,@CategoryID,@SubCategoryId,@FileType,@DocName,@DocSize,GETDATE(),@EnteredBy,GETDATE(),@EnteredBy,@UploadNotes,1,GETDATE(),@EnteredBy);SELECT scope_identity();"
         Dim sqlConnection As New SqlConnection(Database.ConnectionString)
+        Dim sqlConnection2 As New SqlConnection(CStr(Database.DocumentMannagerConnectionString("Driver")))
+        Try
         sqlConnection.Open()
         Dim sqlCommand As New SqlCommand()
         sqlCommand.Connection = sqlConnection
+        sqlCommand.Transaction = sqlConnection.BeginTransaction()
         Dim trailer As String = ".pdf"
         Dim now As Date = DateAndTime.Now
         sqlCommand.CommandText = text
@@ -251,7 +254,6 @@ Partial Public Class DriverEmploymentHistory
         sqlCommand.Parameters.Add(New SqlParameter("@UploadNotes", SqlDbType.VarChar)).Value = ""
         sqlCommand.Parameters.Add(New SqlParameter("@DocSize", SqlDbType.BigInt)).Value = array.Length
         Dim num As Long = CLng(sqlCommand.ExecuteScalar())
-        Dim sqlConnection2 As New SqlConnection(CStr(Database.DocumentMannagerConnectionString("Driver")))
         sqlConnection2.Open()
         Dim sqlCommand2 As New SqlCommand()
         sqlCommand2.Connection = sqlConnection2
@@ -262,8 +264,11 @@ Partial Public Class DriverEmploymentHistory
         Dim cmdText As String = "INSERT INTO Documents (DocumentID,DocBlob,DocSize,FileType) VALUES (@DocumentID,@DocBlob,@DocSize,@FileType)"
         sqlCommand2.CommandText = cmdText
         sqlCommand2.ExecuteNonQuery()
+        sqlCommand.Transaction.Commit()
+        Finally
         sqlConnection.Close()
         sqlConnection2.Close()
+        End Try
         MsgBox("SPH Record has been generated and saved to driver documents.")
     End Sub
 
