@@ -365,7 +365,7 @@ public partial class DriverEmploymentHistory : Form
 			sqlConnection.Open();
 			SqlDataReader sqlDataReader = new SqlCommand("SELECT name,address1,city,state,zip,phone FROM Company", sqlConnection).ExecuteReader();
 			sqlDataReader.Read();
-			JR = new ReportingClass.SetupClass(Database.ConnectionString, Conversions.ToString(sqlDataReader["name"]), Conversions.ToString(sqlDataReader["address1"]), Conversions.ToString(Conversions.ToString(sqlDataReader["city"]) + ", " + sqlDataReader["state"] + Conversions.ToString(sqlDataReader["zip"]).TrimEnd('-', ' ')), Conversions.ToString(sqlDataReader["phone"]));
+			JR = new ReportingClass.SetupClass(Database.ConnectionString, Conversions.ToString(sqlDataReader["name"]), Conversions.ToString(sqlDataReader["address1"]), Conversions.ToString(Conversions.ToString(sqlDataReader["city"]) + ", " + sqlDataReader["state"] + " " + Conversions.ToString(sqlDataReader["zip"]).TrimEnd('-', ' ')), Conversions.ToString(sqlDataReader["phone"]));
 		}
 		object JR2 = RuntimeHelpers.GetObjectValue(ReportingClass.Reporting.SPHRecordReport(JR, 2, ID, SigOnly: true, str));
 		byte[] result = ReportingClass.Reporting.StreamToByteArray((ReportClass)JR2);
