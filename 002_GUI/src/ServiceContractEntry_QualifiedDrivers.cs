@@ -42,7 +42,11 @@ namespace GUI
                 var agencies = ServiceContract.ListActiveAgencies().Select(agency => new ListItem(agency.Value, agency.Key)).ToArray();
                 // The agency items are added on the UI thread, because the list was built on the
                 // pool thread.
-                this.Invoke(new MethodInvoker(() => clbAgencies.Items.AddRange(agencies)));
+                this.Invoke(new MethodInvoker(() =>
+                {
+                    clbAgencies.Items.AddRange(agencies);
+                    if (_contract != null) clbAgencies.SelectIds(_contract.assignedAgencyIds);
+                }));
             });
         }
 
