@@ -32,13 +32,12 @@ Partial Public Class DriverEmploymentHistory
             ' No row for the ID leaves the form as ClearForm left it, with both signature
             ' combos emptied and NotSaved reset.
             If sqlDataReader.Read() Then
-                ' CLng throws on DBNull, so a history row whose DriverID has no matching Driver still
-                ' loads here, but a null ContractID or LastName from the left join would send the
-                ' whole load to the Catch block.
+                ' CLng throws on DBNull, so the ContractID and LastName that the left join leaves null
+                ' are checked first; a history row whose DriverID has no matching Driver still loads here.
                 DriverID = CLng(sqlDataReader("DriverID"))
                 driverWAID2 = CLng(sqlDataReader("WebAppID"))
-                ContractID = CLng(sqlDataReader("ContractID"))
-                DriverLastName = CStr(sqlDataReader("LastName"))
+                ContractID = If(IsDBNull(sqlDataReader("ContractID")), 0L, CLng(sqlDataReader("ContractID")))
+                DriverLastName = sqlDataReader("LastName").ToString()
                 txtID.Text = CStr(sqlDataReader("ID"))
                 If IsDBNull(sqlDataReader("EmployerID")) Then
                     cmbEmployer.SelectedIndex = -1
@@ -149,6 +148,7 @@ Partial Public Class DriverEmploymentHistory
             ' The connection is closed on both success and failure; the reader is only closed on the
             ' success path, which is fine because closing the connection ends it too.
             sqlConnection.Close()
+            LoadingHistory = False
         End Try
     End Sub
 
@@ -246,7 +246,7 @@ Partial Public Class DriverEmploymentHistory
 
     ''' <summary>
     ''' Fills the contact fields from the Employer table. Title and Fax2 are kept as they were when null;
-    ''' the other columns go through CStr, which turns DBNull into an empty string.
+    ''' the other columns go through ToString, which turns DBNull into an empty string.
     ''' </summary>
     Private Sub LoadEmployerInfo(ID As String)
         Dim sqlCommand As New SqlCommand()
@@ -263,22 +263,22 @@ Partial Public Class DriverEmploymentHistory
             sqlCommand.Parameters.Add(New SqlParameter("@ID", SqlDbType.BigInt)).Value = ID
             sqlDataReader = sqlCommand.ExecuteReader()
             If sqlDataReader.Read() Then
-                txtDBAName.Text = CStr(sqlDataReader("DBAName"))
-                txtAddress1.Text = CStr(sqlDataReader("Address1"))
-                txtCity.Text = CStr(sqlDataReader("City"))
-                cmbState.Text = CStr(sqlDataReader("State"))
-                txtZip.Text = CStr(sqlDataReader("Zip"))
-                txtPhone1.Text = CStr(sqlDataReader("Phone1"))
-                txtFax.Text = CStr(sqlDataReader("Fax"))
-                txtContact.Text = CStr(sqlDataReader("PrimaryContact"))
+                txtDBAName.Text = sqlDataReader("DBAName").ToString()
+                txtAddress1.Text = sqlDataReader("Address1").ToString()
+                txtCity.Text = sqlDataReader("City").ToString()
+                cmbState.Text = sqlDataReader("State").ToString()
+                txtZip.Text = sqlDataReader("Zip").ToString()
+                txtPhone1.Text = sqlDataReader("Phone1").ToString()
+                txtFax.Text = sqlDataReader("Fax").ToString()
+                txtContact.Text = sqlDataReader("PrimaryContact").ToString()
                 If Not IsDBNull(sqlDataReader("Title")) Then txtTitle.Text = CStr(sqlDataReader("Title"))
-                txtAddress2.Text = CStr(sqlDataReader("Address2"))
-                txtPhone2.Text = CStr(sqlDataReader("Phone2"))
+                txtAddress2.Text = sqlDataReader("Address2").ToString()
+                txtPhone2.Text = sqlDataReader("Phone2").ToString()
                 If Not IsDBNull(sqlDataReader("Fax2")) Then txtFax2.Text = CStr(sqlDataReader("Fax2"))
-                txtEmail.Text = CStr(sqlDataReader("Email"))
-                txtWebsite.Text = CStr(sqlDataReader("Website"))
-                txtPrefContactMethod.Text = CStr(sqlDataReader("PreferredContactMethod"))
-                txtThirdParty.Text = CStr(sqlDataReader("ThirdPartyProviderSource"))
+                txtEmail.Text = sqlDataReader("Email").ToString()
+                txtWebsite.Text = sqlDataReader("Website").ToString()
+                txtPrefContactMethod.Text = sqlDataReader("PreferredContactMethod").ToString()
+                txtThirdParty.Text = sqlDataReader("ThirdPartyProviderSource").ToString()
             End If
             ' If no Employer row has the ID, the fields keep their previous values rather than being cleared.
             sqlDataReader.Close()
