@@ -361,9 +361,9 @@ namespace GUI
                                 strSubject = header.Value;
                         }
 
-                        // A body with no parts is decoded directly. Otherwise the text is gathered
+                        // A body with data and no parts is decoded directly. Otherwise the text is gathered
                         // from the nested parts.
-                        if (email.Payload.Parts == null & email.Payload.Body != null)
+                        if (email.Payload.Parts == null & email.Payload.Body?.Data != null)
                         {
                             string bodyData = email.Payload.Body.Data;
                             string decodedData = DecodeBase64String(ref bodyData);
