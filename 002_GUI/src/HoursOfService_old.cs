@@ -171,6 +171,7 @@ namespace GUI
                     Thread.Sleep(250);
 
                     // Capture the print screen
+                    memoryImage?.Dispose();
                     using (Graphics memoryGraphics = CreateGraphics())
                         memoryImage = new Bitmap(print.Width, print.Height, memoryGraphics);
                     using (Graphics mg = Graphics.FromImage(memoryImage))
@@ -377,7 +378,7 @@ namespace GUI
                     // Terminated wins over Suspended in the name suffix; the term date shows only
                     // for terminated drivers. The HOS/Log column reads Both when both flags are
                     // set, Time for log only, Logs for HOS only, otherwise Exempt.
-                    gvDrivers.Rows.Add(reader["ID"], title + (Conversions.ToBoolean(reader["Terminated"]) ? " (Terminated)" : (Conversions.ToBoolean(reader["Suspended"]) ? " (Suspended)" : "")), reader["HireDate"] + " - " + (Conversions.ToBoolean(reader["Terminated"]) ? reader["TermDate"] : ""), (hos && log ? "Both" : log ? "Time" : hos ? "Logs" : "Exempt"));
+                    gvDrivers.Rows.Add(reader["ID"], title + (Logic.Conversion.ToBoolean(reader["Terminated"]) ? " (Terminated)" : (Conversions.ToBoolean(reader["Suspended"]) ? " (Suspended)" : "")), reader["HireDate"] + " - " + (Logic.Conversion.ToBoolean(reader["Terminated"]) ? reader["TermDate"] : ""), (hos && log ? "Both" : log ? "Time" : hos ? "Logs" : "Exempt"));
                 }
             }
 
