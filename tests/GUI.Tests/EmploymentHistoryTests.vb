@@ -66,4 +66,44 @@ Public Class EmploymentHistoryTests
         Logic.User.Logout()
     End Sub
 
+    'An employer with empty columns fills the form with blanks, and a history row whose driver is gone still opens.
+    <Fact>
+    Public Sub EmployerWithEmptyColumnsAndHistoryOfARemovedDriverLoad()
+        Assert.True(Logic.User.Login("admin", "admin"))
+        Dim employerId, historyId As Integer
+        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("INSERT INTO Employer (LegalName, DBAName, Address1, City, State, Zip, Phone1, Phone2, Fax, PrimaryContact, PreferredContactMethod, ThirdPartyProviderSource)
+                VALUES ('Blank Ridge Haulers', 'Blank Ridge Haulers', '', '', 'TX', '', '', '', '', '', '', 'Verifier'); SELECT CAST(SCOPE_IDENTITY() AS int)", conn)
+            conn.Open()
+            employerId = CInt(cmd.ExecuteScalar())
+            cmd.CommandText = "INSERT INTO DriverEmploymentHistory (DriverID, CompanyName, Address, City, State, Zip, Phone, Fax, ContactName) VALUES ((SELECT MAX(ID) + 1000 FROM Driver), 'Gone Co', '', '', '', '', '', '', ''); SELECT CAST(SCOPE_IDENTITY() AS int)"
+            historyId = CInt(cmd.ExecuteScalar())
+        End Using
+        GUI.FormsRegistration.Register()
+        Dim history = GUI.My.MyProject.Forms.DriverEmploymentHistory
+        history.Show()
+        Dim dialogs = 0
+        Using closer As New Timer With {.Interval = 50, .Enabled = True} 'an error box is counted and closed
+            AddHandler closer.Tick, Sub()
+                                        For Each f In Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList()
+                                            dialogs += 1
+                                            f.DialogResult = DialogResult.Cancel
+                                        Next
+                                    End Sub
+            Dim employer = DirectCast(history.Controls.Find("cmbEmployer", True)(0), ComboBox)
+            employer.SelectedItem = employer.Items.OfType(Of GUI.ListItem).Single(Function(i) i.Value = employerId)
+            Assert.Equal({"", "", "", "Verifier"}, {"txtAddress2", "txtEmail", "txtWebsite", "txtThirdParty"}.Select(Function(n) history.Controls.Find(n, True)(0).Text))
+            history.LoadEmploymentHistory(CStr(historyId))
+            Assert.Equal(CStr(historyId), history.Controls.Find("txtID", True)(0).Text)
+        End Using
+        Assert.Equal(0, dialogs)
+        history.Close()
+        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("DELETE FROM DriverEmploymentHistory WHERE ID=@h; DELETE FROM Employer WHERE ID=@e", conn)
+            cmd.Parameters.AddWithValue("@h", historyId)
+            cmd.Parameters.AddWithValue("@e", employerId)
+            conn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Logic.User.Logout()
+    End Sub
+
 End Class
