@@ -99,6 +99,24 @@ Partial Public Class ScreenTests
         End Try
     End Sub
 
+    'A driver whose Terminated flag is empty is listed as not terminated.
+    <Fact>
+    Public Sub LiveMVRNavigatorListsADriverWithNoTerminatedFlag()
+        Dim contractId = MakeContract("LiveMVR Test " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Scalar("INSERT INTO ContractServiceMap (ServiceContractID, ServiceItemID, Checked) VALUES (@p0, 30, 1);
+                INSERT INTO Driver (ContractID, FirstName, LastName, DLNumber, DLState, LiveMVR, Terminated) VALUES (@p0, 'Cy', 'Cole', 'C3', 'LA', 1, NULL)", contractId)
+        Try
+            Using frm = FromMenu(Of GUI.BillingNavigator_LiveMVR)(Function(m) m.optFinancial_BillingNavigatorLiveMVR)
+                Assert.Null(Answering(Sub() CType(frm.Controls.Find("btnRefresh", True)(0), Button).PerformClick()))
+                Dim row = Assert.Single(CType(frm.Controls.Find("dgItems", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow).Where(Function(r) CInt(r.Cells(1).Value) = contractId))
+                Assert.Equal("", row.Cells(9).Value)
+            End Using
+        Finally
+            Scalar("DELETE FROM Driver WHERE ContractID=@p0; DELETE FROM ContractServiceMap WHERE ServiceContractID=@p0", contractId)
+            DropContract(contractId)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub FMCSAProcessorSavesTheCarrierProfilesScoresInspectionsAndCrashes()
         Dim report = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -330,4 +330,23 @@ Public Class ScreenTests
         End Try
     End Sub
 
+    'Showing all drivers lists a terminated driver whose term date is not known.
+    <Fact>
+    Public Sub HoursOfServiceListsATerminatedDriverWithNoTermDate()
+        Dim contractId = MakeContract("HOS Test " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Scalar("INSERT INTO Driver (ContractID, FirstName, LastName, Terminated, Suspended) VALUES (@p0, 'Tess', 'Termed', 1, 0)", contractId)
+        Try
+            Using frm = FromMenu(Of GUI.HoursOfService)(Function(m) m.optServiceContracts_HoursOfService)
+                Dim contracts = CType(frm.Controls.Find("ddlContract", True)(0), ComboBox)
+                contracts.SelectedItem = contracts.Items.Cast(Of GUI.ListItem).Single(Function(i) i.Value = contractId)
+                Assert.Null(Answering(Sub() CType(frm.Controls.Find("chkActiveDrivers", True)(0), CheckBox).Checked = False))
+                Assert.False(frm.IsDisposed)
+                Assert.Contains(CType(frm.Controls.Find("gvSchedule", True)(0), DataGridView).Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(0).Value) Like "Termed, Tess*(Terminated)")
+            End Using
+        Finally
+            Scalar("DELETE FROM Driver WHERE ContractID=@p0", contractId)
+            DropContract(contractId)
+        End Try
+    End Sub
+
 End Class
