@@ -90,6 +90,33 @@ Public Class DriverEntryTests
         entry.Close()
     End Sub
 
+    'An active new driver hired today is saved; New after a driver with a positive test hides the positive-test banner.
+    <Fact>
+    Public Sub DriverHiredTodayIsSavedAndNewHidesThePositiveTestBanner()
+        GUI.FormsRegistration.Register()
+        Dim entry As New GUI.DriverEntry()
+        entry.LoadNew(NewContract())
+        entry.Show()
+        entry.tabDriverInfo_Contents.txtFirstName.Text = "Tia"
+        entry.tabDriverInfo_Contents.txtLastName.Text = "Today"
+        entry.tabDriverInfo_Contents.dtHireDate.Value = Date.Today
+        entry.tabDriverInfo_Contents.dtHireDate.Checked = True
+        Assert.Equal("", CompanySettingsTests.Closing(Sub() entry.btnSave.PerformClick()))
+        Dim id = CInt(GUI.DriverEntry._DriverId)
+        Assert.True(id > 0)
+
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO DrugAlcoholTest (DriverID, Status, TestDate) VALUES (@d, 'Positive', GETDATE())", cn)
+            cmd.Parameters.AddWithValue("d", id)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        entry.LoadById(id)
+        Assert.True(entry.txtDrugPositive.Visible)
+        entry.btnNew.PerformClick()
+        Assert.False(entry.txtDrugPositive.Visible)
+        entry.Close()
+    End Sub
+
     'The copy prompt calls back only with a chosen contract.
     <Fact>
     Public Sub CopyPromptDoesNotCopyWithoutAChosenContract()
