@@ -32,6 +32,34 @@ Public Class EntryFormTests
         Assert.Equal("Service Contract - " & client.name & " - " & id, reopened.Text)
     End Sub
 
+    'A reopened contract saved after its specialists and agencies have loaded keeps its contract specialist and agency.
+    <Fact>
+    Public Sub ContractSavedAfterItsListsLoadKeepsItsSpecialistAndAgency()
+        Dim agency As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today}
+        agency.Save("test")
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("UPDATE ServiceContract SET IsEmploymentAgency=1 WHERE ID=@id", cn)
+            cmd.Parameters.AddWithValue("id", agency.id)
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today, .specialistIds = {1}.ToList(), .assignedAgencyIds = {agency.id}.ToList()}
+        contract.Save("test")
+        GUI.FormsRegistration.Register()
+        Dim frm As New GUI.ServiceContractEntry_OBDAVIO()
+        frm.LoadById(contract.id)
+        Dim items = frm.tabs.TabPages.Cast(Of TabPage).First(Function(page) page.Text = "Service Items").Controls.OfType(Of GUI.ServiceContractEntry_ServiceItems_OBDAVIO).Single()
+        Dim drivers = frm.tabs.TabPages.Cast(Of TabPage).First(Function(page) page.Text = "Qualified Drivers").Controls.OfType(Of GUI.ServiceContractEntry_QualifiedDrivers).Single()
+        Dim started = Now
+        While (items.cblContractSpecialist.Items.Count = 0 OrElse drivers.clbAgencies.Items.Count = 0) AndAlso (Now - started).TotalSeconds < 10
+            Application.DoEvents()
+        End While
+        Assert.True(frm.Save())
+        Dim saved As New Logic.ServiceContract(contract.id)
+        Assert.Equal({1}, saved.specialistIds)
+        Assert.Equal({agency.id}, saved.assignedAgencyIds)
+    End Sub
+
     <Fact>
     Public Sub AccidentOpenedThroughMyFormsAsTheSearchNavigatorDoesSavesAChange()
         GUI.FormsRegistration.Register()
