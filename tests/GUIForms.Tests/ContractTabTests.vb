@@ -32,6 +32,23 @@ Public Class ContractTabTests
         Assert.False(saved.isMCS90_OnFile)
     End Sub
 
+    'A ticked new contract setup step that has no N/A box is saved.
+    <Fact>
+    Public Sub SetupStepWithoutANABoxIsSaved()
+        Dim id = _NewContract()
+        Using frm As New Form()
+            Dim tab As New GUI.ServiceContractEntry_NewContractSetup_OBDAVIO()
+            frm.Controls.Add(tab)
+            frm.Show()
+            tab.Initialize(Nothing)
+            tab.SetValues(New Logic.ServiceContract(id))
+            GUI.ServiceContractEntry_OBDAVIO._ContractId = id
+            tab.chk1.Checked = True
+            tab.btnSave.PerformClick()
+        End Using
+        Assert.True(New Logic.NewContractSetupCheckList(id).GetItem(1).complete)
+    End Sub
+
     <Fact>
     Public Sub CancellationNeedsAReasonAndEndsTheContract()
         Dim id = _NewContract()
