@@ -50,6 +50,33 @@ Public Class DriverMvrTests
         entry.Close()
     End Sub
 
+    'Saving the contract picked for an MVR matched only to a driver keeps the driver.
+    <Fact>
+    Public Sub ContractPickedForAnMvrMatchedToADriverIsSavedWithTheDriver()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
+        GUI.JR.CAMSReportingSetup = New ReportingClass.SetupClass(Logic.Database.ConnectionString, "Co", "Addr", "City", "") 'as the MDI at sign-in
+        Dim driver As New Logic.Driver With {.contractID = DriverEntryTests.NewContract(), .firstName = "Una", .lastName = "Matched"}
+        driver.Save("admin", 1)
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO SuperVision_MVRReport (driverId, receivedDate, FirstName, LastName, LicenseNumber, LicenseState, reportId)
+                VALUES (@d, GETDATE(), 'Una', 'Matched', 'D7654324', 'LA', 7004); SELECT CAST(SCOPE_IDENTITY() AS int)", cn)
+            cmd.Parameters.AddWithValue("d", driver.id)
+            Dim reportId = CInt(cmd.ExecuteScalar())
+            Dim viewer = CType(GUI.FormRegistry.Get("MVRViewer"), GUI.MVRViewer)
+            viewer.Show()
+            viewer.LoadForReportId(reportId)
+            viewer.ddlContract.SelectedItem = viewer.ddlContract.Items.Cast(Of GUI.ListItem).Single(Function(item) item.Value = driver.contractID)
+            Assert.Equal("Update MVR Expiration;", CompanySettingsTests.Closing(Sub() viewer.btnSave.PerformClick(), DialogResult.No))
+            viewer.Close()
+            cmd.CommandText = "SELECT COUNT(*) FROM SuperVision_MVRReport WHERE id=@r AND driverId=@d AND contractId=@c"
+            cmd.Parameters.AddWithValue("r", reportId)
+            cmd.Parameters.AddWithValue("c", driver.contractID)
+            Assert.Equal(1, CInt(cmd.ExecuteScalar()))
+        End Using
+    End Sub
+
     ' Send in Email MVR queues the report from the form's own sender; AutoSync's SendAllEmails sends it to the sink.
     <Fact>
     Public Sub EmailMvrIsSentBySendAllEmails()
