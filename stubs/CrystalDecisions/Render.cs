@@ -245,8 +245,8 @@ namespace CrystalDecisions.Shared
             for (int i = 0; i < cols.Count; i++)
             {
                 object v = r == null ? cols[i].ColumnName : r[i];
-                bool num = r != null && (v is int || v is long || v is short || v is decimal || v is double || v is float);
-                sb.Append("<Cell><Data ss:Type=\"").Append(num ? "Number" : "String").Append("\">")
+                bool isNumber = r != null && (v is int || v is long || v is short || v is decimal || v is double || v is float);
+                sb.Append("<Cell><Data ss:Type=\"").Append(isNumber ? "Number" : "String").Append("\">")
                   .Append(SecurityElement.Escape(v == DBNull.Value ? "" : ReportLayout.Format(v))).Append("</Data></Cell>");
             }
             sb.Append("</Row>\n");
