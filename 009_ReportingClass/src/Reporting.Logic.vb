@@ -1,4 +1,4 @@
-' Reporting.10/.11 call passwordDecrypt(value, key) and MaskSocial(value) unqualified; Logic.StringExtensions has them as
+' Reporting.DrugRandomizerSelectionDetails/.SelectionNotificationAndEmployees call passwordDecrypt(value, key) and MaskSocial(value) unqualified; Logic.StringExtensions has them as
 ' extension methods on Object, which VB binds inside a class to Me as the receiver. These forward to Logic by name.
 Partial Public Class Reporting
 
