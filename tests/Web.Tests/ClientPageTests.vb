@@ -1,7 +1,7 @@
 Imports System.Net
 Imports Xunit
 
-' Client portal pages that stood on the schema, the seed or the database stand-in (issue 19).
+' Client portal pages that stood on the schema, the seed or the database stand-in.
 Public Class ClientPageTests
 
     ' EditContract inserts the Customer, then the ServiceContract with CustomerID = @@IDENTITY (the Customer's ID).

@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Text.RegularExpressions
 Imports Xunit
 
-' Pages reached only through a link on another page (issue 28): each job is started from that link.
+' Pages reached only through a link on another page: each job is started from that link.
 Public Class LinkedPagesTests
 
     ' Follows the link to pageName.aspx?id=id from the current page; answers the address it opened.

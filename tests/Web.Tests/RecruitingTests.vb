@@ -1,7 +1,7 @@
 Imports System.Net
 Imports Xunit
 
-' Recruiting's qualified drivers and the two client handlers that take a post (issue 28).
+' Recruiting's qualified drivers and the two client handlers that take a post.
 Public Class RecruitingTests
 
     ' Recruiting lists a driver of an agency mapped to the contract; its link opens the driver in ReviewDriver.
