@@ -1,6 +1,5 @@
 Option Explicit On
 
-Imports ObvaLin = Logic
 Imports System.Data.SqlClient
 Imports System.IO
 Imports System.IO.Compression
@@ -27,11 +26,11 @@ Partial Public Class EditRoadsideInspection
     Private Sub Page_Load() Handles Me.Load
 
         Try
-            inspectionId = ObvaLin.Conversion.ToInteger(Request.Params("id")) 'inspection ID
+            inspectionId = Logic.Conversion.ToInteger(Request.Params("id")) 'inspection ID
             If inspectionId = 0 Then
-                contractId = ObvaLin.Conversion.ToInteger(Request.Params("cid")) 'contract ID
+                contractId = Logic.Conversion.ToInteger(Request.Params("cid")) 'contract ID
             Else
-                Using connection As New SqlConnection(ObvaLin.Database.ConnectionString)
+                Using connection As New SqlConnection(Logic.Database.ConnectionString)
                     connection.Open()
                     ' If no inspection has this ID, ExecuteScalar returns Nothing and CInt turns
                     ' it into 0.
@@ -65,7 +64,7 @@ Partial Public Class EditRoadsideInspection
             End If
 
             'document grid
-            dsDocs.ConnectionString = ObvaLin.Database.ConnectionString
+            dsDocs.ConnectionString = Logic.Database.ConnectionString
             If inspectionId > 0 Then
                 ' An unsaved inspection has no ID yet, so -1 is passed in place of 0.
                 dsDocs.SelectParameters("ItemId").DefaultValue = inspectionId
@@ -91,7 +90,7 @@ Partial Public Class EditRoadsideInspection
             Throw
 
         Catch ex As Exception
-            Dim errorID As Integer = ObvaLin.Error.Log(ex)
+            Dim errorID As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorID)
 
         End Try
@@ -109,13 +108,13 @@ Partial Public Class EditRoadsideInspection
         End If
 
         Try
-            Dim inspection As ObvaLin.RoadsideInspection
+            Dim inspection As Logic.RoadsideInspection
             ' The record is reloaded on save instead of trusting posted data, so its stored
             ' contract can be compared with the one from the query string.
             If inspectionId <> 0 Then
-                inspection = New ObvaLin.RoadsideInspection(inspectionId)
+                inspection = New Logic.RoadsideInspection(inspectionId)
             Else
-                inspection = New ObvaLin.RoadsideInspection
+                inspection = New Logic.RoadsideInspection
             End If
 
             ' Make sure they haven't spoofed the ID.
@@ -137,7 +136,7 @@ Partial Public Class EditRoadsideInspection
             Throw
 
         Catch ex As Exception
-            Dim errorID As Integer = ObvaLin.Error.Log(ex)
+            Dim errorID As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorID)
 
         End Try
@@ -146,13 +145,13 @@ Partial Public Class EditRoadsideInspection
 
     '_FillData
     Private Sub _FillData()
-        Dim report As ObvaLin.RoadsideInspection
+        Dim report As Logic.RoadsideInspection
         If inspectionId <> 0 Then
-            report = New ObvaLin.RoadsideInspection(inspectionId)
+            report = New Logic.RoadsideInspection(inspectionId)
         Else
-            report = New ObvaLin.RoadsideInspection
+            report = New Logic.RoadsideInspection
         End If
-        txtDate.Text = ObvaLin.Conversion.ToNullableDate(report.inspectionDate).FormatForHtml()
+        txtDate.Text = Logic.Conversion.ToNullableDate(report.inspectionDate).FormatForHtml()
         ddlDriver.SelectedValue = report.driverID
         ddlVehicle1.SelectedValue = report.vehicle1ID
         ddlVehicle2.SelectedValue = report.vehicle2ID
@@ -180,9 +179,9 @@ Partial Public Class EditRoadsideInspection
     End Sub
 
     'get data
-    Private Sub _GetData(inspection As ObvaLin.RoadsideInspection)
+    Private Sub _GetData(inspection As Logic.RoadsideInspection)
         With inspection
-            .inspectionDate = ObvaLin.Conversion.ToDate(txtDate.Text).Clip()
+            .inspectionDate = Logic.Conversion.ToDate(txtDate.Text).Clip()
             .driverID = CInt(ddlDriver.SelectedValue())
             .driverName = ddlDriver.SelectedItem.Text()
             .vehicle1ID = CInt(ddlVehicle1.SelectedValue())
@@ -215,7 +214,7 @@ Partial Public Class EditRoadsideInspection
         Catch ex As System.Threading.ThreadAbortException
             Throw
         Catch ex As Exception
-            Dim errorID As Integer = ObvaLin.Error.Log(ex)
+            Dim errorID As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorID)
         End Try
     End Sub
@@ -230,8 +229,8 @@ Partial Public Class EditRoadsideInspection
         Dim docCommand As New SqlCommand
         Dim myReaderDocs As SqlDataReader
         Dim MyReaderDocBlob As SqlDataReader
-        Dim connection As New SqlConnection(ObvaLin.Database.ConnectionString)
-        Dim connectionDocs As New SqlConnection(ObvaLin.Database.DocumentMannagerConnectionString(""))
+        Dim connection As New SqlConnection(Logic.Database.ConnectionString)
+        Dim connectionDocs As New SqlConnection(Logic.Database.DocumentMannagerConnectionString(""))
         Dim fullPath As String
         Dim strCat As String = ""
         Dim strDir As String = ""
@@ -325,7 +324,7 @@ Partial Public Class EditRoadsideInspection
                 ' Each blob is read from a document database chosen by the row's category name. A
                 ' separate connection is opened per row because myReaderDocs still holds the main
                 ' connection open.
-                connectionDocs = New SqlConnection(ObvaLin.Database.DocumentMannagerConnectionString(myReaderDocs("Cat")))
+                connectionDocs = New SqlConnection(Logic.Database.DocumentMannagerConnectionString(myReaderDocs("Cat")))
                 connectionDocs.Open()
                 docCommand.Connection = connectionDocs
                 docCommand.Parameters("@DocID").Value = myReaderDocs("DocID")
@@ -407,7 +406,7 @@ Partial Public Class EditRoadsideInspection
             Throw
 
         Catch ex As Exception
-            Dim errorID As Integer = ObvaLin.Error.Log(ex)
+            Dim errorID As Integer = Logic.Error.Log(ex)
             Response.Redirect("/Error.aspx?id=" & errorID)
 
         Finally
