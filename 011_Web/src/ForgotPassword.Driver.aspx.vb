@@ -8,12 +8,12 @@ Public Class ForgotPassword
     Private Sub btnSubmit_Click(sender As Object, e As EventArgs) Handles btnSubmit.Click, btnDefault.Click
         Try
             Dim email As String = txtEmail.Text
-            Dim ClientAcct As New Logic.DriverAccount(email)
-            Dim pr As New Logic.PasswordReset(ClientAcct)
-            pr.Create()
+            Dim account As New Logic.DriverAccount(email)
+            Dim reset As New Logic.PasswordReset(account)
+            reset.Create()
             ' The reset is created before the e-mail is sent; a send failure goes to the error
             ' page.
-            _SendEmail(ClientAcct, pr.code)
+            _SendEmail(account, reset.code)
         Catch eArg As ArgumentOutOfRangeException
             ' do nothing; just go to the success page (security reasons)
         Catch eGen As Exception
@@ -33,7 +33,7 @@ Public Class ForgotPassword
         Dim name As String = System.Web.HttpUtility.HtmlEncode(account.nameFull)
 
         ' build the email body
-        Dim code2 As String = System.Web.HttpUtility.UrlEncode(code)
+        Dim encodedCode As String = System.Web.HttpUtility.UrlEncode(code)
         Dim body As String = "
             Dear %%NAME%%,%%CRLF2%%
 
@@ -54,7 +54,7 @@ Public Class ForgotPassword
             .Add("CRLF", "<br/>")
             .Add("CRLF2", "<br/><br/>")
             .Add("BASE", resetUrl)
-            .Add("CODE", code2)
+            .Add("CODE", encodedCode)
             .Add("NAME", name)
         End With
         For Each item As KeyValuePair(Of String, String) In dict

@@ -31,7 +31,7 @@ Public Class ForgotPassword2
         ' The name is HTML-encoded because the body is sent as HTML, and the code is URL-encoded
         ' because it goes into the link's query string.
         Dim name = HttpUtility.HtmlEncode(account.nameFull)
-        Dim c = HttpUtility.UrlEncode(code)
+        Dim encodedCode = HttpUtility.UrlEncode(code)
         Dim body = "
             Dear %%NAME%%,%%CRLF2%%
 
@@ -52,7 +52,7 @@ Public Class ForgotPassword2
             .Add("CRLF", "<br/>")
             .Add("CRLF2", "<br/><br/>")
             .Add("BASE", base)
-            .Add("CODE", c)
+            .Add("CODE", encodedCode)
             .Add("NAME", name)
         End With
         For Each kv In replacements

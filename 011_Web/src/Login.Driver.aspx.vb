@@ -25,8 +25,8 @@ Public Class Login
     Private Sub btnLogin_Click(sender As Object, e As EventArgs) Handles btnLogin.Click, btnDefault.Click
         Dim success As Boolean = True
         Try
-            Dim ClientAcct As New Logic.DriverAccount(txtEmail.Text, txtPassword.Text)
-            SessionVars.DriverId(Session) = ClientAcct.id
+            Dim account As New Logic.DriverAccount(txtEmail.Text, txtPassword.Text)
+            SessionVars.DriverId(Session) = account.id
         Catch eArg As ArgumentOutOfRangeException
             phInvalid.Visible = True
             txtPassword.Focus()
@@ -52,11 +52,11 @@ Public Class Login
                                                           Return Uri.Compare(Request.Url, New Uri(other), UriComponents.SchemeAndServer, UriFormat.SafeUnescaped, StringComparison.Ordinal) = 0
                                                       End Function
         ' return the value from the session variable or go to the default location
-        Dim x As String = SessionVars.PostLoginUrl(Session)
+        Dim target As String = SessionVars.PostLoginUrl(Session)
         ' The target is cleared before it is used, so it applies to one login only.
         SessionVars.PostLoginUrl(Session) = ""
-        If x.Length AndAlso canRedirect(x) Then
-            Return x
+        If target.Length AndAlso canRedirect(target) Then
+            Return target
         Else
             Return "Default.aspx"
         End If
