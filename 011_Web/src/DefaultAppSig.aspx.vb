@@ -37,10 +37,10 @@ Public Class DefaultAppSig
                 LEFT JOIN web_Signature sig ON sig.id=app.defaultSignatureId
                 WHERE app.id=@appId", sqlConnection)
 			sqlCommand.Parameters.AddWithValue("appId", appId)
-			Dim text As Object = sqlCommand.ExecuteScalar()
+			Dim signatureSvg As Object = sqlCommand.ExecuteScalar()
 			' The access check means the application row exists, so DBNull here means no default
 			' signature or no data yet, which is reported as 404.
-			If IsDBNull(text) Then
+			If IsDBNull(signatureSvg) Then
 				Throw New HttpException(404, "Not Found")
 			End If
 			Response.ContentType = "image/svg+xml"
@@ -49,7 +49,7 @@ Public Class DefaultAppSig
 			' running and keep the browser from guessing another content type.
 			Response.AddHeader("Content-Security-Policy", "script-src 'none'")
 			Response.AddHeader("X-Content-Type-Options", "nosniff")
-			Response.Write(text)
+			Response.Write(signatureSvg)
 			Response.End()
 		End Using
 	End Sub

@@ -54,10 +54,10 @@ Partial Public Class EditRoadsideInspection
             ' the error page with a logged error ID.
             If Not permissions.Contains("View Roadside Inspections Page") Then Throw New HttpException(403, "Forbidden")
             If Not permissions.Contains("View Document Edit Page") Then
-                Dim num As Integer = gvDocs.Columns.Count
+                Dim columnCount As Integer = gvDocs.Columns.Count
                 ' This hides the second-to-last grid column, so it depends on the column order in
                 ' the markup.
-                gvDocs.Columns(num - 2).Visible = False
+                gvDocs.Columns(columnCount - 2).Visible = False
             End If
             If Not permissions.Contains("View Document Upload Page") Then
                 btnUploadDoc.Visible = False

@@ -154,11 +154,11 @@ Partial Public Class EditServiceItem
                 WHERE (contractId=@contractId AND @contractId<>0) OR id=@vehicleId
                 ORDER BY unit, vin, id"
             Using reader As SqlDataReader = command.ExecuteReader()
-                Dim text As Object
+                Dim itemText As Object
                 While reader.Read
-                    text = "unit:" & reader(1) & " - vin:" & reader(2) & " - id:" & reader(0)
+                    itemText = "unit:" & reader(1) & " - vin:" & reader(2) & " - id:" & reader(0)
 
-                    ddlVehicle.Items.Add(New ListItem(text, reader(0)))
+                    ddlVehicle.Items.Add(New ListItem(itemText, reader(0)))
                 End While
             End Using
             ' The selection saved before the list was cleared is restored here.

@@ -60,13 +60,13 @@ Public Class EmailAppLink
 
         EmailBody = EmailBody.Replace("'", "")
 
-        Dim obj As New Logic.AutomationServer_EmailsSent With {
+        Dim queuedEmail As New Logic.AutomationServer_EmailsSent With {
             .EmailFromId = EmailFromId,
             .EmailTo = driverEmail,
             .EmailSubject = EmailSubject,
             .EmailBody = EmailBody,
             .KeepSubject = True
         }
-        Call obj.Create()
+        Call queuedEmail.Create()
     End Sub       
 End Class

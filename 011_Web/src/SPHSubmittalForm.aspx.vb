@@ -21,8 +21,8 @@ Partial Public Class SPHSubmittalForm
         Catch tx As System.Threading.ThreadAbortException
             Throw
         Catch ex As Exception
-            Dim temp As Integer = Logic.Error.Log(ex)
-            Response.Redirect("/Error.aspx?id=" & temp)
+            Dim errorId As Integer = Logic.Error.Log(ex)
+            Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
         If Complete Then
             Response.Redirect("SPHSubmittalComplete.aspx?pid=" & prevEmpID)
@@ -105,8 +105,8 @@ Partial Public Class SPHSubmittalForm
         Catch tx As System.Threading.ThreadAbortException
             Throw
         Catch ex As Exception
-            Dim temp As Integer = Logic.Error.Log(ex)
-            Response.Redirect("/Error.aspx?id=" & temp)
+            Dim errorId As Integer = Logic.Error.Log(ex)
+            Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
     End Sub
 

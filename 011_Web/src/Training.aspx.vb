@@ -25,8 +25,8 @@ Public Class Training
                 Master.SetParentPage("Training.aspx?cid=" & contractId)
             End If
         Catch ex As Exception
-            Dim num = Logic.Error.Log(ex)
-            Response.Redirect("/Error.aspx?id=" & num)
+            Dim errorId = Logic.Error.Log(ex)
+            Response.Redirect("/Error.aspx?id=" & errorId)
         End Try
     End Sub
 

@@ -33,9 +33,9 @@ Public Class obviVio_Live
                 'split out the data into the specified object
                 Dim Status = "Success"
                 Try
-                    Dim b As New Global.obviVio.BackgroundReportUpdate(Data)
+                    Dim reportUpdate As New Global.obviVio.BackgroundReportUpdate(Data)
                     'save to the specified database
-                    Call b.Save(cn)
+                    Call reportUpdate.Save(cn)
                 Catch ex As Global.obviVio.EmailedError
                     Call ex.SendNotification(cn)
                     Throw
