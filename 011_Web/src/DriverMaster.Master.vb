@@ -40,10 +40,9 @@ Public Class DriverMaster
                 End If
                 Response.Redirect("/Driver/CreateAccount.aspx")
             End If
-        Catch eTherad As System.Threading.ThreadAbortException
+        Catch eThread As System.Threading.ThreadAbortException
             ' A redirect is not an error, so it is not logged; the abort is raised again at the
             ' end of this catch.
-            Dim ignored As System.Threading.ThreadAbortException = eTherad
         Catch eGen As Exception
             Dim logRecID = Logic.Error.Log(eGen)
             Response.Redirect("/Error.aspx?id=" & logRecID)
