@@ -261,7 +261,7 @@ Public Class TrainingQuiz
 
                 myCorrectCount = myCmd.ExecuteScalar()
                 If QuestionCount <> 0 Then
-                    myScore = Math.Round(CType(myCorrectCount / QuestionCount * 100, Double), 0)
+                    myScore = Math.Round(myCorrectCount / QuestionCount * 100, 0)
                 End If
 
 

@@ -58,7 +58,7 @@ Partial Public Class RequestTest3
         If e.CommandName = "SelectVendor" Then
             Dim arguments As String = CStr(e.CommandArgument)
             Dim splitargument As String() = Split(arguments, ",")
-            ScheduleTest(CLng(splitargument(0)), splitargument(1), CBool(splitargument(2)), CStr(splitargument(3)), CStr(splitargument(4)))
+            ScheduleTest(CLng(splitargument(0)), splitargument(1), CBool(splitargument(2)), splitargument(3), splitargument(4))
         End If
     End Sub
 
@@ -187,8 +187,7 @@ Partial Public Class RequestTest3
         Dim encoder As System.Text.UTF8Encoding = New System.Text.UTF8Encoding()
         Dim jsonDataBytes As Byte() = encoder.GetBytes(data)
         Dim requestUri As Uri = New Uri(i3PostScheduleURL)
-        Dim ResultMessage = SendPost(requestUri, jsonDataBytes, "application/json", method)
-        Return ResultMessage
+        Return SendPost(requestUri, jsonDataBytes, "application/json", method)
     End Function
     Private Function GetSiteListFromI3ViaPost(RefID As String, Miles As String, ZipCode As String) As String
         Dim method As String = "POST"
@@ -196,8 +195,7 @@ Partial Public Class RequestTest3
         Dim encoder As System.Text.UTF8Encoding = New System.Text.UTF8Encoding()
         Dim jsonDataBytes As Byte() = encoder.GetBytes(data)
         Dim requestUri As Uri = New Uri(i3PostSiteURL)
-        Dim ResultMessage = SendPost(requestUri, jsonDataBytes, "application/json", method)
-        Return ResultMessage
+        Return SendPost(requestUri, jsonDataBytes, "application/json", method)
     End Function
 
     Private Function SendPost(requestUri As Uri, jsonDataBytes As Byte(), contentType As String, method As String) As String

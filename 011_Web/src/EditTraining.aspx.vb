@@ -243,7 +243,7 @@ Public Class EditTraining
 
 
             con.Open()
-            cmd.Connection = CType(con, SqlConnection)
+            cmd.Connection = con
             command = "SELECT DocumentsNew.ID AS DocID,DocumentsNew.DocName,ISNULL(DocumentCatagoriesNew.Name,'No Category') AS Cat,ISNULL(DocumentsSubCategory.Name,'No Category') AS SubCat,DocumentsNew.FileType, 
                 ISNULL(CASE 
                 WHEN DocumentsNew.CategoryId=1 AND ISNULL(DocumentsNew.ItemID,0)>0 THEN ISNULL(Accident.DriverName,'') + '  -  ' + FORMAT(Accident.AccidentDate,'yyyy/MM/dd')
@@ -315,7 +315,7 @@ Public Class EditTraining
                 ' connection is opened per row and closed before the next row.
                 con2 = New SqlConnection(Logic.Database.DocumentMannagerConnectionString(reader("Cat")))
                 con2.Open()
-                cmd2.Connection = CType(con2, SqlConnection)
+                cmd2.Connection = con2
                 cmd2.Parameters("@DocID").Value = reader("DocID")
                 reader2 = cmd2.ExecuteReader
                 ' When no blob row matches, no file is written for that document.
