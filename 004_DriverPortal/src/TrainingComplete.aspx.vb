@@ -105,9 +105,9 @@ Public Class TrainingComplete
 
         End If
 
-        Dim tt1 As New TrainingTopic(t.topicID)
-        lblTopic.Text = tt1.name
-        lblTopicID.Text = tt1.id
+        Dim topic As New TrainingTopic(t.topicID)
+        lblTopic.Text = topic.name
+        lblTopicID.Text = topic.id
         lblQuizResult.Text = "You answered " & t.trainingQuestionCorrect & " out of " & t.trainingQuestionCount & " questions correctly. Quiz status: " & t.trainingQuizResult
         lblQuizScore.Text = t.trainingScore & "%"
 
@@ -253,18 +253,18 @@ ORDER BY TrainingStatus DESC,Training.TrainingAssignedDate,TrainingTopic.Name
         sqlDR2.Close()
 
         Dim cResults = ReportingClass.Reporting.TrainingQuizCertificateReportPrint(cSetup, 4, TrainingID, False)
-        Dim sf As New Logic.AutomationServer_EmailsSent()
-        sf.EmailFromId = EmailFromID
-        sf.EmailTo = emailTo
-        sf.EmailSubject = EmailSubject
-        sf.KeepSubject = True
+        Dim queuedEmail As New Logic.AutomationServer_EmailsSent()
+        queuedEmail.EmailFromId = EmailFromID
+        queuedEmail.EmailTo = emailTo
+        queuedEmail.EmailSubject = EmailSubject
+        queuedEmail.KeepSubject = True
 
-        sf.EmailBody = EmailBody
-        sf.isHTML = SetupRecord.emailDriverTrainingCompletedisHTML
-        sf.EmailAttachmentName = fileAttachName
-        sf.EmailAttachmentData = cResults.Item2
-        sf.EmailAttachmentLength = cResults.Item1
-        sf.Create(sql)
+        queuedEmail.EmailBody = EmailBody
+        queuedEmail.isHTML = SetupRecord.emailDriverTrainingCompletedisHTML
+        queuedEmail.EmailAttachmentName = fileAttachName
+        queuedEmail.EmailAttachmentData = cResults.Item2
+        queuedEmail.EmailAttachmentLength = cResults.Item1
+        queuedEmail.Create(sql)
 
         ' --- Add this PDF as attachment to drivers documents
         CompanyLogoSql = "Insert Into DocumentsNew (ContractId,ItemID,CategoryID,SubCategoryId,FileType,DocName,DocSize,EnteredDate,EnteredBy,EditedDate,EditedBy,UploadNotes,DocReviewed,DocReviewedDate,DocReviewedBy) "
