@@ -194,8 +194,8 @@ Public Class AutomationServerSettings
     Private Sub _Save()
         Dim id As Integer = Logic.Conversion.ToInteger(txtId.Text)
         Dim contractID As Integer = Logic.Conversion.ToInteger(ddlSelect.SelectedId)
-        Dim obj As New AutomationServer_Alert(id)
-        With obj
+        Dim alert As New AutomationServer_Alert(id)
+        With alert
             .ContractID = contractID
             .category = txtCategory.Text
             .item = txtItem.Text
@@ -212,7 +212,7 @@ Public Class AutomationServerSettings
             .issuePriority = ddlPriority.Text
         End With
 
-        obj.Update()
+        alert.Update()
 
         If _settings_Changed Then
             With _settings

@@ -7,15 +7,15 @@ Partial Public Class DriverEmploymentHistory
 
     Private Sub btnSendEmailFirst_Click(sender As Object, e As EventArgs) Handles btnSendEmailFirst.Click
         Dim sqlConnection As New SqlConnection(Database.ConnectionString)
-        Dim num As Long = 0
-        Dim num2 As Long = 0
-        If cmbWebAppSig.SelectedIndex > 0 Then num = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
-        If cmbDocSig.SelectedIndex > 0 Then num2 = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
-        If txtEmail.Text <> "" And (num > 0 Or num2 > 0) And Not chkResultReceived.Checked Then
+        Dim webAppSigId As Long = 0
+        Dim docSigId As Long = 0
+        If cmbWebAppSig.SelectedIndex > 0 Then webAppSigId = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
+        If cmbDocSig.SelectedIndex > 0 Then docSigId = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
+        If txtEmail.Text <> "" And (webAppSigId > 0 Or docSigId > 0) And Not chkResultReceived.Checked Then
             Try
                 sqlConnection.Open()
                 Dim prevEmpID As Long = CLng(txtID.Text)
-                SendEmail(sqlConnection, txtEmail.Text, prevEmpID, num, num2)
+                SendEmail(sqlConnection, txtEmail.Text, prevEmpID, webAppSigId, docSigId)
                 txtID.Text = CStr(prevEmpID)
                 chkFirstAttempt.Checked = True
                 cmbFirstAttemptMethod.Text = "Email Web Link"
@@ -47,15 +47,15 @@ Partial Public Class DriverEmploymentHistory
 
     Private Sub btnSendEmailFinal_Click(sender As Object, e As EventArgs) Handles btnSendEmailFinal.Click
         Dim sqlConnection As New SqlConnection(Database.ConnectionString)
-        Dim num As Long = 0
-        Dim num2 As Long = 0
-        If cmbWebAppSig.SelectedIndex > 0 Then num = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
-        If cmbDocSig.SelectedIndex > 0 Then num2 = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
-        If txtEmail.Text <> "" And (num > 0 Or num2 > 0) And Not chkResultReceived.Checked Then
+        Dim webAppSigId As Long = 0
+        Dim docSigId As Long = 0
+        If cmbWebAppSig.SelectedIndex > 0 Then webAppSigId = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
+        If cmbDocSig.SelectedIndex > 0 Then docSigId = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
+        If txtEmail.Text <> "" And (webAppSigId > 0 Or docSigId > 0) And Not chkResultReceived.Checked Then
             Try
                 sqlConnection.Open()
                 Dim prevEmpID As Long = CLng(txtID.Text)
-                SendEmail(sqlConnection, txtEmail.Text, prevEmpID, num, num2)
+                SendEmail(sqlConnection, txtEmail.Text, prevEmpID, webAppSigId, docSigId)
                 txtID.Text = CStr(prevEmpID)
                 chkFinalAttempt.Checked = True
                 cmbFinalAttemptMethod.Text = "Email Web Link"
@@ -86,24 +86,24 @@ Partial Public Class DriverEmploymentHistory
     End Sub
 
     Private Sub btnPrintSPHRequest_Click(sender As Object, e As EventArgs) Handles btnPrintSPHRequest.Click
-        Dim num As Long = 0
-        Dim num2 As Long = 0
-        If cmbWebAppSig.SelectedIndex > 0 Then num = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
-        If cmbDocSig.SelectedIndex > 0 Then num2 = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
-        If num > 0 Then
+        Dim webAppSigId As Long = 0
+        Dim docSigId As Long = 0
+        If cmbWebAppSig.SelectedIndex > 0 Then webAppSigId = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
+        If cmbDocSig.SelectedIndex > 0 Then docSigId = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
+        If webAppSigId > 0 Then
             Dim reportProcessQueue As New ReportProcessQueue()
             reportProcessQueue.SetReport_Name("DriverSPHRequestReport")
             reportProcessQueue.SetReport_Setup(JR.CAMSReportingSetup)
             reportProcessQueue.SetReport_CurrentUser(User.current.username)
             reportProcessQueue.SetReport_DataID(CLng(txtID.Text))
-            reportProcessQueue.SetReport_SigID(num)
+            reportProcessQueue.SetReport_SigID(webAppSigId)
             reportProcessQueue.SetReport_SigOnly(False)
             reportProcessQueue.SetReport_Preview(True)
             reportProcessQueue.SetReport_ReturnObjectType(2)
             reportProcessQueue.ProcessReport()
             reportProcessQueue.MdiParent = FormRegistry.Get("MDI")
             reportProcessQueue.Show()
-        ElseIf num2 <= 0 Then
+        ElseIf docSigId <= 0 Then
             MessageBox.Show("No SPH release signature found for Driver.")
         End If
     End Sub
@@ -125,7 +125,7 @@ Partial Public Class DriverEmploymentHistory
         Dim employerName As String = ""
         Dim prosName As String = ""
         Dim [date] As Date = Now.Date
-        Dim body As String = ""
+        Dim link As String = ""
         Dim command As New SqlCommand("SELECT 
 			Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName,'') + ' ' + ISNULL(driver.Suffix,'') AS DriverName,
 			Driver.SSN,
@@ -144,10 +144,10 @@ Partial Public Class DriverEmploymentHistory
             employerName = CStr(sqlDataReader("CompanyName"))
             prosName = CStr(sqlDataReader("ProsName"))
         End Using
-        body = "http://portal.example/SPHSubmittalForm.aspx?did=" & CStr(DriverID) & "&pid=" & CStr(PrevEmpID)
+        link = "http://portal.example/SPHSubmittalForm.aspx?did=" & CStr(DriverID) & "&pid=" & CStr(PrevEmpID)
         emailBody = emailBody.Replace("#APPLICANTNAME#", driverName).Replace("#PREVEMPLOYERNAME#", employerName).Replace("#PROSEMPLOYERNAME#", prosName) _
             .Replace("#REQUESTDATE#", CStr([date])) _
-            .Replace("#LINK#", body)
+            .Replace("#LINK#", link)
         emailSubject = emailSubject & " - " & driverName
         Dim automationServer_EmailsSent As AutomationServer_EmailsSent
         If SigID > 0 Then
@@ -194,15 +194,15 @@ Partial Public Class DriverEmploymentHistory
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
         Dim connection As New SqlConnection(Database.ConnectionString)
-        Dim num As Long = 0
+        Dim webAppSigId As Long = 0
         Dim sigID As Long = 0
-        If cmbWebAppSig.SelectedIndex > 0 Then num = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
+        If cmbWebAppSig.SelectedIndex > 0 Then webAppSigId = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
         If cmbDocSig.SelectedIndex > 0 Then sigID = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
         Try
             connection.Open()
             Dim email As String = "tester@vendor.example"
             Dim prevEmpID As Long = CLng(txtID.Text)
-            SendEmail(connection, email, prevEmpID, num, sigID)
+            SendEmail(connection, email, prevEmpID, webAppSigId, sigID)
             txtID.Text = CStr(prevEmpID)
         Catch ex As Exception
             Me.HandleException("Error emailing employment history link" & txtID.Text, ex)
@@ -212,16 +212,16 @@ Partial Public Class DriverEmploymentHistory
     End Sub
 
     Private Sub btnPrintSPHResponse_Click(sender As Object, e As EventArgs) Handles btnPrintSPHResponse.Click
-        Dim num As Long = 0
-        Dim num2 As Long = 0
-        If cmbWebAppSig.SelectedIndex > 0 Then num = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
-        If cmbDocSig.SelectedIndex > 0 Then num2 = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
+        Dim webAppSigId As Long = 0
+        Dim docSigId As Long = 0
+        If cmbWebAppSig.SelectedIndex > 0 Then webAppSigId = CLng(DirectCast(cmbWebAppSig.SelectedItem, ListItem).Value.ToString())
+        If cmbDocSig.SelectedIndex > 0 Then docSigId = CLng(DirectCast(cmbDocSig.SelectedItem, ListItem).Value.ToString())
         Dim reportProcessQueue As New ReportProcessQueue()
         reportProcessQueue.SetReport_Name("DriverSPHResponseReport")
         reportProcessQueue.SetReport_Setup(JR.CAMSReportingSetup)
         reportProcessQueue.SetReport_CurrentUser(User.current.username)
         reportProcessQueue.SetReport_DataID(CLng(txtID.Text))
-        reportProcessQueue.SetReport_SigID(num)
+        reportProcessQueue.SetReport_SigID(webAppSigId)
         reportProcessQueue.SetReport_SigOnly(False)
         reportProcessQueue.SetReport_Preview(True)
         reportProcessQueue.SetReport_ReturnObjectType(2)
@@ -231,9 +231,9 @@ Partial Public Class DriverEmploymentHistory
     End Sub
 
     Private Sub btnGenerateSPHRecord_Click(sender As Object, e As EventArgs) Handles btnGenerateSPHRecord.Click
-        Dim array As Byte() = GenerateReport(CLng(txtID.Text))
-        Dim text As String = "Insert Into DocumentsNew (ContractId,ItemID,CategoryID,SubCategoryId,FileType,DocName,DocSize,EnteredDate,EnteredBy,EditedDate,EditedBy,UploadNotes,DocReviewed,DocReviewedDate,DocReviewedBy) "
-        text &= " VALUES(@ContractId,@ItemID,@CategoryID,@SubCategoryId,@FileType,@DocName,@DocSize,GETDATE(),@EnteredBy,GETDATE(),@EnteredBy,@UploadNotes,1,GETDATE(),@EnteredBy);SELECT scope_identity();"
+        Dim recordPdf As Byte() = GenerateReport(CLng(txtID.Text))
+        Dim insertSql As String = "Insert Into DocumentsNew (ContractId,ItemID,CategoryID,SubCategoryId,FileType,DocName,DocSize,EnteredDate,EnteredBy,EditedDate,EditedBy,UploadNotes,DocReviewed,DocReviewedDate,DocReviewedBy) "
+        insertSql &= " VALUES(@ContractId,@ItemID,@CategoryID,@SubCategoryId,@FileType,@DocName,@DocSize,GETDATE(),@EnteredBy,GETDATE(),@EnteredBy,@UploadNotes,1,GETDATE(),@EnteredBy);SELECT scope_identity();"
         Dim sqlConnection As New SqlConnection(Database.ConnectionString)
         Dim sqlConnection2 As New SqlConnection(CStr(Database.DocumentMannagerConnectionString("Driver")))
         Try
@@ -243,7 +243,7 @@ Partial Public Class DriverEmploymentHistory
         sqlCommand.Transaction = sqlConnection.BeginTransaction()
         Dim trailer As String = ".pdf"
         Dim now As Date = DateAndTime.Now
-        sqlCommand.CommandText = text
+        sqlCommand.CommandText = insertSql
         sqlCommand.Parameters.Add(New SqlParameter("@ContractId", SqlDbType.BigInt)).Value = ContractID
         sqlCommand.Parameters.Add(New SqlParameter("@CategoryID", SqlDbType.BigInt)).Value = 3
         sqlCommand.Parameters.Add(New SqlParameter("@SubCategoryId", SqlDbType.BigInt)).Value = 87
@@ -252,14 +252,14 @@ Partial Public Class DriverEmploymentHistory
         sqlCommand.Parameters.Add(New SqlParameter("@FileType", SqlDbType.VarChar)).Value = "pdf"
         sqlCommand.Parameters.Add(New SqlParameter("@EnteredBy", SqlDbType.VarChar)).Value = User.current.username
         sqlCommand.Parameters.Add(New SqlParameter("@UploadNotes", SqlDbType.VarChar)).Value = ""
-        sqlCommand.Parameters.Add(New SqlParameter("@DocSize", SqlDbType.BigInt)).Value = array.Length
-        Dim num As Long = CLng(sqlCommand.ExecuteScalar())
+        sqlCommand.Parameters.Add(New SqlParameter("@DocSize", SqlDbType.BigInt)).Value = recordPdf.Length
+        Dim documentId As Long = CLng(sqlCommand.ExecuteScalar())
         sqlConnection2.Open()
         Dim sqlCommand2 As New SqlCommand()
         sqlCommand2.Connection = sqlConnection2
-        sqlCommand2.Parameters.Add(New SqlParameter("@DocBlob", SqlDbType.VarBinary)).Value = array
-        sqlCommand2.Parameters.Add(New SqlParameter("@DocSize", SqlDbType.BigInt)).Value = array.Length
-        sqlCommand2.Parameters.Add(New SqlParameter("@DocumentID", SqlDbType.BigInt)).Value = num
+        sqlCommand2.Parameters.Add(New SqlParameter("@DocBlob", SqlDbType.VarBinary)).Value = recordPdf
+        sqlCommand2.Parameters.Add(New SqlParameter("@DocSize", SqlDbType.BigInt)).Value = recordPdf.Length
+        sqlCommand2.Parameters.Add(New SqlParameter("@DocumentID", SqlDbType.BigInt)).Value = documentId
         sqlCommand2.Parameters.Add(New SqlParameter("@FileType", SqlDbType.VarChar)).Value = "pdf"
         Dim cmdText As String = "INSERT INTO Documents (DocumentID,DocBlob,DocSize,FileType) VALUES (@DocumentID,@DocBlob,@DocSize,@FileType)"
         sqlCommand2.CommandText = cmdText
@@ -273,7 +273,7 @@ Partial Public Class DriverEmploymentHistory
     End Sub
 
     Private Function GenerateReport(ID As Long) As Byte()
-        Dim str As String = User.current.firstName & " " & User.current.lastName
+        Dim userName As String = User.current.firstName & " " & User.current.lastName
         Dim JR As New ReportingClass.SetupClass()
         Using sqlConnection As New SqlConnection(Database.ConnectionString)
             sqlConnection.Open()
@@ -281,9 +281,9 @@ Partial Public Class DriverEmploymentHistory
             sqlDataReader.Read()
             JR = New ReportingClass.SetupClass(Database.ConnectionString, CStr(sqlDataReader("name")), CStr(sqlDataReader("address1")), CStr(CStr(sqlDataReader("city")) & ", " & sqlDataReader("state") & " " & CStr(sqlDataReader("zip")).TrimEnd("-"c, " "c)), CStr(sqlDataReader("phone")))
         End Using
-        Dim JR2 As Object = ReportingClass.Reporting.SPHRecordReport(JR, 2, ID, True, str)
-        Dim result As Byte() = ReportingClass.Reporting.StreamToByteArray(CType(JR2, CrystalDecisions.CrystalReports.Engine.ReportClass))
-        JR2.Dispose()
+        Dim report As Object = ReportingClass.Reporting.SPHRecordReport(JR, 2, ID, True, userName)
+        Dim result As Byte() = ReportingClass.Reporting.StreamToByteArray(CType(report, CrystalDecisions.CrystalReports.Engine.ReportClass))
+        report.Dispose()
         Return result
     End Function
 End Class
