@@ -159,7 +159,7 @@ Public Class AttachMvrToDriver
                                    reader("phone"))
         End Using
 
-        Dim rpttemp = ReportingClass.Reporting.MvrReportPrint(setup, 2, report.reportId, True)
+        Dim rpttemp = ReportingClass.Reporting.MvrReportPrint(setup, StdReturnStructure.ReturnObjectTypeENUM.CrystalReportObject, report.reportId, True)
         Dim bytes = ReportingClass.Reporting.StreamToByteArray(rpttemp)
         rpttemp.Dispose()
         Return bytes
@@ -304,7 +304,7 @@ WHERE NeedsDriverDoc = 1 And SuperVision_MVRReport.driverId Is NULL And Not Driv
                                    reader("phone"))
         End Using
 
-        Dim rpttemp = ReportingClass.Reporting.MvrReportPrint(setup, 2, report.reportId, True)
+        Dim rpttemp = ReportingClass.Reporting.MvrReportPrint(setup, StdReturnStructure.ReturnObjectTypeENUM.CrystalReportObject, report.reportId, True)
         Dim bytes = ReportingClass.Reporting.StreamToByteArray(rpttemp)
         rpttemp.Dispose()
         Return bytes

@@ -197,7 +197,7 @@ Public Class EmailMvrReport
             )
         End Using
 
-        Dim report2 As Object = Reporting.MvrReportPrint(setup, 2, report.reportId, True)
+        Dim report2 As Object = Reporting.MvrReportPrint(setup, StdReturnStructure.ReturnObjectTypeENUM.CrystalReportObject, report.reportId, True)
         Dim file As Byte() = Reporting.StreamToByteArray(report2)
         report2.Dispose()
 

@@ -99,7 +99,7 @@ Partial Public Class DriverEmploymentHistory
             reportProcessQueue.SetReport_SigID(webAppSigId)
             reportProcessQueue.SetReport_SigOnly(False)
             reportProcessQueue.SetReport_Preview(True)
-            reportProcessQueue.SetReport_ReturnObjectType(2)
+            reportProcessQueue.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
             reportProcessQueue.ProcessReport()
             reportProcessQueue.MdiParent = FormRegistry.Get("MDI")
             reportProcessQueue.Show()
@@ -224,7 +224,7 @@ Partial Public Class DriverEmploymentHistory
         reportProcessQueue.SetReport_SigID(webAppSigId)
         reportProcessQueue.SetReport_SigOnly(False)
         reportProcessQueue.SetReport_Preview(True)
-        reportProcessQueue.SetReport_ReturnObjectType(2)
+        reportProcessQueue.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
         reportProcessQueue.ProcessReport()
         reportProcessQueue.MdiParent = FormRegistry.Get("MDI")
         reportProcessQueue.Show()
@@ -281,7 +281,7 @@ Partial Public Class DriverEmploymentHistory
             sqlDataReader.Read()
             JR = New ReportingClass.SetupClass(Database.ConnectionString, CStr(sqlDataReader("name")), CStr(sqlDataReader("address1")), CStr(CStr(sqlDataReader("city")) & ", " & sqlDataReader("state") & " " & CStr(sqlDataReader("zip")).TrimEnd("-"c, " "c)), CStr(sqlDataReader("phone")))
         End Using
-        Dim report As Object = ReportingClass.Reporting.SPHRecordReport(JR, 2, ID, True, userName)
+        Dim report As Object = ReportingClass.Reporting.SPHRecordReport(JR, StdReturnStructure.ReturnObjectTypeENUM.CrystalReportObject, ID, True, userName)
         Dim result As Byte() = ReportingClass.Reporting.StreamToByteArray(CType(report, CrystalDecisions.CrystalReports.Engine.ReportClass))
         report.Dispose()
         Return result

@@ -79,7 +79,7 @@ Partial Public Class MDI
             q.SetReport_Name("Tier1CustomerReport")
             q.SetReport_Setup(JR.CAMSReportingSetup)
             q.SetReport_Preview(True)
-            q.SetReport_ReturnObjectType(2)
+            q.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
             q.ProcessReport()
             q.MdiParent = Me
             q.Show()
@@ -118,7 +118,7 @@ Partial Public Class MDI
         q.SetReport_Name("ClientRegistrationDocListing")
         q.SetReport_Setup(JR.CAMSReportingSetup)
         q.SetReport_Preview(True)
-        q.SetReport_ReturnObjectType(2)
+        q.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
         q.ProcessReport()
         q.MdiParent = Me
         q.Show()
@@ -129,7 +129,7 @@ Partial Public Class MDI
         q.SetReport_Name("ClientIRPIFTAListing")
         q.SetReport_Setup(JR.CAMSReportingSetup)
         q.SetReport_Preview(True)
-        q.SetReport_ReturnObjectType(2)
+        q.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
         q.ProcessReport()
         q.MdiParent = Me
         q.Show()
@@ -149,7 +149,7 @@ Partial Public Class MDI
         q.SetReport_Name("DriverDetail2Report")
         q.SetReport_Setup(JR.CAMSReportingSetup)
         q.SetReport_Preview(True)
-        q.SetReport_ReturnObjectType(2)
+        q.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
         q.ProcessReport()
         q.MdiParent = Me
         q.Show()

@@ -411,7 +411,7 @@ End Sub
         report.SetReport_Setup(CAMSReportingSetup)
 
         report.SetReport_Preview(True)
-        report.SetReport_ReturnObjectType(2)
+        report.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
 
         report.ProcessReport()
 

@@ -227,7 +227,7 @@ Public Class MVREmailClientStaff
             mySetup = New ReportingClass.SetupClass(Database.ConnectionString, CStr(reader("name")), CStr(reader("address1")), CStr(CStr(reader("city")) & ", " & reader("state") & " " & CStr(reader("zip")).TrimEnd("-"c, " "c)), CStr(reader("phone")))
         End Using
 
-        Dim report1 As Object = ReportingClass.Reporting.MvrReportPrint(mySetup, 2, report.reportId, True)
+        Dim report1 As Object = ReportingClass.Reporting.MvrReportPrint(mySetup, StdReturnStructure.ReturnObjectTypeENUM.CrystalReportObject, report.reportId, True)
 
         Dim byteArray() As Byte = ReportingClass.Reporting.StreamToByteArray(report1)
         report1.Dispose()

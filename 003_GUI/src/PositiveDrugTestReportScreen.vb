@@ -30,7 +30,7 @@ Public Class PositiveDrugTestReportScreen
             ' Client is checked by default, so False here means sort by client.
             oReportProcess.SetReport_SortByDate(rblSortDate.Checked)
             oReportProcess.SetReport_Preview(True)
-            oReportProcess.SetReport_ReturnObjectType(2)
+            oReportProcess.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
             oReportProcess.ProcessReport()
 
             ' Setting MdiParent before Show opens the report inside the main window.

@@ -80,7 +80,7 @@ Public Class VehicleDetailReportScreen
             report.SetReport_Setup(JR.CAMSReportingSetup)
             report.SetReport_ExtraParams(New Dictionary(Of String, Object) From {{"ContractIds", contractIds}})
             report.SetReport_Preview(True)
-            report.SetReport_ReturnObjectType(2)
+            report.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
 
             'Run report
             report.ProcessReport()
