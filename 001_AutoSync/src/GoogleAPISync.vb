@@ -502,28 +502,27 @@ Public Class GoogleAPISync
         Dim decodstr As String = s.Replace("-", "+")
         decodstr = decodstr.Replace("_", "/")
         Dim decByte() As Byte = Convert.FromBase64String(decodstr)
-        Dim ret As String = Encoding.UTF8.GetString(decByte)
-        Return ret
+        Return Encoding.UTF8.GetString(decByte)
     End Function
 
     Private Function GetNestedBodyParts(ByVal part As IList(Of MessagePart), ByVal curr As String) As String
-        Dim str As String = curr
+        Dim body As String = curr
         If (part Is Nothing) Then
-            Return str
+            Return body
         Else
             For Each parts As MessagePart In part
                 If (parts.Parts Is Nothing) Then
                     If (parts.Body IsNot Nothing AndAlso parts.Body.Data IsNot Nothing) Then
                         Dim ts As String = DecodeBase64String(parts.Body.Data)
-                        str = str &
+                        body = body &
                         ts
                     End If
                 Else
-                    str = GetNestedBodyParts(parts.Parts, str)
+                    body = GetNestedBodyParts(parts.Parts, body)
                 End If
             Next
 
-            Return str
+            Return body
         End If
 
     End Function

@@ -12,7 +12,7 @@ Public Class APITest
             req.Headers.Add("X-API-KEY", txtToken.Text)
             Using resp As Net.WebResponse = req.GetResponse()
                 Using sr As New System.IO.StreamReader(resp.GetResponseStream())
-                    Dim responseText As String = CType(sr.ReadToEnd(), String)
+                    Dim responseText As String = sr.ReadToEnd()
                     retVal = responseText.ToString
                 End Using
             End Using
@@ -34,7 +34,7 @@ Public Class APITest
             req.Headers.Add("Authorization", "Basic " + usertext)
             Using resp As Net.WebResponse = req.GetResponse()
                 Using sr As New System.IO.StreamReader(resp.GetResponseStream())
-                    Dim responseText As String = CType(sr.ReadToEnd(), String)
+                    Dim responseText As String = sr.ReadToEnd()
                     retVal = responseText.ToString
                 End Using
             End Using
@@ -112,7 +112,7 @@ Public Class APITest
             ' Get response
             Using response As Net.WebResponse = myWebRequest.GetResponse
                 Using sr As New System.IO.StreamReader(response.GetResponseStream())
-                    Dim responseText As String = CType(sr.ReadToEnd(), String)
+                    Dim responseText As String = sr.ReadToEnd()
                     resp = responseText.ToString
                 End Using
             End Using
