@@ -22,7 +22,7 @@ Public Class ClientWebMessagesEntry
         ' This call is required by the Windows Form Designer.
         InitializeComponent()
 
-        _monitor = New SaveMonitor(DirectCast(Me, Form), Nothing)
+        _monitor = New SaveMonitor(Me, Nothing)
 
         ' Add any initialization after the InitializeComponent() call.
         Dim designModeEnabled = DesignMode Or LicenseManager.UsageMode = LicenseUsageMode.Designtime
