@@ -195,7 +195,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
         wbDoc.ShowSaveAsDialog()
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnRotate.Click
+    Private Sub btnRotate_Click(sender As Object, e As EventArgs) Handles btnRotate.Click
         Dim cmd As New SqlCommand
         Dim cmd_blob As New SqlCommand
         Dim rdr As SqlDataReader

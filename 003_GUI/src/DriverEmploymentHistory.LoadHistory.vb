@@ -193,7 +193,7 @@ Partial Public Class DriverEmploymentHistory
         End If
     End Sub
 
-    Private Sub CustomerEntryEdit_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub DriverEmploymentHistory_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Dim dialogResult As DialogResult = DialogResult.No
         If NotSaved Then
             ' MsgBox results share values with DialogResult (Yes, No, Cancel), which makes the cast valid.
@@ -211,7 +211,7 @@ Partial Public Class DriverEmploymentHistory
         End If
     End Sub
 
-    Private Sub CustomerEntryEdit_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub DriverEmploymentHistory_Load(sender As Object, e As EventArgs) Handles Me.Load
         Left = 0
         Top = 0
         UpdatePerPermissions(User.current.GeneratePermissionFunc())

@@ -311,7 +311,7 @@ End Sub
         OperationClassificationEntry.LoadNew()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles optReports_ClientValuation.Click
+    Private Sub optReports_ClientValuation_Click(sender As Object, e As EventArgs) Handles optReports_ClientValuation.Click
         My.Forms.ClientValuationReportScreen.ShowModal(Me)
     End Sub
 
