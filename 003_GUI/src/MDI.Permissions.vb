@@ -311,7 +311,7 @@ End Sub
         OperationClassificationEntry.LoadNew()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles optReports_ClientValuation.Click
+    Private Sub optReports_ClientValuation_Click(sender As Object, e As EventArgs) Handles optReports_ClientValuation.Click
         My.Forms.ClientValuationReportScreen.ShowModal(Me)
     End Sub
 
@@ -411,7 +411,7 @@ End Sub
         report.SetReport_Setup(CAMSReportingSetup)
 
         report.SetReport_Preview(True)
-        report.SetReport_ReturnObjectType(2)
+        report.SetReport_ReturnObjectType(ReportProcessQueue.ReportObjectTypeEnum.CrystalReportObject)
 
         report.ProcessReport()
 
