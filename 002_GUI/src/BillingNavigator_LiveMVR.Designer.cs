@@ -175,19 +175,17 @@ namespace GUI
             {
                 global::System.Windows.Forms.DataGridViewCellEventHandler value1 = new global::System.Windows.Forms.DataGridViewCellEventHandler(dgItems_CellContentClick);
                 var value2 = new global::System.Windows.Forms.KeyEventHandler(dgItems_KeyDown);
-                System.Windows.Forms.DataGridView item = _dgItems;
-                if (item != null)
+                if (_dgItems != null)
                 {
-                    item.CellContentClick -= value1;
-                    item.KeyDown -= value2;
+                    _dgItems.CellContentClick -= value1;
+                    _dgItems.KeyDown -= value2;
                 }
 
                 _dgItems = value;
-                item = _dgItems;
-                if (item != null)
+                if (_dgItems != null)
                 {
-                    item.CellContentClick += value1;
-                    item.KeyDown += value2;
+                    _dgItems.CellContentClick += value1;
+                    _dgItems.KeyDown += value2;
                 }
             }
         }
@@ -221,17 +219,15 @@ namespace GUI
             set
             {
                 var value1 = new global::System.EventHandler(btnExit_Click);
-                System.Windows.Forms.Button item = _btnExit;
-                if (item != null)
+                if (_btnExit != null)
                 {
-                    item.Click -= value1;
+                    _btnExit.Click -= value1;
                 }
 
                 _btnExit = value;
-                item = _btnExit;
-                if (item != null)
+                if (_btnExit != null)
                 {
-                    item.Click += value1;
+                    _btnExit.Click += value1;
                 }
             }
         }
@@ -249,17 +245,15 @@ namespace GUI
             set
             {
                 var value1 = new global::System.EventHandler(btnCreateContacts_Click);
-                System.Windows.Forms.Button item = _btnCreateContacts;
-                if (item != null)
+                if (_btnCreateContacts != null)
                 {
-                    item.Click -= value1;
+                    _btnCreateContacts.Click -= value1;
                 }
 
                 _btnCreateContacts = value;
-                item = _btnCreateContacts;
-                if (item != null)
+                if (_btnCreateContacts != null)
                 {
-                    item.Click += value1;
+                    _btnCreateContacts.Click += value1;
                 }
             }
         }
@@ -309,17 +303,15 @@ namespace GUI
             set
             {
                 var value1 = new global::System.EventHandler(btnSearch_Click);
-                System.Windows.Forms.Button item = _btnRefresh;
-                if (item != null)
+                if (_btnRefresh != null)
                 {
-                    item.Click -= value1;
+                    _btnRefresh.Click -= value1;
                 }
 
                 _btnRefresh = value;
-                item = _btnRefresh;
-                if (item != null)
+                if (_btnRefresh != null)
                 {
-                    item.Click += value1;
+                    _btnRefresh.Click += value1;
                 }
             }
         }

@@ -417,13 +417,11 @@ namespace GUI
             set
             {
                 System.EventHandler value_1 = btnSelectAll_Click;
-                var value_2 = _btnSelectAll;
-                if (value_2 != null)
-                    value_2.Click -= value_1;
+                if (_btnSelectAll != null)
+                    _btnSelectAll.Click -= value_1;
                 _btnSelectAll = value;
-                value_2 = _btnSelectAll;
-                if (value_2 != null)
-                    value_2.Click += value_1;
+                if (_btnSelectAll != null)
+                    _btnSelectAll.Click += value_1;
             }
         }
 
@@ -441,13 +439,11 @@ namespace GUI
             set
             {
                 System.EventHandler value_1 = btnSelectNone_Click;
-                var value_2 = _btnSelectNone;
-                if (value_2 != null)
-                    value_2.Click -= value_1;
+                if (_btnSelectNone != null)
+                    _btnSelectNone.Click -= value_1;
                 _btnSelectNone = value;
-                value_2 = _btnSelectNone;
-                if (value_2 != null)
-                    value_2.Click += value_1;
+                if (_btnSelectNone != null)
+                    _btnSelectNone.Click += value_1;
             }
         }
 
@@ -465,13 +461,11 @@ namespace GUI
             set
             {
                 System.EventHandler value_1 = btnCopy_Click;
-                var value_2 = _btnCopy;
-                if (value_2 != null)
-                    value_2.Click -= value_1;
+                if (_btnCopy != null)
+                    _btnCopy.Click -= value_1;
                 _btnCopy = value;
-                value_2 = _btnCopy;
-                if (value_2 != null)
-                    value_2.Click += value_1;
+                if (_btnCopy != null)
+                    _btnCopy.Click += value_1;
             }
         }
 
@@ -489,13 +483,11 @@ namespace GUI
             set
             {
                 System.EventHandler value_1 = btnPrint_Click;
-                var value_2 = _btnPrint;
-                if (value_2 != null)
-                    value_2.Click -= value_1;
+                if (_btnPrint != null)
+                    _btnPrint.Click -= value_1;
                 _btnPrint = value;
-                value_2 = _btnPrint;
-                if (value_2 != null)
-                    value_2.Click += value_1;
+                if (_btnPrint != null)
+                    _btnPrint.Click += value_1;
             }
         }
 
@@ -513,13 +505,11 @@ namespace GUI
             set
             {
                 System.EventHandler value_1 = btnExit_Click;
-                var value_2 = _btnExit;
-                if (value_2 != null)
-                    value_2.Click -= value_1;
+                if (_btnExit != null)
+                    _btnExit.Click -= value_1;
                 _btnExit = value;
-                value_2 = _btnExit;
-                if (value_2 != null)
-                    value_2.Click += value_1;
+                if (_btnExit != null)
+                    _btnExit.Click += value_1;
             }
         }
 

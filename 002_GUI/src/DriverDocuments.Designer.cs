@@ -64,16 +64,14 @@ namespace GUI
 			set
 			{
 				TreeViewEventHandler value2 = tvDocs_AfterSelect;
-				TreeView treeView = _tvDocs;
-				if (treeView != null)
+				if (_tvDocs != null)
 				{
-					treeView.AfterSelect -= value2;
+					_tvDocs.AfterSelect -= value2;
 				}
 				_tvDocs = value;
-				treeView = _tvDocs;
-				if (treeView != null)
+				if (_tvDocs != null)
 				{
-					treeView.AfterSelect += value2;
+					_tvDocs.AfterSelect += value2;
 				}
 			}
 		}
@@ -88,16 +86,14 @@ namespace GUI
 			set
 			{
 				EventHandler value2 = btnToDriverDocs_Click;
-				Button button = _btnToDriverDocs;
-				if (button != null)
+				if (_btnToDriverDocs != null)
 				{
-					button.Click -= value2;
+					_btnToDriverDocs.Click -= value2;
 				}
 				_btnToDriverDocs = value;
-				button = _btnToDriverDocs;
-				if (button != null)
+				if (_btnToDriverDocs != null)
 				{
-					button.Click += value2;
+					_btnToDriverDocs.Click += value2;
 				}
 			}
 		}

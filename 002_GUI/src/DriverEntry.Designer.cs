@@ -424,13 +424,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = new EventHandler(btnExit_Click);
-                var _btnExit_local = _btnExit;
-                if (_btnExit_local != null)
-                    _btnExit_local.Click -= value1;
+                if (_btnExit != null)
+                    _btnExit.Click -= value1;
                 _btnExit = value;
-                _btnExit_local = _btnExit;
-                if (_btnExit_local != null)
-                    _btnExit_local.Click += value1;
+                if (_btnExit != null)
+                    _btnExit.Click += value1;
             }
         }
 
@@ -448,13 +446,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = new EventHandler(btnSave_Click);
-                var _btnSave_local = _btnSave;
-                if (_btnSave_local != null)
-                    _btnSave_local.Click -= value1;
+                if (_btnSave != null)
+                    _btnSave.Click -= value1;
                 _btnSave = value;
-                _btnSave_local = _btnSave;
-                if (_btnSave_local != null)
-                    _btnSave_local.Click += value1;
+                if (_btnSave != null)
+                    _btnSave.Click += value1;
             }
         }
 
@@ -472,13 +468,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = new EventHandler(btnNew_Click);
-                var _btnNew_local = _btnNew;
-                if (_btnNew_local != null)
-                    _btnNew_local.Click -= value1;
+                if (_btnNew != null)
+                    _btnNew.Click -= value1;
                 _btnNew = value;
-                _btnNew_local = _btnNew;
-                if (_btnNew_local != null)
-                    _btnNew_local.Click += value1;
+                if (_btnNew != null)
+                    _btnNew.Click += value1;
             }
         }
 
@@ -503,13 +497,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = new EventHandler(tabNotes_Contents_Load);
-                var _tabNotes_Contents_local = _tabNotes_Contents;
-                if (_tabNotes_Contents_local != null)
-                    _tabNotes_Contents_local.Load -= value1;
+                if (_tabNotes_Contents != null)
+                    _tabNotes_Contents.Load -= value1;
                 _tabNotes_Contents = value;
-                _tabNotes_Contents_local = _tabNotes_Contents;
-                if (_tabNotes_Contents_local != null)
-                    _tabNotes_Contents_local.Load += value1;
+                if (_tabNotes_Contents != null)
+                    _tabNotes_Contents.Load += value1;
             }
         }
 
@@ -530,13 +522,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = new EventHandler(btnCopy_Click);
-                var _btnCopy_local = _btnCopy;
-                if (_btnCopy_local != null)
-                    _btnCopy_local.Click -= value1;
+                if (_btnCopy != null)
+                    _btnCopy.Click -= value1;
                 _btnCopy = value;
-                _btnCopy_local = _btnCopy;
-                if (_btnCopy_local != null)
-                    _btnCopy_local.Click += value1;
+                if (_btnCopy != null)
+                    _btnCopy.Click += value1;
             }
         }
 
@@ -560,13 +550,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => btnMove_Click();
-                var _btnMove_local = _btnMove;
-                if (_btnMove_local != null)
-                    _btnMove_local.Click -= value1;
+                if (_btnMove != null)
+                    _btnMove.Click -= value1;
                 _btnMove = value;
-                _btnMove_local = _btnMove;
-                if (_btnMove_local != null)
-                    _btnMove_local.Click += value1;
+                if (_btnMove != null)
+                    _btnMove.Click += value1;
             }
         }
 

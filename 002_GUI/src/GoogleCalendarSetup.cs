@@ -148,16 +148,14 @@ namespace GUI
         set
         {
             EventHandler value2 = btnResetPerms_Click;
-            Button btnResetPerms = _btnResetPerms;
-            if (btnResetPerms != null)
+            if (_btnResetPerms != null)
             {
-                btnResetPerms.Click -= value2;
+                _btnResetPerms.Click -= value2;
             }
             _btnResetPerms = value;
-            btnResetPerms = _btnResetPerms;
-            if (btnResetPerms != null)
+            if (_btnResetPerms != null)
             {
-                btnResetPerms.Click += value2;
+                _btnResetPerms.Click += value2;
             }
         }
     }
@@ -169,16 +167,14 @@ namespace GUI
         set
         {
             EventHandler value2 = btnSyncEvents_Click;
-            Button btnSyncEvents = _btnSyncEvents;
-            if (btnSyncEvents != null)
+            if (_btnSyncEvents != null)
             {
-                btnSyncEvents.Click -= value2;
+                _btnSyncEvents.Click -= value2;
             }
             _btnSyncEvents = value;
-            btnSyncEvents = _btnSyncEvents;
-            if (btnSyncEvents != null)
+            if (_btnSyncEvents != null)
             {
-                btnSyncEvents.Click += value2;
+                _btnSyncEvents.Click += value2;
             }
         }
     }
@@ -200,16 +196,14 @@ namespace GUI
         set
         {
             EventHandler value2 = btnExit_Click;
-            Button btnExit = _btnExit;
-            if (btnExit != null)
+            if (_btnExit != null)
             {
-                btnExit.Click -= value2;
+                _btnExit.Click -= value2;
             }
             _btnExit = value;
-            btnExit = _btnExit;
-            if (btnExit != null)
+            if (_btnExit != null)
             {
-                btnExit.Click += value2;
+                _btnExit.Click += value2;
             }
         }
     }

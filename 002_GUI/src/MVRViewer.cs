@@ -305,19 +305,17 @@ namespace GUI
                 // taking arguments is empty.
                 EventHandler handler = (a, b) => ddlContract_SelectedIndexChanged();
                 EventHandler handler2 = ddlContract_SelectedIndexChanged;
-                HintedComboBox ddlContractVB = _ddlContract;
-                if (ddlContractVB != null)
+                if (_ddlContract != null)
                 {
-                    ddlContractVB.SelectedIndexChanged -= handler;
-                    ddlContractVB.SelectedIndexChanged -= handler2;
+                    _ddlContract.SelectedIndexChanged -= handler;
+                    _ddlContract.SelectedIndexChanged -= handler2;
                 }
 
                 _ddlContract = value;
-                ddlContractVB = _ddlContract;
-                if (ddlContractVB != null)
+                if (_ddlContract != null)
                 {
-                    ddlContractVB.SelectedIndexChanged += handler;
-                    ddlContractVB.SelectedIndexChanged += handler2;
+                    _ddlContract.SelectedIndexChanged += handler;
+                    _ddlContract.SelectedIndexChanged += handler2;
                 }
             }
         }
@@ -334,19 +332,17 @@ namespace GUI
             {
                 EventHandler handler = (a, b) => ddlDriver_SelectedIndexChanged();
                 EventHandler handler2 = ddlDriver_SelectedIndexChanged;
-                HintedComboBox ddlDriverVB = _ddlDriver;
-                if (ddlDriverVB != null)
+                if (_ddlDriver != null)
                 {
-                    ddlDriverVB.SelectedIndexChanged -= handler;
-                    ddlDriverVB.SelectedIndexChanged -= handler2;
+                    _ddlDriver.SelectedIndexChanged -= handler;
+                    _ddlDriver.SelectedIndexChanged -= handler2;
                 }
 
                 _ddlDriver = value;
-                ddlDriverVB = _ddlDriver;
-                if (ddlDriverVB != null)
+                if (_ddlDriver != null)
                 {
-                    ddlDriverVB.SelectedIndexChanged += handler;
-                    ddlDriverVB.SelectedIndexChanged += handler2;
+                    _ddlDriver.SelectedIndexChanged += handler;
+                    _ddlDriver.SelectedIndexChanged += handler2;
                 }
             }
         }
@@ -419,19 +415,17 @@ namespace GUI
             {
                 EventHandler handler = (a, b) => btnSave_Click();
                 EventHandler handler2 = btnSave_Click;
-                Button btnSaveVB = _btnSave;
-                if (btnSaveVB != null)
+                if (_btnSave != null)
                 {
-                    btnSaveVB.Click -= handler;
-                    btnSaveVB.Click -= handler2;
+                    _btnSave.Click -= handler;
+                    _btnSave.Click -= handler2;
                 }
 
                 _btnSave = value;
-                btnSaveVB = _btnSave;
-                if (btnSaveVB != null)
+                if (_btnSave != null)
                 {
-                    btnSaveVB.Click += handler;
-                    btnSaveVB.Click += handler2;
+                    _btnSave.Click += handler;
+                    _btnSave.Click += handler2;
                 }
             }
         }
@@ -447,14 +441,12 @@ namespace GUI
             set
             {
                 EventHandler handler = (a, b) => btnExit_Click();
-                Button btnExitVB = _btnExit;
-                if (btnExitVB != null)
-                    btnExitVB.Click -= handler;
+                if (_btnExit != null)
+                    _btnExit.Click -= handler;
 
                 _btnExit = value;
-                btnExitVB = _btnExit;
-                if (btnExitVB != null)
-                    btnExitVB.Click += handler;
+                if (_btnExit != null)
+                    _btnExit.Click += handler;
             }
         }
 
@@ -553,14 +545,12 @@ namespace GUI
             set
             {
                 EventHandler handler = new EventHandler(btnEmailMVR_Click);
-                Button btnEmailMVRVB = _btnEmailMVR;
-                if (btnEmailMVRVB != null)
-                    btnEmailMVRVB.Click -= handler;
+                if (_btnEmailMVR != null)
+                    _btnEmailMVR.Click -= handler;
 
                 _btnEmailMVR = value;
-                btnEmailMVRVB = _btnEmailMVR;
-                if (btnEmailMVRVB != null)
-                    btnEmailMVRVB.Click += handler;
+                if (_btnEmailMVR != null)
+                    _btnEmailMVR.Click += handler;
             }
         }
 
@@ -575,14 +565,12 @@ namespace GUI
             set
             {
                 EventHandler handler = new EventHandler(btnAnnualReview_Click);
-                Button btnAnnualReviewVB = _btnAnnualReview;
-                if (btnAnnualReviewVB != null)
-                    btnAnnualReviewVB.Click -= handler;
+                if (_btnAnnualReview != null)
+                    _btnAnnualReview.Click -= handler;
 
                 _btnAnnualReview = value;
-                btnAnnualReviewVB = _btnAnnualReview;
-                if (btnAnnualReviewVB != null)
-                    btnAnnualReviewVB.Click += handler;
+                if (_btnAnnualReview != null)
+                    _btnAnnualReview.Click += handler;
             }
         }
 

@@ -220,13 +220,11 @@ namespace GUI
             set
             {
                 System.EventHandler value1 = gvContacts_SelectionChanged;
-                System.Windows.Forms.DataGridView argeventSender = _gvContacts;
-                if (argeventSender != null)
-                    argeventSender.SelectionChanged -= value1;
+                if (_gvContacts != null)
+                    _gvContacts.SelectionChanged -= value1;
                 _gvContacts = value;
-                argeventSender = _gvContacts;
-                if (argeventSender != null)
-                    argeventSender.SelectionChanged += value1;
+                if (_gvContacts != null)
+                    _gvContacts.SelectionChanged += value1;
             }
         }
 
@@ -246,13 +244,11 @@ namespace GUI
             set
             {
                 System.EventHandler value1 = btnAdd_Click;
-                PermissionButton argeventSender = _btnAdd;
-                if (argeventSender != null)
-                    argeventSender.Click -= value1;
+                if (_btnAdd != null)
+                    _btnAdd.Click -= value1;
                 _btnAdd = value;
-                argeventSender = _btnAdd;
-                if (argeventSender != null)
-                    argeventSender.Click += value1;
+                if (_btnAdd != null)
+                    _btnAdd.Click += value1;
             }
         }
 
@@ -272,13 +268,11 @@ namespace GUI
             set
             {
                 System.EventHandler value1 = btnEdit_Click;
-                PermissionButton argeventSender = _btnEdit;
-                if (argeventSender != null)
-                    argeventSender.Click -= value1;
+                if (_btnEdit != null)
+                    _btnEdit.Click -= value1;
                 _btnEdit = value;
-                argeventSender = _btnEdit;
-                if (argeventSender != null)
-                    argeventSender.Click += value1;
+                if (_btnEdit != null)
+                    _btnEdit.Click += value1;
             }
         }
 
@@ -298,13 +292,11 @@ namespace GUI
             set
             {
                 System.EventHandler value1 = btnDelete_Click;
-                PermissionButton argeventSender = _btnDelete;
-                if (argeventSender != null)
-                    argeventSender.Click -= value1;
+                if (_btnDelete != null)
+                    _btnDelete.Click -= value1;
                 _btnDelete = value;
-                argeventSender = _btnDelete;
-                if (argeventSender != null)
-                    argeventSender.Click += value1;
+                if (_btnDelete != null)
+                    _btnDelete.Click += value1;
             }
         }
 
@@ -324,13 +316,11 @@ namespace GUI
             set
             {
                 System.EventHandler value1 = btnDocs_Click;
-                System.Windows.Forms.Button argeventSender = _btnDocs;
-                if (argeventSender != null)
-                    argeventSender.Click -= value1;
+                if (_btnDocs != null)
+                    _btnDocs.Click -= value1;
                 _btnDocs = value;
-                argeventSender = _btnDocs;
-                if (argeventSender != null)
-                    argeventSender.Click += value1;
+                if (_btnDocs != null)
+                    _btnDocs.Click += value1;
             }
         }
 

@@ -27,17 +27,15 @@ namespace GUI
             set
             {
                 EventHandler value2 = (sender, e) => btnAdd_Click();
-                var btnAddVB = _btnAdd;
-                if (btnAddVB != null)
+                if (_btnAdd != null)
                 {
-                    btnAddVB.Click -= value2;
+                    _btnAdd.Click -= value2;
                 }
 
                 _btnAdd = value;
-                btnAddVB = _btnAdd;
-                if (btnAddVB != null)
+                if (_btnAdd != null)
                 {
-                    btnAddVB.Click += value2;
+                    _btnAdd.Click += value2;
                 }
             }
         }
@@ -53,17 +51,15 @@ namespace GUI
             set
             {
                 EventHandler value2 = (sender, e) => chkActiveOnly_CheckedChanged();
-                var chkActiveOnlyVB = _chkActiveOnly;
-                if (chkActiveOnlyVB != null)
+                if (_chkActiveOnly != null)
                 {
-                    chkActiveOnlyVB.CheckedChanged -= value2;
+                    _chkActiveOnly.CheckedChanged -= value2;
                 }
 
                 _chkActiveOnly = value;
-                chkActiveOnlyVB = _chkActiveOnly;
-                if (chkActiveOnlyVB != null)
+                if (_chkActiveOnly != null)
                 {
-                    chkActiveOnlyVB.CheckedChanged += value2;
+                    _chkActiveOnly.CheckedChanged += value2;
                 }
             }
         }
@@ -338,19 +334,17 @@ namespace GUI
             {
                 DataGridViewSortCompareEventHandler value2 = gvMaintenance_SortCompare;
                 EventHandler value3 = (sender, e) => gvMaintenance_SelectionChanged();
-                var gvMaintenanceVB = _gvMaintenance;
-                if (gvMaintenanceVB != null)
+                if (_gvMaintenance != null)
                 {
-                    gvMaintenanceVB.SelectionChanged -= value3;
-                    gvMaintenanceVB.SortCompare -= value2;
+                    _gvMaintenance.SelectionChanged -= value3;
+                    _gvMaintenance.SortCompare -= value2;
                 }
 
                 _gvMaintenance = value;
-                gvMaintenanceVB = _gvMaintenance;
-                if (gvMaintenanceVB != null)
+                if (_gvMaintenance != null)
                 {
-                    gvMaintenanceVB.SelectionChanged += value3;
-                    gvMaintenanceVB.SortCompare += value2;
+                    _gvMaintenance.SelectionChanged += value3;
+                    _gvMaintenance.SortCompare += value2;
                 }
             }
         }
@@ -366,17 +360,15 @@ namespace GUI
             set
             {
                 EventHandler value2 = (sender, e) => btnEdit_Click();
-                var btnEditVB = _btnEdit;
-                if (btnEditVB != null)
+                if (_btnEdit != null)
                 {
-                    btnEditVB.Click -= value2;
+                    _btnEdit.Click -= value2;
                 }
 
                 _btnEdit = value;
-                btnEditVB = _btnEdit;
-                if (btnEditVB != null)
+                if (_btnEdit != null)
                 {
-                    btnEditVB.Click += value2;
+                    _btnEdit.Click += value2;
                 }
             }
         }
@@ -392,17 +384,15 @@ namespace GUI
             set
             {
                 EventHandler value2 = (sender, e) => btnDelete_Click();
-                var btnDeleteVB = _btnDelete;
-                if (btnDeleteVB != null)
+                if (_btnDelete != null)
                 {
-                    btnDeleteVB.Click -= value2;
+                    _btnDelete.Click -= value2;
                 }
 
                 _btnDelete = value;
-                btnDeleteVB = _btnDelete;
-                if (btnDeleteVB != null)
+                if (_btnDelete != null)
                 {
-                    btnDeleteVB.Click += value2;
+                    _btnDelete.Click += value2;
                 }
             }
         }

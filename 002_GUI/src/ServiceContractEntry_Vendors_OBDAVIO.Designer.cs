@@ -261,16 +261,14 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 		set
 		{
 			EventHandler value2 = btnAdd_Click;
-			PermissionButton btnAdd = _btnAdd;
-			if (btnAdd != null)
+			if (_btnAdd != null)
 			{
-				btnAdd.Click -= value2;
+				_btnAdd.Click -= value2;
 			}
 			_btnAdd = value;
-			btnAdd = _btnAdd;
-			if (btnAdd != null)
+			if (_btnAdd != null)
 			{
-				btnAdd.Click += value2;
+				_btnAdd.Click += value2;
 			}
 		}
 	}
@@ -285,16 +283,14 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 		set
 		{
 			EventHandler value2 = btnEdit_Click;
-			PermissionButton btnEdit = _btnEdit;
-			if (btnEdit != null)
+			if (_btnEdit != null)
 			{
-				btnEdit.Click -= value2;
+				_btnEdit.Click -= value2;
 			}
 			_btnEdit = value;
-			btnEdit = _btnEdit;
-			if (btnEdit != null)
+			if (_btnEdit != null)
 			{
-				btnEdit.Click += value2;
+				_btnEdit.Click += value2;
 			}
 		}
 	}
@@ -309,16 +305,14 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 		set
 		{
 			EventHandler value2 = btnRemove_Click;
-			PermissionButton btnRemove = _btnRemove;
-			if (btnRemove != null)
+			if (_btnRemove != null)
 			{
-				btnRemove.Click -= value2;
+				_btnRemove.Click -= value2;
 			}
 			_btnRemove = value;
-			btnRemove = _btnRemove;
-			if (btnRemove != null)
+			if (_btnRemove != null)
 			{
-				btnRemove.Click += value2;
+				_btnRemove.Click += value2;
 			}
 		}
 	}

@@ -481,17 +481,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_CheckedChanged = (sender, e) => chkTrainingQuiz_CheckedChanged();
-				CheckBox obj = _chkTrainingQuiz;
-				if (obj != null)
+				if (_chkTrainingQuiz != null)
 				{
-					obj.CheckedChanged -= value_CheckedChanged;
+					_chkTrainingQuiz.CheckedChanged -= value_CheckedChanged;
 				}
 
 				_chkTrainingQuiz = value;
-				obj = _chkTrainingQuiz;
-				if (obj != null)
+				if (_chkTrainingQuiz != null)
 				{
-					obj.CheckedChanged += value_CheckedChanged;
+					_chkTrainingQuiz.CheckedChanged += value_CheckedChanged;
 				}
 
 			}
@@ -504,17 +502,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_Click = btnExit_Click;
-				Button obj = _btnExit;
-				if (obj != null)
+				if (_btnExit != null)
 				{
-					obj.Click -= value_Click;
+					_btnExit.Click -= value_Click;
 				}
 
 				_btnExit = value;
-				obj = _btnExit;
-				if (obj != null)
+				if (_btnExit != null)
 				{
-					obj.Click += value_Click;
+					_btnExit.Click += value_Click;
 				}
 
 			}
@@ -527,17 +523,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_Click = btnSave_Click;
-				Button obj = _btnSave;
-				if (obj != null)
+				if (_btnSave != null)
 				{
-					obj.Click -= value_Click;
+					_btnSave.Click -= value_Click;
 				}
 
 				_btnSave = value;
-				obj = _btnSave;
-				if (obj != null)
+				if (_btnSave != null)
 				{
-					obj.Click += value_Click;
+					_btnSave.Click += value_Click;
 				}
 
 			}
@@ -550,17 +544,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_Click = btnNew_Click;
-				Button obj = _btnNew;
-				if (obj != null)
+				if (_btnNew != null)
 				{
-					obj.Click -= value_Click;
+					_btnNew.Click -= value_Click;
 				}
 
 				_btnNew = value;
-				obj = _btnNew;
-				if (obj != null)
+				if (_btnNew != null)
 				{
-					obj.Click += value_Click;
+					_btnNew.Click += value_Click;
 				}
 
 			}
@@ -594,17 +586,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_CheckedChanged = chkExpires_CheckedChanged;
-				CheckBox obj = _chkExpires;
-				if (obj != null)
+				if (_chkExpires != null)
 				{
-					obj.CheckedChanged -= value_CheckedChanged;
+					_chkExpires.CheckedChanged -= value_CheckedChanged;
 				}
 
 				_chkExpires = value;
-				obj = _chkExpires;
-				if (obj != null)
+				if (_chkExpires != null)
 				{
-					obj.CheckedChanged += value_CheckedChanged;
+					_chkExpires.CheckedChanged += value_CheckedChanged;
 				}
 
 			}
@@ -694,17 +684,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_ValueChanged = (sender, e) => dtTraining_();
-				DateTimePicker obj = _dtTraining;
-				if (obj != null)
+				if (_dtTraining != null)
 				{
-					obj.ValueChanged -= value_ValueChanged;
+					_dtTraining.ValueChanged -= value_ValueChanged;
 				}
 
 				_dtTraining = value;
-				obj = _dtTraining;
-				if (obj != null)
+				if (_dtTraining != null)
 				{
-					obj.ValueChanged += value_ValueChanged;
+					_dtTraining.ValueChanged += value_ValueChanged;
 				}
 
 			}
@@ -724,17 +712,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_SelectedIndexChanged = ddlTrainingTopic_SelectedIndexChanged;
-				HintedComboBox obj = _ddlTrainingTopic;
-				if (obj != null)
+				if (_ddlTrainingTopic != null)
 				{
-					obj.SelectedIndexChanged -= value_SelectedIndexChanged;
+					_ddlTrainingTopic.SelectedIndexChanged -= value_SelectedIndexChanged;
 				}
 
 				_ddlTrainingTopic = value;
-				obj = _ddlTrainingTopic;
-				if (obj != null)
+				if (_ddlTrainingTopic != null)
 				{
-					obj.SelectedIndexChanged += value_SelectedIndexChanged;
+					_ddlTrainingTopic.SelectedIndexChanged += value_SelectedIndexChanged;
 				}
 
 			}
@@ -747,17 +733,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_TextChanged = txtDriver_TextChanged;
-				TextBox obj = _txtDriverName;
-				if (obj != null)
+				if (_txtDriverName != null)
 				{
-					obj.TextChanged -= value_TextChanged;
+					_txtDriverName.TextChanged -= value_TextChanged;
 				}
 
 				_txtDriverName = value;
-				obj = _txtDriverName;
-				if (obj != null)
+				if (_txtDriverName != null)
 				{
-					obj.TextChanged += value_TextChanged;
+					_txtDriverName.TextChanged += value_TextChanged;
 				}
 
 			}
@@ -770,17 +754,15 @@ namespace GUI
 			set
 			{
 				EventHandler value_SelectedIndexChanged = ddlDriver_SelectedIndexChanged;
-				HintedComboBox obj = _ddlDriver;
-				if (obj != null)
+				if (_ddlDriver != null)
 				{
-					obj.SelectedIndexChanged -= value_SelectedIndexChanged;
+					_ddlDriver.SelectedIndexChanged -= value_SelectedIndexChanged;
 				}
 
 				_ddlDriver = value;
-				obj = _ddlDriver;
-				if (obj != null)
+				if (_ddlDriver != null)
 				{
-					obj.SelectedIndexChanged += value_SelectedIndexChanged;
+					_ddlDriver.SelectedIndexChanged += value_SelectedIndexChanged;
 				}
 
 			}
