@@ -226,17 +226,15 @@ namespace GUI
             set
             {
                 var eventHandler = new global::System.EventHandler(btnExit_Click);
-                global::System.Windows.Forms.Button temp = _btnExit;
-                if (temp is object)
+                if (_btnExit is object)
                 {
-                    temp.Click -= eventHandler;
+                    _btnExit.Click -= eventHandler;
                 }
 
                 _btnExit = value;
-                temp = _btnExit;
-                if (temp is object)
+                if (_btnExit is object)
                 {
-                    temp.Click += eventHandler;
+                    _btnExit.Click += eventHandler;
                 }
             }
         }
@@ -251,17 +249,15 @@ namespace GUI
             set
             {
                 var eventHandler = new global::System.EventHandler(btnSave_Click);
-                global::System.Windows.Forms.Button temp = _btnSave;
-                if (temp is object)
+                if (_btnSave is object)
                 {
-                    temp.Click -= eventHandler;
+                    _btnSave.Click -= eventHandler;
                 }
 
                 _btnSave = value;
-                temp = _btnSave;
-                if (temp is object)
+                if (_btnSave is object)
                 {
-                    temp.Click += eventHandler;
+                    _btnSave.Click += eventHandler;
                 }
             }
         }
@@ -276,17 +272,15 @@ namespace GUI
             set
             {
                 var eventHandler = new global::System.EventHandler(btnNew_Click);
-                global::System.Windows.Forms.Button temp = _btnNew;
-                if (temp is object)
+                if (_btnNew is object)
                 {
-                    temp.Click -= eventHandler;
+                    _btnNew.Click -= eventHandler;
                 }
 
                 _btnNew = value;
-                temp = _btnNew;
-                if (temp is object)
+                if (_btnNew is object)
                 {
-                    temp.Click += eventHandler;
+                    _btnNew.Click += eventHandler;
                 }
             }
         }
@@ -301,17 +295,15 @@ namespace GUI
             set
             {
                 var eventHandler = new global::System.EventHandler(btnPrint_Click);
-                global::System.Windows.Forms.Button temp = _btnPrint;
-                if (temp is object)
+                if (_btnPrint is object)
                 {
-                    temp.Click -= eventHandler;
+                    _btnPrint.Click -= eventHandler;
                 }
 
                 _btnPrint = value;
-                temp = _btnPrint;
-                if (temp is object)
+                if (_btnPrint is object)
                 {
-                    temp.Click += eventHandler;
+                    _btnPrint.Click += eventHandler;
                 }
             }
         }

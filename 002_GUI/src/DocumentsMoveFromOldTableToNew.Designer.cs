@@ -106,17 +106,15 @@ namespace GUI
             set
             {
                 EventHandler value_Click = this.btnMoveDocs_Click;
-                var withBlock = _btnMoveDocs;
-                if (withBlock is object)
+                if (_btnMoveDocs is object)
                 {
-                    withBlock.Click -= value_Click;
+                    _btnMoveDocs.Click -= value_Click;
                 }
 
                 _btnMoveDocs = value;
-                withBlock = _btnMoveDocs;
-                if (withBlock is object)
+                if (_btnMoveDocs is object)
                 {
-                    withBlock.Click += value_Click;
+                    _btnMoveDocs.Click += value_Click;
                 }
             }
         }
@@ -133,17 +131,15 @@ namespace GUI
             set
             {
                 EventHandler value_Click = this.btnExit_Click;
-                var withBlock = _btnExit;
-                if (withBlock is object)
+                if (_btnExit is object)
                 {
-                    withBlock.Click -= value_Click;
+                    _btnExit.Click -= value_Click;
                 }
 
                 _btnExit = value;
-                withBlock = _btnExit;
-                if (withBlock is object)
+                if (_btnExit is object)
                 {
-                    withBlock.Click += value_Click;
+                    _btnExit.Click += value_Click;
                 }
             }
         }

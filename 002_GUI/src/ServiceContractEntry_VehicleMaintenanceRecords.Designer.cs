@@ -187,17 +187,15 @@ namespace GUI
             set
             {
                 global::System.EventHandler value_Click = (s, e) => btnDelete_Click();
-                var argbtnDeleteServiceItem = _btnDeleteServiceItem;
-                if (argbtnDeleteServiceItem is object)
+                if (_btnDeleteServiceItem is object)
                 {
-                    argbtnDeleteServiceItem.Click -= value_Click;
+                    _btnDeleteServiceItem.Click -= value_Click;
                 }
 
                 _btnDeleteServiceItem = value;
-                argbtnDeleteServiceItem = _btnDeleteServiceItem;
-                if (argbtnDeleteServiceItem is object)
+                if (_btnDeleteServiceItem is object)
                 {
-                    argbtnDeleteServiceItem.Click += value_Click;
+                    _btnDeleteServiceItem.Click += value_Click;
                 }
             }
         }
@@ -215,17 +213,15 @@ namespace GUI
             set
             {
                 global::System.EventHandler value_Click = (s, e) => btnEdit_Click();
-                var argbtnEditServiceItem = _btnEditServiceItem;
-                if (argbtnEditServiceItem is object)
+                if (_btnEditServiceItem is object)
                 {
-                    argbtnEditServiceItem.Click -= value_Click;
+                    _btnEditServiceItem.Click -= value_Click;
                 }
 
                 _btnEditServiceItem = value;
-                argbtnEditServiceItem = _btnEditServiceItem;
-                if (argbtnEditServiceItem is object)
+                if (_btnEditServiceItem is object)
                 {
-                    argbtnEditServiceItem.Click += value_Click;
+                    _btnEditServiceItem.Click += value_Click;
                 }
             }
         }
@@ -243,17 +239,15 @@ namespace GUI
             set
             {
                 global::System.EventHandler value_Click = (s, e) => btnAdd_Click();
-                var argbtnAddServiceItem = _btnAddServiceItem;
-                if (argbtnAddServiceItem is object)
+                if (_btnAddServiceItem is object)
                 {
-                    argbtnAddServiceItem.Click -= value_Click;
+                    _btnAddServiceItem.Click -= value_Click;
                 }
 
                 _btnAddServiceItem = value;
-                argbtnAddServiceItem = _btnAddServiceItem;
-                if (argbtnAddServiceItem is object)
+                if (_btnAddServiceItem is object)
                 {
-                    argbtnAddServiceItem.Click += value_Click;
+                    _btnAddServiceItem.Click += value_Click;
                 }
             }
         }
@@ -272,19 +266,17 @@ namespace GUI
             {
                 global::System.EventHandler value_SelectionChanged = (s, e) => gvServiceItems_SelectionChanged();
                 global::System.Windows.Forms.DataGridViewSortCompareEventHandler value_SortCompare = gvServiceItems_SortCompare;
-                var arggvServiceItems = _gvServiceItems;
-                if (arggvServiceItems is object)
+                if (_gvServiceItems is object)
                 {
-                    arggvServiceItems.SelectionChanged -= value_SelectionChanged;
-                    arggvServiceItems.SortCompare -= value_SortCompare;
+                    _gvServiceItems.SelectionChanged -= value_SelectionChanged;
+                    _gvServiceItems.SortCompare -= value_SortCompare;
                 }
 
                 _gvServiceItems = value;
-                arggvServiceItems = _gvServiceItems;
-                if (arggvServiceItems is object)
+                if (_gvServiceItems is object)
                 {
-                    arggvServiceItems.SelectionChanged += value_SelectionChanged;
-                    arggvServiceItems.SortCompare += value_SortCompare;
+                    _gvServiceItems.SelectionChanged += value_SelectionChanged;
+                    _gvServiceItems.SortCompare += value_SortCompare;
                 }
             }
         }
