@@ -201,8 +201,8 @@ namespace GUI
                     int index = ddl.Items.Count == 0 || ((ListItem)ddl.Items[0]).Value != 0 ? 0 : 1;
                     // Id 0 gets an empty title, so asking for 0 in a list without it adds a blank
                     // entry rather than an error line.
-                    string str = id == 0 ? "" : "(error - not found)";
-                    ddl.Items.Insert(index, new ListItem(str, id));
+                    string placeholder = id == 0 ? "" : "(error - not found)";
+                    ddl.Items.Insert(index, new ListItem(placeholder, id));
                     ddl.SelectedIndex = index;
                 }
                 else
@@ -292,23 +292,23 @@ namespace GUI
             }
             else if (@this is CheckedListBox)
             {
-                var obj = (CheckedListBox)@this;
-                int loopTo = obj.Items.Count - 1;
+                var checkedList = (CheckedListBox)@this;
+                int loopTo = checkedList.Items.Count - 1;
                 for (int i = loopTo; i >= 0; i -= 1)
-                    obj.SetItemChecked(i, false);
+                    checkedList.SetItemChecked(i, false);
             }
             else if (@this is ComboBox)
             {
-                var obj = (ComboBox)@this;
+                var combo = (ComboBox)@this;
                 // Only selects when there are items, because setting SelectedIndex to 0 on an
                 // empty combo throws.
-                if (obj.Items.Count > 0)
-                    obj.SelectedIndex = 0;
+                if (combo.Items.Count > 0)
+                    combo.SelectedIndex = 0;
             }
             else if (@this is DateTimePicker)
             {
-                var obj = (DateTimePicker)@this;
-                obj.Value = DateAndTime.Now;
+                var picker = (DateTimePicker)@this;
+                picker.Value = DateAndTime.Now;
             }
             else
             {
@@ -708,8 +708,7 @@ namespace GUI
             if (id > 0 && lst.SelectedIndex == -1)
             {
                 int index = lst.Items.Count == 0 || ((ListItem)lst.Items[0]).Value != 0 ? 0 : 1;
-                string str = "(error - not found)";
-                lst.Items.Insert(index, new ListItem(str, id));
+                lst.Items.Insert(index, new ListItem("(error - not found)", id));
                 lst.SelectedIndex = index;
             }
         }

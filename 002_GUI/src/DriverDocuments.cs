@@ -38,45 +38,45 @@ public partial class DriverDocuments : UserControl
 				sqlCommand.Parameters.Add(new SqlParameter("@CategoryID", SqlDbType.BigInt)).Value = GUI.My.MyProject.Forms.MDI.DocCategoryID_Driver;
 				sqlCommand.CommandText = commandText;
 				SqlDataReader sqlDataReader = sqlCommand.ExecuteReader();
-				string text = "";
-				string text2 = "";
-				string iIf = "";
-				string iIf2 = "";
-				// num is the index of the last category node added and num2 the index of the last
+				string category = "";
+				string previousCategory = "";
+				string subCategory = "";
+				string previousSubCategory = "";
+				// categoryIndex is the index of the last category node added and subCategoryIndex the index of the last
 				// subcategory under it. Both start at -1 so the first row's increments land on 0.
-				int num = -1;
-				short num2 = -1;
+				int categoryIndex = -1;
+				short subCategoryIndex = -1;
 				tvDocs.Nodes.Clear();
 				while (sqlDataReader.Read())
 				{
-					text = Conversions.ToString(sqlDataReader["Category"]);
+					category = Conversions.ToString(sqlDataReader["Category"]);
 					// An empty subcategory name is grouped under "No Category", and that text is
 					// what the change test below compares.
-					iIf = Conversions.ToString(Interaction.IIf(Operators.ConditionalCompareObjectNotEqual(sqlDataReader["SubCategory"], "", TextCompare: false), RuntimeHelpers.GetObjectValue(sqlDataReader["SubCategory"]), "No Category"));
-					if (Operators.CompareString(text, text2, TextCompare: false) != 0)
+					subCategory = Conversions.ToString(Interaction.IIf(Operators.ConditionalCompareObjectNotEqual(sqlDataReader["SubCategory"], "", TextCompare: false), RuntimeHelpers.GetObjectValue(sqlDataReader["SubCategory"]), "No Category"));
+					if (Operators.CompareString(category, previousCategory, TextCompare: false) != 0)
 					{
 						// Category nodes are keyed by CategoryID, subcategory nodes by
 						// SubCategoryID and document nodes by document ID. tvDocs_AfterSelect
 						// reads these keys back from Node.Name.
-						tvDocs.Nodes.Add(Conversions.ToString(sqlDataReader["CategoryID"]), text);
-						num++;
-						num2 = -1;
+						tvDocs.Nodes.Add(Conversions.ToString(sqlDataReader["CategoryID"]), category);
+						categoryIndex++;
+						subCategoryIndex = -1;
 					}
 					// A new category always starts a new subcategory, even when its subcategory
-					// text matches the previous row's, because num2 was reset to -1.
-					if (Operators.CompareString(iIf, iIf2, TextCompare: false) != 0 || Operators.CompareString(text, text2, TextCompare: false) != 0)
+					// text matches the previous row's, because subCategoryIndex was reset to -1.
+					if (Operators.CompareString(subCategory, previousSubCategory, TextCompare: false) != 0 || Operators.CompareString(category, previousCategory, TextCompare: false) != 0)
 					{
-						TreeNode treeNode = tvDocs.Nodes[num];
-						treeNode.Nodes.Add(Conversions.ToString(sqlDataReader["SubCategoryID"]), iIf);
-						// num2 is a short with checked arithmetic, so a category with more than
+						TreeNode treeNode = tvDocs.Nodes[categoryIndex];
+						treeNode.Nodes.Add(Conversions.ToString(sqlDataReader["SubCategoryID"]), subCategory);
+						// subCategoryIndex is a short with checked arithmetic, so a category with more than
 						// 32767 subcategories throws OverflowException.
-						num2 = (short)checked(num2 + 1);
+						subCategoryIndex = (short)checked(subCategoryIndex + 1);
 					}
-					TreeNode treeNode2 = tvDocs.Nodes[num];
-					TreeNode treeNode3 = treeNode2.Nodes[num2];
+					TreeNode treeNode2 = tvDocs.Nodes[categoryIndex];
+					TreeNode treeNode3 = treeNode2.Nodes[subCategoryIndex];
 					treeNode3.Nodes.Add(Conversions.ToString(sqlDataReader["ID"]), Conversions.ToString(Operators.ConcatenateObject(sqlDataReader["DocName"], Interaction.IIf(Conversions.ToBoolean(sqlDataReader["Deleted"]), " (DELETED)", ""))));
-					text2 = text;
-					iIf2 = iIf;
+					previousCategory = category;
+					previousSubCategory = subCategory;
 				}
 				sqlDataReader.Close();
 				tvDocs.ExpandAll();
@@ -123,10 +123,10 @@ public partial class DriverDocuments : UserControl
 					txtDocID.Text = Conversions.ToString(sqlDataReader["DocumentID"]);
 					// The temp file is named DocumentID.FileType, for example 42.pdf. It is
 					// overwritten on every view of the same document.
-					string text = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(System.IO.Path.GetTempPath(), sqlDataReader["DocumentID"]), "."), sqlDataReader["FileType"]));
-					byte[] array = (byte[])sqlDataReader["DocBlob"];
-					System.IO.MemoryStream memoryStream = new System.IO.MemoryStream(array);
-					System.IO.FileStream fileStream = new System.IO.FileStream(text, System.IO.FileMode.Create, System.IO.FileAccess.Write);
+					string tempFile = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(Operators.ConcatenateObject(System.IO.Path.GetTempPath(), sqlDataReader["DocumentID"]), "."), sqlDataReader["FileType"]));
+					byte[] docBlob = (byte[])sqlDataReader["DocBlob"];
+					System.IO.MemoryStream memoryStream = new System.IO.MemoryStream(docBlob);
+					System.IO.FileStream fileStream = new System.IO.FileStream(tempFile, System.IO.FileMode.Create, System.IO.FileAccess.Write);
 					try
 					{
 						memoryStream.WriteTo(fileStream);
@@ -136,10 +136,10 @@ public partial class DriverDocuments : UserControl
 						fileStream.Close();
 						memoryStream.Close();
 					}
-					array = null;
+					docBlob = null;
 					memoryStream = null;
 					fileStream = null;
-					wbDoc.Navigate(text);
+					wbDoc.Navigate(tempFile);
 				}
 				sqlDataReader.Close();
 			}
@@ -185,10 +185,10 @@ public partial class DriverDocuments : UserControl
 					txtDocID.Text = "";
 					// Web-application pages are written as ID.pdf in the same temp folder as
 					// stored documents, so the two ID ranges can share file names.
-					string text = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(System.IO.Path.GetTempPath(), sqlDataReader["ID"]), ".pdf"));
-					byte[] array = (byte[])sqlDataReader["pdfData"];
-					System.IO.MemoryStream memoryStream = new System.IO.MemoryStream(array);
-					System.IO.FileStream fileStream = new System.IO.FileStream(text, System.IO.FileMode.Create, System.IO.FileAccess.Write);
+					string tempFile = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(System.IO.Path.GetTempPath(), sqlDataReader["ID"]), ".pdf"));
+					byte[] pdfData = (byte[])sqlDataReader["pdfData"];
+					System.IO.MemoryStream memoryStream = new System.IO.MemoryStream(pdfData);
+					System.IO.FileStream fileStream = new System.IO.FileStream(tempFile, System.IO.FileMode.Create, System.IO.FileAccess.Write);
 					try
 					{
 						memoryStream.WriteTo(fileStream);
@@ -198,10 +198,10 @@ public partial class DriverDocuments : UserControl
 						fileStream.Close();
 						memoryStream.Close();
 					}
-					array = null;
+					pdfData = null;
 					memoryStream = null;
 					fileStream = null;
-					wbDoc.Navigate(text);
+					wbDoc.Navigate(tempFile);
 				}
 				sqlDataReader.Close();
 			}
@@ -237,10 +237,10 @@ public partial class DriverDocuments : UserControl
 				{
 					using System.IO.MemoryStream memoryStream = new System.IO.MemoryStream((byte[])sqlDataReader[0]);
 					using PdfDocument pdfDocument2 = PdfReader.Open(memoryStream, PdfDocumentOpenMode.Import);
-					int num = checked(pdfDocument2.PageCount - 1);
-					for (int num2 = 0; num2 <= num; num2 = checked(num2 + 1))
+					int lastPageIndex = checked(pdfDocument2.PageCount - 1);
+					for (int pageIndex = 0; pageIndex <= lastPageIndex; pageIndex = checked(pageIndex + 1))
 					{
-						pdfDocument.AddPage(pdfDocument2.Pages[num2]);
+						pdfDocument.AddPage(pdfDocument2.Pages[pageIndex]);
 					}
 				}
 			}
@@ -248,16 +248,16 @@ public partial class DriverDocuments : UserControl
 			// content.
 			if (pdfDocument.PageCount > 0)
 			{
-				string text = System.IO.Path.GetTempPath() + "DALMETO\\";
-				if (!System.IO.Directory.Exists(text))
+				string tempFolder = System.IO.Path.GetTempPath() + "DALMETO\\";
+				if (!System.IO.Directory.Exists(tempFolder))
 				{
-					System.IO.Directory.CreateDirectory(text);
+					System.IO.Directory.CreateDirectory(tempFolder);
 				}
 				// One file per driver, for example AllAppDocs-17.pdf. It is rewritten on each
 				// selection.
-				string text2 = $"{text}AllAppDocs-{DriverEntry._DriverId}.pdf";
-				pdfDocument.Save(text2);
-				wbDoc.Navigate(text2);
+				string allDocsFile = $"{tempFolder}AllAppDocs-{DriverEntry._DriverId}.pdf";
+				pdfDocument.Save(allDocsFile);
+				wbDoc.Navigate(allDocsFile);
 			}
 		}
 		catch (Exception ex)

@@ -1515,30 +1515,30 @@ namespace GUI
             this.lbl10.Text = scores[9].name + ":";
             this.lbl11.Text = scores[10].name + ":";
             this.lbl12.Text = scores[11].name + ":";
-            float num;
+            float labelWidth;
             using (Graphics g = this.lbl1.CreateGraphics())
             {
                 System.Drawing.Font font = this.lbl1.Font;
-                num = (float)Math.Max((double)(from score in (System.Collections.Generic.IEnumerable<CompanySettings.SafetyScore>)scores select g.MeasureString(score.name + ":", font).Width).Max(), 64.0);
+                labelWidth = (float)Math.Max((double)(from score in (System.Collections.Generic.IEnumerable<CompanySettings.SafetyScore>)scores select g.MeasureString(score.name + ":", font).Width).Max(), 64.0);
             }
             checked
             {
-                this.Width = (int)Math.Round((double)(this.Width + (num - 64f)));
-                this.MinimumSize = new Size((int)Math.Round((double)(358f + (num - 64f))), this.MinimumSize.Height);
-                this.Panel1.Left = (int)Math.Round((double)(12f + (num - 64f)));
-                this.Panel2.Left = (int)Math.Round((double)(82f + (num - 64f)));
-                this.lbl1.Width = (int)Math.Round((double)num);
-                this.lbl2.Width = (int)Math.Round((double)num);
-                this.lbl3.Width = (int)Math.Round((double)num);
-                this.lbl4.Width = (int)Math.Round((double)num);
-                this.lbl5.Width = (int)Math.Round((double)num);
-                this.lbl6.Width = (int)Math.Round((double)num);
-                this.lbl7.Width = (int)Math.Round((double)num);
-                this.lbl8.Width = (int)Math.Round((double)num);
-                this.lbl9.Width = (int)Math.Round((double)num);
-                this.lbl10.Width = (int)Math.Round((double)num);
-                this.lbl11.Width = (int)Math.Round((double)num);
-                this.lbl12.Width = (int)Math.Round((double)num);
+                this.Width = (int)Math.Round((double)(this.Width + (labelWidth - 64f)));
+                this.MinimumSize = new Size((int)Math.Round((double)(358f + (labelWidth - 64f))), this.MinimumSize.Height);
+                this.Panel1.Left = (int)Math.Round((double)(12f + (labelWidth - 64f)));
+                this.Panel2.Left = (int)Math.Round((double)(82f + (labelWidth - 64f)));
+                this.lbl1.Width = (int)Math.Round((double)labelWidth);
+                this.lbl2.Width = (int)Math.Round((double)labelWidth);
+                this.lbl3.Width = (int)Math.Round((double)labelWidth);
+                this.lbl4.Width = (int)Math.Round((double)labelWidth);
+                this.lbl5.Width = (int)Math.Round((double)labelWidth);
+                this.lbl6.Width = (int)Math.Round((double)labelWidth);
+                this.lbl7.Width = (int)Math.Round((double)labelWidth);
+                this.lbl8.Width = (int)Math.Round((double)labelWidth);
+                this.lbl9.Width = (int)Math.Round((double)labelWidth);
+                this.lbl10.Width = (int)Math.Round((double)labelWidth);
+                this.lbl11.Width = (int)Math.Round((double)labelWidth);
+                this.lbl12.Width = (int)Math.Round((double)labelWidth);
                 this.UpdatePerPermissions(User.current.GeneratePermissionFunc());
                 this._monitor = new SaveMonitor(this, null);
             }

@@ -104,21 +104,21 @@ namespace GUI
             SqlConnection sqlConnection1 = new SqlConnection(Logic.Database.ConnectionString);
             SqlCommand sqlCommand1 = new SqlCommand();
             SqlCommand sqlCommand2 = new SqlCommand();
-            string text4 = "";
+            string companyName = "";
             string emailTo = "";
-            string text6 = "";
-            string text7 = "";
+            string batchEmailTo = "";
+            string batchIds = "";
             string subject = "";
-            string text8 = "";
+            string emailFooter = "";
             string emailBody = "";
             string emailFrom = "";
             string EmailFromPW = "";
             string emailFromName = "";
-            string textfiles = "";
-            string text11 = "";
-            string text12 = "";
-            string text13 = "";
-            string text14 = "";
+            string singleEmailSubject = "";
+            string singleEmailBody = "";
+            string dpqCompleteSubject = "";
+            string servicesChangedSubject = "";
+            string attachmentPath = "";
             string emailFrom2 = "";
             string emailHost = "";
             string emailPort = "";
@@ -137,10 +137,10 @@ namespace GUI
                 // If there is no company row, the footer, subjects and server settings stay empty.
                 if (SR.Read())
                 {
-                    text4 = Conversions.ToString(SR["Name"]);
-                    text8 = Conversions.ToString(SR["AutomationServerEmailFooter"]);
-                    text12 = Conversions.ToString(SR["DPQCompleteEmailSubject"]);
-                    text13 = Conversions.ToString(SR["emailContractServicesChangedSubject"]);
+                    companyName = Conversions.ToString(SR["Name"]);
+                    emailFooter = Conversions.ToString(SR["AutomationServerEmailFooter"]);
+                    dpqCompleteSubject = Conversions.ToString(SR["DPQCompleteEmailSubject"]);
+                    servicesChangedSubject = Conversions.ToString(SR["emailContractServicesChangedSubject"]);
                     emailHost = Conversions.ToString(SR["AutomationServerEmailServer"]);
                     emailPort = Conversions.ToString(SR["AutomationServerEmailServerPort"]);
                 }
@@ -157,21 +157,21 @@ namespace GUI
                     // A batch is flushed when the recipient or the sender differs from the batch
                     // being built. The empty checks keep the first row from flushing nothing. This
                     // grouping works only because the query orders rows by EmailTo, then ID.
-                    if ((!String.Equals(emailTo, text6, StringComparison.OrdinalIgnoreCase) & !String.Equals(text6, "", StringComparison.OrdinalIgnoreCase)) | (!String.Equals(emailFrom, emailFrom2, StringComparison.OrdinalIgnoreCase) & !String.Equals(emailFrom2, "", StringComparison.OrdinalIgnoreCase)))
+                    if ((!String.Equals(emailTo, batchEmailTo, StringComparison.OrdinalIgnoreCase) & !String.Equals(batchEmailTo, "", StringComparison.OrdinalIgnoreCase)) | (!String.Equals(emailFrom, emailFrom2, StringComparison.OrdinalIgnoreCase) & !String.Equals(emailFrom2, "", StringComparison.OrdinalIgnoreCase)))
                     {
                         // Standalone rows never add IDs, so an empty list means there is no
                         // pending batch to send.
-                        if (!String.Equals(text7, "", StringComparison.OrdinalIgnoreCase))
+                        if (!String.Equals(batchIds, "", StringComparison.OrdinalIgnoreCase))
                         {
-                            emailBody = emailBody + "\r\n\r\n\r\n" + text8;
-                            // The batch goes to its own recipient and sender (text6, emailFrom2).
+                            emailBody = emailBody + "\r\n\r\n\r\n" + emailFooter;
+                            // The batch goes to its own recipient and sender (batchEmailTo, emailFrom2).
                             // The name and password still belong to the previous row, because they
                             // are reassigned only after this block.
-                            string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom2, emailFromName, EmailFromPW, text6, subject, emailBody, "");
+                            string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom2, emailFromName, EmailFromPW, batchEmailTo, subject, emailBody, "");
                             if (String.Equals(return_data, "Success", StringComparison.OrdinalIgnoreCase))
                             {
                                 // All rows merged into the message are marked sent together.
-                                sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (" + text7 + ")";
+                                sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (" + batchIds + ")";
                             }
                             else
                             {
@@ -180,13 +180,13 @@ namespace GUI
                                 sqlCommand2.Parameters.Clear();
                                 // On failure, the rows stay unsent, so they are read again on the
                                 // next run. The error text is stored.
-                                sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + DateAndTime.Now.ToString("s") + "',ErrorMessage=@ErrorMessage WHERE ID IN (" + text7 + ")";
+                                sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + DateAndTime.Now.ToString("s") + "',ErrorMessage=@ErrorMessage WHERE ID IN (" + batchIds + ")";
                                 sqlCommand2.Parameters.AddWithValue("@ErrorMessage", return_data);
                             }
 
                             sqlCommand2.ExecuteNonQuery();
                             emailBody = "";
-                            text7 = "";
+                            batchIds = "";
                             // This counts messages, not rows. A batch of three rows adds one.
                             this.Count_Emails = checked(this.Count_Emails + 1L);
                         }
@@ -197,20 +197,20 @@ namespace GUI
                     EmailFromPW = Conversions.ToString(SR["FROMPW"]);
                     // Special subjects and any row with an attachment are sent alone with their
                     // own subject, outside the batch.
-                    if (Conversions.ToBoolean(Operators.OrObject(Operators.OrObject(Operators.OrObject(Operators.CompareObjectEqual(SR["EmailSubject"], "New Client Notification", false), Operators.CompareObjectEqual(SR["EmailSubject"], text12, false)), Operators.CompareObjectEqual(SR["EmailSubject"], text13, false)), Operators.CompareObjectNotEqual(SR["AttachmentName"], "", false))))
+                    if (Conversions.ToBoolean(Operators.OrObject(Operators.OrObject(Operators.OrObject(Operators.CompareObjectEqual(SR["EmailSubject"], "New Client Notification", false), Operators.CompareObjectEqual(SR["EmailSubject"], dpqCompleteSubject, false)), Operators.CompareObjectEqual(SR["EmailSubject"], servicesChangedSubject, false)), Operators.CompareObjectNotEqual(SR["AttachmentName"], "", false))))
                     {
-                        textfiles = Conversions.ToString(SR["EmailSubject"]);
-                        text11 = Conversions.ToString(Operators.ConcatenateObject(SR["EmailBody"], "\r\n"));
+                        singleEmailSubject = Conversions.ToString(SR["EmailSubject"]);
+                        singleEmailBody = Conversions.ToString(Operators.ConcatenateObject(SR["EmailBody"], "\r\n"));
                         if (Operators.ConditionalCompareObjectNotEqual(SR["AttachmentName"], "", false))
                         {
                             // The file is written under C:\temp. Commas are removed, and slashes
                             // or backslashes become dashes, so the name cannot add folders. For
                             // example, "a/b,c.pdf" becomes "a-bc.pdf".
-                            text14 = "C:\\temp\\" + Strings.Replace(Strings.Replace(Strings.Replace(Conversions.ToString(SR["AttachmentName"]), ",", "", 1, -1, CompareMethod.Binary), "/", "-", 1, -1, CompareMethod.Binary), "\\", "-", 1, -1, CompareMethod.Binary);
+                            attachmentPath = "C:\\temp\\" + Strings.Replace(Strings.Replace(Strings.Replace(Conversions.ToString(SR["AttachmentName"]), ",", "", 1, -1, CompareMethod.Binary), "/", "-", 1, -1, CompareMethod.Binary), "\\", "-", 1, -1, CompareMethod.Binary);
                             byte[] attachmentData = (byte[])SR["AttachmentData"];
                             MemoryStream memoryStream = new MemoryStream(attachmentData);
                             // FileMode.Create overwrites an earlier file with the same name.
-                            FileStream ofs = new FileStream(text14, FileMode.Create, FileAccess.Write);
+                            FileStream ofs = new FileStream(attachmentPath, FileMode.Create, FileAccess.Write);
                             memoryStream.WriteTo(ofs);
                             ofs.Close();
                             memoryStream.Close();
@@ -219,10 +219,10 @@ namespace GUI
                         }
                         else
                         {
-                            text14 = "";
+                            attachmentPath = "";
                         }
 
-                        string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, textfiles, text11, text14);
+                        string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, singleEmailSubject, singleEmailBody, attachmentPath);
                         if (String.Equals(return_data, "Success", StringComparison.OrdinalIgnoreCase))
                         {
                             sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (", SR["ID"]), ")"));
@@ -238,16 +238,16 @@ namespace GUI
                         this.Count_Emails = checked(this.Count_Emails + 1L);
                         // Recording the recipient lets the next row's comparison detect a change.
                         // No ID is added to the batch.
-                        text6 = emailTo;
+                        batchEmailTo = emailTo;
                     }
                     else if (keepSubject)
                     {
                         // With KeepSubject set, the row goes out alone with its own subject and no
                         // attachment.
-                        textfiles = Conversions.ToString(SR["EmailSubject"]);
-                        text11 = Conversions.ToString(Operators.ConcatenateObject(SR["EmailBody"], "\r\n"));
-                        text14 = "";
-                        string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, textfiles, text11, text14);
+                        singleEmailSubject = Conversions.ToString(SR["EmailSubject"]);
+                        singleEmailBody = Conversions.ToString(Operators.ConcatenateObject(SR["EmailBody"], "\r\n"));
+                        attachmentPath = "";
+                        string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, singleEmailSubject, singleEmailBody, attachmentPath);
                         if (String.Equals(return_data, "Success", StringComparison.OrdinalIgnoreCase))
                         {
                             sqlCommand2.CommandText = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (", SR["ID"]), ")"));
@@ -261,48 +261,48 @@ namespace GUI
 
                         sqlCommand2.ExecuteNonQuery();
                         this.Count_Emails = checked(this.Count_Emails + 1L);
-                        text6 = emailTo;
+                        batchEmailTo = emailTo;
                     }
                     else
                     {
                         // Batched rows share one generic subject built from the company name.
-                        subject = "Notification from " + text4;
+                        subject = "Notification from " + companyName;
                         emailBody = Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject(emailBody, SR["EmailBody"]), "\r\n"));
-                        if (String.Equals(text7, "", StringComparison.OrdinalIgnoreCase))
+                        if (String.Equals(batchIds, "", StringComparison.OrdinalIgnoreCase))
                         {
                             // Builds the comma list used in the IN clause. For example, IDs 5, 9
                             // and 12 give "5,9,12".
-                            text7 = Conversions.ToString(SR["ID"]);
+                            batchIds = Conversions.ToString(SR["ID"]);
                         }
                         else
                         {
                             // Each row's ID is appended after a comma, keeping the list valid for
                             // IN.
-                            text7 = Conversions.ToString(Operators.ConcatenateObject(text7 + ",", SR["ID"]));
+                            batchIds = Conversions.ToString(Operators.ConcatenateObject(batchIds + ",", SR["ID"]));
                         }
 
-                        text6 = emailTo;
+                        batchEmailTo = emailTo;
                         emailFrom2 = emailFrom;
                     }
                 }
                 // Sends the batch still pending after the last row, if any IDs were collected.
-                if (!String.Equals(emailTo, "", StringComparison.OrdinalIgnoreCase) & !String.Equals(emailFrom, "", StringComparison.OrdinalIgnoreCase) & !String.Equals(text7, "", StringComparison.OrdinalIgnoreCase))
+                if (!String.Equals(emailTo, "", StringComparison.OrdinalIgnoreCase) & !String.Equals(emailFrom, "", StringComparison.OrdinalIgnoreCase) & !String.Equals(batchIds, "", StringComparison.OrdinalIgnoreCase))
                 {
                     // The company footer is appended once per merged message, after blank lines.
-                    emailBody = emailBody + "\r\n\r\n\r\n" + text8;
-                    text14 = "";
-                    string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, subject, emailBody, text14);
+                    emailBody = emailBody + "\r\n\r\n\r\n" + emailFooter;
+                    attachmentPath = "";
+                    string return_data = this.SendEmailWithAttachment(emailHost, emailPort, emailFrom, emailFromName, EmailFromPW, emailTo, subject, emailBody, attachmentPath);
                     if (String.Equals(return_data, "Success", StringComparison.OrdinalIgnoreCase))
-                        sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (" + text7 + ")";
+                        sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=1,DateSent='" + DateAndTime.Now.ToString("s") + "' WHERE ID IN (" + batchIds + ")";
                     else
                     {
                         sqlCommand2.Parameters.Clear();
-                        sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + DateAndTime.Now.ToString("s") + "',ErrorMessage=@ErrorMessage WHERE ID IN (" + text7 + ")";
+                        sqlCommand2.CommandText = "UPDATE AutomationServer_EmailsSent_delete SET EmailSent=0,DateSent='" + DateAndTime.Now.ToString("s") + "',ErrorMessage=@ErrorMessage WHERE ID IN (" + batchIds + ")";
                         sqlCommand2.Parameters.AddWithValue("@ErrorMessage", return_data);
                     }
                     sqlCommand2.ExecuteNonQuery();
                     emailBody = "";
-                    text7 = "";
+                    batchIds = "";
                     this.Count_Emails = checked(this.Count_Emails + 1L);
                 }
                 SR.Close();

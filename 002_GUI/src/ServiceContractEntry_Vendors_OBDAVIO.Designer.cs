@@ -333,10 +333,9 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 	public void SetValues(Logic.ServiceContract contract)
 	{
 		_contractId = contract.id;
-		bool flag = _contractId == 0;
-		bool flag2 = _contractId == -1;
-		bool flag3 = !(flag | flag2);
-		base.Enabled = flag3;
+		bool isNewContract = _contractId == 0;
+		bool isNoContract = _contractId == -1;
+		base.Enabled = !(isNewContract | isNoContract);
 		_RefreshGridView();
 	}
 
@@ -439,8 +438,8 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 		try
 		{
 			DataGridViewRow dataGridViewRow = gvVendors.Rows[e.RowIndex];
-			int num = Conversions.ToInteger(dataGridViewRow.Cells["colId"].Value);
-			if (num == 0)
+			int vendorId = Conversions.ToInteger(dataGridViewRow.Cells["colId"].Value);
+			if (vendorId == 0)
 			{
 				return;
 			}
@@ -450,7 +449,7 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 				_threadPool.StartAll();
 			};
 			((Form)My.MyProject.Forms.VendorEntry).ShowModal(ParentForm);
-			My.MyProject.Forms.VendorEntry.LoadVendor(Conversions.ToString(num));
+			My.MyProject.Forms.VendorEntry.LoadVendor(Conversions.ToString(vendorId));
 		}
 		catch (Exception ex)
 		{
@@ -475,9 +474,9 @@ public class ServiceContractEntry_Vendors_OBDAVIO : UserControl
 
 	private void _Remove(int vendorId)
 	{
-		string text = "\r\n            DELETE FROM ServiceContractVendors\r\n            WHERE ContractId=@contractId AND VendorId=@vendorId;\r\n            DELETE FROM VendorClient\r\n            WHERE ContractID=@contractId AND VendorID=@vendorId";
-		string text2 = "\r\n            UPDATE ServiceContract\r\n            SET ClinicName='', EditedBy=@username, EditedDate=GETDATE()\r\n            WHERE ID=@contractId";
-		string cmdString = (vendorId == 0) ? text2 : text;
+		string removeVendorSql = "\r\n            DELETE FROM ServiceContractVendors\r\n            WHERE ContractId=@contractId AND VendorId=@vendorId;\r\n            DELETE FROM VendorClient\r\n            WHERE ContractID=@contractId AND VendorID=@vendorId";
+		string clearClinicSql = "\r\n            UPDATE ServiceContract\r\n            SET ClinicName='', EditedBy=@username, EditedDate=GETDATE()\r\n            WHERE ID=@contractId";
+		string cmdString = (vendorId == 0) ? clearClinicSql : removeVendorSql;
 		using SqlConnection sqlConnection = new SqlConnection(Logic.Database.ConnectionString);
 		sqlConnection.Open();
 		SqlCommand sqlCommand = new SqlCommand(cmdString, sqlConnection);
