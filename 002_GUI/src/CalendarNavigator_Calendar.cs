@@ -368,7 +368,7 @@ namespace GUI
                 // Places a day number in the 7-column grid by offsetting with the weekday of the
                 // 1st (Sunday = 0). Example: if the 1st is a Wednesday (3), day 10 gives index 12,
                 // so row 1 (12 / 7) and column 5 (12 % 7), which is Friday.
-                int intRow = (int)Math.Round(Math.Floor((double)checked((intDay + (int)startOfWeek - 1) / 7d)));
+                int intRow = (int)Math.Round(Math.Floor(checked((intDay + (int)startOfWeek - 1) / 7d)));
                 int intCol = (intDay + (int)startOfWeek - 1) % 7;
                 var dayCell = gvCalendar.Rows[intRow].Cells[intCol];
                 dayCell.Value = Conversions.ToString(intDay);
@@ -399,7 +399,7 @@ namespace GUI
                     // row lands in the cell already labelled with its day. This only holds while
                     // @StartDate and @EndDate keep every ItemDate inside the month; a date outside
                     // it would map to a row or column that does not exist.
-                    int intRow = (int)Math.Round(Math.Floor((double)checked((itemDate.Day + (int)startOfWeek - 1) / 7d)));
+                    int intRow = (int)Math.Round(Math.Floor(checked((itemDate.Day + (int)startOfWeek - 1) / 7d)));
                     int intCol = (itemDate.Day + (int)startOfWeek - 1) % 7;
                     var dayCell = gvCalendar.Rows[intRow].Cells[intCol];
                     // Appends a blank line and then the entry to whatever the cell already holds,

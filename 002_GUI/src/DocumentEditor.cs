@@ -438,7 +438,7 @@ namespace GUI
             // btnUnderline
             // 
             btnUnderline.DisplayStyle = ToolStripItemDisplayStyle.Text;
-            btnUnderline.Font = new Font("Times New Roman", 9.0f, (FontStyle)(FontStyle.Bold | FontStyle.Underline), GraphicsUnit.Point, (byte)0);
+            btnUnderline.Font = new Font("Times New Roman", 9.0f, FontStyle.Bold | FontStyle.Underline, GraphicsUnit.Point, (byte)0);
             btnUnderline.Image = (Image)resources.GetObject("btnUnderline.Image");
             btnUnderline.ImageTransparentColor = Color.Magenta;
             btnUnderline.Name = "btnUnderline";

@@ -164,7 +164,7 @@ public partial class TrainingDocuments : UserControl
                     txtDocID.Text = sdr["DocumentID"].ToString();
 
                     // Build temp file path: TEMPDIR + DocID + "." + extension
-                    string DocName = (string)(Path.GetTempPath() + sdr["DocumentID"] + "." + sdr["FileType"]);
+                    string DocName = Path.GetTempPath() + sdr["DocumentID"] + "." + sdr["FileType"];
                     byte[] doc = (byte[])(sdr["DocBlob"]);
 
                     var ms = new MemoryStream(doc);
