@@ -330,17 +330,15 @@ namespace GUI
             set
             {
                 EventHandler value_default = btnPrevious_Click;
-                Button temp = _btnPrevious;
-                if (temp is not null)
+                if (_btnPrevious is not null)
                 {
-                    temp.Click -= value_default;
+                    _btnPrevious.Click -= value_default;
                 }
 
                 _btnPrevious = value;
-                temp = _btnPrevious;
-                if (temp is not null)
+                if (_btnPrevious is not null)
                 {
-                    temp.Click += value_default;
+                    _btnPrevious.Click += value_default;
                 }
             }
         }
@@ -358,17 +356,15 @@ namespace GUI
             set
             {
                 EventHandler value_default = dtCurrent_ValueChanged;
-                DateTimePicker temp = _dtCurrent;
-                if (temp is not null)
+                if (_dtCurrent is not null)
                 {
-                    temp.ValueChanged -= value_default;
+                    _dtCurrent.ValueChanged -= value_default;
                 }
 
                 _dtCurrent = value;
-                temp = _dtCurrent;
-                if (temp is not null)
+                if (_dtCurrent is not null)
                 {
-                    temp.ValueChanged += value_default;
+                    _dtCurrent.ValueChanged += value_default;
                 }
             }
         }
@@ -386,17 +382,15 @@ namespace GUI
             set
             {
                 EventHandler value_default = btnNext_Click;
-                Button temp = _btnNext;
-                if (temp is not null)
+                if (_btnNext is not null)
                 {
-                    temp.Click -= value_default;
+                    _btnNext.Click -= value_default;
                 }
 
                 _btnNext = value;
-                temp = _btnNext;
-                if (temp is not null)
+                if (_btnNext is not null)
                 {
-                    temp.Click += value_default;
+                    _btnNext.Click += value_default;
                 }
             }
         }
@@ -414,17 +408,15 @@ namespace GUI
             set
             {
                 EventHandler value_default = gvCalendar_SelectionChanged;
-                DataGridView temp = _gvCalendar;
-                if (temp is not null)
+                if (_gvCalendar is not null)
                 {
-                    temp.SelectionChanged -= value_default;
+                    _gvCalendar.SelectionChanged -= value_default;
                 }
 
                 _gvCalendar = value;
-                temp = _gvCalendar;
-                if (temp is not null)
+                if (_gvCalendar is not null)
                 {
-                    temp.SelectionChanged += value_default;
+                    _gvCalendar.SelectionChanged += value_default;
                 }
             }
         }
@@ -472,17 +464,15 @@ namespace GUI
             set
             {
                 EventHandler value_default = btnExit_Click;
-                Button temp = _btnExit;
-                if (temp is not null)
+                if (_btnExit is not null)
                 {
-                    temp.Click -= value_default;
+                    _btnExit.Click -= value_default;
                 }
 
                 _btnExit = value;
-                temp = _btnExit;
-                if (temp is not null)
+                if (_btnExit is not null)
                 {
-                    temp.Click += value_default;
+                    _btnExit.Click += value_default;
                 }
             }
         }
@@ -498,17 +488,15 @@ namespace GUI
             set
             {
                 EventHandler value_default = btnPrint_Click;
-                Button temp = _btnPrint;
-                if (temp is not null)
+                if (_btnPrint is not null)
                 {
-                    temp.Click -= value_default;
+                    _btnPrint.Click -= value_default;
                 }
 
                 _btnPrint = value;
-                temp = _btnPrint;
-                if (temp is not null)
+                if (_btnPrint is not null)
                 {
-                    temp.Click += value_default;
+                    _btnPrint.Click += value_default;
                 }
             }
         }
@@ -524,17 +512,15 @@ namespace GUI
             set
             {
                 EventHandler value_default = btnOpenItem_Click;
-                Button temp = _btnOpenItem;
-                if (temp is not null)
+                if (_btnOpenItem is not null)
                 {
-                    temp.Click -= value_default;
+                    _btnOpenItem.Click -= value_default;
                 }
 
                 _btnOpenItem = value;
-                temp = _btnOpenItem;
-                if (temp is not null)
+                if (_btnOpenItem is not null)
                 {
-                    temp.Click += value_default;
+                    _btnOpenItem.Click += value_default;
                 }
             }
         }
@@ -648,17 +634,15 @@ namespace GUI
             set
             {
                 EventHandler value_default = btnOpenContract_Click;
-                PermissionButton temp = _btnOpenContract;
-                if (temp is not null)
+                if (_btnOpenContract is not null)
                 {
-                    temp.Click -= value_default;
+                    _btnOpenContract.Click -= value_default;
                 }
 
                 _btnOpenContract = value;
-                temp = _btnOpenContract;
-                if (temp is not null)
+                if (_btnOpenContract is not null)
                 {
-                    temp.Click += value_default;
+                    _btnOpenContract.Click += value_default;
                 }
             }
         }
@@ -744,17 +728,15 @@ namespace GUI
             set
             {
                 SplitterEventHandler value_default = SplitContainer1_SplitterMoved;
-                SplitContainer temp = _SplitContainer1;
-                if (temp is not null)
+                if (_SplitContainer1 is not null)
                 {
-                    temp.SplitterMoved -= value_default;
+                    _SplitContainer1.SplitterMoved -= value_default;
                 }
 
                 _SplitContainer1 = value;
-                temp = _SplitContainer1;
-                if (temp is not null)
+                if (_SplitContainer1 is not null)
                 {
-                    temp.SplitterMoved += value_default;
+                    _SplitContainer1.SplitterMoved += value_default;
                 }
             }
         }

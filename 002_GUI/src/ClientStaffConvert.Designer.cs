@@ -107,17 +107,15 @@ public partial class ClientStaffConvert : Form
         set
         {
             EventHandler val = new EventHandler(Button1_Click);
-            var tempButton = _Button1;
-            if (tempButton is not null)
+            if (_Button1 is not null)
             {
-                tempButton.Click -= val;
+                _Button1.Click -= val;
             }
 
             _Button1 = value;
-            tempButton = _Button1;
-            if (tempButton is not null)
+            if (_Button1 is not null)
             {
-                tempButton.Click += val;
+                _Button1.Click += val;
             }
         }
     }

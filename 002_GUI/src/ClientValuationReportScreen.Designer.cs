@@ -159,17 +159,15 @@ public class ClientValuationReportScreen : Form
         set
         {
             EventHandler val = btnExit_Click;
-            Button tmp = _btnExit;
-            if (tmp is not null)
+            if (_btnExit is not null)
             {
-                tmp.Click -= val;
+                _btnExit.Click -= val;
             }
 
             _btnExit = value;
-            tmp = _btnExit;
-            if (tmp is not null)
+            if (_btnExit is not null)
             {
-                tmp.Click += val;
+                _btnExit.Click += val;
             }
         }
     }
@@ -181,17 +179,15 @@ public class ClientValuationReportScreen : Form
         set
         {
             EventHandler val = btnPrint_Click;
-            Button tmp = _btnPrint;
-            if (tmp is not null)
+            if (_btnPrint is not null)
             {
-                tmp.Click -= val;
+                _btnPrint.Click -= val;
             }
 
             _btnPrint = value;
-            tmp = _btnPrint;
-            if (tmp is not null)
+            if (_btnPrint is not null)
             {
-                tmp.Click += val;
+                _btnPrint.Click += val;
             }
         }
     }

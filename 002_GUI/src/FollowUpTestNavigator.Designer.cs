@@ -120,19 +120,17 @@ namespace GUI
             {
                 DataGridViewCellEventHandler __dgFollowUp_CellContentClick = dgFollowUp_CellContentClick;
                 DataGridViewCellEventHandler __dgFollowUp_CellDoubleClick = dgFollowUp_CellDoubleClick;
-                var withBlock = _dgFollowUp;
-                if (withBlock is not null)
+                if (_dgFollowUp is not null)
                 {
-                    withBlock.CellContentClick -= __dgFollowUp_CellContentClick;
-                    withBlock.CellDoubleClick -= __dgFollowUp_CellDoubleClick;
+                    _dgFollowUp.CellContentClick -= __dgFollowUp_CellContentClick;
+                    _dgFollowUp.CellDoubleClick -= __dgFollowUp_CellDoubleClick;
                 }
 
                 _dgFollowUp = value;
-                withBlock = _dgFollowUp;
-                if (withBlock is not null)
+                if (_dgFollowUp is not null)
                 {
-                    withBlock.CellContentClick += __dgFollowUp_CellContentClick;
-                    withBlock.CellDoubleClick += __dgFollowUp_CellDoubleClick;
+                    _dgFollowUp.CellContentClick += __dgFollowUp_CellContentClick;
+                    _dgFollowUp.CellDoubleClick += __dgFollowUp_CellDoubleClick;
                 }
             }
         }
@@ -150,17 +148,15 @@ namespace GUI
             set
             {
                 EventHandler __chkActiveOnly_CheckedChanged = chkActiveOnly_CheckedChanged;
-                var withBlock = _chkActiveOnly;
-                if (withBlock is not null)
+                if (_chkActiveOnly is not null)
                 {
-                    withBlock.CheckedChanged -= __chkActiveOnly_CheckedChanged;
+                    _chkActiveOnly.CheckedChanged -= __chkActiveOnly_CheckedChanged;
                 }
 
                 _chkActiveOnly = value;
-                withBlock = _chkActiveOnly;
-                if (withBlock is not null)
+                if (_chkActiveOnly is not null)
                 {
-                    withBlock.CheckedChanged += __chkActiveOnly_CheckedChanged;
+                    _chkActiveOnly.CheckedChanged += __chkActiveOnly_CheckedChanged;
                 }
             }
         }
@@ -178,17 +174,15 @@ namespace GUI
             set
             {
                 EventHandler __btnRefresh_Click = btnRefresh_Click;
-                var withBlock = _btnRefresh;
-                if (withBlock is not null)
+                if (_btnRefresh is not null)
                 {
-                    withBlock.Click -= __btnRefresh_Click;
+                    _btnRefresh.Click -= __btnRefresh_Click;
                 }
 
                 _btnRefresh = value;
-                withBlock = _btnRefresh;
-                if (withBlock is not null)
+                if (_btnRefresh is not null)
                 {
-                    withBlock.Click += __btnRefresh_Click;
+                    _btnRefresh.Click += __btnRefresh_Click;
                 }
             }
         }
@@ -206,17 +200,15 @@ namespace GUI
             set
             {
                 EventHandler __btnExit_Click = btnExit_Click;
-                var withBlock = _btnExit;
-                if (withBlock is not null)
+                if (_btnExit is not null)
                 {
-                    withBlock.Click -= __btnExit_Click;
+                    _btnExit.Click -= __btnExit_Click;
                 }
 
                 _btnExit = value;
-                withBlock = _btnExit;
-                if (withBlock is not null)
+                if (_btnExit is not null)
                 {
-                    withBlock.Click += __btnExit_Click;
+                    _btnExit.Click += __btnExit_Click;
                 }
             }
         }

@@ -215,17 +215,15 @@ namespace GUI
             set
             {
                 EventHandler handler = this.btnToDriverDocs_Click;
-                var withEventsField__btnToDriverDocs = _btnToDriverDocs;
-                if (withEventsField__btnToDriverDocs is not null)
+                if (_btnToDriverDocs is not null)
                 {
-                    withEventsField__btnToDriverDocs.Click -= handler;
+                    _btnToDriverDocs.Click -= handler;
                 }
 
                 _btnToDriverDocs = value;
-                withEventsField__btnToDriverDocs = _btnToDriverDocs;
-                if (withEventsField__btnToDriverDocs is not null)
+                if (_btnToDriverDocs is not null)
                 {
-                    withEventsField__btnToDriverDocs.Click += handler;
+                    _btnToDriverDocs.Click += handler;
                 }
             }
         }
@@ -255,17 +253,15 @@ namespace GUI
             set
             {
                 TreeViewEventHandler handler = this.tvDocs_AfterSelect;
-                var withEventsField__tvDocs = _tvDocs;
-                if (withEventsField__tvDocs is not null)
+                if (_tvDocs is not null)
                 {
-                    withEventsField__tvDocs.AfterSelect -= handler;
+                    _tvDocs.AfterSelect -= handler;
                 }
 
                 _tvDocs = value;
-                withEventsField__tvDocs = _tvDocs;
-                if (withEventsField__tvDocs is not null)
+                if (_tvDocs is not null)
                 {
-                    withEventsField__tvDocs.AfterSelect += handler;
+                    _tvDocs.AfterSelect += handler;
                 }
             }
         }

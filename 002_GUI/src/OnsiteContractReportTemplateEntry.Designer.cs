@@ -164,13 +164,11 @@ public partial class OnsiteContractReportTemplateEntry : Form
         set
         {
             EventHandler value1 = new EventHandler(btnPrint_Click);
-            Button btnPrintLocal = _btnPrint;
-            if (btnPrintLocal is not null)
-                btnPrintLocal.Click -= value1;
+            if (_btnPrint is not null)
+                _btnPrint.Click -= value1;
             _btnPrint = value;
-            btnPrintLocal = _btnPrint;
-            if (btnPrintLocal is not null)
-                btnPrintLocal.Click += value1;
+            if (_btnPrint is not null)
+                _btnPrint.Click += value1;
         }
     }
 
@@ -181,13 +179,11 @@ public partial class OnsiteContractReportTemplateEntry : Form
         set
         {
             EventHandler value1 = new EventHandler(btnSave_Click);
-            Button btnSaveLocal = _btnSave;
-            if (btnSaveLocal is not null)
-                btnSaveLocal.Click -= value1;
+            if (_btnSave is not null)
+                _btnSave.Click -= value1;
             _btnSave = value;
-            btnSaveLocal = _btnSave;
-            if (btnSaveLocal is not null)
-                btnSaveLocal.Click += value1;
+            if (_btnSave is not null)
+                _btnSave.Click += value1;
         }
     }
 
@@ -198,13 +194,11 @@ public partial class OnsiteContractReportTemplateEntry : Form
         set
         {
             EventHandler value1 = new EventHandler(btnExit_Click);
-            Button btnExitLocal = _btnExit;
-            if (btnExitLocal is not null)
-                btnExitLocal.Click -= value1;
+            if (_btnExit is not null)
+                _btnExit.Click -= value1;
             _btnExit = value;
-            btnExitLocal = _btnExit;
-            if (btnExitLocal is not null)
-                btnExitLocal.Click += value1;
+            if (_btnExit is not null)
+                _btnExit.Click += value1;
         }
     }
 
@@ -223,18 +217,16 @@ public partial class OnsiteContractReportTemplateEntry : Form
         {
             System.Drawing.Printing.PrintEventHandler value1 = new System.Drawing.Printing.PrintEventHandler(docToPrint_BeginPrint);
             System.Drawing.Printing.PrintPageEventHandler value2 = new System.Drawing.Printing.PrintPageEventHandler(docToPrint_PrintPage);
-            System.Drawing.Printing.PrintDocument docToPrintLocal = _docToPrint;
-            if (docToPrintLocal is not null)
+            if (_docToPrint is not null)
             {
-                docToPrintLocal.BeginPrint -= value1;
-                docToPrintLocal.PrintPage -= value2;
+                _docToPrint.BeginPrint -= value1;
+                _docToPrint.PrintPage -= value2;
             }
             _docToPrint = value;
-            docToPrintLocal = _docToPrint;
-            if (docToPrintLocal is not null)
+            if (_docToPrint is not null)
             {
-                docToPrintLocal.BeginPrint += value1;
-                docToPrintLocal.PrintPage += value2;
+                _docToPrint.BeginPrint += value1;
+                _docToPrint.PrintPage += value2;
             }
         }
     }

@@ -791,17 +791,15 @@ namespace GUI
             [global::System.Runtime.CompilerServices.MethodImpl(global::System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             set
             {
-                var withEventsField__btnSave = _btnSave;
-                if (withEventsField__btnSave is not null)
+                if (_btnSave is not null)
                 {
-                    withEventsField__btnSave.Click -= btnSave_Click;
+                    _btnSave.Click -= btnSave_Click;
                 }
 
                 _btnSave = value;
-                withEventsField__btnSave = _btnSave;
-                if (withEventsField__btnSave is not null)
+                if (_btnSave is not null)
                 {
-                    withEventsField__btnSave.Click += btnSave_Click;
+                    _btnSave.Click += btnSave_Click;
                 }
             }
         }

@@ -172,17 +172,15 @@ namespace GUI
             set
             {
                 EventHandler handler = (sender, e) => btnMove_click();
-                PermissionButton temp = _btnMove;
-                if (temp is not null)
+                if (_btnMove is not null)
                 {
-                    temp.Click -= handler;
+                    _btnMove.Click -= handler;
                 }
 
                 _btnMove = value;
-                temp = _btnMove;
-                if (temp is not null)
+                if (_btnMove is not null)
                 {
-                    temp.Click += handler;
+                    _btnMove.Click += handler;
                 }
             }
         }
@@ -279,17 +277,15 @@ namespace GUI
             set
             {
                 EventHandler handler = (sender, e) => ddlAgencies_SelectedIndexChanged();
-                HintedComboBox temp = _ddlAgencies;
-                if (temp is not null)
+                if (_ddlAgencies is not null)
                 {
-                    temp.SelectedIndexChanged -= handler;
+                    _ddlAgencies.SelectedIndexChanged -= handler;
                 }
 
                 _ddlAgencies = value;
-                temp = _ddlAgencies;
-                if (temp is not null)
+                if (_ddlAgencies is not null)
                 {
-                    temp.SelectedIndexChanged += handler;
+                    _ddlAgencies.SelectedIndexChanged += handler;
                 }
             }
         }
@@ -348,17 +344,15 @@ namespace GUI
             set
             {
                 EventHandler handler = btnSave_Click;
-                PermissionButton temp = _btnSave;
-                if (temp is not null)
+                if (_btnSave is not null)
                 {
-                    temp.Click -= handler;
+                    _btnSave.Click -= handler;
                 }
 
                 _btnSave = value;
-                temp = _btnSave;
-                if (temp is not null)
+                if (_btnSave is not null)
                 {
-                    temp.Click += handler;
+                    _btnSave.Click += handler;
                 }
             }
         }
