@@ -252,14 +252,14 @@ namespace GUI
 
                         if (Operators.CompareString(SubCategory, SubCategoryPre, false) != 0 | Operators.CompareString(Category, CategoryPre, false) != 0)
                         {
-                            var argnode = tvDocs.Nodes[iParent];
-                            argnode.Nodes.Add(Conversions.ToString(dr["SubCategoryID"]), SubCategory);
+                            var categoryNode = tvDocs.Nodes[iParent];
+                            categoryNode.Nodes.Add(Conversions.ToString(dr["SubCategoryID"]), SubCategory);
                             i = checked((short)(i + 1));
                         }
 
-                        var argnode1 = tvDocs.Nodes[iParent];
-                        var argnode2 = argnode1.Nodes[Conversions.ToInteger(i)];
-                        argnode2.Nodes.Add(Conversions.ToString(dr["ID"]), Conversions.ToString(Operators.ConcatenateObject(dr["DocName"], Interaction.IIf(Conversions.ToBoolean(dr["Deleted"]), " (DELETED)", ""))));
+                        var lastCategoryNode = tvDocs.Nodes[iParent];
+                        var subCategoryNode = lastCategoryNode.Nodes[Conversions.ToInteger(i)];
+                        subCategoryNode.Nodes.Add(Conversions.ToString(dr["ID"]), Conversions.ToString(Operators.ConcatenateObject(dr["DocName"], Interaction.IIf(Conversions.ToBoolean(dr["Deleted"]), " (DELETED)", ""))));
                         CategoryPre = Category;
                         SubCategoryPre = SubCategory;
                     }
