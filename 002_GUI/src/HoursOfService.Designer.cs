@@ -722,13 +722,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => ddlContract_SelectedIndexChanged();
-                var withBlock = _ddlContract;
-                if (withBlock is not null)
-                    withBlock.SelectedIndexChanged -= value1;
+                if (_ddlContract is not null)
+                    _ddlContract.SelectedIndexChanged -= value1;
                 _ddlContract = value;
-                withBlock = _ddlContract;
-                if (withBlock is not null)
-                    withBlock.SelectedIndexChanged += value1;
+                if (_ddlContract is not null)
+                    _ddlContract.SelectedIndexChanged += value1;
             }
         }
 
@@ -745,13 +743,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => chkActiveContracts_CheckedChanged();
-                var withBlock = _chkActiveContracts;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkActiveContracts is not null)
+                    _chkActiveContracts.CheckedChanged -= value1;
                 _chkActiveContracts = value;
-                withBlock = _chkActiveContracts;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkActiveContracts is not null)
+                    _chkActiveContracts.CheckedChanged += value1;
             }
         }
 
@@ -768,13 +764,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => btnPrevious_Click();
-                var withBlock = _btnPrevious;
-                if (withBlock is not null)
-                    withBlock.Click -= value1;
+                if (_btnPrevious is not null)
+                    _btnPrevious.Click -= value1;
                 _btnPrevious = value;
-                withBlock = _btnPrevious;
-                if (withBlock is not null)
-                    withBlock.Click += value1;
+                if (_btnPrevious is not null)
+                    _btnPrevious.Click += value1;
             }
         }
 
@@ -791,13 +785,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => btnNext_Click();
-                var withBlock = _btnNext;
-                if (withBlock is not null)
-                    withBlock.Click -= value1;
+                if (_btnNext is not null)
+                    _btnNext.Click -= value1;
                 _btnNext = value;
-                withBlock = _btnNext;
-                if (withBlock is not null)
-                    withBlock.Click += value1;
+                if (_btnNext is not null)
+                    _btnNext.Click += value1;
             }
         }
 
@@ -830,13 +822,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => dtCurrent_ValueChanged();
-                var withBlock = _dtCurrent;
-                if (withBlock is not null)
-                    withBlock.ValueChanged -= value1;
+                if (_dtCurrent is not null)
+                    _dtCurrent.ValueChanged -= value1;
                 _dtCurrent = value;
-                withBlock = _dtCurrent;
-                if (withBlock is not null)
-                    withBlock.ValueChanged += value1;
+                if (_dtCurrent is not null)
+                    _dtCurrent.ValueChanged += value1;
             }
         }
 
@@ -853,13 +843,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => btnPrintHOS_Click();
-                var withBlock = _btnPrintHOS;
-                if (withBlock is not null)
-                    withBlock.Click -= value1;
+                if (_btnPrintHOS is not null)
+                    _btnPrintHOS.Click -= value1;
                 _btnPrintHOS = value;
-                withBlock = _btnPrintHOS;
-                if (withBlock is not null)
-                    withBlock.Click += value1;
+                if (_btnPrintHOS is not null)
+                    _btnPrintHOS.Click += value1;
             }
         }
 
@@ -876,13 +864,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => btnExit_Click();
-                var withBlock = _btnExit;
-                if (withBlock is not null)
-                    withBlock.Click -= value1;
+                if (_btnExit is not null)
+                    _btnExit.Click -= value1;
                 _btnExit = value;
-                withBlock = _btnExit;
-                if (withBlock is not null)
-                    withBlock.Click += value1;
+                if (_btnExit is not null)
+                    _btnExit.Click += value1;
             }
         }
 
@@ -899,13 +885,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => btnMax_Click();
-                var withBlock = _btnMax;
-                if (withBlock is not null)
-                    withBlock.Click -= value1;
+                if (_btnMax is not null)
+                    _btnMax.Click -= value1;
                 _btnMax = value;
-                withBlock = _btnMax;
-                if (withBlock is not null)
-                    withBlock.Click += value1;
+                if (_btnMax is not null)
+                    _btnMax.Click += value1;
             }
         }
 
@@ -938,13 +922,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => chkAllGood_CheckedChanged();
-                var withBlock = _chkAllGood;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkAllGood is not null)
+                    _chkAllGood.CheckedChanged -= value1;
                 _chkAllGood = value;
-                withBlock = _chkAllGood;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkAllGood is not null)
+                    _chkAllGood.CheckedChanged += value1;
             }
         }
 
@@ -961,13 +943,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => btnUpdate_Click();
-                var withBlock = _btnUpdate;
-                if (withBlock is not null)
-                    withBlock.Click -= value1;
+                if (_btnUpdate is not null)
+                    _btnUpdate.Click -= value1;
                 _btnUpdate = value;
-                withBlock = _btnUpdate;
-                if (withBlock is not null)
-                    withBlock.Click += value1;
+                if (_btnUpdate is not null)
+                    _btnUpdate.Click += value1;
             }
         }
 
@@ -1000,13 +980,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError10;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError10 is not null)
+                    _chkError10.CheckedChanged -= value1;
                 _chkError10 = value;
-                withBlock = _chkError10;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError10 is not null)
+                    _chkError10.CheckedChanged += value1;
             }
         }
 
@@ -1023,13 +1001,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError9;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError9 is not null)
+                    _chkError9.CheckedChanged -= value1;
                 _chkError9 = value;
-                withBlock = _chkError9;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError9 is not null)
+                    _chkError9.CheckedChanged += value1;
             }
         }
 
@@ -1046,13 +1022,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError8;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError8 is not null)
+                    _chkError8.CheckedChanged -= value1;
                 _chkError8 = value;
-                withBlock = _chkError8;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError8 is not null)
+                    _chkError8.CheckedChanged += value1;
             }
         }
 
@@ -1069,13 +1043,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError7;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError7 is not null)
+                    _chkError7.CheckedChanged -= value1;
                 _chkError7 = value;
-                withBlock = _chkError7;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError7 is not null)
+                    _chkError7.CheckedChanged += value1;
             }
         }
 
@@ -1092,13 +1064,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError6;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError6 is not null)
+                    _chkError6.CheckedChanged -= value1;
                 _chkError6 = value;
-                withBlock = _chkError6;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError6 is not null)
+                    _chkError6.CheckedChanged += value1;
             }
         }
 
@@ -1115,13 +1085,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError5;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError5 is not null)
+                    _chkError5.CheckedChanged -= value1;
                 _chkError5 = value;
-                withBlock = _chkError5;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError5 is not null)
+                    _chkError5.CheckedChanged += value1;
             }
         }
 
@@ -1138,13 +1106,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError4;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError4 is not null)
+                    _chkError4.CheckedChanged -= value1;
                 _chkError4 = value;
-                withBlock = _chkError4;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError4 is not null)
+                    _chkError4.CheckedChanged += value1;
             }
         }
 
@@ -1161,13 +1127,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError3;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError3 is not null)
+                    _chkError3.CheckedChanged -= value1;
                 _chkError3 = value;
-                withBlock = _chkError3;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError3 is not null)
+                    _chkError3.CheckedChanged += value1;
             }
         }
 
@@ -1184,13 +1148,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError2;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError2 is not null)
+                    _chkError2.CheckedChanged -= value1;
                 _chkError2 = value;
-                withBlock = _chkError2;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError2 is not null)
+                    _chkError2.CheckedChanged += value1;
             }
         }
 
@@ -1207,13 +1169,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = chkError_CheckedChanged;
-                var withBlock = _chkError1;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkError1 is not null)
+                    _chkError1.CheckedChanged -= value1;
                 _chkError1 = value;
-                withBlock = _chkError1;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkError1 is not null)
+                    _chkError1.CheckedChanged += value1;
             }
         }
 
@@ -1262,13 +1222,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => chkActiveDrivers_CheckedChanged();
-                var withBlock = _chkActiveDrivers;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged -= value1;
+                if (_chkActiveDrivers is not null)
+                    _chkActiveDrivers.CheckedChanged -= value1;
                 _chkActiveDrivers = value;
-                withBlock = _chkActiveDrivers;
-                if (withBlock is not null)
-                    withBlock.CheckedChanged += value1;
+                if (_chkActiveDrivers is not null)
+                    _chkActiveDrivers.CheckedChanged += value1;
             }
         }
 
@@ -1285,13 +1243,11 @@ namespace GUI
             set
             {
                 EventHandler value1 = (sender, e) => btnPrintErrors_Click();
-                var withBlock = _btnPrintErrors;
-                if (withBlock is not null)
-                    withBlock.Click -= value1;
+                if (_btnPrintErrors is not null)
+                    _btnPrintErrors.Click -= value1;
                 _btnPrintErrors = value;
-                withBlock = _btnPrintErrors;
-                if (withBlock is not null)
-                    withBlock.Click += value1;
+                if (_btnPrintErrors is not null)
+                    _btnPrintErrors.Click += value1;
             }
         }
 
@@ -1373,19 +1329,17 @@ namespace GUI
             {
                 var valueEventHandler = new System.Windows.Forms.DataGridViewCellPaintingEventHandler(gvSchedule_CellPainting);
                 EventHandler value1 = (sender, e) => gvSchedule_SelectionChanged();
-                var withBlock = _gvSchedule;
-                if (withBlock is not null)
+                if (_gvSchedule is not null)
                 {
-                    withBlock.CellPainting -= valueEventHandler;
-                    withBlock.SelectionChanged -= value1;
+                    _gvSchedule.CellPainting -= valueEventHandler;
+                    _gvSchedule.SelectionChanged -= value1;
                 }
 
                 _gvSchedule = value;
-                withBlock = _gvSchedule;
-                if (withBlock is not null)
+                if (_gvSchedule is not null)
                 {
-                    withBlock.CellPainting += valueEventHandler;
-                    withBlock.SelectionChanged += value1;
+                    _gvSchedule.CellPainting += valueEventHandler;
+                    _gvSchedule.SelectionChanged += value1;
                 }
             }
         }
@@ -1947,13 +1901,11 @@ namespace GUI
             set
             {
                 PrintPageEventHandler value1 = printer_PrintPage;
-                var withBlock = _printerDocument;
-                if (withBlock is not null)
-                    withBlock.PrintPage -= value1;
+                if (_printerDocument is not null)
+                    _printerDocument.PrintPage -= value1;
                 _printerDocument = value;
-                withBlock = _printerDocument;
-                if (withBlock is not null)
-                    withBlock.PrintPage += value1;
+                if (_printerDocument is not null)
+                    _printerDocument.PrintPage += value1;
             }
         }
 
