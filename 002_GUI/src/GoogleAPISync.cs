@@ -534,10 +534,10 @@ namespace GUI
         /// </summary>
         private string GetNestedBodyParts(IList<MessagePart> part, string curr)
         {
-            string str = curr;
+            string body = curr;
             if (part is null)
             {
-                return str;
+                return body;
             }
             else
             {
@@ -558,16 +558,16 @@ namespace GUI
                             }
 
                             ss = mydecoded;
-                            str += ss;
+                            body += ss;
                         }
                     }
                     else
                     {
-                        str = GetNestedBodyParts(parts.Parts, str);
+                        body = GetNestedBodyParts(parts.Parts, body);
                     }
                 }
 
-                return str;
+                return body;
             }
         }
 

@@ -468,7 +468,7 @@ namespace GUI
         private string GetNestedBodyParts(global::System.Collections.Generic.IList<MsgPart> part, string curr)
         {
             // init body
-            string str;
+            string decoded;
             string strL = curr;
             if (part is null)
                 return strL;
@@ -482,10 +482,10 @@ namespace GUI
                         // null Body throws.
                         if (parts.Body is not null & parts.Body.Data is not null)
                         {
-                            string argD = parts.Body.Data;
-                            str = DecodeBase64String(ref argD);
-                            parts.Body.Data = argD;
-                            strL += str;
+                            string bodyData = parts.Body.Data;
+                            decoded = DecodeBase64String(ref bodyData);
+                            parts.Body.Data = bodyData;
+                            strL += decoded;
                         }
                     }
                     else

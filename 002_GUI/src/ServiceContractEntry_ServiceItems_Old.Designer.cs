@@ -1842,49 +1842,49 @@ namespace GUI
         Checked = item.Checked
       })));
       Logic.NewClientSetupCheckList checklistNewClientSetup = this._contract.checklistNewClientSetup;
-      string str = Logic.User.current.username + " - " + Conversions.ToString(DateAndTime.Now);
+      string editStamp = Logic.User.current.username + " - " + Conversions.ToString(DateAndTime.Now);
       if (this.chkSharefile.Checked != checklistNewClientSetup.isSharefileAccountCreated || this.dtSharefile.Value.Unclip().CompareTo(checklistNewClientSetup.dateSharefileAccountCreated) != 0)
-        checklistNewClientSetup.bySharefileAccountCreated = str;
+        checklistNewClientSetup.bySharefileAccountCreated = editStamp;
       if (this.chkServiceItems.Checked != checklistNewClientSetup.isServiceItemsChecked || this.dtServiceItems.Value.Unclip().CompareTo(checklistNewClientSetup.dateServiceItemsChecked) != 0)
-        checklistNewClientSetup.byServiceItemsChecked = str;
+        checklistNewClientSetup.byServiceItemsChecked = editStamp;
       if (this.chkMcs150.Checked != checklistNewClientSetup.isMCS150_OnFile || this.dtMcs150.Value.Unclip().CompareTo(checklistNewClientSetup.dateMCS150_OnFile) != 0)
-        checklistNewClientSetup.byMCS150_OnFile = str;
+        checklistNewClientSetup.byMCS150_OnFile = editStamp;
       if (this.chkMcs90.Checked != checklistNewClientSetup.isMCS90_OnFile || this.dtMcs90.Value.Unclip().CompareTo(checklistNewClientSetup.dateMCS90_OnFile) != 0)
-        checklistNewClientSetup.byMCS90_OnFile = str;
+        checklistNewClientSetup.byMCS90_OnFile = editStamp;
       if (this.chkFmcsa.Checked != checklistNewClientSetup.isFmcsaPortalAccess || this.dtFmcsa.Value.Unclip().CompareTo(checklistNewClientSetup.dateFmcsaPortalAccess) != 0)
-        checklistNewClientSetup.byFmcsaPortalAccess = str;
+        checklistNewClientSetup.byFmcsaPortalAccess = editStamp;
       if (this.chkDriversEntered.Checked != checklistNewClientSetup.isDriversEntered || this.dtDrivers.Value.Unclip().CompareTo(checklistNewClientSetup.dateDriversEntered) != 0)
-        checklistNewClientSetup.byDriversEntered = str;
+        checklistNewClientSetup.byDriversEntered = editStamp;
       if (this.chkDriverFolders.Checked != checklistNewClientSetup.isDriverFoldersCreated || this.dtDriverFolders.Value.Unclip().CompareTo(checklistNewClientSetup.dateDriverFoldersCreated) != 0)
-        checklistNewClientSetup.byDriverFoldersCreated = str;
+        checklistNewClientSetup.byDriverFoldersCreated = editStamp;
       if (this.chkVehicles.Checked != checklistNewClientSetup.isVehiclesEntered || this.dtVehicles.Value.Unclip().CompareTo(checklistNewClientSetup.dateVehiclesEntered) != 0)
-        checklistNewClientSetup.byVehiclesEntered = str;
+        checklistNewClientSetup.byVehiclesEntered = editStamp;
       if (this.chkVehicleFolders.Checked != checklistNewClientSetup.isVehicleFoldersCreated || this.dtVehicleFolders.Value.Unclip().CompareTo(checklistNewClientSetup.dateVehicleFoldersCreated) != 0)
-        checklistNewClientSetup.byVehicleFoldersCreated = str;
+        checklistNewClientSetup.byVehicleFoldersCreated = editStamp;
       if (this.chkDAConsortium.Checked != checklistNewClientSetup.isDAConsortiumSetup || this.dtDAConsortium.Value.Unclip().CompareTo(checklistNewClientSetup.dateDAConsortiumSetup) != 0)
-        checklistNewClientSetup.byDAConsortiumSetup = str;
+        checklistNewClientSetup.byDAConsortiumSetup = editStamp;
       if (this.chkDACCFForms.Checked != checklistNewClientSetup.isDACCFFormsSent || this.dtDACCF.Value.Unclip().CompareTo(checklistNewClientSetup.dateDACCFFormsSent) != 0)
-        checklistNewClientSetup.byDACCFFormsSent = str;
+        checklistNewClientSetup.byDACCFFormsSent = editStamp;
       if (this.chkDAClinicRelationships.Checked != checklistNewClientSetup.isDAClinicRelationshipsEstablished || this.dtDAClinicRelationships.Value.Unclip().CompareTo(checklistNewClientSetup.dateDAClinicRelationshipsEstablished) != 0)
-        checklistNewClientSetup.byDAClinicRelationshipsEstablished = str;
+        checklistNewClientSetup.byDAClinicRelationshipsEstablished = editStamp;
       if (this.chkDAReasonableSuspicionTraining.Checked != checklistNewClientSetup.isDAReasonableSuspicionTraining || this.dtDAReasonableSuspicion.Value.Unclip().CompareTo(checklistNewClientSetup.dateDAReasonableSuspicionTraining) != 0)
-        checklistNewClientSetup.byDAReasonableSuspicionTraining = str;
+        checklistNewClientSetup.byDAReasonableSuspicionTraining = editStamp;
       if (this.chkRoadsideInspections.Checked != checklistNewClientSetup.isRoadsideInspectionsEntered || this.dtRoadsideInspections.Value.Unclip().CompareTo(checklistNewClientSetup.dateRoadsideInspectionsEntered) != 0)
-        checklistNewClientSetup.byRoadsideInspectionsEntered = str;
+        checklistNewClientSetup.byRoadsideInspectionsEntered = editStamp;
       if (this.chkSmsScores.Checked != checklistNewClientSetup.isSmsScoresEntered || this.dtSmsScores.Value.Unclip().CompareTo(checklistNewClientSetup.dateSmsScoresEntered) != 0)
-        checklistNewClientSetup.bySmsScoresEntered = str;
+        checklistNewClientSetup.bySmsScoresEntered = editStamp;
       if (this.chkHazmatRegistration.Checked != checklistNewClientSetup.isHazmatRegistration || this.dtHazmatRegistration.Value.Unclip().CompareTo(checklistNewClientSetup.dateHazmatRegistration) != 0)
-        checklistNewClientSetup.byHazmatRegistration = str;
+        checklistNewClientSetup.byHazmatRegistration = editStamp;
       if (this.chkHazmatTraining.Checked != checklistNewClientSetup.isHazmatTrainingOnFile || this.dtHazmatTraining.Value.Unclip().CompareTo(checklistNewClientSetup.dateHazmatTrainingOnFile) != 0)
-        checklistNewClientSetup.byHazmatTrainingOnFile = str;
+        checklistNewClientSetup.byHazmatTrainingOnFile = editStamp;
       if (this.chkCompanyPolicies.Checked != checklistNewClientSetup.isCompanyPolieisGenerated || this.dtCompanyPolicies.Value.Unclip().CompareTo(checklistNewClientSetup.dateCompanyPolieisGenerated) != 0)
-        checklistNewClientSetup.byCompanyPolieisGenerated = str;
+        checklistNewClientSetup.byCompanyPolieisGenerated = editStamp;
       if (this.chkClientTraining.Checked != checklistNewClientSetup.isClientTrainingScheduled || this.dtClientTraining.Value.Unclip().CompareTo(checklistNewClientSetup.dateClientTrainingScheduled) != 0)
-        checklistNewClientSetup.byClientTrainingScheduled = str;
+        checklistNewClientSetup.byClientTrainingScheduled = editStamp;
       if (this.chkAccidents.Checked != checklistNewClientSetup.isAccidentsEntered || this.dtAccidents.Value.Unclip().CompareTo(checklistNewClientSetup.dateAccidentsEntered) != 0)
-        checklistNewClientSetup.byAccidentsEntered = str;
+        checklistNewClientSetup.byAccidentsEntered = editStamp;
       if (this.chkAccidentRegister.Checked != checklistNewClientSetup.isAccidentRegisterCreated || this.dtAccidentRegister.Value.Unclip().CompareTo(checklistNewClientSetup.dateAccidentRegisterCreated) != 0)
-        checklistNewClientSetup.byAccidentRegisterCreated = str;
+        checklistNewClientSetup.byAccidentRegisterCreated = editStamp;
       checklistNewClientSetup.isSharefileAccountCreated = this.chkSharefile.Checked;
       checklistNewClientSetup.isServiceItemsChecked = this.chkServiceItems.Checked;
       checklistNewClientSetup.isMCS150_OnFile = this.chkMcs150.Checked;
