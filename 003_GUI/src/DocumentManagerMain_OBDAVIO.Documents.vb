@@ -354,7 +354,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
         Me.Close()
     End Sub
 
-    ' The export tab's button (ExportFiles in .2.vb).
+    ' The export tab's button (ExportFiles in DocumentManagerMain_OBDAVIO.Export.vb).
     Private Sub btnExport_Click(sender As Object, e As EventArgs) Handles btnExport.Click
         If txtExportLocation.Text <> "" Then ExportFiles(txtExportLocation.Text, ddlServiceContract.SelectedId, JR.GetValue(txtExportCatID.Text), JR.GetValue(txtExportItemID.Text), JR.GetValue(txtExportSubCatID.Text))
     End Sub
