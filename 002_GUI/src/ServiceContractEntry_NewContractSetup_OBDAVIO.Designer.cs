@@ -1263,19 +1263,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_10CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk10;
-				if (temp is not null)
+				if (_chk10 is not null)
 				{
-					temp.CheckedChanged -= __chk_10CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk10.CheckedChanged -= __chk_10CheckedChangedEventHandler;
+					_chk10.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk10 = value;
-				temp = _chk10;
-				if (temp is not null)
+				if (_chk10 is not null)
 				{
-					temp.CheckedChanged += __chk_10CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk10.CheckedChanged += __chk_10CheckedChangedEventHandler;
+					_chk10.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1292,19 +1290,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_9CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk9;
-				if (temp is not null)
+				if (_chk9 is not null)
 				{
-					temp.CheckedChanged -= __chk_9CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk9.CheckedChanged -= __chk_9CheckedChangedEventHandler;
+					_chk9.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk9 = value;
-				temp = _chk9;
-				if (temp is not null)
+				if (_chk9 is not null)
 				{
-					temp.CheckedChanged += __chk_9CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk9.CheckedChanged += __chk_9CheckedChangedEventHandler;
+					_chk9.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1321,19 +1317,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_8CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk8;
-				if (temp is not null)
+				if (_chk8 is not null)
 				{
-					temp.CheckedChanged -= __chk_8CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk8.CheckedChanged -= __chk_8CheckedChangedEventHandler;
+					_chk8.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk8 = value;
-				temp = _chk8;
-				if (temp is not null)
+				if (_chk8 is not null)
 				{
-					temp.CheckedChanged += __chk_8CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk8.CheckedChanged += __chk_8CheckedChangedEventHandler;
+					_chk8.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1350,19 +1344,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_7CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk7;
-				if (temp is not null)
+				if (_chk7 is not null)
 				{
-					temp.CheckedChanged -= __chk_7CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk7.CheckedChanged -= __chk_7CheckedChangedEventHandler;
+					_chk7.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk7 = value;
-				temp = _chk7;
-				if (temp is not null)
+				if (_chk7 is not null)
 				{
-					temp.CheckedChanged += __chk_7CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk7.CheckedChanged += __chk_7CheckedChangedEventHandler;
+					_chk7.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1379,19 +1371,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_6CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk6;
-				if (temp is not null)
+				if (_chk6 is not null)
 				{
-					temp.CheckedChanged -= __chk_6CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk6.CheckedChanged -= __chk_6CheckedChangedEventHandler;
+					_chk6.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk6 = value;
-				temp = _chk6;
-				if (temp is not null)
+				if (_chk6 is not null)
 				{
-					temp.CheckedChanged += __chk_6CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk6.CheckedChanged += __chk_6CheckedChangedEventHandler;
+					_chk6.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1408,19 +1398,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_5CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk5;
-				if (temp is not null)
+				if (_chk5 is not null)
 				{
-					temp.CheckedChanged -= __chk_5CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk5.CheckedChanged -= __chk_5CheckedChangedEventHandler;
+					_chk5.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk5 = value;
-				temp = _chk5;
-				if (temp is not null)
+				if (_chk5 is not null)
 				{
-					temp.CheckedChanged += __chk_5CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk5.CheckedChanged += __chk_5CheckedChangedEventHandler;
+					_chk5.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1437,19 +1425,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_4CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk4;
-				if (temp is not null)
+				if (_chk4 is not null)
 				{
-					temp.CheckedChanged -= __chk_4CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk4.CheckedChanged -= __chk_4CheckedChangedEventHandler;
+					_chk4.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk4 = value;
-				temp = _chk4;
-				if (temp is not null)
+				if (_chk4 is not null)
 				{
-					temp.CheckedChanged += __chk_4CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk4.CheckedChanged += __chk_4CheckedChangedEventHandler;
+					_chk4.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1467,20 +1453,18 @@ namespace GUI
 				global::System.EventHandler __chk_3CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler chk3ChkCheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk3;
-				if (temp is not null)
+				if (_chk3 is not null)
 				{
-					temp.CheckedChanged -= __chk_3CheckedChangedEventHandler;
-					temp.CheckedChanged -= chk3ChkCheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk3.CheckedChanged -= __chk_3CheckedChangedEventHandler;
+					_chk3.CheckedChanged -= chk3ChkCheckedChangedEventHandler;
+					_chk3.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk3 = value;
-				temp = _chk3;
-				if (temp is not null)
+				if (_chk3 is not null)
 				{
-					temp.CheckedChanged += __chk_3CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk3.CheckedChanged += __chk_3CheckedChangedEventHandler;
+					_chk3.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1497,19 +1481,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_2CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk2;
-				if (temp is not null)
+				if (_chk2 is not null)
 				{
-					temp.CheckedChanged -= __chk_2CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk2.CheckedChanged -= __chk_2CheckedChangedEventHandler;
+					_chk2.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk2 = value;
-				temp = _chk2;
-				if (temp is not null)
+				if (_chk2 is not null)
 				{
-					temp.CheckedChanged += __chk_2CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk2.CheckedChanged += __chk_2CheckedChangedEventHandler;
+					_chk2.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1530,19 +1512,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_1CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk1;
-				if (temp is not null)
+				if (_chk1 is not null)
 				{
-					temp.CheckedChanged -= __chk_1CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk1.CheckedChanged -= __chk_1CheckedChangedEventHandler;
+					_chk1.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk1 = value;
-				temp = _chk1;
-				if (temp is not null)
+				if (_chk1 is not null)
 				{
-					temp.CheckedChanged += __chk_1CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk1.CheckedChanged += __chk_1CheckedChangedEventHandler;
+					_chk1.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1599,19 +1579,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_15CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk15;
-				if (temp is not null)
+				if (_chk15 is not null)
 				{
-					temp.CheckedChanged -= __chk_15CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk15.CheckedChanged -= __chk_15CheckedChangedEventHandler;
+					_chk15.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk15 = value;
-				temp = _chk15;
-				if (temp is not null)
+				if (_chk15 is not null)
 				{
-					temp.CheckedChanged += __chk_15CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk15.CheckedChanged += __chk_15CheckedChangedEventHandler;
+					_chk15.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1628,19 +1606,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_14CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk14;
-				if (temp is not null)
+				if (_chk14 is not null)
 				{
-					temp.CheckedChanged -= __chk_14CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk14.CheckedChanged -= __chk_14CheckedChangedEventHandler;
+					_chk14.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk14 = value;
-				temp = _chk14;
-				if (temp is not null)
+				if (_chk14 is not null)
 				{
-					temp.CheckedChanged += __chk_14CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk14.CheckedChanged += __chk_14CheckedChangedEventHandler;
+					_chk14.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1657,19 +1633,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_13CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk13;
-				if (temp is not null)
+				if (_chk13 is not null)
 				{
-					temp.CheckedChanged -= __chk_13CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk13.CheckedChanged -= __chk_13CheckedChangedEventHandler;
+					_chk13.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk13 = value;
-				temp = _chk13;
-				if (temp is not null)
+				if (_chk13 is not null)
 				{
-					temp.CheckedChanged += __chk_13CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk13.CheckedChanged += __chk_13CheckedChangedEventHandler;
+					_chk13.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1686,19 +1660,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_12CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk12;
-				if (temp is not null)
+				if (_chk12 is not null)
 				{
-					temp.CheckedChanged -= __chk_12CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk12.CheckedChanged -= __chk_12CheckedChangedEventHandler;
+					_chk12.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk12 = value;
-				temp = _chk12;
-				if (temp is not null)
+				if (_chk12 is not null)
 				{
-					temp.CheckedChanged += __chk_12CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk12.CheckedChanged += __chk_12CheckedChangedEventHandler;
+					_chk12.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1715,19 +1687,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_11CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk11;
-				if (temp is not null)
+				if (_chk11 is not null)
 				{
-					temp.CheckedChanged -= __chk_11CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk11.CheckedChanged -= __chk_11CheckedChangedEventHandler;
+					_chk11.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk11 = value;
-				temp = _chk11;
-				if (temp is not null)
+				if (_chk11 is not null)
 				{
-					temp.CheckedChanged += __chk_11CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk11.CheckedChanged += __chk_11CheckedChangedEventHandler;
+					_chk11.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1752,19 +1722,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_17CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk17;
-				if (temp is not null)
+				if (_chk17 is not null)
 				{
-					temp.CheckedChanged -= __chk_17CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk17.CheckedChanged -= __chk_17CheckedChangedEventHandler;
+					_chk17.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk17 = value;
-				temp = _chk17;
-				if (temp is not null)
+				if (_chk17 is not null)
 				{
-					temp.CheckedChanged += __chk_17CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk17.CheckedChanged += __chk_17CheckedChangedEventHandler;
+					_chk17.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1781,19 +1749,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_16CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk16;
-				if (temp is not null)
+				if (_chk16 is not null)
 				{
-					temp.CheckedChanged -= __chk_16CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk16.CheckedChanged -= __chk_16CheckedChangedEventHandler;
+					_chk16.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk16 = value;
-				temp = _chk16;
-				if (temp is not null)
+				if (_chk16 is not null)
 				{
-					temp.CheckedChanged += __chk_16CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk16.CheckedChanged += __chk_16CheckedChangedEventHandler;
+					_chk16.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1809,17 +1775,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = btnSave_Click_1;
-				PermissionButton temp = _btnSave;
-				if (temp is not null)
+				if (_btnSave is not null)
 				{
-					temp.Click -= valueEventHandler;
+					_btnSave.Click -= valueEventHandler;
 				}
 
 				_btnSave = value;
-				temp = _btnSave;
-				if (temp is not null)
+				if (_btnSave is not null)
 				{
-					temp.Click += valueEventHandler;
+					_btnSave.Click += valueEventHandler;
 				}
 			}
 		}
@@ -1835,17 +1799,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlSetupFeeChanged_SelectedIndexChanged;
-				HintedComboBox temp = _ddlSetupFeeChanged;
-				if (temp is not null)
+				if (_ddlSetupFeeChanged is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlSetupFeeChanged.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlSetupFeeChanged = value;
-				temp = _ddlSetupFeeChanged;
-				if (temp is not null)
+				if (_ddlSetupFeeChanged is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlSetupFeeChanged.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1861,17 +1823,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlMonthlyBill_SelectedIndexChanged;
-				HintedComboBox temp = _ddlMonthlyBill;
-				if (temp is not null)
+				if (_ddlMonthlyBill is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlMonthlyBill.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlMonthlyBill = value;
-				temp = _ddlMonthlyBill;
-				if (temp is not null)
+				if (_ddlMonthlyBill is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlMonthlyBill.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1887,17 +1847,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlClassEntered_SelectedIndexChanged;
-				HintedComboBox temp = _ddlClassEntered;
-				if (temp is not null)
+				if (_ddlClassEntered is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlClassEntered.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlClassEntered = value;
-				temp = _ddlClassEntered;
-				if (temp is not null)
+				if (_ddlClassEntered is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlClassEntered.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1913,17 +1871,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlAddSpecialistLoad_SelectedIndexChanged;
-				HintedComboBox temp = _ddlAddSpecialistLoad;
-				if (temp is not null)
+				if (_ddlAddSpecialistLoad is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlAddSpecialistLoad.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlAddSpecialistLoad = value;
-				temp = _ddlAddSpecialistLoad;
-				if (temp is not null)
+				if (_ddlAddSpecialistLoad is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlAddSpecialistLoad.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1939,17 +1895,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlChangeContractDate_SelectedIndexChanged;
-				HintedComboBox temp = _ddlChangeContractDate;
-				if (temp is not null)
+				if (_ddlChangeContractDate is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlChangeContractDate.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlChangeContractDate = value;
-				temp = _ddlChangeContractDate;
-				if (temp is not null)
+				if (_ddlChangeContractDate is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlChangeContractDate.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1965,17 +1919,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlClientConverted_SelectedIndexChanged;
-				HintedComboBox temp = _ddlClientConverted;
-				if (temp is not null)
+				if (_ddlClientConverted is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlClientConverted.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlClientConverted = value;
-				temp = _ddlClientConverted;
-				if (temp is not null)
+				if (_ddlClientConverted is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlClientConverted.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -1991,17 +1943,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlFormsAndTemplates_SelectedIndexChanged;
-				HintedComboBox temp = _ddlFormsAndTemplates;
-				if (temp is not null)
+				if (_ddlFormsAndTemplates is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlFormsAndTemplates.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlFormsAndTemplates = value;
-				temp = _ddlFormsAndTemplates;
-				if (temp is not null)
+				if (_ddlFormsAndTemplates is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlFormsAndTemplates.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2017,17 +1967,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlScannedSignedCopy_SelectedIndexChanged;
-				HintedComboBox temp = _ddlScannedSignedCopy;
-				if (temp is not null)
+				if (_ddlScannedSignedCopy is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlScannedSignedCopy.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlScannedSignedCopy = value;
-				temp = _ddlScannedSignedCopy;
-				if (temp is not null)
+				if (_ddlScannedSignedCopy is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlScannedSignedCopy.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2043,17 +1991,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlElectronicFile_SelectedIndexChanged;
-				HintedComboBox temp = _ddlElectronicFile;
-				if (temp is not null)
+				if (_ddlElectronicFile is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlElectronicFile.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlElectronicFile = value;
-				temp = _ddlElectronicFile;
-				if (temp is not null)
+				if (_ddlElectronicFile is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlElectronicFile.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2069,17 +2015,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlCopyOfSignedContract_SelectedIndexChanged_1;
-				HintedComboBox temp = _ddlCopyOfSignedContract;
-				if (temp is not null)
+				if (_ddlCopyOfSignedContract is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlCopyOfSignedContract.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlCopyOfSignedContract = value;
-				temp = _ddlCopyOfSignedContract;
-				if (temp is not null)
+				if (_ddlCopyOfSignedContract is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlCopyOfSignedContract.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2095,17 +2039,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlClientGivenAccess_SelectedIndexChanged;
-				HintedComboBox temp = _ddlClientGivenAccess;
-				if (temp is not null)
+				if (_ddlClientGivenAccess is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlClientGivenAccess.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlClientGivenAccess = value;
-				temp = _ddlClientGivenAccess;
-				if (temp is not null)
+				if (_ddlClientGivenAccess is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlClientGivenAccess.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2121,17 +2063,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlReferralFee_SelectedIndexChanged;
-				HintedComboBox temp = _ddlReferralFee;
-				if (temp is not null)
+				if (_ddlReferralFee is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlReferralFee.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlReferralFee = value;
-				temp = _ddlReferralFee;
-				if (temp is not null)
+				if (_ddlReferralFee is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlReferralFee.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2147,17 +2087,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlNewClientWelcomeLetter_SelectedIndexChanged;
-				HintedComboBox temp = _ddlNewClientWelcomeLetter;
-				if (temp is not null)
+				if (_ddlNewClientWelcomeLetter is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlNewClientWelcomeLetter.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlNewClientWelcomeLetter = value;
-				temp = _ddlNewClientWelcomeLetter;
-				if (temp is not null)
+				if (_ddlNewClientWelcomeLetter is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlNewClientWelcomeLetter.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2173,17 +2111,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlVerifyDAPool_SelectedIndexChanged;
-				HintedComboBox temp = _ddlVerifyDAPool;
-				if (temp is not null)
+				if (_ddlVerifyDAPool is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlVerifyDAPool.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlVerifyDAPool = value;
-				temp = _ddlVerifyDAPool;
-				if (temp is not null)
+				if (_ddlVerifyDAPool is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlVerifyDAPool.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2199,17 +2135,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlSetupInitialVisit_SelectedIndexChanged;
-				HintedComboBox temp = _ddlSetupInitialVisit;
-				if (temp is not null)
+				if (_ddlSetupInitialVisit is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlSetupInitialVisit.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlSetupInitialVisit = value;
-				temp = _ddlSetupInitialVisit;
-				if (temp is not null)
+				if (_ddlSetupInitialVisit is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlSetupInitialVisit.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2225,17 +2159,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlCCFile_SelectedIndexChanged;
-				HintedComboBox temp = _ddlCCFile;
-				if (temp is not null)
+				if (_ddlCCFile is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlCCFile.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlCCFile = value;
-				temp = _ddlCCFile;
-				if (temp is not null)
+				if (_ddlCCFile is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlCCFile.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2251,17 +2183,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlClientSetupQB_SelectedIndexChanged;
-				HintedComboBox temp = _ddlClientSetupQB;
-				if (temp is not null)
+				if (_ddlClientSetupQB is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlClientSetupQB.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlClientSetupQB = value;
-				temp = _ddlClientSetupQB;
-				if (temp is not null)
+				if (_ddlClientSetupQB is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlClientSetupQB.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2277,17 +2207,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler valueEventHandler = ddlOBDAVIOStaffSalesComm_SelectedIndexChanged;
-				HintedComboBox temp = _ddlOBDAVIOStaffSalesComm;
-				if (temp is not null)
+				if (_ddlOBDAVIOStaffSalesComm is not null)
 				{
-					temp.SelectedIndexChanged -= valueEventHandler;
+					_ddlOBDAVIOStaffSalesComm.SelectedIndexChanged -= valueEventHandler;
 				}
 
 				_ddlOBDAVIOStaffSalesComm = value;
-				temp = _ddlOBDAVIOStaffSalesComm;
-				if (temp is not null)
+				if (_ddlOBDAVIOStaffSalesComm is not null)
 				{
-					temp.SelectedIndexChanged += valueEventHandler;
+					_ddlOBDAVIOStaffSalesComm.SelectedIndexChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2308,19 +2236,17 @@ namespace GUI
 			{
 				global::System.EventHandler __chk_18CheckedChangedEventHandler = (object sender, EventArgs e) => chk_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
 				global::System.EventHandler valueEventHandler = chk_CheckedChanged;
-				global::System.Windows.Forms.CheckBox temp = _chk18;
-				if (temp is not null)
+				if (_chk18 is not null)
 				{
-					temp.CheckedChanged -= __chk_18CheckedChangedEventHandler;
-					temp.CheckedChanged -= valueEventHandler;
+					_chk18.CheckedChanged -= __chk_18CheckedChangedEventHandler;
+					_chk18.CheckedChanged -= valueEventHandler;
 				}
 
 				_chk18 = value;
-				temp = _chk18;
-				if (temp is not null)
+				if (_chk18 is not null)
 				{
-					temp.CheckedChanged += __chk_18CheckedChangedEventHandler;
-					temp.CheckedChanged += valueEventHandler;
+					_chk18.CheckedChanged += __chk_18CheckedChangedEventHandler;
+					_chk18.CheckedChanged += valueEventHandler;
 				}
 			}
 		}
@@ -2336,17 +2262,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA10;
-				if (temp is not null)
+				if (_chkNA10 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler;
+					_chkNA10.CheckedChanged -= value__CheckedChangedEventHandler;
 				}
 
 				_chkNA10 = value;
-				temp = _chkNA10;
-				if (temp is not null)
+				if (_chkNA10 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler;
+					_chkNA10.CheckedChanged += value__CheckedChangedEventHandler;
 				}
 			}
 		}
@@ -2362,17 +2286,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler1 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA9;
-				if (temp is not null)
+				if (_chkNA9 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler1;
+					_chkNA9.CheckedChanged -= value__CheckedChangedEventHandler1;
 				}
 
 				_chkNA9 = value;
-				temp = _chkNA9;
-				if (temp is not null)
+				if (_chkNA9 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler1;
+					_chkNA9.CheckedChanged += value__CheckedChangedEventHandler1;
 				}
 			}
 		}
@@ -2388,17 +2310,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler2 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA8;
-				if (temp is not null)
+				if (_chkNA8 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler2;
+					_chkNA8.CheckedChanged -= value__CheckedChangedEventHandler2;
 				}
 
 				_chkNA8 = value;
-				temp = _chkNA8;
-				if (temp is not null)
+				if (_chkNA8 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler2;
+					_chkNA8.CheckedChanged += value__CheckedChangedEventHandler2;
 				}
 			}
 		}
@@ -2414,17 +2334,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler3 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA7;
-				if (temp is not null)
+				if (_chkNA7 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler3;
+					_chkNA7.CheckedChanged -= value__CheckedChangedEventHandler3;
 				}
 
 				_chkNA7 = value;
-				temp = _chkNA7;
-				if (temp is not null)
+				if (_chkNA7 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler3;
+					_chkNA7.CheckedChanged += value__CheckedChangedEventHandler3;
 				}
 			}
 		}
@@ -2440,17 +2358,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler4 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA6;
-				if (temp is not null)
+				if (_chkNA6 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler4;
+					_chkNA6.CheckedChanged -= value__CheckedChangedEventHandler4;
 				}
 
 				_chkNA6 = value;
-				temp = _chkNA6;
-				if (temp is not null)
+				if (_chkNA6 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler4;
+					_chkNA6.CheckedChanged += value__CheckedChangedEventHandler4;
 				}
 			}
 		}
@@ -2466,17 +2382,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler5 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA3;
-				if (temp is not null)
+				if (_chkNA3 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler5;
+					_chkNA3.CheckedChanged -= value__CheckedChangedEventHandler5;
 				}
 
 				_chkNA3 = value;
-				temp = _chkNA3;
-				if (temp is not null)
+				if (_chkNA3 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler5;
+					_chkNA3.CheckedChanged += value__CheckedChangedEventHandler5;
 				}
 			}
 		}
@@ -2492,17 +2406,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler6 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA14;
-				if (temp is not null)
+				if (_chkNA14 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler6;
+					_chkNA14.CheckedChanged -= value__CheckedChangedEventHandler6;
 				}
 
 				_chkNA14 = value;
-				temp = _chkNA14;
-				if (temp is not null)
+				if (_chkNA14 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler6;
+					_chkNA14.CheckedChanged += value__CheckedChangedEventHandler6;
 				}
 			}
 		}
@@ -2518,17 +2430,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler7 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA13;
-				if (temp is not null)
+				if (_chkNA13 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler7;
+					_chkNA13.CheckedChanged -= value__CheckedChangedEventHandler7;
 				}
 
 				_chkNA13 = value;
-				temp = _chkNA13;
-				if (temp is not null)
+				if (_chkNA13 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler7;
+					_chkNA13.CheckedChanged += value__CheckedChangedEventHandler7;
 				}
 			}
 		}
@@ -2544,17 +2454,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler8 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA11;
-				if (temp is not null)
+				if (_chkNA11 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler8;
+					_chkNA11.CheckedChanged -= value__CheckedChangedEventHandler8;
 				}
 
 				_chkNA11 = value;
-				temp = _chkNA11;
-				if (temp is not null)
+				if (_chkNA11 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler8;
+					_chkNA11.CheckedChanged += value__CheckedChangedEventHandler8;
 				}
 			}
 		}
@@ -2570,17 +2478,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler9 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA18;
-				if (temp is not null)
+				if (_chkNA18 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler9;
+					_chkNA18.CheckedChanged -= value__CheckedChangedEventHandler9;
 				}
 
 				_chkNA18 = value;
-				temp = _chkNA18;
-				if (temp is not null)
+				if (_chkNA18 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler9;
+					_chkNA18.CheckedChanged += value__CheckedChangedEventHandler9;
 				}
 			}
 		}
@@ -2596,17 +2502,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler10 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA17;
-				if (temp is not null)
+				if (_chkNA17 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler10;
+					_chkNA17.CheckedChanged -= value__CheckedChangedEventHandler10;
 				}
 
 				_chkNA17 = value;
-				temp = _chkNA17;
-				if (temp is not null)
+				if (_chkNA17 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler10;
+					_chkNA17.CheckedChanged += value__CheckedChangedEventHandler10;
 				}
 			}
 		}
@@ -2622,17 +2526,15 @@ namespace GUI
 			set
 			{
 				global::System.EventHandler value__CheckedChangedEventHandler11 = (object sender, EventArgs e) => chkNA_CheckedChanged((global::System.Windows.Forms.CheckBox)sender, e);
-				global::System.Windows.Forms.CheckBox temp = _chkNA16;
-				if (temp is not null)
+				if (_chkNA16 is not null)
 				{
-					temp.CheckedChanged -= value__CheckedChangedEventHandler11;
+					_chkNA16.CheckedChanged -= value__CheckedChangedEventHandler11;
 				}
 
 				_chkNA16 = value;
-				temp = _chkNA16;
-				if (temp is not null)
+				if (_chkNA16 is not null)
 				{
-					temp.CheckedChanged += value__CheckedChangedEventHandler11;
+					_chkNA16.CheckedChanged += value__CheckedChangedEventHandler11;
 				}
 			}
 		}
