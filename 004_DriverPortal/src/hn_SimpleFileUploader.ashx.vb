@@ -5,6 +5,9 @@ Imports System.IO
 Public Class hn_SimpleFileUploader
 	Implements System.Web.IHttpHandler, IRequiresSessionState
 
+	' The document and picture types drivers upload; a file of any other type is not kept.
+	Private Shared ReadOnly DocumentTypes As String() = {".pdf", ".jpg", ".jpeg", ".png", ".gif", ".bmp", ".tif", ".tiff", ".doc", ".docx", ".xls", ".xlsx", ".txt", ".rtf", ".csv"}
+
 	Sub ProcessRequest(ByVal context As System.Web.HttpContext) Implements System.Web.IHttpHandler.ProcessRequest
 
 		Dim FileName As String
@@ -19,6 +22,10 @@ Public Class hn_SimpleFileUploader
 		Dim fileCount As Int16
 
 		context.Response.ContentType = "text/plain"
+		If SessionVars.DriverId(context.Session) <= 0 Then
+			context.Response.StatusCode = 401
+			Return
+		End If
 
 		UploadDirectoryPath = HttpContext.Current.Server.MapPath("~/DocUploads/")
 		Dim FileList As String() = Directory.GetFiles(UploadDirectoryPath)
@@ -34,6 +41,7 @@ Public Class hn_SimpleFileUploader
 			fileSize = PostedFile.ContentLength
 			If Not String.IsNullOrEmpty(FileName) Then
 				fileExt = Path.GetExtension(FileName)
+				If Not DocumentTypes.Contains(fileExt.ToLowerInvariant()) Then Continue For
 				shortLength = FileName.LastIndexOf(".")
 				If shortLength < 1 Then
 					shortLength = Len(FileName)

@@ -5,8 +5,15 @@ Imports System.IO
 Public Class hn_SimpleFileUploader
     Implements System.Web.IHttpHandler, IRequiresSessionState
 
+    ' The document and picture types clients upload; a file of any other type is not kept.
+    Private Shared ReadOnly DocumentTypes As String() = {".pdf", ".jpg", ".jpeg", ".png", ".gif", ".bmp", ".tif", ".tiff", ".doc", ".docx", ".xls", ".xlsx", ".txt", ".rtf", ".csv"}
+
     Sub ProcessRequest(ByVal context As HttpContext) Implements IHttpHandler.ProcessRequest
         context.Response.ContentType = "text/plain"
+        If SessionVars.ClientId(context.Session) <= 0 Then
+            context.Response.StatusCode = 401
+            Return
+        End If
 
         Dim url As String = HttpContext.Current.Server.MapPath("~/DocUploads/")
         Dim FileArr() As String
@@ -31,6 +38,7 @@ Public Class hn_SimpleFileUploader
 
             'Get the file's extension.
             vType = Path.GetExtension(sFile)
+            If Not DocumentTypes.Contains(vType.ToLowerInvariant()) Then Continue For
             k = CShort(sFile.LastIndexOf("."))
             If k < 1 Then k = CShort(Len(sFile))
 

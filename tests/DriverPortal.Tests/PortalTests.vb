@@ -172,6 +172,22 @@ Public Class PortalTests
         End Using
     End Sub
 
+    ' The uploader keeps nothing for a visitor who is not signed in, nor a file of a type no document has.
+    <Fact>
+    Public Sub UploaderRefusesAVisitorAndKeepsOnlyDocumentTypes()
+        Dim data = Text.Encoding.ASCII.GetBytes("plain notes")
+        Assert.False(New Portal().Upload("/hn_SimpleFileUploader.ashx", "notes.pdf", data).IsSuccessStatusCode)   ' 401, turned by the sign-in middleware into a redirect
+
+        Dim name = Seed.Unique("notes")
+        Dim web As New Portal()
+        web.SignIn(DriverEmail, DriverPassword)
+        web.Get("/DocUpload.aspx")
+        Assert.Equal(HttpStatusCode.OK, web.Upload("/hn_SimpleFileUploader.ashx", name & ".aspx", data).StatusCode)
+        web.PostBack("/DocUpload.aspx", "btnSave", {"txtNotes", name})
+        Assert.Contains("1 or more files selected", web.Html)
+        Assert.Equal(0, Convert.ToInt32(Scalar("SELECT COUNT(*) FROM DocumentsNew WHERE DocName LIKE @p0", name & "%")))
+    End Sub
+
     <Fact>
     Public Sub MailedResetCodeSetsANewPasswordOnceAndABadCodeIsRefused()
         Dim email = Seed.Unique("reset") & "@example.test"

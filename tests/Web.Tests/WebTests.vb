@@ -280,6 +280,25 @@ Public Class WebTests
         Assert.Equal(data, web.GetBytes("/Document.aspx?context=DocumentNew&id=" & docId))
     End Sub
 
+    ' The uploader keeps nothing for a visitor who is not signed in, nor a file of a type no document has.
+    <Fact>
+    Public Sub UploaderRefusesAVisitorAndKeepsOnlyDocumentTypes()
+        Dim data = Text.Encoding.ASCII.GetBytes("plain notes")
+        Assert.Equal(HttpStatusCode.Unauthorized, New Site().Upload("/Client/hn_SimpleFileUploader.ashx", "notes.pdf", data).StatusCode)
+
+        Dim name = Unique("notes")
+        Dim category = CStr(Scalar("SELECT ID FROM DocumentCatagoriesNew WHERE Name='Other'"))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        Const page As String = "/Client/DocumentsUploads.aspx?cid=1"
+        web.Get(page)
+        web.PostChange(page, "ddlCategory", category)
+        Assert.Equal(HttpStatusCode.OK, web.Upload("/Client/hn_SimpleFileUploader.ashx", name & ".aspx", data).StatusCode)
+        web.PostBack(page, "btnSave", {"ddlCategory", category}, {"txtNotes", name})
+        Assert.Contains("1 or more files selected", web.Html)
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM DocumentsNew WHERE DocName LIKE @p0", name & "%")))
+    End Sub
+
     <Fact>
     Public Sub LiveServiceAnswersHelloWorld()
         Assert.Equal("<?xml version=""1.0"" encoding=""UTF-8""?><HelloWorld>Hello, Tester.</HelloWorld>", LiveService().HelloWorld("Tester"))
