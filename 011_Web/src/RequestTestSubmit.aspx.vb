@@ -114,6 +114,10 @@ Public Class RequestTestSubmit
             Using DB As New SqlConnection(Database.ConnectionString)
 
                 DB.Open()
+                Dim requestCheck As New SqlCommand("SELECT COUNT(*) FROM DrugAlcoholTestRequest WHERE ID=@ID AND ContractID=@ContractID", DB)
+                requestCheck.Parameters.AddWithValue("ID", RequestID)
+                requestCheck.Parameters.AddWithValue("ContractID", contractId)
+                If CInt(requestCheck.ExecuteScalar()) = 0 Then Throw New Exception("Drug test request not found in contract.")
                 Dim cmd As New SqlCommand("UPDATE DrugAlcoholTestRequest SET Result=@Result,i3CollectionSiteLinkID=@i3CollectionSiteLinkID,VendorID=@VendorID WHERE ID=@ID", DB)
                 Dim Result As String = "Not Processed"
                 ' Only attempt scheduling if eCCF is present, a drug test type is selected and a collection clinic is selected

@@ -115,6 +115,26 @@ Public Class WebTests
         Next
     End Sub
 
+    ' The request form of the client's contract, sent with the id of another contract's request, leaves that request as it was.
+    <Fact>
+    Public Sub RequestSubmitLeavesARequestOfAnotherContract()
+        Dim otherContract = CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES (1, 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)"))
+        Const insert As String = "INSERT INTO DrugAlcoholTestRequest (ContractID, DrugTestType, TestReason, FederalAgency, Observed, DriverFName, DriverMName, DriverLName,
+            DriverDLNumber, DriverDLState, DriverDOB, DriverPhone1, DriverPhone2, DriverEmail1, DriverEmail2, DriverAddress1, DriverCity, DriverState, DriverZip, Notes,
+            ClinicName, ClinicAddress, ClinicPhone, i3CollectionSiteLinkID, i3TestIDProvider, VendorID, ClinicECCF)
+            VALUES (@p0, 'TCDOTU', '1', 'FMCSA', '0', 'Pat', '', @p1, 'D7654321', 'TX', '1980-01-02', '5125550199', '', 'pat@example.test', '', '1 Main St', 'Austin', 'TX', '78701', '',
+            'Clinic', '', '', 0, '0', 0, '0'); SELECT CAST(SCOPE_IDENTITY() AS int)"
+        Dim ownId = CInt(Scalar(insert, 1, Unique("Own")))
+        Dim otherId = CInt(Scalar(insert, otherContract, Unique("Other")))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        web.Get($"/Client/RequestTestSubmit.aspx?id={ownId}&cid=1")
+
+        web.PostBack($"/Client/RequestTestSubmit.aspx?id={otherId}&cid=1", "btnSubmit")
+
+        Assert.IsType(Of DBNull)(Scalar("SELECT Result FROM DrugAlcoholTestRequest WHERE ID=@p0", otherId))
+    End Sub
+
     ' A driver with no birth date recorded, chosen in the test request, fills the form with the birth date left empty.
     <Fact>
     Public Sub DriverWithNoBirthDateIsChosenInRequestTest4()
