@@ -24,6 +24,13 @@ Partial Public Class Documents
 			Me.contractId = Logic.Conversion.ToInteger(Request.Params("cid"))
 
 			Me.Master.CurrentClient.VerifyContractAccess(Me.contractId)
+			Using conn As New SqlConnection(Database.ConnectionString)
+				conn.Open()
+				Dim appCheck As New SqlCommand("SELECT COUNT(*) FROM web_DriverApplication WHERE ID=@appId AND clientId=@contractId", conn)
+				appCheck.Parameters.Add("appId", SqlDbType.BigInt).Value = Me.appId
+				appCheck.Parameters.Add("contractId", SqlDbType.Int).Value = Me.contractId
+				If CInt(appCheck.ExecuteScalar()) = 0 Then Throw New HttpException(403, "Forbidden")
+			End Using
 			If Not Me._HasPerms(Me.itemContext) Then Throw New HttpException(403, "Forbidden")
 
 			If Not Me.IsPostBack Then

@@ -31,6 +31,28 @@ Public Class ClientPageTests
         Assert.DoesNotContain(notes, web.Html)
     End Sub
 
+    ' The pages of an application are listed under its own contract; another contract's application, asked for under this one, is not shown.
+    <Fact>
+    Public Sub ApplicationPagesOfAnotherContractAreNotShown()
+        Dim otherContract = CInt(Scalar("INSERT INTO ServiceContract (CustomerID, Status) VALUES (1, 'Active'); SELECT CAST(SCOPE_IDENTITY() AS int)"))
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        For Each contract In {1, otherContract}
+            Dim last = Unique("Applicant")
+            Dim appId = CInt(Scalar("INSERT INTO web_DriverApplication (driverAccountId, clientId, status, applicantNameFirst, applicantNameLast) VALUES (1, @p0, 'in review', 'Lee', @p1); SELECT CAST(SCOPE_IDENTITY() AS int)", contract, last))
+            Scalar("INSERT INTO web_DriverApplicationPdf (appId, pageTitle, pdfData) VALUES (@p0, @p1, @p2)", appId, last & " page", Text.Encoding.ASCII.GetBytes("%PDF-1.4"))
+
+            web.Get($"/Client/Documents.aspx?aid={appId}&cid=1&ctx=DriverPQ")
+
+            If contract = 1 Then
+                Assert.Contains(last & ", Lee", web.Html)
+                Assert.Contains(last & " page", web.Html)
+            Else
+                Assert.DoesNotContain(last, web.Html)
+            End If
+        Next
+    End Sub
+
     ' The request files the applicant's consent document (bytes) with the driver it adds.
     <Fact>
     Public Sub PreEmploymentMvrRequestFilesTheConsentDocument()
