@@ -1,7 +1,7 @@
 #!/usr/bin/env bash
 # SuperVision's SFTP server on this machine: Debian's openssh-server on 127.0.0.1:2222, a local account
 # "supervision" (password "supervision") jailed in /srv/supervision with the folders /outgoing (files SuperVision
-# drops for us: the input folder) and /incoming (roster uploads).
+# drops for us: the input folder) and /incoming (roster uploads). /tmp/sftp-hostkey holds its host key fingerprint.
 set -e
 id supervision >/dev/null 2>&1 || useradd -M -d / -s /usr/sbin/nologin supervision
 echo 'supervision:supervision' | chpasswd
@@ -9,6 +9,8 @@ mkdir -p /srv/supervision/outgoing /srv/supervision/incoming /run/sshd
 chown root:root /srv/supervision && chmod 755 /srv/supervision
 chown supervision:supervision /srv/supervision/outgoing /srv/supervision/incoming
 [ -f /etc/ssh/ssh_host_ed25519_key ] || ssh-keygen -A >/dev/null
+# the MD5 fingerprint of the host key the server shows (ed25519), for SuperVision's SftpHostKeyFingerprint setting
+ssh-keygen -l -E md5 -f /etc/ssh/ssh_host_ed25519_key.pub | awk '{print substr($2, 5)}' > /tmp/sftp-hostkey
 cat > /tmp/sftp-sshd_config <<CFG
 Port 2222
 ListenAddress 127.0.0.1

@@ -15,6 +15,7 @@ Public Class ConnectionTest
     Function TestConnection() As Boolean
         Try
             Using sftp As New SftpClient(_host, My.Settings.SftpPort, _username, _password)
+                AddHandler sftp.HostKeyReceived, AddressOf SftpHostKey.Check
                 sftp.Connect()
                 sftp.ListDirectory(My.Settings.InputDirectory)
                 Return True

@@ -21,6 +21,7 @@ Public Class SyncFrom
 
     Sub GetUpdates(StartDate As Date)
         Using sftp As New SftpClient(_host, My.Settings.SftpPort, _username, _password)
+            AddHandler sftp.HostKeyReceived, AddressOf SftpHostKey.Check
             sftp.Connect()
             _GetFiles(sftp, StartDate)
             _ProcessFiles(sftp)

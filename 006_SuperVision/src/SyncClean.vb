@@ -15,6 +15,7 @@ Public Class SyncClean
     Function Clean(CutoffDate As Date) As (deleted As Integer, skipped As Integer)
         Dim deleted = 0, skipped = 0
         Using sftp As New SftpClient(_host, My.Settings.SftpPort, _username, _password)
+            AddHandler sftp.HostKeyReceived, AddressOf SftpHostKey.Check
             sftp.Connect()
             For Each file In sftp.ListDirectory(My.Settings.InputDirectory)
                 If Not file.IsRegularFile Then Continue For

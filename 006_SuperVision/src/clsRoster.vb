@@ -18,6 +18,7 @@ Public Class RosterSyncTo
 		Dim sRoster As String = _GenerateRoster()
 
 		Using oClient As New SftpClient(_host, My.Settings.SftpPort, _username, _password)
+			AddHandler oClient.HostKeyReceived, AddressOf SftpHostKey.Check
 			oClient.Connect()
 			_PushRoster(oClient, sRoster)
 			_SaveToDB(sRoster)

@@ -7,6 +7,10 @@ Imports Xunit
 <Collection("database")>
 Public Class SuperVisionJobTests
 
+    Shared Sub New()
+        SftpServerKey.Trust()
+    End Sub
+
     Private Shared Sub Put(name As String, content As String)
         Using sftp As New SftpClient("127.0.0.1", 2222, "supervision", "supervision")
             sftp.Connect()

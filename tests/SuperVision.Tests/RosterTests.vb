@@ -3,6 +3,10 @@ Imports Xunit
 
 Public Class RosterTests
 
+    Shared Sub New()
+        SftpServerKey.Trust()
+    End Sub
+
     <Fact>
     Public Sub WriteQuotesValuesAndTrimsSsnAndZip()
         Dim entry As New SuperVision.RosterEntry With {
@@ -37,6 +41,24 @@ Public Class RosterTests
             Assert.Equal(2, lines.Length)
             Assert.Contains("""OK1""", lines(1))
             sftp.DeleteFile(file.FullName)
+        End Using
+    End Sub
+
+    ' A server showing another host key than the configured one gets neither the sign-in nor the roster
+    <Fact>
+    Public Sub PushUpdatesRefusesAServerWithAnotherHostKey()
+        Dim account = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim sync As New SuperVision.RosterSyncTo(account, SftpTests.Host, SftpTests.User, SftpTests.Password)
+        sync.RosterEntries.Add(New SuperVision.RosterEntry With {.ClientId = "77", .State = "TX", .LicenseNumber = "OK1", .DOB = #3/4/1980#})
+        SftpServerKey.Trust("00:11:22:33:44:55:66:77:88:99:aa:bb:cc:dd:ee:ff")
+        Try
+            Assert.Throws(Of Renci.SshNet.Common.SshConnectionException)(Sub() sync.PushUpdates())
+        Finally
+            SftpServerKey.Trust()
+        End Try
+        Using sftp As New Renci.SshNet.SftpClient(SftpTests.Host, 2222, SftpTests.User, SftpTests.Password)
+            sftp.Connect()
+            Assert.DoesNotContain(sftp.ListDirectory("/incoming"), Function(f) f.Name.StartsWith(account & "."))
         End Using
     End Sub
 

@@ -8,6 +8,10 @@ Imports Xunit
 Public Class SftpTests
     Friend Const Host = "127.0.0.1", User = "supervision", Password = "supervision"
 
+    Shared Sub New()
+        SftpServerKey.Trust()
+    End Sub
+
     Friend Shared Sub Put(name As String, content As String, Optional lastWrite As Date? = Nothing)
         Using sftp As New SftpClient(Host, 2222, User, Password)
             sftp.Connect()

@@ -9,6 +9,10 @@ Imports Xunit
 Public Class SuperVisionAutoSyncTests
     Private Const Connection = "Data Source=127.0.0.1,1433;Initial Catalog=OBDAVIO_Software;User ID=sa;Password=fleet"
 
+    Shared Sub New()
+        SftpServerKey.Trust()
+    End Sub
+
     Private Shared Function Scalar(sql As String, ParamArray values() As Object) As Object
         Using conn As New SqlConnection(Connection)
             conn.Open()

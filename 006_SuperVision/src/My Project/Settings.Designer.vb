@@ -3,7 +3,8 @@ Option Explicit On
 
 Namespace My
 
-    'The library's settings: the remote folder that SuperVision drops its files into and the main database.
+    'The library's settings: the remote folder that SuperVision drops its files into, the SFTP server's port and host key
+    'fingerprint, the main database.
     Partial Friend NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
 
@@ -37,6 +38,14 @@ Namespace My
         Public ReadOnly Property SftpPort() As Integer
             Get
                 Return CType(Me("SftpPort"), Integer)
+            End Get
+        End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property SftpHostKeyFingerprint() As String
+            Get
+                Return CType(Me("SftpHostKeyFingerprint"), String)
             End Get
         End Property
 
