@@ -33,7 +33,10 @@ public partial class DriverEmploymentHistory : Form
 				{
 					sqlConnection.Open();
 					long prevEmpID = Conversions.ToLong(txtID.Text);
-					SendEmail(ref sqlConnection, txtEmail.Text, ref prevEmpID, ref num, ref num2);
+					if (!SendEmail(ref sqlConnection, txtEmail.Text, ref prevEmpID, ref num, ref num2))
+					{
+						return;
+					}
 					txtID.Text = Conversions.ToString(prevEmpID);
 					chkFirstAttempt.Checked = true;
 					cmbFirstAttemptMethod.Text = "Email Web Link";
@@ -91,7 +94,10 @@ public partial class DriverEmploymentHistory : Form
 				{
 					sqlConnection.Open();
 					long prevEmpID = Conversions.ToLong(txtID.Text);
-					SendEmail(ref sqlConnection, txtEmail.Text, ref prevEmpID, ref num, ref num2);
+					if (!SendEmail(ref sqlConnection, txtEmail.Text, ref prevEmpID, ref num, ref num2))
+					{
+						return;
+					}
 					txtID.Text = Conversions.ToString(prevEmpID);
 					chkFinalAttempt.Checked = true;
 					cmbFinalAttemptMethod.Text = "Email Web Link";
@@ -161,7 +167,7 @@ public partial class DriverEmploymentHistory : Form
 		}
 	}
 
-	private void SendEmail(ref SqlConnection connection, string EmailTo, ref long PrevEmpID, ref long SigID, ref long DocID)
+	private bool SendEmail(ref SqlConnection connection, string EmailTo, ref long PrevEmpID, ref long SigID, ref long DocID)
 	{
 		SqlConnection sqlConnection = new SqlConnection(Database.ConnectionString);
 		SqlCommand sqlCommand = new SqlCommand();
@@ -174,7 +180,7 @@ public partial class DriverEmploymentHistory : Form
 			{
 				if (!sqlDataReader.Read() || string.IsNullOrEmpty(Conversions.ToString(RuntimeHelpers.GetObjectValue(sqlDataReader[0]))))
 				{
-					return;
+					return false;
 				}
 				emailFrom = Conversions.ToString(RuntimeHelpers.GetObjectValue(sqlDataReader[0]));
 				emailSubject = Conversions.ToString(RuntimeHelpers.GetObjectValue(sqlDataReader[1]));
@@ -195,7 +201,7 @@ public partial class DriverEmploymentHistory : Form
 			{
 				if (!sqlDataReader.Read() || Information.IsDBNull(RuntimeHelpers.GetObjectValue(sqlDataReader[1])))
 				{
-					return;
+					return false;
 				}
 				driverName = Conversions.ToString(sqlDataReader["DriverName"]);
 				employerName = Conversions.ToString(sqlDataReader["CompanyName"]);
@@ -206,7 +212,7 @@ public partial class DriverEmploymentHistory : Form
 				.Replace("#REQUESTDATE#", Conversions.ToString(date))
 				.Replace("#LINK#", body);
 			emailSubject = emailSubject + " - " + driverName;
-			AutomationServer_EmailsSent automationServer_EmailsSent;
+			AutomationServer_EmailsSent automationServer_EmailsSent = null;
 			if (SigID > 0)
 			{
 				Tuple<int, byte[]> tuple = ReportingClass.Reporting.SPHRequestReportSave(ref JR.CAMSReportingSetup, PrevEmpID, SigID, true);
@@ -223,7 +229,7 @@ public partial class DriverEmploymentHistory : Form
 					EmailAttachmentLength = tuple.Item1
 				};
 				automationServer_EmailsSent.Create(connection);
-				return;
+				return true;
 			}
 			if (DocID > 0)
 			{
@@ -252,6 +258,7 @@ public partial class DriverEmploymentHistory : Form
 				sqlDataReader.Close();
 				sqlConnection.Close();
 			}
+			return automationServer_EmailsSent != null;
 		}
 	}
 

@@ -15,7 +15,7 @@ Partial Public Class DriverEmploymentHistory
             Try
                 sqlConnection.Open()
                 Dim prevEmpID As Long = CLng(txtID.Text)
-                SendEmail(sqlConnection, txtEmail.Text, prevEmpID, webAppSigId, docSigId)
+                If Not SendEmail(sqlConnection, txtEmail.Text, prevEmpID, webAppSigId, docSigId) Then Return
                 txtID.Text = CStr(prevEmpID)
                 chkFirstAttempt.Checked = True
                 cmbFirstAttemptMethod.Text = "Email Web Link"
@@ -55,7 +55,7 @@ Partial Public Class DriverEmploymentHistory
             Try
                 sqlConnection.Open()
                 Dim prevEmpID As Long = CLng(txtID.Text)
-                SendEmail(sqlConnection, txtEmail.Text, prevEmpID, webAppSigId, docSigId)
+                If Not SendEmail(sqlConnection, txtEmail.Text, prevEmpID, webAppSigId, docSigId) Then Return
                 txtID.Text = CStr(prevEmpID)
                 chkFinalAttempt.Checked = True
                 cmbFinalAttemptMethod.Text = "Email Web Link"
@@ -108,7 +108,7 @@ Partial Public Class DriverEmploymentHistory
         End If
     End Sub
 
-    Private Sub SendEmail(ByRef connection As SqlConnection, EmailTo As String, ByRef PrevEmpID As Long, ByRef SigID As Long, ByRef DocID As Long)
+    Private Function SendEmail(ByRef connection As SqlConnection, EmailTo As String, ByRef PrevEmpID As Long, ByRef SigID As Long, ByRef DocID As Long) As Boolean
         Dim sqlConnection As New SqlConnection(Database.ConnectionString)
         Dim sqlCommand As New SqlCommand()
         Dim emailFrom As String
@@ -116,7 +116,7 @@ Partial Public Class DriverEmploymentHistory
         Dim emailBody As String
         Using sqlDataReader As SqlDataReader = New SqlCommand("SELECT e.Address,c.emailSPHRequestSubject,emailSPHRequestBody
             FROM Company c LEFT JOIN CompanyEmails e ON e.id=c.emailSPHRequestFromId", connection).ExecuteReader()
-            If Not sqlDataReader.Read() OrElse IsDBNull(sqlDataReader(0)) OrElse String.IsNullOrEmpty(CStr(sqlDataReader(0))) Then Return
+            If Not sqlDataReader.Read() OrElse IsDBNull(sqlDataReader(0)) OrElse String.IsNullOrEmpty(CStr(sqlDataReader(0))) Then Return False
             emailFrom = CStr(sqlDataReader(0))
             emailSubject = CStr(sqlDataReader(1))
             emailBody = CStr(sqlDataReader(2))
@@ -139,7 +139,7 @@ Partial Public Class DriverEmploymentHistory
             WHERE DriverEmploymentHistory.ID=@ID", connection)
         command.Parameters.Add(New SqlParameter("ID", PrevEmpID))
         Using sqlDataReader As SqlDataReader = command.ExecuteReader()
-            If Not sqlDataReader.Read() OrElse IsDBNull(sqlDataReader(1)) Then Return
+            If Not sqlDataReader.Read() OrElse IsDBNull(sqlDataReader(1)) Then Return False
             driverName = CStr(sqlDataReader("DriverName"))
             employerName = CStr(sqlDataReader("CompanyName"))
             prosName = CStr(sqlDataReader("ProsName"))
@@ -164,7 +164,7 @@ Partial Public Class DriverEmploymentHistory
                 .EmailAttachmentLength = tuple.Item1
             }
             automationServer_EmailsSent.Create(connection)
-            Return
+            Return True
         End If
         If DocID > 0 Then
             sqlConnection = New SqlConnection(CStr(Database.DocumentMannagerConnectionString("Driver")))
@@ -190,7 +190,8 @@ Partial Public Class DriverEmploymentHistory
             sqlDataReader.Close()
             sqlConnection.Close()
         End If
-    End Sub
+        Return automationServer_EmailsSent IsNot Nothing
+    End Function
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
         Dim connection As New SqlConnection(Database.ConnectionString)
