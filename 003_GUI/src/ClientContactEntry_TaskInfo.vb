@@ -157,7 +157,7 @@ Public Class ClientContactEntry_TaskInfo
 
                 Me._LoadItems("
                     SELECT Driver.ID AS DriverID, ServiceContract.ID, 
-                        Driver.FirstName, Driver.LastName, Driver.MiddleName, Driver.Suffix,
+                        Driver.FirstName, Driver.LastName, Driver.MiddleName, ISNULL(Driver.Suffix, '') AS Suffix,
                         Customer.Name, Driver.MVRExpire, Driver.MCExpire, Driver.MCMVRExpire,
                         ISNULL(Driver.DocMedCard, 0) AS DocMedCard,
                         ISNULL(DLState, '') AS DLState

@@ -113,6 +113,34 @@ Public Class ClientFormTests
         End Using
     End Sub
 
+    'The task page's Driver category lists each driver of the contract, one without a suffix too.
+    <Fact>
+    Public Sub TaskDriverListShowsADriverWithNoSuffix()
+        Dim last = "Nosuffix" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim driverId As Long
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO Driver (ContractID, FirstName, LastName, MiddleName, Suffix) VALUES (1, 'Nell', @last, 'J', NULL); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)", cn)
+            cmd.Parameters.AddWithValue("last", last)
+            driverId = CLng(cmd.ExecuteScalar())
+        End Using
+        Try
+            Dim entry As Object = GUI.FormRegistry.Get("ClientContactEntry")
+            Dim frm = CType(entry, Form)
+            frm.Show()
+            entry.LoadNew(1)
+            Dim tasks = _Find(Of GUI.ClientContactEntry_TaskInfo)(frm, "tabTaskInfo_Contents")
+            tasks.ddlCategory.SelectedItem = "Driver"
+            Assert.Contains(last & ", Nell J", tasks.ddlItem.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+            frm.Close()
+        Finally
+            Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New System.Data.SqlClient.SqlCommand("DELETE FROM Driver WHERE ID=" & driverId, cn)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
+
     'The client web account window's contract tree, for the admin: a contract whose owner contract is not active is
     'listed on its own, and Select All / Select None reach the contracts listed under their owner.
     <Fact>
