@@ -257,6 +257,7 @@ Partial Public Class FMCSAProcessor
                         If lngContractId > 0 And (lngContractIDs = 0 Or lngContractIDs = lngContractId) And (DateDiff(DateInterval.Day, dtStartDate.Value, dateAccident) > 0) Then
 
                             cmdCheckVehicle.Parameters("@ContractID").Value = lngContractId
+                            lngVehicleId = 0
                             If Not Replace(Trim(aNextLine(14)), Chr(34), "") = "" Then
                                 cmdCheckVehicle.Parameters("@VIN").Value = Replace(Trim(aNextLine(14)), Chr(34), "")
                                 lngVehicleId = CLng(JR.GetValue(CStr(cmdCheckVehicle.ExecuteScalar)))

@@ -207,6 +207,30 @@ Partial Public Class ScreenTests
         End Try
     End Sub
 
+    'The crashes text file: a crash with a blank VIN after one whose VIN is a contract's vehicle is linked to no vehicle.
+    <Fact>
+    Public Sub FMCSAAccidentsFileLinksACrashWithNoVINToNoVehicle()
+        Dim report = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim vin = "V" & report
+        Dim vehicleId = CLng(Scalar("INSERT INTO Vehicle (ContractID, Unit, VIN) VALUES (1, 'T12', @p0); SELECT SCOPE_IDENTITY()", vin))
+        Dim line = Function(no As String, vinNo As String) String.Join(",", Enumerable.Range(0, 22).Select(Function(i) If(Choose(i + 1, """" & no & """", """1""", """1234567""", """03/12/2026""", """BATON ROUGE LA"""), If(i = 14, """" & vinNo & """", ""))))
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), report & ".txt")
+        IO.File.WriteAllLines(file, {"REPORT_NUMBER,SEQ_NO,DOT_NUMBER,REPORT_DATE", line(report & "A", vin), line(report & "B", "")})
+        Try
+            Using frm As New GUI.FMCSAProcessor()
+                frm.Show()
+                frm.dtStartDate.Value = New Date(2026, 1, 1)
+                frm.txtFileNameAccidents.Text = file
+                Assert.Null(Answering(Sub() frm.btnProcessAccidents.PerformClick()))
+            End Using
+            Assert.Equal(vehicleId, CLng(Scalar("SELECT VehicleID FROM Accident WHERE CrashReportNo=@p0", report & "A")))
+            Assert.Equal(0L, CLng(Scalar("SELECT VehicleID FROM Accident WHERE CrashReportNo=@p0", report & "B")))
+        Finally
+            Scalar("DELETE FROM Accident WHERE CrashReportNo LIKE @p0; DELETE FROM Vehicle WHERE ID=@p1", report & "%", vehicleId)
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CustomerCCFeesFindTheCustomersContractAndRecordTheFee()
         Dim name = "Fee Test " & Guid.NewGuid().ToString("N").Substring(0, 6)
