@@ -182,4 +182,25 @@ Public Class MenuJobTests
             Scalar("DELETE FROM Employee WHERE UserName=@p0", name)
         End Try
     End Sub
+
+    'A user who holds the Employee Permission Detail report's permission alone gets that report's menu item, and not the
+    'Employee Activity one.
+    <Fact>
+    Public Sub EmployeeActivityReportItemFollowsItsOwnPermission()
+        Dim name = "detperm" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim userId = Scalar("INSERT INTO Employee (UserName, FirstName, LastName, Password, Inactive) VALUES (@p0, 'Detail', 'Only', @p1, 0); SELECT SCOPE_IDENTITY()", name, Logic.User.PasswordHash("pw"))
+        Scalar("INSERT INTO UserPermission (UserID, PermissionID) SELECT @p0, ID FROM Permission WHERE Name='Report - Employee Permission Detail'", userId)
+        Dim mdi = CType(GUI.FormRegistry.Get("MDI"), GUI.MDI)
+        mdi.Show()
+        Try
+            Assert.True(Logic.User.Login(name, "pw"))
+            mdi.UpdatePerPermissions(Logic.User.current.GeneratePermissionFunc())
+            Assert.False(mdi.optReports_EmployeeReports_EmployeeActivityReport.Enabled)
+            Assert.True(mdi.optReports_EmployeeReports_PermissionsDetail.Enabled)
+        Finally
+            Assert.True(Logic.User.Login("admin", "admin"))
+            mdi.UpdatePerPermissions(Logic.User.current.GeneratePermissionFunc())
+            Scalar("DELETE FROM UserPermission WHERE UserID=@p0; DELETE FROM Employee WHERE ID=@p0", userId)
+        End Try
+    End Sub
 End Class
