@@ -60,7 +60,7 @@ FROM Prospect LEFT JOIN CustomerType ON Prospect.TypeID=CustomerType.ID
 LEFT JOIN CustomerClientType ON Prospect.ClientTypeID=CustomerClientType.ID
 LEFT JOIN ProspectAction ON Prospect.NextActionID=ProspectAction.ID
 LEFT JOIN Employee AssignedTo ON Prospect.AssignedToID=AssignedTo.ID
-LEFT JOIN Employee SoldBy ON Prospect.AssignedToID=SoldBy.ID
+LEFT JOIN Employee SoldBy ON Prospect.SoldByID=SoldBy.ID
 LEFT JOIN ProspectSource ON Prospect.SourceID=ProspectSource.ID
 LEFT JOIN PartnerAgreement ON Prospect.PartnerAgreementID=PartnerAgreement.ID
 LEFT JOIN 

@@ -74,6 +74,26 @@ Partial Public Class ScreenTests
         End Try
     End Sub
 
+    'The Sold By column names the employee who sold the prospect, not the one it is assigned to.
+    <Fact>
+    Public Sub SalesNavigatorShowsTheSellerInSoldBy()
+        Dim tag = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim assignedId = Scalar("INSERT INTO Employee (UserName, FirstName, LastName, Inactive) VALUES (@p0, 'Ada', 'Assigned', 0); SELECT SCOPE_IDENTITY()", "asg" & tag)
+        Dim sellerId = Scalar("INSERT INTO Employee (UserName, FirstName, LastName, Inactive) VALUES (@p0, 'Sam', 'Seller', 0); SELECT SCOPE_IDENTITY()", "sld" & tag)
+        Dim prospectId = CInt(Scalar("INSERT INTO Prospect (Name, Status, AssignedToID, SoldByID) VALUES (@p0, 'Active', @p1, @p2); SELECT SCOPE_IDENTITY()", "Sold Test " & tag, assignedId, sellerId))
+        Try
+            Using frm = FromMenu(Of GUI.SalesNavigator)(Function(m) m.optSalesNavigator)
+                frm.ddlStatus.SelectedItem = "Active"
+                Assert.Null(Answering(Sub() frm.btnSearch.PerformClick()))
+                Dim row = Assert.Single(frm.gvSales.Rows.Cast(Of DataGridViewRow).Where(Function(r) CInt(r.Cells(0).Value) = prospectId))
+                Assert.Equal("Assigned, Ada", row.Cells(frm.colAssignedTo.Index).Value)
+                Assert.Equal("Seller, Sam", row.Cells(frm.colSoldBy.Index).Value)
+            End Using
+        Finally
+            Scalar("DELETE FROM Prospect WHERE ID=@p0; DELETE FROM Employee WHERE ID IN (@p1, @p2)", prospectId, assignedId, sellerId)
+        End Try
+    End Sub
+
     'The LiveMVR navigator bills each contract's enrolled drivers on one contact, a line a driver.
     <Fact>
     Public Sub LiveMVRNavigatorBillsAContractsEnrolledDriversOnOneContact()
