@@ -74,6 +74,26 @@ Partial Public Class ScreenTests
         End Try
     End Sub
 
+    'The Sold By column names the employee who sold the prospect, not the one it is assigned to.
+    <Fact>
+    Public Sub SalesNavigatorShowsTheSellerInSoldBy()
+        Dim tag = Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim assignedId = Scalar("INSERT INTO Employee (UserName, FirstName, LastName, Inactive) VALUES (@p0, 'Ada', 'Assigned', 0); SELECT SCOPE_IDENTITY()", "asg" & tag)
+        Dim sellerId = Scalar("INSERT INTO Employee (UserName, FirstName, LastName, Inactive) VALUES (@p0, 'Sam', 'Seller', 0); SELECT SCOPE_IDENTITY()", "sld" & tag)
+        Dim prospectId = CInt(Scalar("INSERT INTO Prospect (Name, Status, AssignedToID, SoldByID) VALUES (@p0, 'Active', @p1, @p2); SELECT SCOPE_IDENTITY()", "Sold Test " & tag, assignedId, sellerId))
+        Try
+            Using frm = FromMenu(Of GUI.SalesNavigator)(Function(m) m.optSalesNavigator)
+                frm.ddlStatus.SelectedItem = "Active"
+                Assert.Null(Answering(Sub() frm.btnSearch.PerformClick()))
+                Dim row = Assert.Single(frm.gvSales.Rows.Cast(Of DataGridViewRow).Where(Function(r) CInt(r.Cells(0).Value) = prospectId))
+                Assert.Equal("Assigned, Ada", row.Cells(frm.colAssignedTo.Index).Value)
+                Assert.Equal("Seller, Sam", row.Cells(frm.colSoldBy.Index).Value)
+            End Using
+        Finally
+            Scalar("DELETE FROM Prospect WHERE ID=@p0; DELETE FROM Employee WHERE ID IN (@p1, @p2)", prospectId, assignedId, sellerId)
+        End Try
+    End Sub
+
     'The LiveMVR navigator bills each contract's enrolled drivers on one contact, a line a driver.
     <Fact>
     Public Sub LiveMVRNavigatorBillsAContractsEnrolledDriversOnOneContact()
@@ -203,6 +223,30 @@ Partial Public Class ScreenTests
             Assert.Equal("LA", Scalar("SELECT InspectionState FROM RoadsideInspection WHERE InspectionReportNo=@p0", report & "B"))
         Finally
             Scalar("DELETE FROM RoadsideInspection WHERE InspectionReportNo LIKE @p0", report & "%")
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    'The crashes text file: a crash with a blank VIN after one whose VIN is a contract's vehicle is linked to no vehicle.
+    <Fact>
+    Public Sub FMCSAAccidentsFileLinksACrashWithNoVINToNoVehicle()
+        Dim report = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim vin = "V" & report
+        Dim vehicleId = CLng(Scalar("INSERT INTO Vehicle (ContractID, Unit, VIN) VALUES (1, 'T12', @p0); SELECT SCOPE_IDENTITY()", vin))
+        Dim line = Function(no As String, vinNo As String) String.Join(",", Enumerable.Range(0, 22).Select(Function(i) If(Choose(i + 1, """" & no & """", """1""", """1234567""", """03/12/2026""", """BATON ROUGE LA"""), If(i = 14, """" & vinNo & """", ""))))
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), report & ".txt")
+        IO.File.WriteAllLines(file, {"REPORT_NUMBER,SEQ_NO,DOT_NUMBER,REPORT_DATE", line(report & "A", vin), line(report & "B", "")})
+        Try
+            Using frm As New GUI.FMCSAProcessor()
+                frm.Show()
+                frm.dtStartDate.Value = New Date(2026, 1, 1)
+                frm.txtFileNameAccidents.Text = file
+                Assert.Null(Answering(Sub() frm.btnProcessAccidents.PerformClick()))
+            End Using
+            Assert.Equal(vehicleId, CLng(Scalar("SELECT VehicleID FROM Accident WHERE CrashReportNo=@p0", report & "A")))
+            Assert.Equal(0L, CLng(Scalar("SELECT VehicleID FROM Accident WHERE CrashReportNo=@p0", report & "B")))
+        Finally
+            Scalar("DELETE FROM Accident WHERE CrashReportNo LIKE @p0; DELETE FROM Vehicle WHERE ID=@p1", report & "%", vehicleId)
             IO.File.Delete(file)
         End Try
     End Sub
