@@ -49,8 +49,8 @@ namespace GUI
                 // All parameters are created once, with placeholder values, and reused for every
                 // contract and every block. A value set by one block stays in the parameter until
                 // something overwrites it. Any parameter a later block does not assign is sent
-                // with the value left by the most recent earlier assignment. That may come from an
-                // earlier block in this row or from a previous contract row.
+                // with the value left by the most recent earlier assignment, made earlier in the
+                // same contract row.
                 g_oSqlCmd2.Parameters.Add(new SqlParameter("@ContractID", SqlDbType.BigInt)).Value = 0;
                 g_oSqlCmd2.Parameters.Add(new SqlParameter("@CategoryID", SqlDbType.BigInt)).Value = 0;
                 g_oSqlCmd2.Parameters.Add(new SqlParameter("@Name", SqlDbType.VarChar)).Value = "";
@@ -95,6 +95,9 @@ namespace GUI
                 while (SDR.Read())
                 {
                     string[] A0, A1;
+                    // @ContractID is assigned only here, once per contract row; every block below
+                    // matches and inserts with it.
+                    g_oSqlCmd2.Parameters["@ContractID"].Value = RuntimeHelpers.GetObjectValue(SDR["ID"]);
                     if (SDR["PrimaryContactEmail"] != DBNull.Value)
                     {
                         // The UPDATE only changes the flag named in its SET clause on a row
@@ -105,9 +108,6 @@ namespace GUI
                         // UPDATE does not touch those columns.
                         EmailSql = "  update ClientStaff set ENServiceItem=@ENServiceItem  where ContractID=@contractid and Email=@email IF @@ROWCOUNT=0\r\n                        insert into ClientStaff (ContractID, CategoryID, Name, Title, Phone1, PhoneType1, Phone2, PhoneType2, Phone3, PhoneType3, Email, Address, City, State, Zip, Notes, \r\n\t\t\t\t\t\tENServiceItem, ENBilling, ENLiveMVR, ENNewDriver, ENSPH, \r\n                        ENDriverApp, ENDARandom, ENIssueVehicle, ENIssueDriver, ENIssueMVR, \r\n\t\t\t\t\t\tENIssueAccident, ENIssueRegDoc, ENIssueDA, ENIssueRoadsideInsp, ENIssueSS, \r\n\t\t\t\t\t\tENIssueTraining, ENIssueHazmat, ENFMCSARoadsideInsp, ENFMCSAAccident, ENFMCSAViolation, \r\n\t\t\t\t\t\tENFMCSASS, EnteredDate, EnteredBy, EditedDate, EditedBy)\r\n                        Values (@ContractID, @CategoryID, @Name, @Title, @Phone1, @PhoneType1, @Phone2, @PhoneType2, @Phone3, @PhoneType3, @Email, @Address, @City, @State, @Zip, @Notes, \r\n\t\t\t\t\t\t@ENServiceItem, @ENBilling, @ENLiveMVR, @ENNewDriver, @ENSPH, \r\n                        @ENDriverApp, @ENDARandom, @ENIssueVehicle, @ENIssueDriver, @ENIssueMVR, \r\n\t\t\t\t\t\t@ENIssueAccident, @ENIssueRegDoc, @ENIssueDA, @ENIssueRoadsideInsp, @ENIssueSS, \r\n\t\t\t\t\t\t@ENIssueTraining, @ENIssueHazmat, @ENFMCSARoadsideInsp, @ENFMCSAAccident, @ENFMCSAViolation, \r\n\t\t\t\t\t\t@ENFMCSASS, GETDATE(), 'Import', GETDATE(), 'Import')";
                         g_oSqlCmd2.CommandText = EmailSql;
-                        // @ContractID is assigned only in this block. The later blocks never set
-                        // it, so they match and insert using whatever value it currently holds.
-                        g_oSqlCmd2.Parameters["@ContractID"].Value = RuntimeHelpers.GetObjectValue(SDR["ID"]);
                         g_oSqlCmd2.Parameters["@CategoryID"].Value = 3;
                         g_oSqlCmd2.Parameters["@Name"].Value = RuntimeHelpers.GetObjectValue(SDR["PrimaryContact"]);
                         g_oSqlCmd2.Parameters["@Title"].Value = RuntimeHelpers.GetObjectValue(SDR["PrimaryContactTitle"]);
@@ -188,8 +188,7 @@ namespace GUI
                     }
 
                     // CategoryID, contact details and Notes are all assigned here. @ContractID is
-                    // not assigned in this block; it keeps the value set by the primary-contact
-                    // block, or from an earlier row if that block was skipped.
+                    // the one set for this row at the top of the loop.
                     if (SDR["SecondaryContactEmail"] != DBNull.Value)
                     {
                         g_oSqlCmd2.Parameters["@CategoryID"].Value = 3;
@@ -490,49 +489,49 @@ namespace GUI
                         g_oSqlCmd2.Parameters["@ENDriverApp"].Value = false;
                     }
 
-                    // This block resets every descriptive field and every flag before use. Inserts
-                    // from it start from a known state regardless of which earlier blocks ran for
-                    // this contract.
+                    // Every descriptive field and every flag is reset here, whether or not the
+                    // contract has vehicle addresses, so the vehicle rows and every later block start
+                    // from a known state regardless of which earlier blocks ran for this contract.
+                    // ENDARandom is cleared again further down in this reset, so this earlier
+                    // assignment has no separate effect.
+                    g_oSqlCmd2.Parameters["@ENDARandom"].Value = false;
+                    g_oSqlCmd2.Parameters["@CategoryID"].Value = 4;
+                    g_oSqlCmd2.Parameters["@Name"].Value = "";
+                    g_oSqlCmd2.Parameters["@Title"].Value = "";
+                    g_oSqlCmd2.Parameters["@Phone1"].Value = "";
+                    g_oSqlCmd2.Parameters["@PhoneType1"].Value = "";
+                    g_oSqlCmd2.Parameters["@Phone2"].Value = "";
+                    g_oSqlCmd2.Parameters["@PhoneType2"].Value = "";
+                    g_oSqlCmd2.Parameters["@Phone3"].Value = "";
+                    g_oSqlCmd2.Parameters["@PhoneType3"].Value = "";
+                    g_oSqlCmd2.Parameters["@Address"].Value = "";
+                    g_oSqlCmd2.Parameters["@City"].Value = "";
+                    g_oSqlCmd2.Parameters["@State"].Value = "";
+                    g_oSqlCmd2.Parameters["@Zip"].Value = "";
+                    g_oSqlCmd2.Parameters["@Notes"].Value = "";
+                    g_oSqlCmd2.Parameters["@ENServiceItem"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENBilling"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENLiveMVR"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENNewDriver"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENSPH"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENDriverApp"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENDARandom"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueVehicle"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueDriver"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueMVR"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueAccident"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueRegDoc"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueDA"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueRoadsideInsp"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueSS"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueTraining"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENIssueHazmat"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENFMCSARoadsideInsp"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENFMCSAAccident"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENFMCSAViolation"].Value = false;
+                    g_oSqlCmd2.Parameters["@ENFMCSASS"].Value = false;
                     if (SDR["EmailVehicle"] != DBNull.Value)
                     {
-                        // ENDARandom is cleared again further down in the same block, so this
-                        // earlier assignment has no separate effect.
-                        g_oSqlCmd2.Parameters["@ENDARandom"].Value = false;
-                        g_oSqlCmd2.Parameters["@CategoryID"].Value = 4;
-                        g_oSqlCmd2.Parameters["@Name"].Value = "";
-                        g_oSqlCmd2.Parameters["@Title"].Value = "";
-                        g_oSqlCmd2.Parameters["@Phone1"].Value = "";
-                        g_oSqlCmd2.Parameters["@PhoneType1"].Value = "";
-                        g_oSqlCmd2.Parameters["@Phone2"].Value = "";
-                        g_oSqlCmd2.Parameters["@PhoneType2"].Value = "";
-                        g_oSqlCmd2.Parameters["@Phone3"].Value = "";
-                        g_oSqlCmd2.Parameters["@PhoneType3"].Value = "";
-                        g_oSqlCmd2.Parameters["@Address"].Value = "";
-                        g_oSqlCmd2.Parameters["@City"].Value = "";
-                        g_oSqlCmd2.Parameters["@State"].Value = "";
-                        g_oSqlCmd2.Parameters["@Zip"].Value = "";
-                        g_oSqlCmd2.Parameters["@Notes"].Value = "";
-                        g_oSqlCmd2.Parameters["@ENServiceItem"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENBilling"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENLiveMVR"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENNewDriver"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENSPH"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENDriverApp"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENDARandom"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueVehicle"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueDriver"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueMVR"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueAccident"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueRegDoc"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueDA"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueRoadsideInsp"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueSS"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueTraining"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENIssueHazmat"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENFMCSARoadsideInsp"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENFMCSAAccident"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENFMCSAViolation"].Value = false;
-                        g_oSqlCmd2.Parameters["@ENFMCSASS"].Value = false;
                         EmailSql = "update ClientStaff set ENIssueVehicle=@ENIssueVehicle where ContractID=@contractid and Email=@email IF @@ROWCOUNT=0\r\n                        insert into ClientStaff (ContractID, CategoryID, Name, Title, Phone1, PhoneType1, Phone2, PhoneType2, Phone3, PhoneType3, Email, Address, City, State, Zip, Notes, \r\n\t\t\t\t\t\tENServiceItem, ENBilling, ENLiveMVR, ENNewDriver, ENSPH, \r\n                        ENDriverApp, ENDARandom, ENIssueVehicle, ENIssueDriver, ENIssueMVR, \r\n\t\t\t\t\t\tENIssueAccident, ENIssueRegDoc, ENIssueDA, ENIssueRoadsideInsp, ENIssueSS, \r\n\t\t\t\t\t\tENIssueTraining, ENIssueHazmat, ENFMCSARoadsideInsp, ENFMCSAAccident, ENFMCSAViolation, \r\n\t\t\t\t\t\tENFMCSASS, EnteredDate, EnteredBy, EditedDate, EditedBy)\r\n                        Values (@ContractID, @CategoryID, @Name, @Title, @Phone1, @PhoneType1, @Phone2, @PhoneType2, @Phone3, @PhoneType3, @Email, @Address, @City, @State, @Zip, @Notes, \r\n\t\t\t\t\t\t@ENServiceItem, @ENBilling, @ENLiveMVR, @ENNewDriver, @ENSPH, \r\n                        @ENDriverApp, @ENDARandom, @ENIssueVehicle, @ENIssueDriver, @ENIssueMVR, \r\n\t\t\t\t\t\t@ENIssueAccident, @ENIssueRegDoc, @ENIssueDA, @ENIssueRoadsideInsp, @ENIssueSS, \r\n\t\t\t\t\t\t@ENIssueTraining, @ENIssueHazmat, @ENFMCSARoadsideInsp, @ENFMCSAAccident, @ENFMCSAViolation, \r\n\t\t\t\t\t\t@ENFMCSASS, GETDATE(), 'Import', GETDATE(), 'Import')";
                         g_oSqlCmd2.CommandText = EmailSql;
 
@@ -564,10 +563,8 @@ namespace GUI
                     }
 
                     // From here on each block sets only CommandText and its own flag. CategoryID,
-                    // Name, phones, address, Notes and all other flags are whatever the most
-                    // recent earlier assignment left. On a contract where the vehicle block ran,
-                    // they are the blanks that block set. Otherwise they carry values from an
-                    // earlier block or an earlier row.
+                    // Name, phones, address, Notes and all other flags are the blanks set before the
+                    // vehicle block.
                     if (SDR["EmailDriver"] != DBNull.Value)
                     {
                         EmailSql = "update ClientStaff set ENIssueDriver=@ENIssueDriver where ContractID=@contractid and Email=@email IF @@ROWCOUNT=0\r\n                        insert into ClientStaff (ContractID, CategoryID, Name, Title, Phone1, PhoneType1, Phone2, PhoneType2, Phone3, PhoneType3, Email, Address, City, State, Zip, Notes, \r\n\t\t\t\t\t\tENServiceItem, ENBilling, ENLiveMVR, ENNewDriver, ENSPH, \r\n                        ENDriverApp, ENDARandom, ENIssueVehicle, ENIssueDriver, ENIssueMVR, \r\n\t\t\t\t\t\tENIssueAccident, ENIssueRegDoc, ENIssueDA, ENIssueRoadsideInsp, ENIssueSS, \r\n\t\t\t\t\t\tENIssueTraining, ENIssueHazmat, ENFMCSARoadsideInsp, ENFMCSAAccident, ENFMCSAViolation, \r\n\t\t\t\t\t\tENFMCSASS, EnteredDate, EnteredBy, EditedDate, EditedBy)\r\n                        Values (@ContractID, @CategoryID, @Name, @Title, @Phone1, @PhoneType1, @Phone2, @PhoneType2, @Phone3, @PhoneType3, @Email, @Address, @City, @State, @Zip, @Notes, \r\n\t\t\t\t\t\t@ENServiceItem, @ENBilling, @ENLiveMVR, @ENNewDriver, @ENSPH, \r\n                        @ENDriverApp, @ENDARandom, @ENIssueVehicle, @ENIssueDriver, @ENIssueMVR, \r\n\t\t\t\t\t\t@ENIssueAccident, @ENIssueRegDoc, @ENIssueDA, @ENIssueRoadsideInsp, @ENIssueSS, \r\n\t\t\t\t\t\t@ENIssueTraining, @ENIssueHazmat, @ENFMCSARoadsideInsp, @ENFMCSAAccident, @ENFMCSAViolation, \r\n\t\t\t\t\t\t@ENFMCSASS, GETDATE(), 'Import', GETDATE(), 'Import')";

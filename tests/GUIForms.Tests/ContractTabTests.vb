@@ -68,6 +68,48 @@ Public Class ContractTabTests
         Assert.Equal(CType(tab.ddlReason.SelectedItem, GUI.ListItem).Value, saved.contractEndReasonID)
     End Sub
 
+    'The client staff import files each contract's addresses under that contract, also when it has no primary contact
+    'address, and a driver address of a contract without a vehicle address gets a plain row, not the details of an earlier one.
+    <Fact>
+    Public Sub StaffImportFilesAddressesUnderTheirContractWithTheirOwnDetails()
+        Dim id = _NewContract()
+        Dim tag = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim lastStaff As Long
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("UPDATE ServiceContract SET PrimaryContactEmail=NULL, Email=@main, DEREmail=@der, DERName='Dee Err', DERPhone='225-555-0100',
+                EmailDriver=@driver, EmailVehicle=NULL, EmailAccident=NULL, EmailContract=NULL WHERE ID=@id; SELECT ISNULL(MAX(ID),0) FROM ClientStaff", cn)
+            cmd.Parameters.AddWithValue("main", "main" & tag & "@example.test")
+            cmd.Parameters.AddWithValue("der", "der" & tag & "@example.test")
+            cmd.Parameters.AddWithValue("driver", "drivers" & tag & "@example.test")
+            cmd.Parameters.AddWithValue("id", id)
+            lastStaff = CLng(cmd.ExecuteScalar())
+            Try
+                Using frm As New GUI.ClientStaffConvert()
+                    frm.Show()
+                    Assert.Equal("", CompanySettingsTests.Closing(Sub() frm.Button1.PerformClick()))
+                End Using
+                cmd.CommandText = "SELECT ContractID FROM ClientStaff WHERE Email=@main"
+                Assert.Equal(CLng(id), CLng(cmd.ExecuteScalar()))
+                cmd.CommandText = "SELECT ContractID, CategoryID, Name, Phone1, Notes, ENIssueDA, ENIssueDriver FROM ClientStaff WHERE Email=@driver"
+                Using reader = cmd.ExecuteReader()
+                    Assert.True(reader.Read())
+                    Assert.Equal(CLng(id), CLng(reader("ContractID")))
+                    Assert.Equal(4L, CLng(reader("CategoryID")))
+                    Assert.Equal("", reader("Name"))
+                    Assert.Equal("", reader("Phone1"))
+                    Assert.Equal("", reader("Notes"))
+                    Assert.False(CBool(reader("ENIssueDA")))
+                    Assert.True(CBool(reader("ENIssueDriver")))
+                End Using
+            Finally
+                cmd.CommandText = "DELETE FROM ClientStaff WHERE ID>@last AND EnteredBy='Import'"
+                cmd.Parameters.AddWithValue("last", lastStaff)
+                cmd.ExecuteNonQuery()
+            End Try
+        End Using
+    End Sub
+
     'The client staff tab's notification settings save to the contract the tab shows, whichever contract window opened
     'last, and a running 24-hour pause keeps its start.
     <Fact>
