@@ -144,7 +144,7 @@ namespace GUI
                 {
                     // A report tied to a contract shows only that contract, as "customer name -
                     // contract id", and locks the choice. A report with no contract (zero) lists
-                    // the active contracts instead.
+                    // the active contracts instead; the one picked there is saved with the review.
                     if (_contractId > 0)
                     {
                         cmd.CommandText = "SELECT c.Name+' - '+CONVERT(VARCHAR,sc.id) FROM ServiceContract sc LEFT JOIN Customer c ON sc.CustomerID=c.ID WHERE sc.id=@contractId";
@@ -187,7 +187,7 @@ namespace GUI
                         using (SqlCommand cmdInsert = new SqlCommand(query, conn))
                         {
                             cmdInsert.Parameters.AddWithValue("ReportID", _reportId);
-                            cmdInsert.Parameters.AddWithValue("ContractID", _contractId);
+                            cmdInsert.Parameters.AddWithValue("ContractID", _contractId > 0 ? _contractId : ddlContract.SelectedId());
                             cmdInsert.Parameters.AddWithValue("DriverID", _driverId);
                             cmdInsert.Parameters.AddWithValue("DriverName", txtDriverName.Text);
                             cmdInsert.Parameters.AddWithValue("chkMeet", chkMeets.Checked);
@@ -269,7 +269,7 @@ namespace GUI
             query = query + " VALUES(@ContractId,@ItemID,@CategoryID,@SubCategoryId,@FileType,@DocName,@DocSize,GETDATE(),@EnteredBy,GETDATE(),@EnteredBy,@UploadNotes,1,GETDATE(),@EnteredBy);SELECT scope_identity();";
             cmd.CommandText = query;
 
-            cmd.Parameters.Add(new SqlParameter("@ContractId", SqlDbType.BigInt)).Value = _contractId;
+            cmd.Parameters.Add(new SqlParameter("@ContractId", SqlDbType.BigInt)).Value = _contractId > 0 ? _contractId : ddlContract.SelectedId();
             cmd.Parameters.Add(new SqlParameter("@CategoryID", SqlDbType.BigInt)).Value = 3;
             cmd.Parameters.Add(new SqlParameter("@SubCategoryId", SqlDbType.BigInt)).Value = 153;
             cmd.Parameters.Add(new SqlParameter("@ItemID", SqlDbType.BigInt)).Value = _driverId;

@@ -50,6 +50,36 @@ Public Class DriverMvrTests
         entry.Close()
     End Sub
 
+    'The annual review of an MVR that has no contract is saved, with its document, under the contract picked in the review.
+    <Fact>
+    Public Sub AnnualReviewOfAnMvrWithoutAContractIsSavedUnderThePickedContract()
+        If Logic.User.current Is Nothing Then Assert.True(Logic.User.Login("admin", "admin"))
+        GUI.FormsRegistration.Register()
+        Dim driver As New Logic.Driver With {.contractID = DriverEntryTests.NewContract(), .firstName = "Rey", .lastName = "Reviewed"}
+        driver.Save("admin", 1)
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO SuperVision_MVRReport (driverId, receivedDate, FirstName, LastName, LicenseNumber, LicenseState, reportId)
+                VALUES (@d, GETDATE(), 'Rey', 'Reviewed', 'D7654325', 'LA', 7005); SELECT CAST(SCOPE_IDENTITY() AS int)", cn)
+            cmd.Parameters.AddWithValue("d", driver.id)
+            Dim reportId = CInt(cmd.ExecuteScalar())
+            Dim review = CType(GUI.FormRegistry.Get("DriverAnnualReviewForm"), GUI.DriverAnnualReviewForm)
+            review.LoadForReportId(reportId)
+            review.Show()
+            review.ddlContract.SelectedItem = review.ddlContract.Items.Cast(Of GUI.ListItem).Single(Function(item) item.Value = driver.contractID)
+            review.chkMeets.Checked = True
+            review.txtReviewedBy.Text = "Rita Reviewer"
+            review.txtReviewedByTitle.Text = "Safety Manager"
+            Assert.Equal("Complete Confirmation;", CompanySettingsTests.Closing(Sub() review.btnComplete.PerformClick(), DialogResult.Yes))
+            cmd.CommandText = "SELECT ContractID FROM DriverAnnualReview WHERE ReportID=@r"
+            cmd.Parameters.AddWithValue("r", reportId)
+            Assert.Equal(CLng(driver.contractID), CLng(cmd.ExecuteScalar()))
+            cmd.CommandText = "SELECT COUNT(*) FROM DocumentsNew WHERE ContractId=@c AND ItemID=@d AND SubCategoryId=153"
+            cmd.Parameters.AddWithValue("c", driver.contractID)
+            Assert.Equal(1, CInt(cmd.ExecuteScalar()))
+        End Using
+    End Sub
+
     'Saving the contract picked for an MVR matched only to a driver keeps the driver.
     <Fact>
     Public Sub ContractPickedForAnMvrMatchedToADriverIsSavedWithTheDriver()
