@@ -407,8 +407,8 @@ namespace GUI
         /// each contract the steps run in a fixed order: close the browser, submit the request,
         /// close the browser again, download the XML, then parse it. The parse step runs only when
         /// the download script wrote nothing to standard error. Any exception ends the whole pass
-        /// silently, and the contracts after it are not reached until the next run. The finally
-        /// block still writes the "End Process" log row.
+        /// with a "Process Error" log row holding its message, and the contracts after it are not
+        /// reached until the next run. The finally block still writes the "End Process" log row.
         /// </summary>
         private void DoProcess()
         {
@@ -473,6 +473,7 @@ namespace GUI
             }
             catch (Exception ex)
             {
+                LogData("", "", "Process Error", ex.Message, 0L);
             }
             finally
             {
@@ -1804,6 +1805,7 @@ namespace GUI
             }
             catch (Exception ex)
             {
+                LogData("", "", "Process Error", ex.Message, 0L);
             }
             finally
             {

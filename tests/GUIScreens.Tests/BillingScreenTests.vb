@@ -207,6 +207,33 @@ Partial Public Class ScreenTests
         End Try
     End Sub
 
+    'A contract that fails in the automatic FMCSA pass (here: it has no FMCSA start date) leaves its error in the pass's log.
+    <Fact>
+    Public Sub FMCSAAutoProcessLogsTheErrorOfAContractThatFails()
+        Dim contractId = MakeContract("FMCSA Auto Test " & Guid.NewGuid().ToString("N").Substring(0, 6))
+        Scalar("UPDATE Customer SET DOTNumber='7654321' WHERE ID=(SELECT CustomerID FROM ServiceContract WHERE ID=@p0);
+                UPDATE ServiceContract SET FMCSAAutoEnabled=1, FMCSAStartDate=NULL, TCSFMCSAUserName='fleet', TCSFMCSAPassword='pw' WHERE ID=@p0", contractId)
+        'the pass runs its request and download scripts through PowerShell.exe: a stand-in that reports no error
+        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(bin)
+        IO.File.WriteAllText(IO.Path.Combine(bin, "PowerShell.exe"), "#!/bin/sh" & vbLf & "exit 0" & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(bin, "PowerShell.exe")).WaitForExit()
+        Dim path = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
+        Dim lastLog = CLng(Scalar("SELECT ISNULL(MAX(ID),0) FROM FMCSALog"))
+        Try
+            Using frm = FromMenu(Of GUI.FMCSAAutoProcess)(Function(m) m.optFMCSAImport)
+                Assert.Null(Answering(Sub() CType(frm.Controls.Find("btnDoProcess", True)(0), Button).PerformClick()))
+            End Using
+            Assert.Equal(CStr(contractId), Scalar("SELECT ContractID FROM FMCSALog WHERE ID>@p0 AND Process='Get XML Data'", lastLog))
+            Assert.Contains("Date", CStr(Scalar("SELECT Result FROM FMCSALog WHERE ID>@p0 AND Process='Process Error'", lastLog)))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", path)
+            IO.Directory.Delete(bin, True)
+            DropContract(contractId)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CustomerCCFeesFindTheCustomersContractAndRecordTheFee()
         Dim name = "Fee Test " & Guid.NewGuid().ToString("N").Substring(0, 6)
