@@ -164,8 +164,8 @@ namespace GUI
                 conn.Open();
                 // With @agencyId = 0 ("(all)") the list covers every driver whose ContractID is
                 // any agency mapped to this contract; otherwise only drivers of that one agency.
-                // Any null name part makes the whole concatenated name null.
-                var cmd = new SqlCommand("SELECT ID, LastName+', '+FirstName+' '+MiddleName+' '+Suffix\r\n                FROM Driver\r\n                WHERE (@agencyId=0 AND ContractID IN (SELECT agencyId FROM ContractAgencyMap WHERE contractId=@contractId))\r\n                   OR (@agencyId<>0 AND ContractID=@agencyId)\r\n                ORDER BY LastName,FirstName,MiddleName,Suffix,ID", conn);
+                // A missing middle name or suffix is taken as empty, so the rest of the name shows.
+                var cmd = new SqlCommand("SELECT ID, LastName+', '+FirstName+' '+ISNULL(MiddleName,'')+' '+ISNULL(Suffix,'')\r\n                FROM Driver\r\n                WHERE (@agencyId=0 AND ContractID IN (SELECT agencyId FROM ContractAgencyMap WHERE contractId=@contractId))\r\n                   OR (@agencyId<>0 AND ContractID=@agencyId)\r\n                ORDER BY LastName,FirstName,MiddleName,Suffix,ID", conn);
                 cmd.Parameters.AddWithValue("contractId", _contract.id);
                 cmd.Parameters.AddWithValue("agencyId", agencyId);
                 using(var reader = cmd.ExecuteReader())

@@ -60,6 +60,34 @@ Public Class EntryFormTests
         Assert.Equal({agency.id}, saved.assignedAgencyIds)
     End Sub
 
+    'A driver of an agency the contract takes drivers from is listed by name on Qualified Drivers without a middle name or suffix.
+    <Fact>
+    Public Sub QualifiedDriverWithoutMiddleNameOrSuffixIsListedByName()
+        Dim agency As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today}
+        agency.Save("test")
+        Dim driver As New Logic.Driver With {.contractID = agency.id, .firstName = "Quinn", .lastName = "Plain"}
+        driver.Save("admin", 1)
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("UPDATE ServiceContract SET IsEmploymentAgency=1 WHERE ID=@id; UPDATE Driver SET MiddleName=NULL, Suffix=NULL WHERE ID=@d", cn)
+            cmd.Parameters.AddWithValue("id", agency.id)
+            cmd.Parameters.AddWithValue("d", driver.id)
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim contract As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today, .assignedAgencyIds = {agency.id}.ToList()}
+        contract.Save("test")
+        GUI.FormsRegistration.Register()
+        Dim frm As New GUI.ServiceContractEntry_OBDAVIO()
+        frm.LoadById(contract.id)
+        Dim drivers = frm.tabs.TabPages.Cast(Of TabPage).First(Function(page) page.Text = "Qualified Drivers").Controls.OfType(Of GUI.ServiceContractEntry_QualifiedDrivers).Single()
+        Dim started = Now
+        While drivers.gvDrivers.Rows.Count = 0 AndAlso (Now - started).TotalSeconds < 10
+            Application.DoEvents()
+        End While
+        Dim row = Assert.Single(drivers.gvDrivers.Rows.Cast(Of DataGridViewRow))
+        Assert.Equal("Plain, Quinn", Convert.ToString(row.Cells(1).Value).Trim())
+    End Sub
+
     <Fact>
     Public Sub AccidentOpenedThroughMyFormsAsTheSearchNavigatorDoesSavesAChange()
         GUI.FormsRegistration.Register()
