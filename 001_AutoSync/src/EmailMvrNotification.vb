@@ -44,7 +44,7 @@ Public Class EmailMvrNotification
         Dim rtn As New List(Of NewMvrReportData)
         Using cn As New SqlConnection(My.Settings.ConnectionString)
             cn.Open()
-            Dim cmd As New SqlCommand("SELECT rep.id, rep.reportId, rep.divisionName, (FirstName+' '+MiddleName+' '+LastName)driverName, BirthDate, LicenseNumber, LicenseState, ISNULL(emailAfterReceipt,'')emailAfterReceipt,
+            Dim cmd As New SqlCommand("SELECT rep.id, rep.reportId, rep.divisionName, (FirstName+' '+ISNULL(MiddleName,'')+' '+LastName)driverName, BirthDate, LicenseNumber, LicenseState, ISNULL(emailAfterReceipt,'')emailAfterReceipt,
                     ErrorDescription
                 FROM SuperVision_MVRReport rep LEFT JOIN SuperVision_MVRRequest req ON req.reportId=rep.id
                 WHERE ISNULL(ErrorDescription,'')<>'' AND ISNULL(NeedsNotificationEmail,1)=1", cn)
@@ -98,7 +98,7 @@ Public Class EmailMvrNotification
         Dim rtn As New List(Of NewMvrReportData)
         Using cn As New SqlConnection(My.Settings.ConnectionString)
             cn.Open()
-            Dim cmd As New SqlCommand("SELECT rep.id, rep.reportId, rep.divisionName, (FirstName+' '+MiddleName+' '+LastName)driverName, BirthDate, LicenseNumber, LicenseState, ISNULL(emailAfterReceipt,'')emailAfterReceipt
+            Dim cmd As New SqlCommand("SELECT rep.id, rep.reportId, rep.divisionName, (FirstName+' '+ISNULL(MiddleName,'')+' '+LastName)driverName, BirthDate, LicenseNumber, LicenseState, ISNULL(emailAfterReceipt,'')emailAfterReceipt
                 FROM SuperVision_MVRReport rep LEFT JOIN SuperVision_MVRRequest req ON req.reportId=rep.id
                 WHERE ISNULL(ErrorDescription,'')='' AND ISNULL(NeedsNotificationEmail,0)=1", cn)
             Dim rdr = cmd.ExecuteReader

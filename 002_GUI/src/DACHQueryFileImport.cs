@@ -528,7 +528,7 @@ namespace GUI
                 string DriverName = "";
                 string CustomerName = "";
                 string ContractID = "";
-                SqlCmd = new SqlCommand(("SELECT \r\n" + "\t\t\tDriver.LastName + ', ' + Driver.FirstName + ' ' + driver.MiddleName + ' ' + driver.Suffix AS DriverName,\r\n" + "\t\t\tDriver.SSN,Customer.Name AS CustomerName,ServiceContract.ID AS ContractID\r\n" + "            FROM DriverDACHQuery LEFT JOIN Driver ON DriverDACHQuery.DriverID=Driver.ID LEFT JOIN ServiceContract ON Driver.ContractID=ServiceContract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID\r\n" + "            WHERE DriverDACHQuery.QueryKey=@ID AND DriverDACHQuery.DriverID=@DriverID AND ISNULL(ProhibitedEmailSent,0)=0"), SqlConn);
+                SqlCmd = new SqlCommand(("SELECT \r\n" + "\t\t\tDriver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName,'') + ' ' + ISNULL(driver.Suffix,'') AS DriverName,\r\n" + "\t\t\tDriver.SSN,Customer.Name AS CustomerName,ServiceContract.ID AS ContractID\r\n" + "            FROM DriverDACHQuery LEFT JOIN Driver ON DriverDACHQuery.DriverID=Driver.ID LEFT JOIN ServiceContract ON Driver.ContractID=ServiceContract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID\r\n" + "            WHERE DriverDACHQuery.QueryKey=@ID AND DriverDACHQuery.DriverID=@DriverID AND ISNULL(ProhibitedEmailSent,0)=0"), SqlConn);
                 SqlCmd.Parameters.AddWithValue("ID", QueryKey);
                 SqlCmd.Parameters.AddWithValue("DriverID", DriverID);
                 using (SqlDataReader SqlRead = SqlCmd.ExecuteReader())

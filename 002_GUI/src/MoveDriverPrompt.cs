@@ -38,7 +38,7 @@ namespace GUI
                 connection.Open();
 
                 var command = new SqlClient.SqlCommand(@"SELECT
-                    RTRIM(d.LastName+', '+d.FirstName+' '+d.MiddleName+' '+d.Suffix)+' - '+CONVERT(VARCHAR,d.id) driver,
+                    RTRIM(d.LastName+', '+d.FirstName+' '+ISNULL(d.MiddleName,'')+' '+ISNULL(d.Suffix,''))+' - '+CONVERT(VARCHAR,d.id) driver,
                     cust.Name+' - '+CONVERT(VARCHAR,sc.ID) contract, d.ContractID contractId,
                     app.status appStatus
                 FROM Driver d

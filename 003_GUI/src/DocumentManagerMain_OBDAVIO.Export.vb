@@ -31,7 +31,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
                 ISNULL(CASE 
                 WHEN DocumentsNew.CategoryId=1 AND ISNULL(DocumentsNew.ItemID,0)>0 THEN ISNULL(Accident.DriverName,'') + '  -  ' + FORMAT(Accident.AccidentDate,'yyyy/MM/dd')
                 When DocumentsNew.CategoryId=2 Then 'NO ITEMS'
-                WHEN DocumentsNew.CategoryId IN (3,16,17) AND ISNULL(DocumentsNew.ItemID,0)>0 AND ISNULL(Driver.ID,0)>0 THEN Driver.LastName + ', ' + Driver.FirstName + ' ' + Driver.MiddleName + ' ' + Driver.Suffix 
+                WHEN DocumentsNew.CategoryId IN (3,16,17) AND ISNULL(DocumentsNew.ItemID,0)>0 AND ISNULL(Driver.ID,0)>0 THEN Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.MiddleName,'') + ' ' + ISNULL(Driver.Suffix,'') 
                 When DocumentsNew.CategoryId=4 AND ISNULL(DocumentsNew.ItemID,0)>0 Then ISNULL(DrugAlcoholTest.DriverName,'') + ' - ' + FORMAT(DrugAlcoholTest.TestDate,'yyyy/MM/dd') + ' - ' + ISNULL(DrugAlcoholTestType.Name,'')
                 WHEN DocumentsNew.CategoryId=5 THEN 'NO ITEMS'
                 When DocumentsNew.CategoryId=6 AND ISNULL(DocumentsNew.ItemID,0)>0 Then RegistrationDocType.Name + ' - ' + CAST(RegistrationDoc.ID AS VARCHAR)
@@ -121,7 +121,7 @@ Partial Public Class DocumentManagerMain_OBDAVIO
             If (CatID = 3 Or CatID = 0) And (SubCatID = 998 Or SubCatID = 0) Then
                 Using pdfComb1 As New PdfDocument()
 
-                    cmd.CommandText = " Select Driver.ID, Driver.LastName + ', ' + Driver.FirstName + ' ' + Driver.MiddleName + ' ' + Driver.Suffix AS ItemName,pdf.pdfData 
+                    cmd.CommandText = " Select Driver.ID, Driver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(Driver.MiddleName,'') + ' ' + ISNULL(Driver.Suffix,'') AS ItemName,pdf.pdfData 
                         FROM Driver LEFT JOIN OBDAVIO_DriverPortal.dbo.web_DriverApplication app On Driver.webAppID=app.ID LEFT JOIN OBDAVIO_DriverPortal.dbo.web_DriverApplicationPDF pdf On app.id=pdf.appId 
                         WHERE Not pageFileName Like '%/%' AND Driver.ContractID=@ContractID AND (@ItemID=0 OR Driver.ID=@ItemID) ORDER BY Driver.ID,pdf.id"
                     rdr = cmd.ExecuteReader

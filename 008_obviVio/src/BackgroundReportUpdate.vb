@@ -368,7 +368,7 @@ Public Class BackgroundReportUpdate
 
     Private Function _CreateScreening(contractId As Integer, connection As SqlClient.SqlConnection, transaction As SqlClient.SqlTransaction) As DrugAlcoholTest
         Dim newTest = New DrugAlcoholTest
-        Dim findDriver = New SqlClient.SqlCommand("SELECT Id,ContractID,(LastName+', '+FirstName+' '+MiddleName+' '+Suffix)FullName,SSN,DLNumber,DLState
+        Dim findDriver = New SqlClient.SqlCommand("SELECT Id,ContractID,(LastName+', '+FirstName+' '+ISNULL(MiddleName,'')+' '+ISNULL(Suffix,''))FullName,SSN,DLNumber,DLState
             FROM Driver WHERE Terminated=0 AND (@contractId=0 OR ContractId=@contractId) AND (
                 @identifier=dbo.ReduceSocial(SSN) OR @identifier=SSN
                 OR @identifier=DLState+DLNumber

@@ -481,7 +481,7 @@ Public Class RequestTest2
 
         ' HOOK UP WITH DRIVER ID
         Try
-            Dim cmDriver As New SqlCommand("SELECT Id, ContractID, (FirstName+' '+LTrim(MiddleName+' '+LastName)+' '+Suffix) AS FullName, SSN
+            Dim cmDriver As New SqlCommand("SELECT Id, ContractID, (FirstName+' '+LTrim(ISNULL(MiddleName,'')+' '+LastName)+' '+ISNULL(Suffix,'')) AS FullName, SSN
                 FROM Driver WHERE Terminated=0 AND DLNumber=@dlNumber AND ContractId=@contractId", connection)
             cmDriver.Parameters.AddWithValue("dlNumber", txtDLNumber.Text)
             cmDriver.Parameters.AddWithValue("contractId", contractId)

@@ -59,9 +59,10 @@ Public Class MailJobTests
     Public Sub MvrNotificationMailsReportErrorsOnce()
         Dim contractId As Long
         Dim driverId = LiveMvrDriver(Unique(), "TX", contractId)
-        ' a report stored without the flag is one not yet told of (the schema gives the column no default)
+        ' a report stored without the flag is one not yet told of (the schema gives the column no default), and without a
+        ' middle name, as the MVR sync stores a name that has none
         Dim reportId = Insert("INSERT INTO SuperVision_MVRReport (driverId, contractId, receivedDate, ReportId, DivisionName, FirstName, MiddleName, LastName, BirthDate, LicenseNumber, LicenseState, ErrorCode, ErrorDescription)
-            VALUES (@p0, @p1, GETDATE(), 9001, 'North', 'Ann', '', 'Lee', '1980-03-04', 'X', 'TX', 'E1', @p2)", driverId, contractId, $"No record {driverId}")
+            VALUES (@p0, @p1, GETDATE(), 9001, 'North', 'Ann', NULL, 'Lee', '1980-03-04', 'X', 'TX', 'E1', @p2)", driverId, contractId, $"No record {driverId}")
 
         Run("EmailMvrNotification")
 

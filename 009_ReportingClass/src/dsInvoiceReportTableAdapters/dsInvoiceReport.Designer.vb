@@ -370,13 +370,13 @@ Namespace dsInvoiceReportTableAdapters
                 "Fee') THEN ISNULL(Driver2.Location,'')"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"ELSE '' END AS Location"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&",CASE "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"	WHEN ISNULL(S"& _ 
                 "erviceContract.LocationOnInvoice,0)=1 AND CustomerContactTask.Category='Driver' "& _ 
                 "AND ISNULL(CustomerContactTask.ItemID,0)>0 THEN Driver.LastName+','+Driver.FirstN"& _ 
-                "ame+' '+Driver.MiddleName+' '+Driver.Suffix"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"	WHEN ISNULL(ServiceContract.LocationOnInvoice,"& _ 
+                "ame+' '+ISNULL(Driver.MiddleName,'')+' '+ISNULL(Driver.Suffix,'')"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"	WHEN ISNULL(ServiceContract.LocationOnInvoice,"& _ 
                 "0)=1 AND CustomerContactTask.Category='' THEN ISNULL(CustomerContactTask.ItemDesc"& _ 
                 ",'')	"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"	WHEN ISNULL(ServiceContract.LocationOnInvoice,0)=1 AND CustomerC"& _ 
                 "ontactTask.Category='Vehicle' THEN VehicleType.Name+'/'+Vehicle.Unit+'/'+Vehicle."& _ 
                 "Make+'/'+Vehicle.UnitYear "&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"	WHEN InvoiceItems.ItemType IN ('Drug/Alcohol Test','Out of Netwo"& _ 
-                "rk Collection Fee') THEN ISNULL(Driver2.LastName+','+Driver2.FirstName+' '+Driver"& _ 
-                "2.MiddleName+' '+Driver2.Suffix,ISNULL(DrugAlcoholTest.DriverName,''))"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"	ELSE '' END AS"& _ 
+                "rk Collection Fee') THEN ISNULL(Driver2.LastName+','+Driver2.FirstName+' '+ISNULL(Driver"& _ 
+                "2.MiddleName,'')+' '+ISNULL(Driver2.Suffix,''),ISNULL(DrugAlcoholTest.DriverName,''))"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"	ELSE '' END AS"& _ 
                 " ItemName"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"FROM Invoice LEFT JOIN InvoiceItems ON Invoice.ID "& _ 
                 "= InvoiceItems.InvoiceID"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"LEFT JOIN ServiceContract ON Invoice.ContractID=ServiceCon"& _ 
                 "tract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID"&Global.Microsoft.VisualBasic.ChrW(13)&Global.Microsoft.VisualBasic.ChrW(10)&"LEFT JOIN DrugAlc"& _ 
