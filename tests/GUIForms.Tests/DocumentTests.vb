@@ -62,6 +62,42 @@ Public Class DocumentTests
         Assert.Equal("CDL copy", IO.File.ReadAllText(manager.LoadDocument(docId)))
     End Sub
 
+    'Export puts a driver's document and web application pages in the folder named for the driver, who has no middle name or suffix.
+    <Fact>
+    Public Sub ExportPutsADriversFilesInTheDriversFolder()
+        Dim contractId = DriverEntryTests.NewContract()
+        Dim driver As New Logic.Driver With {.contractID = contractId, .firstName = "Ann", .lastName = "Export"}
+        driver.Save("admin", 1)
+        Dim page As New IO.MemoryStream()
+        Using pdf As New PdfSharp.Pdf.PdfDocument()
+            pdf.AddPage()
+            pdf.Save(page, False)
+        End Using
+        Using cn As New SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New SqlCommand("INSERT INTO web_DriverApplication (status) VALUES ('completed'); SELECT CAST(SCOPE_IDENTITY() AS int)", cn)
+            cmd.Parameters.AddWithValue("@a", CInt(cmd.ExecuteScalar()))
+            cmd.Parameters.AddWithValue("@d", driver.id)
+            cmd.Parameters.AddWithValue("@pdf", page.ToArray())
+            cmd.CommandText = "INSERT INTO web_DriverApplicationPdf (appId, pageFileName, pdfData) VALUES (@a, 'Agreement.aspx', @pdf); UPDATE Driver SET MiddleName=NULL, Suffix=NULL, WebAppId=@a WHERE ID=@d"
+            cmd.ExecuteNonQuery()
+        End Using
+        Dim manager As New GUI.DocumentManagerMain_OBDAVIO()
+        manager.ExternalLoad(contractId, 3L, 0L, driver.id, 0L)
+        manager.UploadFile(_TempFile("license.txt", "CDL copy"))
+        Assert.True(manager.SaveDocument())
+
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        manager.Show()
+        manager.TabControl1.SelectedTab = manager.TabPage2
+        manager.txtExportLocation.Text = folder & "\"
+        Assert.Equal("", CompanySettingsTests.Closing(Sub() manager.btnExport.PerformClick()))
+        manager.Close()
+        Dim driverFolder = IO.Path.Combine(folder, "Driver", "Export_ Ann")
+        Assert.Single(IO.Directory.GetFiles(driverFolder, "*-license.txt", IO.SearchOption.AllDirectories))
+        Assert.True(IO.File.Exists(IO.Path.Combine(driverFolder, "Web Application", "AllAppDocs-" & driver.id & ".pdf")))
+    End Sub
+
     <Fact>
     Public Sub OldDocumentManagerUploadsListsAndSavesAnItemsFile()
         Dim manager As Object = GUI.FormRegistry.Get("DocumentManager")

@@ -128,6 +128,22 @@ Public Class DriverEntryTests
             Assert.Empty(chosen)
         End Using
     End Sub
+
+    'The move prompt names a driver stored without a middle name or suffix.
+    <Fact>
+    Public Sub MovePromptNamesADriverWithoutMiddleNameOrSuffix()
+        Dim driver As New Logic.Driver With {.contractID = NewContract(), .firstName = "Mo", .lastName = "Ving"}
+        driver.Save("admin", 1)
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New System.Data.SqlClient.SqlCommand("UPDATE Driver SET MiddleName=NULL, Suffix=NULL WHERE ID=@d", cn)
+            cmd.Parameters.AddWithValue("d", driver.id)
+            cn.Open()
+            cmd.ExecuteNonQuery()
+        End Using
+        Using prompt As New GUI.MoveDriverPrompt()
+            prompt.LoadDriver(driver.id)
+            Assert.Equal("Ving, Mo - " & driver.id, prompt.txtDriver.Text)
+        End Using
+    End Sub
 End Class
 
 'The driver's follow-up testing plan window (C#), opened through My.Forms as the GARVINEX tab and the navigator do.

@@ -324,4 +324,27 @@ Partial Public Class ScreenTests
             IO.File.Delete(file)
         End Try
     End Sub
+
+    'A query completed with the driver prohibited mails the notice naming the driver, who has no middle name or suffix.
+    <Fact>
+    Public Sub DACHQueryImportMailsTheProhibitedNoticeByTheDriversName()
+        Dim key = "Q" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim last = "Barred" & key
+        Dim driverId = CLng(Scalar("INSERT INTO Driver (ContractID, FirstName, LastName, SSN) VALUES (1, 'Dana', @p0, '123456789'); SELECT SCOPE_IDENTITY()", last))
+        Scalar("INSERT INTO DriverDACHQuery (QueryKey, DriverID, QueryStatus) VALUES (@p0, @p1, 'Pending')", key, driverId)
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), key & ".xlsx")
+        Dim header = {"Query Key", "First", "Last", "Country", "State", "Number", "Employer", "DBA", "DOT", "Status", "Result", "Conducted By", "Type", "Submitted", "Completed"}
+        WriteXlsx(file, {New String() {"Clearinghouse queries"}, New String() {""}, New String() {""}, header,
+                  New String() {key, "Dana", last, "US", "LA", "D1234", "Bayou Freight LLC", "", "1234567", "Completed", "Driver Prohibited", "admin", "Pre-Employment", "03/09/2026", "03/10/2026"}})
+        Try
+            Using frm = FromMenu(Of GUI.DACHQueryFileImport)(Function(m) m.optSC_DACHQueryFileImport)
+                frm.Controls.Find("txtFileName", True)(0).Text = file
+                Answering(Sub() CType(frm.Controls.Find("btnImport", True)(0), Button).PerformClick())
+            End Using
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailSubject LIKE @p0", $"% - {last}, Dana%")))
+        Finally
+            Scalar("DELETE FROM AutomationServer_EmailsSent WHERE EmailSubject LIKE @p2; DELETE FROM DriverDACHQuery WHERE QueryKey=@p0; DELETE FROM Driver WHERE ID=@p1", key, driverId, $"%{last}%")
+            IO.File.Delete(file)
+        End Try
+    End Sub
 End Class

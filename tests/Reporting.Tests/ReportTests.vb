@@ -97,6 +97,25 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub InvoiceDetailNamesTheDriverOfATaskAndOfATestWithoutMiddleNameOrSuffix()
+        Assert.True(Logic.User.Login("admin", "admin"))
+        Dim contractId = CLng(Scalar("INSERT INTO ServiceContract (CustomerID, Status, LocationOnInvoice) VALUES (1, 'Active', 1); SELECT SCOPE_IDENTITY()"))
+        Dim driverId = CLng(Scalar("INSERT INTO Driver (ContractID, FirstName, LastName) VALUES (" & contractId & ", 'Ann', 'Billed'); SELECT SCOPE_IDENTITY()"))
+        Dim taskId = CLng(Scalar("INSERT INTO CustomerContactTask (Category, ItemID) VALUES ('Driver', " & driverId & "); SELECT SCOPE_IDENTITY()"))
+        Dim testId = CLng(Scalar("INSERT INTO DrugAlcoholTest (ContractID, DriverID, DriverName) VALUES (" & contractId & ", " & driverId & ", 'Ann Billed'); SELECT SCOPE_IDENTITY()"))
+        Dim invoiceId = CLng(Scalar("INSERT INTO Invoice (ContractID, InvoiceDate) VALUES (" & contractId & ", GETDATE()); SELECT SCOPE_IDENTITY()"))
+        Scalar("INSERT INTO InvoiceItems (InvoiceID, Row, ItemID, ItemType, Description) VALUES (" & invoiceId & ", 1, " & taskId & ", 'MVR', 'MVR')")
+        Scalar("INSERT INTO InvoiceItems (InvoiceID, Row, ItemID, ItemType, Description) VALUES (" & invoiceId & ", 2, " & testId & ", 'Drug/Alcohol Test', 'Drug test')")
+        Try
+            Dim ds As dsInvoiceReport = ReportingClass.Reporting.InvoiceDetailByInvoiceReportPrint(New SetupClass(CS, "Co", "Addr", "City", ""), 1, invoiceId, False)
+            Assert.Equal({"Billed,Ann", "Billed,Ann"}, ds.InvoiceDetailReportDataTable.Rows.Cast(Of DataRow).Select(Function(r) r("ItemName").ToString().Trim()))
+        Finally
+            Scalar("DELETE FROM InvoiceItems WHERE InvoiceID = " & invoiceId & "; DELETE FROM Invoice WHERE ID = " & invoiceId & "; DELETE FROM DrugAlcoholTest WHERE ID = " & testId &
+                   "; DELETE FROM CustomerContactTask WHERE ID = " & taskId & "; DELETE FROM Driver WHERE ID = " & driverId & "; DELETE FROM ServiceContract WHERE ID = " & contractId)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DriverReportsShowTheDecryptedNumbersOfEncryptedDrivers()
         Dim ssn = Logic.StringExtensions.passwordEncrypt("123-45-6789", Logic.Database.EncryptionKey)
         Dim dl = Logic.StringExtensions.passwordEncrypt("DLX4711", Logic.Database.EncryptionKey)

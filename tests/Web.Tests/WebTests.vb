@@ -368,6 +368,21 @@ Public Class WebTests
         Next
     End Sub
 
+    ' The result of a test not ordered here is stored under the driver of its licence number, who has no middle name or suffix.
+    <Fact>
+    Public Sub ResultOfATestOrderedElsewhereIsStoredUnderItsDriver()
+        Dim providerId = CStr(New Random().Next(10000000, 99999999))
+        Dim dlNumber = Unique("D")
+        Dim last = Unique("Driver")
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (ContractID, FirstName, LastName, SSN, DLNumber, DLState, Terminated) VALUES (1, 'Pat', @p0, @p1, @p2, 'TX', 0); SELECT CAST(SCOPE_IDENTITY() AS int)",
+                                   last, CStr(New Random().Next(100000000, 999999999)), dlNumber))
+
+        Assert.Equal("<response><Status>Success</Status></response>",
+                     LiveService().BackgroundReports(LiveUser, LivePassword, ResultReport("COMPANYORG", "COMPANYLOC", providerId, "0", dlNumber)))
+
+        Assert.Equal(last & ", Pat", Convert.ToString(Scalar("SELECT DriverName FROM DrugAlcoholTest WHERE obviVioId=@p0 AND DriverID=@p1", CLng(providerId), driverId)).Trim())
+    End Sub
+
     ''' <summary>A DOT urine drug test ordered from obviVio (providerId) for a new driver, waiting for its result.</summary>
     Private Shared Function ScheduledTest(providerId As String) As Logic.DrugAlcoholTest
         Dim typeId = CInt(Scalar("INSERT INTO DrugAlcoholTestType (Name, i3Name, IsDrugTest, IsTestDOT) VALUES (@p0, 'TCDOTU', 1, 1); SELECT CAST(SCOPE_IDENTITY() AS int)", Unique("DOT urine ")))
