@@ -383,7 +383,7 @@ Public Class BackgroundReportUpdate
                 newTest.contractID = CInt(reader("ContractID"))
                 newTest.driverID = reader("ID")
                 newTest.driverName = reader("FullName")
-                newTest.ssn = reader("SSN")
+                newTest.ssn = Logic.Conversion.ToString(reader("SSN"))
                 newTest.dlNumber = Logic.Conversion.ToString(reader("DLNumber"))
                 newTest.dlState = Logic.Conversion.ToString(reader("DLState"))
                 newTest.billable = True

@@ -368,14 +368,14 @@ Public Class WebTests
         Next
     End Sub
 
-    ' The result of a test not ordered here is stored under the driver of its licence number, who has no middle name or suffix.
+    ' The result of a test not ordered here is stored under the driver of its licence number, who has no middle name, suffix or SSN.
     <Fact>
     Public Sub ResultOfATestOrderedElsewhereIsStoredUnderItsDriver()
         Dim providerId = CStr(New Random().Next(10000000, 99999999))
         Dim dlNumber = Unique("D")
         Dim last = Unique("Driver")
-        Dim driverId = CInt(Scalar("INSERT INTO Driver (ContractID, FirstName, LastName, SSN, DLNumber, DLState, Terminated) VALUES (1, 'Pat', @p0, @p1, @p2, 'TX', 0); SELECT CAST(SCOPE_IDENTITY() AS int)",
-                                   last, CStr(New Random().Next(100000000, 999999999)), dlNumber))
+        Dim driverId = CInt(Scalar("INSERT INTO Driver (ContractID, FirstName, LastName, DLNumber, DLState, Terminated) VALUES (1, 'Pat', @p0, @p1, 'TX', 0); SELECT CAST(SCOPE_IDENTITY() AS int)",
+                                   last, dlNumber))
 
         Assert.Equal("<response><Status>Success</Status></response>",
                      LiveService().BackgroundReports(LiveUser, LivePassword, ResultReport("COMPANYORG", "COMPANYLOC", providerId, "0", dlNumber)))
