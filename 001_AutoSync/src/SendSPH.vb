@@ -337,7 +337,7 @@ Public Class SendSPH
             CASE WHEN ISNULL(EmployerID,0)>0 THEN Employer.LegalName ELSE DriverEmploymentHistory.CompanyName END AS PreviousEmployer, 
             DriverEmploymentHistory.Address,DriverEmploymentHistory.City,DriverEmploymentHistory.State,DriverEmploymentHistory.zip,DriverEmploymentHistory.Phone,DriverEmploymentHistory.fax
 			,OBDAVIO_DriverPortal.dbo.web_DriverApplication.CheckDrivingRecordSignatureId,OBDAVIO_DriverPortal.dbo.web_DriverApplication.dateSubmitted
-			,Customer.Name AS ProsName
+			,ISNULL(Customer.Name,'') AS ProsName
             FROM DriverEmploymentHistory LEFT JOIN Driver ON DriverEmploymentHistory.DriverID=Driver.ID LEFT JOIN Employer ON DriverEmploymentHistory.EmployerID=Employer.ID
 			LEFT JOIN OBDAVIO_DriverPortal.dbo.web_DriverApplication ON Driver.WebAppId=OBDAVIO_DriverPortal.dbo.web_DriverApplication.ID LEFT JOIN ServiceContract ON Driver.ContractID=ServiceContract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID
             WHERE DriverEmploymentHistory.ID=@ID", CAMSCN)

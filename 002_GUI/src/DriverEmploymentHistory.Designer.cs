@@ -191,7 +191,7 @@ public partial class DriverEmploymentHistory : Form
 			string prosName = "";
 			DateTime date = DateAndTime.Now.Date;
 			string body = "";
-			using (SqlDataReader sqlDataReader = new SqlCommand("SELECT \r\n\t\t\tDriver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName,'') + ' ' + ISNULL(driver.Suffix,'') AS DriverName,\r\n\t\t\tDriver.SSN,\r\n\t\t\tDriverEmploymentHistory.EmployedFrom,\r\n\t\t\tDriverEmploymentHistory.EmployedTo,\r\n\t\t\tDriverEmploymentHistory.CompanyName,DriverEmploymentHistory.Address,DriverEmploymentHistory.City,DriverEmploymentHistory.State,DriverEmploymentHistory.zip,DriverEmploymentHistory.Phone,DriverEmploymentHistory.fax\r\n\t\t\t,web_DriverApplication.CheckDrivingRecordSignatureId,web_DriverApplication.dateSubmitted\r\n\t\t\t,Customer.Name AS ProsName\r\n            FROM DriverEmploymentHistory LEFT JOIN Driver ON DriverEmploymentHistory.DriverID=Driver.ID LEFT JOIN Employer ON DriverEmploymentHistory.EmployerID=Employer.ID\r\n\t\t\tLEFT JOIN web_DriverApplication ON Driver.WebAppId=web_DriverApplication.ID LEFT JOIN ServiceContract ON Driver.ContractID=ServiceContract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID\r\n            WHERE DriverEmploymentHistory.ID=@ID", connection)
+			using (SqlDataReader sqlDataReader = new SqlCommand("SELECT \r\n\t\t\tDriver.LastName + ', ' + Driver.FirstName + ' ' + ISNULL(driver.MiddleName,'') + ' ' + ISNULL(driver.Suffix,'') AS DriverName,\r\n\t\t\tDriver.SSN,\r\n\t\t\tDriverEmploymentHistory.EmployedFrom,\r\n\t\t\tDriverEmploymentHistory.EmployedTo,\r\n\t\t\tDriverEmploymentHistory.CompanyName,DriverEmploymentHistory.Address,DriverEmploymentHistory.City,DriverEmploymentHistory.State,DriverEmploymentHistory.zip,DriverEmploymentHistory.Phone,DriverEmploymentHistory.fax\r\n\t\t\t,web_DriverApplication.CheckDrivingRecordSignatureId,web_DriverApplication.dateSubmitted\r\n\t\t\t,ISNULL(Customer.Name,'') AS ProsName\r\n            FROM DriverEmploymentHistory LEFT JOIN Driver ON DriverEmploymentHistory.DriverID=Driver.ID LEFT JOIN Employer ON DriverEmploymentHistory.EmployerID=Employer.ID\r\n\t\t\tLEFT JOIN web_DriverApplication ON Driver.WebAppId=web_DriverApplication.ID LEFT JOIN ServiceContract ON Driver.ContractID=ServiceContract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID\r\n            WHERE DriverEmploymentHistory.ID=@ID", connection)
 			{
 				Parameters = 
 				{
@@ -330,10 +330,13 @@ public partial class DriverEmploymentHistory : Form
 		byte[] array = GenerateReport(Conversions.ToLong(txtID.Text));
 		string text = "Insert Into DocumentsNew (ContractId,ItemID,CategoryID,SubCategoryId,FileType,DocName,DocSize,EnteredDate,EnteredBy,EditedDate,EditedBy,UploadNotes,DocReviewed,DocReviewedDate,DocReviewedBy) ";
 		text += " VALUES(@ContractId,@ItemID,@CategoryID,@SubCategoryId,@FileType,@DocName,@DocSize,GETDATE(),@EnteredBy,GETDATE(),@EnteredBy,@UploadNotes,1,GETDATE(),@EnteredBy);SELECT scope_identity();";
-		SqlConnection sqlConnection = new SqlConnection(Database.ConnectionString);
+		using SqlConnection sqlConnection = new SqlConnection(Database.ConnectionString);
 		sqlConnection.Open();
+		// The document row is kept only once its file is stored: the transaction is committed after both inserts.
+		SqlTransaction transaction = sqlConnection.BeginTransaction();
 		SqlCommand sqlCommand = new SqlCommand();
 		sqlCommand.Connection = sqlConnection;
+		sqlCommand.Transaction = transaction;
 		string trailer = ".pdf";
 		DateTime now = DateAndTime.Now;
 		sqlCommand.CommandText = text;
@@ -347,7 +350,7 @@ public partial class DriverEmploymentHistory : Form
 		sqlCommand.Parameters.Add(new SqlParameter("@UploadNotes", SqlDbType.VarChar)).Value = "";
 		sqlCommand.Parameters.Add(new SqlParameter("@DocSize", SqlDbType.BigInt)).Value = array.Length;
 		long num = Conversions.ToLong(sqlCommand.ExecuteScalar());
-		SqlConnection sqlConnection2 = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Driver")));
+		using SqlConnection sqlConnection2 = new SqlConnection(Conversions.ToString(Database.DocumentMannagerConnectionString("Driver")));
 		sqlConnection2.Open();
 		SqlCommand sqlCommand2 = new SqlCommand();
 		sqlCommand2.Connection = sqlConnection2;
@@ -358,6 +361,7 @@ public partial class DriverEmploymentHistory : Form
 		string cmdText = "INSERT INTO Documents (DocumentID,DocBlob,DocSize,FileType) VALUES (@DocumentID,@DocBlob,@DocSize,@FileType)";
 		sqlCommand2.CommandText = cmdText;
 		sqlCommand2.ExecuteNonQuery();
+		transaction.Commit();
 		sqlConnection.Close();
 		sqlConnection2.Close();
 		Interaction.MsgBox("SPH Record has been generated and saved to driver documents.");

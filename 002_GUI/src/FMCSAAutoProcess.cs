@@ -524,12 +524,14 @@ namespace GUI
 
             process.Start();
             // Starts the command process.
+            var errorOutput = process.StandardError.ReadToEndAsync();
 
             if (!process.WaitForExit(300000))
                 process.Kill();
 
-            // Standard error is read only after the process has exited or been killed.
-            string mErrorText = process.StandardError.ReadToEnd();
+            // Standard error is read while the process runs, so a full pipe never stops it; the text is
+            // taken once the process has exited or been killed.
+            string mErrorText = errorOutput.Result;
         }
 
         /// <summary>
@@ -556,11 +558,12 @@ namespace GUI
 
             process.Start();
             // Starts the command process.
+            var errorOutput = process.StandardError.ReadToEndAsync();
 
             if (!process.WaitForExit(300000))
                 process.Kill();
 
-            string mErrorText = process.StandardError.ReadToEnd();
+            string mErrorText = errorOutput.Result;
         }
 
         /// <summary>
@@ -587,11 +590,12 @@ namespace GUI
 
             process.Start();
             // Starts the command process.
+            var errorOutput = process.StandardError.ReadToEndAsync();
 
             if (!process.WaitForExit(300000))
                 process.Kill();
 
-            string errortext = process.StandardError.ReadToEnd();
+            string errortext = errorOutput.Result;
             return errortext;
         }
 
@@ -618,11 +622,12 @@ namespace GUI
 
             process.Start();
             // Starts the command process.
+            var errorOutput = process.StandardError.ReadToEndAsync();
 
             if (!process.WaitForExit(300000))
                 process.Kill();
 
-            string mErrorText = process.StandardError.ReadToEnd();
+            string mErrorText = errorOutput.Result;
             return mErrorText;
         }
 
@@ -731,8 +736,7 @@ namespace GUI
             string[] InspUnitLicense = new string[7];
             string[] InspUnitVIN = new string[7];
             string[] InspCompany = new string[7];
-            // The violation arrays hold at most 21 entries. A 22nd violation node indexes past the
-            // end and throws.
+            // The violation arrays start with 21 entries and grow when an inspection has more.
             string[] InspViolUnit = new string[21];
             string[] InspViolCat = new string[21];
             string[] InspViolOOS = new string[21];
@@ -800,10 +804,9 @@ namespace GUI
                 ISSScore = Strings.Mid(TEXT, (int)(mStartPoint + 59L), 3);
             }
 
-            // The pattern matches every XML file whose name starts with the DOT number. A DOT
-            // number that is a prefix of another, such as 123 and 1234, also picks up the other
-            // carrier's files.
-            string[] mFiles = System.IO.Directory.GetFiles(DownloadsLocation, dotno + "*.xml");
+            // The pattern matches every XML file whose name starts with the DOT number; a file whose
+            // name goes on with a digit belongs to a longer DOT number (1234 for 123) and is skipped.
+            string[] mFiles = System.IO.Directory.GetFiles(DownloadsLocation, dotno + "*.xml").Where(f => !char.IsDigit(System.IO.Path.GetFileName(f)[dotno.Length])).ToArray();
             foreach (string tFile in mFiles)
             {
                 // Each file is parsed in full. The duplicate checks inside the save methods are
@@ -947,6 +950,14 @@ namespace GUI
                         nodelist = childnode.SelectSingleNode("LIST_G_RPT_REG_CP_INSP_VIOL_DETAIL").ChildNodes;
                         foreach (XmlNode node in nodelist)
                         {
+                            // A violation past the last slot gets one more slot in each array.
+                            if (InspViolCount == InspViolUnit.Length)
+                            {
+                                Array.Resize(ref InspViolUnit, InspViolCount + 1);
+                                Array.Resize(ref InspViolCat, InspViolCount + 1);
+                                Array.Resize(ref InspViolOOS, InspViolCount + 1);
+                                Array.Resize(ref InspViolCrash, InspViolCount + 1);
+                            }
                             InspViolUnit[(int)InspViolCount] = node.SelectSingleNode("VIOL_UNIT").InnerText;
                             InspViolCat[(int)InspViolCount] = node.SelectSingleNode("VIOL_CAT").InnerText;
                             InspViolOOS[(int)InspViolCount] = node.SelectSingleNode("VIOL_OOS").InnerText;
@@ -956,8 +967,8 @@ namespace GUI
                             checked { InspViolCount = (short)(InspViolCount + 1); }
                         }
                         string argmContractID = Conversions.ToString(ContractID);
-                        // The arrays are passed by reference but not resized, so their lengths
-                        // stay fixed for every inspection in the file.
+                        // The arrays are passed by reference; once grown they keep their length
+                        // for the later inspections in the file.
                         SaveInspData(ref argmContractID, ref InspID, ref InspLevel, ref Inspdate, ref InspTime, ref InspState, ref InspReportNum, ref InspCounty, ref InspLocation, ref InspHM, ref InspViolationCount, ref InspOOSCount, ref InspDriverFName, ref InspDriverMName, ref InspDriverLName, ref InspDriverLicense, ref InspDriverState, ref InspDriverDOB, ref InspUnitNumber, ref InspUnitType, ref InspUnitLicense, ref InspUnitVIN, ref InspCompany, ref InspViolUnit, ref InspViolCat, ref InspViolOOS, ref InspViolCrash, ref InspViolCount);
                         // End of Inspections
                     }

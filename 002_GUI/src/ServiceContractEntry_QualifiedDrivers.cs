@@ -63,6 +63,8 @@ namespace GUI
                 var assignedAgencies = _contract.assignedAgencyIds;
                 this.Invoke(new MethodInvoker(() => clbAgencies.SelectIds(assignedAgencies)));
                 _RefreshAgencies();
+                // The filter is kept only when the new contract maps that agency too, else it is "(all)".
+                this.Invoke(new MethodInvoker(() => { ddlAgencies.SelectId(agencyId, false); agencyId = ddlAgencies.SelectedId(); }));
                 _RefreshDrivers(agencyId);
                 // Events are only turned back on after both lists are reloaded, so the filter
                 // combo's changes during the refill do not start a second driver load.

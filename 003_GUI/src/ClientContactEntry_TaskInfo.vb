@@ -348,15 +348,15 @@ Public Class ClientContactEntry_TaskInfo
     End Sub
 
     Public Sub AddTask(task As CustomerContactTask)
-        Dim taskId = ddlTasks.Items.Cast(Of Object) _
+        Dim taskName = ddlTasks.Items.Cast(Of Object) _
             .Select(Function(item) CType(item, ListItem)) _
             .Select(Function(item) item) _
-            .Where(Function(item) item.Value = task.TaskID)(0).Value
+            .FirstOrDefault(Function(item) item.Value = task.TaskID)?.Text
 
         gvTasks.Rows.Add(
             0,
             task.Complete,
-            taskId,
+            taskName,
             task.TaskID,
             task.Qty,
             task.Category,
@@ -441,7 +441,7 @@ Public Class ClientContactEntry_TaskInfo
         Dim itemId = CInt(row.Cells("colItemId").Value)
         Dim notes As String = row.Cells("colNotes").Value
         Dim invoice = CStr(Logic.Conversion.ToInteger(row.Cells("colInvoice").Value))
-        Dim price As Double = Logic.Conversion.ToDouble(row.Cells("colPrice").Value)
+        Dim price As Double = If(Logic.Conversion.ToString(row.Cells("colPrice").Value) = "", Double.NaN, Logic.Conversion.ToDouble(row.Cells("colPrice").Value))
         Dim mvrState As String = Logic.Conversion.ToString(row.Cells("colMvrState").Value)
         Dim mvrStateType As String = Logic.Conversion.ToString(row.Cells("colMvrStateType").Value)
 

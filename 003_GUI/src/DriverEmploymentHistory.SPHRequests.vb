@@ -133,7 +133,7 @@ Partial Public Class DriverEmploymentHistory
 			DriverEmploymentHistory.EmployedTo,
 			DriverEmploymentHistory.CompanyName,DriverEmploymentHistory.Address,DriverEmploymentHistory.City,DriverEmploymentHistory.State,DriverEmploymentHistory.zip,DriverEmploymentHistory.Phone,DriverEmploymentHistory.fax
 			,web_DriverApplication.CheckDrivingRecordSignatureId,web_DriverApplication.dateSubmitted
-			,Customer.Name AS ProsName
+			,ISNULL(Customer.Name,'') AS ProsName
             FROM DriverEmploymentHistory LEFT JOIN Driver ON DriverEmploymentHistory.DriverID=Driver.ID LEFT JOIN Employer ON DriverEmploymentHistory.EmployerID=Employer.ID
 			LEFT JOIN web_DriverApplication ON Driver.WebAppId=web_DriverApplication.ID LEFT JOIN ServiceContract ON Driver.ContractID=ServiceContract.ID LEFT JOIN Customer ON ServiceContract.CustomerID=Customer.ID
             WHERE DriverEmploymentHistory.ID=@ID", connection)

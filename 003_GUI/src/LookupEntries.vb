@@ -8,6 +8,13 @@ Public Class ClientTypeEntry
     End Sub
 End Class
 
+Public Class ClientCarrierTypeEntry
+    Inherits LookupEntry
+    Public Sub New()
+        MyBase.New("CustomerType", "client carrier type", {New Field("Name", "Name:")}, "Customer", "TypeID", "Prospect", "TypeID")
+    End Sub
+End Class
+
 Public Class EmployeeTimeTypeEntry
     Inherits LookupEntry
     Public Sub New()

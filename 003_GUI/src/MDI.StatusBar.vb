@@ -245,8 +245,8 @@ Partial Public Class MDI
 #Region "Administrative - Entry"
 
     Private Sub optAdministrative_ClientCarrierTypeEntry_Click(sender As Object, e As EventArgs) Handles optAdministrative_ClientCarrierTypeEntry.Click
-        ClientTypeEntry.ShowNormal()
-        ClientTypeEntry.LoadNew()
+        ClientCarrierTypeEntry.ShowNormal()
+        ClientCarrierTypeEntry.LoadNew()
     End Sub
 
     Private Sub optAdministrative_ClientContactTypeEntry_Click(sender As Object, e As EventArgs) Handles optAdministrative_ClientContactTypeEntry.Click

@@ -49,6 +49,9 @@ Public Class Validator
     End Sub
 
     Public Overloads Sub Clear()
+        For Each kv As KeyValuePair(Of Control, String) In _errors
+            If TypeOf kv.Key Is TabPage Then _SetTabIcon(kv.Key, Nothing)
+        Next
         _errors.Clear()
         MyBase.Clear()
     End Sub

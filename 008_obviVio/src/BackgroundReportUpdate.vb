@@ -153,7 +153,7 @@ Public Class BackgroundReportUpdate
 
         Dim nav2 = nav.SelectSingleNode("/BackgroundReports/BackgroundReportPackage/ClientReferenceId")
         If _Assert(nav2 IsNot Nothing, "ClientReferenceId is missing.") Then
-            For Each clientRefNav As XPath.XPathNavigator In nav2.Select("//IdValue[@name]")
+            For Each clientRefNav As XPath.XPathNavigator In nav2.Select(".//IdValue[@name]")
                 Select Case clientRefNav.GetAttribute("name", "")
                     Case "LocationCode"
                         LocationReferenceId = clientRefNav.Value
@@ -306,7 +306,7 @@ Public Class BackgroundReportUpdate
         Dim driverIdentifierLookup = New SqlClient.SqlCommand(commandText, connection)
         driverIdentifierLookup.Parameters.AddWithValue("obviVioId", ProviderReferenceId)
         driverIdentifierLookup.Parameters.AddWithValue("contractId", contractId)
-        driverIdentifierLookup.Parameters.AddWithValue("identifier", ApplicantSSN)
+        driverIdentifierLookup.Parameters.AddWithValue("identifier", If(CObj(ApplicantSSN), DBNull.Value))
         driverIdentifierLookup.CommandTimeout = 20
         Using reader = driverIdentifierLookup.ExecuteReader()
             If reader.Read() Then
@@ -375,7 +375,7 @@ Public Class BackgroundReportUpdate
                 OR @identifier=DLNumber+DLState
                 OR @identifier=DLNumber)", connection, transaction)
 
-        findDriver.Parameters.AddWithValue("identifier", ApplicantSSN)
+        findDriver.Parameters.AddWithValue("identifier", If(CObj(ApplicantSSN), DBNull.Value))
         findDriver.Parameters.AddWithValue("contractId", contractId)
         Using reader = findDriver.ExecuteReader
             If reader.Read Then
@@ -429,7 +429,7 @@ Public Class BackgroundReportUpdate
         driverUpdate.Parameters("TestType").Value = test.testTypeID
         driverUpdate.Parameters("DPQ").Value = test.dpq
         driverUpdate.Parameters("DPQDrugTestStatus").Value = DPQStatus
-        driverUpdate.Parameters("ApplicantSSN").Value = ApplicantSSN
+        driverUpdate.Parameters("ApplicantSSN").Value = If(CObj(ApplicantSSN), DBNull.Value)
         driverUpdate.Parameters("TestReason").Value = test.TestReasonID.ToString
         Dim newtesttype As New DrugAlcoholTestType(test.testTypeID)
         DPQStatus = ScreeningOrderStatus + " - " + TestResult
@@ -490,7 +490,7 @@ Public Class BackgroundReportUpdate
         addCommand.Parameters("refid").Value = ProviderReferenceId
         addCommand.Parameters("fname").Value = ApplicantFirstName
         addCommand.Parameters("lname").Value = ApplicantLastName
-        addCommand.Parameters("ssn").Value = ApplicantSSN
+        addCommand.Parameters("ssn").Value = If(CObj(ApplicantSSN), DBNull.Value)
         If TestType Is Nothing Then
             addCommand.Parameters("testtype").Value = ""
         Else

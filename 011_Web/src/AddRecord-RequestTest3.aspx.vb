@@ -659,7 +659,7 @@ Partial Public Class RequestTest3
         ddlDLState.SelectedValue = test.dlState
         ddlState.SelectedValue = test.dlState
 
-        ddlFederalAgency.SelectedValue = If(test.isDot, "TCDOTU", "TC5UDOTLIKE")
+        If test.isDot Then ddlFederalAgency.SelectedValue = "FMCSA"
         If test.driverID > 0 Then
             Dim driverRecord As Driver = New Driver(test.driverID)
             txtNameFirst.Text = driverRecord.firstName

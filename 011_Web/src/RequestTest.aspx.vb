@@ -125,7 +125,7 @@ Public Class RequestTest
         'This is separate, we need to know which state to send the request to
         ddlState.SelectedValue = test.dlState
         ' A DOT test maps to "TCDOTU", anything else to "TC5UDOTLIKE".
-        ddlFederalAgency.SelectedValue = If(test.isDot, "TCDOTU", "TC5UDOTLIKE")
+        If test.isDot Then ddlFederalAgency.SelectedValue = "FMCSA"
         ' Values from the driver record overwrite those parsed from the test above.
         If test.driverID > 0 Then ' new test, not from test audit
             Dim driver = New Driver(test.driverID)

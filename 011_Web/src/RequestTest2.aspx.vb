@@ -432,7 +432,7 @@ Public Class RequestTest2
         txtDLNumber.Text = test.dlNumber
         ddlDLState.SelectedValue = test.dlState
         ddlState.SelectedValue = test.dlState
-        ddlFederalAgency.SelectedValue = If(test.isDot = True, "TCDOTU", "TC5UDOTLIKE")
+        If test.isDot = True Then ddlFederalAgency.SelectedValue = "FMCSA"
 
         If test.driverID > 0 Then
             Dim driver As New Driver(test.driverID)

@@ -767,7 +767,7 @@ ORDER BY  Sqrt((ABS(Latitude - @latitude) * (111132.92 + -559.82 * Cos(2 * (2 * 
         txtDLNumber.Text = test.dlNumber
         ddlDLState.SelectedValue = test.dlState
         ddlState.SelectedValue = test.dlState
-        ddlFederalAgency.SelectedValue = If(test.isDot, "TCDOTU", "TC5UDOTLIKE")
+        If test.isDot Then ddlFederalAgency.SelectedValue = "FMCSA"
 
         If test.driverID > 0 Then
             Dim driverRecord As New Driver(test.driverID)

@@ -21,6 +21,10 @@ Public Class ControlTests
 
         v.SetError(page, "")
         Assert.False(v.HasErrors())
+
+        v.SetError(page, "Name is required")
+        v.Clear()
+        Assert.True(String.IsNullOrEmpty(page.ImageKey))
     End Sub
 
     <Fact>

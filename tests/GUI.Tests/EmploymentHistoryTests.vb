@@ -114,6 +114,59 @@ Public Class EmploymentHistoryTests
         Logic.User.Logout()
     End Sub
 
+    'A driver with no contract and no middle name gets the SPH request, and its first attempt is recorded.
+    <Fact>
+    Public Sub SphRequestIsSentForADriverWithoutAContract()
+        Assert.True(Logic.User.Login("admin", "admin"))
+        Dim driverId, releaseId, employerId As Integer
+        Dim employerEmail = "safety" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@nocontract.example"
+        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("INSERT INTO Driver (FirstName, LastName, SSN) VALUES ('Nia', 'Nocontract', '123456789'); SELECT CAST(SCOPE_IDENTITY() AS int)", conn)
+            conn.Open()
+            driverId = CInt(cmd.ExecuteScalar())
+            cmd.CommandText = "INSERT INTO DocumentsNew (ContractID, ItemID, CategoryID, FileType, DocName, DocSize, Deleted) VALUES (1, @id, 3, 'pdf', 'SPH release', 8, 0); SELECT CAST(SCOPE_IDENTITY() AS int)"
+            cmd.Parameters.AddWithValue("@id", driverId)
+            releaseId = CInt(cmd.ExecuteScalar())
+            cmd.CommandText = "INSERT INTO OBDAVIODocumentsDriver.dbo.Documents (DocumentID, DocBlob, DocSize, FileType) VALUES (@doc, @blob, 8, 'pdf')"
+            cmd.Parameters.AddWithValue("@doc", releaseId)
+            cmd.Parameters.AddWithValue("@blob", Text.Encoding.ASCII.GetBytes("%PDF-1.4"))
+            cmd.ExecuteNonQuery()
+            cmd.CommandText = "INSERT INTO Employer (LegalName, DBAName, Address1, Address2, City, State, Zip, Phone1, Phone2, Fax, PrimaryContact, Email, Website, PreferredContactMethod, ThirdPartyProviderSource)
+                VALUES ('No Contract Freight', 'No Contract Freight', '', '', '', 'TX', '', '', '', '', '', @mail, '', '', ''); SELECT CAST(SCOPE_IDENTITY() AS int)"
+            cmd.Parameters.AddWithValue("@mail", employerEmail)
+            employerId = CInt(cmd.ExecuteScalar())
+        End Using
+        GUI.FormsRegistration.Register()
+        Dim history = GUI.My.MyProject.Forms.DriverEmploymentHistory
+        history.Show()
+        history.SetDriverID(driverId)
+        Dim employer = DirectCast(history.Controls.Find("cmbEmployer", True)(0), ComboBox)
+        employer.SelectedItem = employer.Items.OfType(Of GUI.ListItem).Single(Function(i) i.Value = employerId)
+        history.Controls.Find("txtPosition", True)(0).Text = "Driver"
+        Dim release = DirectCast(history.Controls.Find("cmbDocSig", True)(0), ComboBox)
+        release.SelectedItem = release.Items.OfType(Of GUI.ListItem).Single(Function(i) i.Value = releaseId)
+        history.SaveItem()
+        Dim historyId = history.Controls.Find("txtID", True)(0).Text
+        DirectCast(history.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1 'SPH Investigation
+        Using closer As New Timer With {.Interval = 50, .Enabled = True} 'an error box is closed
+            AddHandler closer.Tick, Sub() Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Cancel)
+            DirectCast(history.Controls.Find("btnSendEmailFirst", True)(0), Button).PerformClick()
+        End Using
+        Assert.True(DirectCast(history.Controls.Find("chkFirstAttempt", True)(0), CheckBox).Checked)
+        history.Close()
+        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailTo=@to", conn)
+            cmd.Parameters.AddWithValue("@to", employerEmail)
+            conn.Open()
+            Assert.Equal(1, CInt(cmd.ExecuteScalar()))
+            cmd.CommandText = "DELETE FROM DriverEmploymentHistory WHERE ID=@h; DELETE FROM DocumentsNew WHERE ID=@r; DELETE FROM Driver WHERE ID=@d; DELETE FROM Employer WHERE ID=@e"
+            cmd.Parameters.AddWithValue("@h", CInt(historyId))
+            cmd.Parameters.AddWithValue("@r", releaseId)
+            cmd.Parameters.AddWithValue("@d", driverId)
+            cmd.Parameters.AddWithValue("@e", employerId)
+            cmd.ExecuteNonQuery()
+        End Using
+        Logic.User.Logout()
+    End Sub
+
     'An employer with empty columns fills the form with blanks, and a history row whose driver is gone still opens.
     <Fact>
     Public Sub EmployerWithEmptyColumnsAndHistoryOfARemovedDriverLoad()

@@ -141,6 +141,42 @@ Public Class ClientFormTests
         End Try
     End Sub
 
+    'A contact's task without a price override leaves the override blank when chosen; a task added to the list shows its
+    'task's name, and one whose task is not listed is added without a name.
+    <Fact>
+    Public Sub TaskWithoutPriceOverrideLeavesItBlankAndAnAddedTaskShowsItsName()
+        Dim contactId As Long
+        Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString)
+            cn.Open()
+            Dim cmd As New System.Data.SqlClient.SqlCommand("INSERT INTO CustomerContact (ContractID, ShortDescription) VALUES (1, 'Task price'); SELECT CAST(SCOPE_IDENTITY() AS BIGINT)", cn)
+            contactId = CLng(cmd.ExecuteScalar())
+            cmd.CommandText = "INSERT INTO CustomerContactTask (ContactID, TaskID, Qty, Category, ItemDesc, Notes, Price) VALUES (" & contactId & ", 3, 1, '', '', '', NULL)"
+            cmd.ExecuteNonQuery()
+        End Using
+        Try
+            Dim entry As Object = GUI.FormRegistry.Get("ClientContactEntry")
+            Dim frm = CType(entry, Form)
+            frm.Show()
+            entry.LoadById(contactId)
+            Dim tasks = _Find(Of GUI.ClientContactEntry_TaskInfo)(frm, "tabTaskInfo_Contents")
+            _WaitFor(Function() tasks.gvTasks.Rows.Count > 0)
+            tasks.gvTasks.CurrentCell = tasks.gvTasks.Rows(0).Cells("colQty")
+            Assert.Equal("", tasks.txtPriceOverride.Text)
+
+            tasks.AddTask(New Logic.CustomerContactTask With {.TaskID = 2})
+            tasks.AddTask(New Logic.CustomerContactTask With {.TaskID = -1})
+            Dim added = tasks.gvTasks.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Skip(1).ToList()
+            Assert.Equal({"Driver File Review", Nothing}, added.Select(Function(r) r.Cells("colTask").Value))
+            tasks.hasChanged = False 'the added tasks are not kept, so closing asks nothing
+            frm.Close()
+        Finally
+            Using cn As New System.Data.SqlClient.SqlConnection(Logic.Database.ConnectionString), cmd As New System.Data.SqlClient.SqlCommand("DELETE FROM CustomerContactTask WHERE ContactID=" & contactId & "; DELETE FROM CustomerContact WHERE ID=" & contactId, cn)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+        End Try
+    End Sub
+
     'The client web account window's contract tree, for the admin: a contract whose owner contract is not active is
     'listed on its own, and Select All / Select None reach the contracts listed under their owner.
     <Fact>

@@ -60,7 +60,8 @@ Public Class EntryFormTests
         Assert.Equal({agency.id}, saved.assignedAgencyIds)
     End Sub
 
-    'A driver of an agency the contract takes drivers from is listed by name on Qualified Drivers without a middle name or suffix.
+    'A driver of an agency the contract takes drivers from is listed by name on Qualified Drivers without a middle name or suffix;
+    'another contract, opened while that agency is the filter, lists its own agency's drivers.
     <Fact>
     Public Sub QualifiedDriverWithoutMiddleNameOrSuffixIsListedByName()
         Dim agency As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today}
@@ -86,6 +87,24 @@ Public Class EntryFormTests
         End While
         Dim row = Assert.Single(drivers.gvDrivers.Rows.Cast(Of DataGridViewRow))
         Assert.Equal("Plain, Quinn", Convert.ToString(row.Cells(1).Value).Trim())
+
+        While drivers.ddlAgencies.Items.Count < 2 AndAlso (Now - started).TotalSeconds < 20
+            Application.DoEvents()
+        End While
+        drivers.ddlAgencies.SelectedIndex = 1
+        Dim otherAgency As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today, .isEmploymentAgency = True}
+        otherAgency.Save("test")
+        Dim otherDriver As New Logic.Driver With {.contractID = otherAgency.id, .firstName = "Rory", .lastName = "Other"}
+        otherDriver.Save("admin", 1)
+        Dim other As New Logic.ServiceContract With {.customerID = 1, .contractDate = Date.Today, .assignedAgencyIds = {otherAgency.id}.ToList()}
+        other.Save("test")
+        frm.LoadById(other.id)
+        started = Now
+        While Not drivers.gvDrivers.Rows.Cast(Of DataGridViewRow).Any(Function(r) Convert.ToString(r.Cells(1).Value).Trim() = "Other, Rory") AndAlso (Now - started).TotalSeconds < 10
+            Application.DoEvents()
+        End While
+        row = Assert.Single(drivers.gvDrivers.Rows.Cast(Of DataGridViewRow))
+        Assert.Equal("Other, Rory", Convert.ToString(row.Cells(1).Value).Trim())
     End Sub
 
     <Fact>

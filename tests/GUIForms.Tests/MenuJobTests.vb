@@ -183,6 +183,17 @@ Public Class MenuJobTests
         End Try
     End Sub
 
+    'The client carrier type item opens the entry of the carrier types (a sales lead's carrier type), not of the client types.
+    <Fact>
+    Public Sub ClientCarrierTypeItemOpensTheCarrierTypes()
+        Dim mdi = CType(GUI.FormRegistry.Get("MDI"), GUI.MDI)
+        mdi.Show()
+        mdi.optAdministrative_ClientCarrierTypeEntry.PerformClick()
+        Using frm = Application.OpenForms.OfType(Of GUI.LookupEntry).Last()
+            Assert.Contains("Private Fleet", frm.ddlSelect.Items.Cast(Of Object).Select(Function(i) i.ToString()))
+        End Using
+    End Sub
+
     'A user who holds the Employee Permission Detail report's permission alone gets that report's menu item, and not the
     'Employee Activity one.
     <Fact>

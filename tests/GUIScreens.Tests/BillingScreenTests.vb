@@ -278,6 +278,50 @@ Partial Public Class ScreenTests
         End Try
     End Sub
 
+    'The automatic pass stores the inspections of the contract's own downloaded file, one with 22 violations too, and none of
+    'the file of a carrier whose DOT number only starts with the contract's; a script that writes much error output ends.
+    <Fact>
+    Public Sub FMCSAAutoProcessStoresTheInspectionsOfTheContractsOwnFile()
+        Dim dot = CStr(New Random().Next(100000, 999999))
+        Dim report = "R" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim contractId = MakeContract("FMCSA Auto Test " & report)
+        Scalar("UPDATE Customer SET DOTNumber=@p1 WHERE ID=(SELECT CustomerID FROM ServiceContract WHERE ID=@p0);
+                UPDATE ServiceContract SET FMCSAAutoEnabled=1, FMCSAStartDate='2026-01-01', TCSFMCSAUserName='fleet', TCSFMCSAPassword='pw' WHERE ID=@p0", contractId, dot)
+        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(bin)
+        'the stand-in for PowerShell.exe writes 70000 characters of error output for the KillIE script, nothing for the others
+        IO.File.WriteAllText(IO.Path.Combine(bin, "PowerShell.exe"), "#!/bin/sh" & vbLf & "case ""$*"" in *KillIE.ps1*) head -c 70000 /dev/zero | tr '\0' x >&2;; esac" & vbLf & "exit 0" & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(bin, "PowerShell.exe")).WaitForExit()
+        Dim inspection = Function(no As String, violations As Integer) $"<G_RPT_REG_CP_INSP_ID><INSP_DATE>2026-03-10</INSP_DATE><INSPECTION_ID>{CLng(Rnd() * 900000000) + 100000000}</INSPECTION_ID><INSP_LEVEL_CODE>2</INSP_LEVEL_CODE><INSP_TIME>1015</INSP_TIME>
+            <REPORT_STATE>LA</REPORT_STATE><REPORT_NUMBER1>{no}</REPORT_NUMBER1><COUNTY_NAME1></COUNTY_NAME1><LOCATION1></LOCATION1><HM>N</HM><TOTAL_VIOL>{violations}</TOTAL_VIOL><TOTAL_OOS>0</TOTAL_OOS>
+            <DRIVER_FIRST_NAME1>PAT</DRIVER_FIRST_NAME1><DRIVER_MI1></DRIVER_MI1><DRIVER_LAST_NAME>DRIVER</DRIVER_LAST_NAME><DRIVER_LICENSE></DRIVER_LICENSE><DRIVER_LICENSE_STATE></DRIVER_LICENSE_STATE><DRIVER_DOB></DRIVER_DOB>
+            {String.Concat(Enumerable.Range(1, 6).Select(Function(n) $"<UNIT_NUMBER{n}></UNIT_NUMBER{n}><UNIT_TYPE{n}></UNIT_TYPE{n}><VEH_ST_LICENSE{n}></VEH_ST_LICENSE{n}><UNIT_VIN{n}></UNIT_VIN{n}><COMPANY_NUMBER{n}></COMPANY_NUMBER{n}>"))}
+            <LIST_G_RPT_REG_CP_INSP_VIOL_DETAIL>{String.Concat(Enumerable.Repeat("<G_VIOL><VIOL_UNIT>D</VIOL_UNIT><VIOL_CAT>392.2</VIOL_CAT><VIOL_OOS>N</VIOL_OOS><POST_CRASH_FLAG>N</POST_CRASH_FLAG></G_VIOL>", violations))}</LIST_G_RPT_REG_CP_INSP_VIOL_DETAIL></G_RPT_REG_CP_INSP_ID>"
+        Dim downloads = IO.Path.Combine(bin, "downloads")
+        IO.Directory.CreateDirectory(downloads)
+        IO.File.WriteAllText(IO.Path.Combine(downloads, dot & "_profile.xml"), $"<RPT_REG_CARRIER_PROFILE_XML><G_RPT_REG_CP_INSP>{inspection(report & "A", 22)}</G_RPT_REG_CP_INSP></RPT_REG_CARRIER_PROFILE_XML>")
+        IO.File.WriteAllText(IO.Path.Combine(downloads, dot & "7_profile.xml"), $"<RPT_REG_CARRIER_PROFILE_XML><G_RPT_REG_CP_INSP>{inspection(report & "B", 1)}</G_RPT_REG_CP_INSP></RPT_REG_CARRIER_PROFILE_XML>")
+        Dim path = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
+        GUI.My.MySettings.Default.DownloadsFolder = downloads
+        Try
+            Dim started = Date.Now
+            Using frm = FromMenu(Of GUI.FMCSAAutoProcess)(Function(m) m.optFMCSAImport)
+                Assert.Null(Answering(Sub() CType(frm.Controls.Find("btnDoProcess", True)(0), Button).PerformClick()))
+            End Using
+            Assert.True((Date.Now - started).TotalSeconds < 120)
+            Dim stored = CLng(Scalar("SELECT ID FROM RoadsideInspection WHERE ContractID=@p0 AND InspectionReportNo=@p1", contractId, report & "A"))
+            Assert.Equal(22, CInt(Scalar("SELECT COUNT(*) FROM Violations WHERE RoadsideInspectionID=@p0", stored)))
+            Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM RoadsideInspection WHERE InspectionReportNo=@p0", report & "B")))
+        Finally
+            GUI.My.MySettings.Default.DownloadsFolder = ""
+            Environment.SetEnvironmentVariable("PATH", path)
+            Scalar("DELETE FROM Violations WHERE RoadsideInspectionID IN (SELECT ID FROM RoadsideInspection WHERE InspectionReportNo LIKE @p0); DELETE FROM RoadsideInspection WHERE InspectionReportNo LIKE @p0", report & "%")
+            IO.Directory.Delete(bin, True)
+            DropContract(contractId)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CustomerCCFeesFindTheCustomersContractAndRecordTheFee()
         Dim name = "Fee Test " & Guid.NewGuid().ToString("N").Substring(0, 6)

@@ -153,6 +153,18 @@ Public Class WebTests
     End Sub
 
     ''' <summary>Orders a drug test in the client portal (RequestTest4, a clinic, RequestTestSubmit); answers the request's id.</summary>
+    ' A request started from an earlier DOT test of the contract opens filled in with that test's driver and the DOT agency.
+    <Fact>
+    Public Sub RequestStartedFromADotTestIsFilledInWithItsDriverAndAgency()
+        Dim test = ScheduledTest(CStr(New Random().Next(10000000, 99999999)))
+        Scalar("UPDATE DrugAlcoholTest SET ContractID=1, IsDOT=1 WHERE ID=@p0", test.id)
+        Dim web As New Site()
+        web.SignInClient("client", "Secret#1")
+        web.Get($"/Client/RequestTest4.aspx?cid=1&tid={test.id}")
+        Assert.Contains(CStr(Scalar("SELECT LastName FROM Driver WHERE ID=@p0", test.driverID)), web.Html)
+        Assert.Contains("<option selected=""selected"" value=""FMCSA"">", web.Html)
+    End Sub
+
     Private Function OrderThroughRequestTest4(first As String, last As String, dlState As String, dlNumber As String) As Integer
         Scalar("UPDATE ServiceContract SET obviVioOrgId='ORG1001', obviVioLocationCode='LOC1', LabAccountNumber='DOT 4455' WHERE ID=1")
         Scalar("IF NOT EXISTS (SELECT 1 FROM Vendor WHERE obviVioId='5125550101') INSERT INTO Vendor (Name, Address1, City, State, Zip, Phone1,
@@ -354,6 +366,19 @@ Public Class WebTests
         Assert.Equal("SPEC" & providerId, updated.specimenID)
         Assert.True(updated.completed)
         Assert.True(updated.results)
+    End Sub
+
+    ' A report whose specimen id carries a name, and one without the applicant's demographic detail, each update their test.
+    <Fact>
+    Public Sub ResultWithANamedSpecimenIdOrWithoutDemographicDetailUpdatesTheTest()
+        For Each change As Func(Of String, String) In {Function(r) r.Replace("<SpecimenIdNumber><IdValue>", "<SpecimenIdNumber><IdValue name=""SpecimenId"">"),
+                                                      Function(r) Text.RegularExpressions.Regex.Replace(r, "<DemographicDetail>.*?</DemographicDetail>", "")}
+            Dim providerId = CStr(New Random().Next(10000000, 99999999))
+            Dim test = ScheduledTest(providerId)
+            Assert.Equal("<response><Status>Success</Status></response>",
+                         LiveService().BackgroundReports(LiveUser, LivePassword, change(ResultReport("COMPANYORG", "COMPANYLOC", providerId, CStr(test.id), "123456789"))))
+            Assert.Equal("SPEC" & providerId, New Logic.DrugAlcoholTest(test.id).specimenID)
+        Next
     End Sub
 
     ' The test is stored positive when a result is positive (and no longer once a negative result follows).
