@@ -66,61 +66,12 @@ Public Class EmploymentHistoryTests
         Logic.User.Logout()
     End Sub
 
-    'A driver without an SSN gets no SPH request, so neither Send Email records its attempt as made.
-    <Fact>
-    Public Sub SphRequestNotSentForADriverWithoutSsnRecordsNoAttempt()
-        Assert.True(Logic.User.Login("admin", "admin"))
+    'Saves through the history window a row of a new driver (driverSql inserts it, returning its id) at a new employer,
+    'with the driver's release document chosen; the window is left on its SPH Investigation page.
+    Private Shared Function _SavedHistoryRow(driverSql As String, employerName As String) As (History As GUI.DriverEmploymentHistory, Email As String, HistoryId As Integer, Remove As Action)
         Dim driverId, releaseId, employerId As Integer
-        Dim employerEmail = "safety" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@nossn.example"
-        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("INSERT INTO Driver (FirstName, LastName, MiddleName, Suffix, ContractID) VALUES ('Ned', 'Nossn', '', '', 1); SELECT CAST(SCOPE_IDENTITY() AS int)", conn)
-            conn.Open()
-            driverId = CInt(cmd.ExecuteScalar())
-            cmd.CommandText = "INSERT INTO DocumentsNew (ContractID, ItemID, CategoryID, FileType, DocName, DocSize, Deleted) VALUES (1, @id, 3, 'pdf', 'SPH release', 8, 0); SELECT CAST(SCOPE_IDENTITY() AS int)"
-            cmd.Parameters.AddWithValue("@id", driverId)
-            releaseId = CInt(cmd.ExecuteScalar())
-            cmd.CommandText = "INSERT INTO Employer (LegalName, DBAName, Address1, Address2, City, State, Zip, Phone1, Phone2, Fax, PrimaryContact, Email, Website, PreferredContactMethod, ThirdPartyProviderSource)
-                VALUES ('No Ssn Freight', 'No Ssn Freight', '', '', '', 'TX', '', '', '', '', '', @mail, '', '', ''); SELECT CAST(SCOPE_IDENTITY() AS int)"
-            cmd.Parameters.AddWithValue("@mail", employerEmail)
-            employerId = CInt(cmd.ExecuteScalar())
-        End Using
-        GUI.FormsRegistration.Register()
-        Dim history = GUI.My.MyProject.Forms.DriverEmploymentHistory
-        history.Show()
-        history.SetDriverID(driverId)
-        Dim employer = DirectCast(history.Controls.Find("cmbEmployer", True)(0), ComboBox)
-        employer.SelectedItem = employer.Items.OfType(Of GUI.ListItem).Single(Function(i) i.Value = employerId)
-        history.Controls.Find("txtPosition", True)(0).Text = "Driver"
-        Dim release = DirectCast(history.Controls.Find("cmbDocSig", True)(0), ComboBox)
-        release.SelectedItem = release.Items.OfType(Of GUI.ListItem).Single(Function(i) i.Value = releaseId)
-        history.SaveItem()
-        Dim historyId = history.Controls.Find("txtID", True)(0).Text
-        DirectCast(history.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1 'SPH Investigation
-        DirectCast(history.Controls.Find("btnSendEmailFirst", True)(0), Button).PerformClick()
-        DirectCast(history.Controls.Find("btnSendEmailFinal", True)(0), Button).PerformClick()
-        Assert.False(DirectCast(history.Controls.Find("chkFirstAttempt", True)(0), CheckBox).Checked)
-        Assert.False(DirectCast(history.Controls.Find("chkFinalAttempt", True)(0), CheckBox).Checked)
-        history.Close()
-        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("SELECT CAST(FirstAttemptMade AS int) + CAST(FinalAttemptMade AS int) + (SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailTo=@to) FROM DriverEmploymentHistory WHERE ID=@h", conn)
-            cmd.Parameters.AddWithValue("@to", employerEmail)
-            cmd.Parameters.AddWithValue("@h", CInt(historyId))
-            conn.Open()
-            Assert.Equal(0, CInt(cmd.ExecuteScalar()))
-            cmd.CommandText = "DELETE FROM DriverEmploymentHistory WHERE ID=@h; DELETE FROM DocumentsNew WHERE ID=@r; DELETE FROM Driver WHERE ID=@d; DELETE FROM Employer WHERE ID=@e"
-            cmd.Parameters.AddWithValue("@r", releaseId)
-            cmd.Parameters.AddWithValue("@d", driverId)
-            cmd.Parameters.AddWithValue("@e", employerId)
-            cmd.ExecuteNonQuery()
-        End Using
-        Logic.User.Logout()
-    End Sub
-
-    'A driver with no contract and no middle name gets the SPH request, and its first attempt is recorded.
-    <Fact>
-    Public Sub SphRequestIsSentForADriverWithoutAContract()
-        Assert.True(Logic.User.Login("admin", "admin"))
-        Dim driverId, releaseId, employerId As Integer
-        Dim employerEmail = "safety" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@nocontract.example"
-        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("INSERT INTO Driver (FirstName, LastName, SSN) VALUES ('Nia', 'Nocontract', '123456789'); SELECT CAST(SCOPE_IDENTITY() AS int)", conn)
+        Dim employerEmail = "safety" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@history.example"
+        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand(driverSql, conn)
             conn.Open()
             driverId = CInt(cmd.ExecuteScalar())
             cmd.CommandText = "INSERT INTO DocumentsNew (ContractID, ItemID, CategoryID, FileType, DocName, DocSize, Deleted) VALUES (1, @id, 3, 'pdf', 'SPH release', 8, 0); SELECT CAST(SCOPE_IDENTITY() AS int)"
@@ -131,7 +82,8 @@ Public Class EmploymentHistoryTests
             cmd.Parameters.AddWithValue("@blob", Text.Encoding.ASCII.GetBytes("%PDF-1.4"))
             cmd.ExecuteNonQuery()
             cmd.CommandText = "INSERT INTO Employer (LegalName, DBAName, Address1, Address2, City, State, Zip, Phone1, Phone2, Fax, PrimaryContact, Email, Website, PreferredContactMethod, ThirdPartyProviderSource)
-                VALUES ('No Contract Freight', 'No Contract Freight', '', '', '', 'TX', '', '', '', '', '', @mail, '', '', ''); SELECT CAST(SCOPE_IDENTITY() AS int)"
+                VALUES (@name, @name, '', '', '', 'TX', '', '', '', '', '', @mail, '', '', ''); SELECT CAST(SCOPE_IDENTITY() AS int)"
+            cmd.Parameters.AddWithValue("@name", employerName)
             cmd.Parameters.AddWithValue("@mail", employerEmail)
             employerId = CInt(cmd.ExecuteScalar())
         End Using
@@ -145,8 +97,48 @@ Public Class EmploymentHistoryTests
         Dim release = DirectCast(history.Controls.Find("cmbDocSig", True)(0), ComboBox)
         release.SelectedItem = release.Items.OfType(Of GUI.ListItem).Single(Function(i) i.Value = releaseId)
         history.SaveItem()
-        Dim historyId = history.Controls.Find("txtID", True)(0).Text
+        Dim historyId = CInt(history.Controls.Find("txtID", True)(0).Text)
         DirectCast(history.Controls.Find("TabControl1", True)(0), TabControl).SelectedIndex = 1 'SPH Investigation
+        Return (history, employerEmail, historyId,
+                Sub()
+                    Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("DELETE FROM DriverEmploymentHistory WHERE ID=@h; DELETE FROM DocumentsNew WHERE ID=@r; DELETE FROM Driver WHERE ID=@d; DELETE FROM Employer WHERE ID=@e", conn)
+                        cmd.Parameters.AddWithValue("@h", historyId)
+                        cmd.Parameters.AddWithValue("@r", releaseId)
+                        cmd.Parameters.AddWithValue("@d", driverId)
+                        cmd.Parameters.AddWithValue("@e", employerId)
+                        conn.Open()
+                        cmd.ExecuteNonQuery()
+                    End Using
+                End Sub)
+    End Function
+
+    'A driver without an SSN gets no SPH request, so neither Send Email records its attempt as made.
+    <Fact>
+    Public Sub SphRequestNotSentForADriverWithoutSsnRecordsNoAttempt()
+        Assert.True(Logic.User.Login("admin", "admin"))
+        Dim row = _SavedHistoryRow("INSERT INTO Driver (FirstName, LastName, MiddleName, Suffix, ContractID) VALUES ('Ned', 'Nossn', '', '', 1); SELECT CAST(SCOPE_IDENTITY() AS int)", "No Ssn Freight")
+        Dim history = row.History
+        DirectCast(history.Controls.Find("btnSendEmailFirst", True)(0), Button).PerformClick()
+        DirectCast(history.Controls.Find("btnSendEmailFinal", True)(0), Button).PerformClick()
+        Assert.False(DirectCast(history.Controls.Find("chkFirstAttempt", True)(0), CheckBox).Checked)
+        Assert.False(DirectCast(history.Controls.Find("chkFinalAttempt", True)(0), CheckBox).Checked)
+        history.Close()
+        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("SELECT CAST(FirstAttemptMade AS int) + CAST(FinalAttemptMade AS int) + (SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailTo=@to) FROM DriverEmploymentHistory WHERE ID=@h", conn)
+            cmd.Parameters.AddWithValue("@to", row.Email)
+            cmd.Parameters.AddWithValue("@h", row.HistoryId)
+            conn.Open()
+            Assert.Equal(0, CInt(cmd.ExecuteScalar()))
+        End Using
+        row.Remove()
+        Logic.User.Logout()
+    End Sub
+
+    'A driver with no contract and no middle name gets the SPH request, and its first attempt is recorded.
+    <Fact>
+    Public Sub SphRequestIsSentForADriverWithoutAContract()
+        Assert.True(Logic.User.Login("admin", "admin"))
+        Dim row = _SavedHistoryRow("INSERT INTO Driver (FirstName, LastName, SSN) VALUES ('Nia', 'Nocontract', '123456789'); SELECT CAST(SCOPE_IDENTITY() AS int)", "No Contract Freight")
+        Dim history = row.History
         Using closer As New Timer With {.Interval = 50, .Enabled = True} 'an error box is closed
             AddHandler closer.Tick, Sub() Application.OpenForms.OfType(Of Form).Where(Function(x) x.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Cancel)
             DirectCast(history.Controls.Find("btnSendEmailFirst", True)(0), Button).PerformClick()
@@ -154,16 +146,11 @@ Public Class EmploymentHistoryTests
         Assert.True(DirectCast(history.Controls.Find("chkFirstAttempt", True)(0), CheckBox).Checked)
         history.Close()
         Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("SELECT COUNT(*) FROM AutomationServer_EmailsSent WHERE EmailTo=@to", conn)
-            cmd.Parameters.AddWithValue("@to", employerEmail)
+            cmd.Parameters.AddWithValue("@to", row.Email)
             conn.Open()
             Assert.Equal(1, CInt(cmd.ExecuteScalar()))
-            cmd.CommandText = "DELETE FROM DriverEmploymentHistory WHERE ID=@h; DELETE FROM DocumentsNew WHERE ID=@r; DELETE FROM Driver WHERE ID=@d; DELETE FROM Employer WHERE ID=@e"
-            cmd.Parameters.AddWithValue("@h", CInt(historyId))
-            cmd.Parameters.AddWithValue("@r", releaseId)
-            cmd.Parameters.AddWithValue("@d", driverId)
-            cmd.Parameters.AddWithValue("@e", employerId)
-            cmd.ExecuteNonQuery()
         End Using
+        row.Remove()
         Logic.User.Logout()
     End Sub
 
