@@ -79,8 +79,12 @@ Public Class EntryFormTests
         contract.Save("test")
         GUI.FormsRegistration.Register()
         Dim frm As New GUI.ServiceContractEntry_OBDAVIO()
+        'The list is looked at on its own tab, as a user does; a control never shown has no handle, and Mono then runs its Invoke calls on the worker thread.
+        Dim page = frm.tabs.TabPages.Cast(Of TabPage).First(Function(tab) tab.Text = "Qualified Drivers")
+        frm.Show()
+        frm.tabs.SelectedTab = page
         frm.LoadById(contract.id)
-        Dim drivers = frm.tabs.TabPages.Cast(Of TabPage).First(Function(page) page.Text = "Qualified Drivers").Controls.OfType(Of GUI.ServiceContractEntry_QualifiedDrivers).Single()
+        Dim drivers = page.Controls.OfType(Of GUI.ServiceContractEntry_QualifiedDrivers).Single()
         Dim started = Now
         While drivers.gvDrivers.Rows.Count = 0 AndAlso (Now - started).TotalSeconds < 10
             Application.DoEvents()
