@@ -8,23 +8,8 @@ Public Class EmploymentHistoryTests
     <Fact>
     Public Sub NewEmploymentHistoryRowIsSavedForTheDriverAndListed()
         Assert.True(Logic.User.Login("admin", "admin"))
-        Dim driverId, releaseId, employerId As Integer
-        Dim employerEmail = "safety" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@redriver.example"
-        Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand("INSERT INTO Driver (FirstName, LastName, MiddleName, Suffix, SSN, ContractID) VALUES ('Ann', 'Hauler', '', '', '123456789', 1); SELECT CAST(SCOPE_IDENTITY() AS int)", conn)
-            conn.Open()
-            driverId = CInt(cmd.ExecuteScalar())
-            cmd.CommandText = "INSERT INTO DocumentsNew (ContractID, ItemID, CategoryID, FileType, DocName, DocSize, Deleted) VALUES (1, @id, 3, 'pdf', 'SPH release', 8, 0); SELECT CAST(SCOPE_IDENTITY() AS int)"
-            cmd.Parameters.AddWithValue("@id", driverId)
-            releaseId = CInt(cmd.ExecuteScalar())
-            cmd.CommandText = "INSERT INTO OBDAVIODocumentsDriver.dbo.Documents (DocumentID, DocBlob, DocSize, FileType) VALUES (@doc, @blob, 8, 'pdf')"
-            cmd.Parameters.AddWithValue("@doc", releaseId)
-            cmd.Parameters.AddWithValue("@blob", Text.Encoding.ASCII.GetBytes("%PDF-1.4"))
-            cmd.ExecuteNonQuery()
-            cmd.CommandText = "INSERT INTO Employer (LegalName, DBAName, Address1, Address2, City, State, Zip, Phone1, Phone2, Fax, PrimaryContact, Email, Website, PreferredContactMethod, ThirdPartyProviderSource)
-                VALUES ('Red River Freight', 'Red River Freight', '', '', '', 'TX', '', '', '', '', '', @mail, '', '', ''); SELECT CAST(SCOPE_IDENTITY() AS int)"
-            cmd.Parameters.AddWithValue("@mail", employerEmail)
-            employerId = CInt(cmd.ExecuteScalar())
-        End Using
+        Dim seeded = _DriverWithReleaseAndEmployer("INSERT INTO Driver (FirstName, LastName, MiddleName, Suffix, SSN, ContractID) VALUES ('Ann', 'Hauler', '', '', '123456789', 1); SELECT CAST(SCOPE_IDENTITY() AS int)", "Red River Freight")
+        Dim driverId = seeded.DriverId, releaseId = seeded.ReleaseId, employerId = seeded.EmployerId, employerEmail = seeded.Email
         GUI.FormsRegistration.Register()
         CType(GUI.FormRegistry.Get("MDI"), Form).Show() 'the window opens inside it, as in the program
         Dim host As New Form()
@@ -66,9 +51,9 @@ Public Class EmploymentHistoryTests
         Logic.User.Logout()
     End Sub
 
-    'Saves through the history window a row of a new driver (driverSql inserts it, returning its id) at a new employer,
-    'with the driver's release document chosen; the window is left on its SPH Investigation page.
-    Private Shared Function _SavedHistoryRow(driverSql As String, employerName As String) As (History As GUI.DriverEmploymentHistory, Email As String, HistoryId As Integer, Remove As Action)
+    'Inserts a new driver (driverSql inserts it, returning its id) with a release document on file, and a new employer
+    'of that name with its own e-mail address.
+    Private Shared Function _DriverWithReleaseAndEmployer(driverSql As String, employerName As String) As (DriverId As Integer, ReleaseId As Integer, EmployerId As Integer, Email As String)
         Dim driverId, releaseId, employerId As Integer
         Dim employerEmail = "safety" & Guid.NewGuid().ToString("N").Substring(0, 8) & "@history.example"
         Using conn As New SqlConnection(Logic.Database.ConnectionString), cmd As New SqlCommand(driverSql, conn)
@@ -87,6 +72,14 @@ Public Class EmploymentHistoryTests
             cmd.Parameters.AddWithValue("@mail", employerEmail)
             employerId = CInt(cmd.ExecuteScalar())
         End Using
+        Return (driverId, releaseId, employerId, employerEmail)
+    End Function
+
+    'Saves through the history window a row of a new driver (as _DriverWithReleaseAndEmployer seeds it) at the new employer,
+    'with the driver's release document chosen; the window is left on its SPH Investigation page.
+    Private Shared Function _SavedHistoryRow(driverSql As String, employerName As String) As (History As GUI.DriverEmploymentHistory, Email As String, HistoryId As Integer, Remove As Action)
+        Dim seeded = _DriverWithReleaseAndEmployer(driverSql, employerName)
+        Dim driverId = seeded.DriverId, releaseId = seeded.ReleaseId, employerId = seeded.EmployerId, employerEmail = seeded.Email
         GUI.FormsRegistration.Register()
         Dim history = GUI.My.MyProject.Forms.DriverEmploymentHistory
         history.Show()

@@ -251,19 +251,26 @@ Partial Public Class ScreenTests
         End Try
     End Sub
 
+    'The automatic FMCSA pass runs its request and download scripts through PowerShell.exe: a new folder, put first on PATH,
+    'holds a stand-in that runs the given shell lines and exits without error. Returns the folder.
+    Private Shared Function _PowerShellStandIn(lines As String) As String
+        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(bin)
+        IO.File.WriteAllText(IO.Path.Combine(bin, "PowerShell.exe"), "#!/bin/sh" & vbLf & lines & "exit 0" & vbLf)
+        Process.Start("chmod", "+x " & IO.Path.Combine(bin, "PowerShell.exe")).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Return bin
+    End Function
+
     'A contract that fails in the automatic FMCSA pass (here: it has no FMCSA start date) leaves its error in the pass's log.
     <Fact>
     Public Sub FMCSAAutoProcessLogsTheErrorOfAContractThatFails()
         Dim contractId = MakeContract("FMCSA Auto Test " & Guid.NewGuid().ToString("N").Substring(0, 6))
         Scalar("UPDATE Customer SET DOTNumber='7654321' WHERE ID=(SELECT CustomerID FROM ServiceContract WHERE ID=@p0);
                 UPDATE ServiceContract SET FMCSAAutoEnabled=1, FMCSAStartDate=NULL, TCSFMCSAUserName='fleet', TCSFMCSAPassword='pw' WHERE ID=@p0", contractId)
-        'the pass runs its request and download scripts through PowerShell.exe: a stand-in that reports no error
-        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(bin)
-        IO.File.WriteAllText(IO.Path.Combine(bin, "PowerShell.exe"), "#!/bin/sh" & vbLf & "exit 0" & vbLf)
-        Process.Start("chmod", "+x " & IO.Path.Combine(bin, "PowerShell.exe")).WaitForExit()
+        'a stand-in for PowerShell.exe that reports no error
         Dim path = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
+        Dim bin = _PowerShellStandIn("")
         Dim lastLog = CLng(Scalar("SELECT ISNULL(MAX(ID),0) FROM FMCSALog"))
         Try
             Using frm = FromMenu(Of GUI.FMCSAAutoProcess)(Function(m) m.optFMCSAImport)
@@ -287,11 +294,9 @@ Partial Public Class ScreenTests
         Dim contractId = MakeContract("FMCSA Auto Test " & report)
         Scalar("UPDATE Customer SET DOTNumber=@p1 WHERE ID=(SELECT CustomerID FROM ServiceContract WHERE ID=@p0);
                 UPDATE ServiceContract SET FMCSAAutoEnabled=1, FMCSAStartDate='2026-01-01', TCSFMCSAUserName='fleet', TCSFMCSAPassword='pw' WHERE ID=@p0", contractId, dot)
-        Dim bin = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-        IO.Directory.CreateDirectory(bin)
         'the stand-in for PowerShell.exe writes 70000 characters of error output for the KillIE script, nothing for the others
-        IO.File.WriteAllText(IO.Path.Combine(bin, "PowerShell.exe"), "#!/bin/sh" & vbLf & "case ""$*"" in *KillIE.ps1*) head -c 70000 /dev/zero | tr '\0' x >&2;; esac" & vbLf & "exit 0" & vbLf)
-        Process.Start("chmod", "+x " & IO.Path.Combine(bin, "PowerShell.exe")).WaitForExit()
+        Dim path = Environment.GetEnvironmentVariable("PATH")
+        Dim bin = _PowerShellStandIn("case ""$*"" in *KillIE.ps1*) head -c 70000 /dev/zero | tr '\0' x >&2;; esac" & vbLf)
         Dim inspection = Function(no As String, violations As Integer) $"<G_RPT_REG_CP_INSP_ID><INSP_DATE>2026-03-10</INSP_DATE><INSPECTION_ID>{CLng(Rnd() * 900000000) + 100000000}</INSPECTION_ID><INSP_LEVEL_CODE>2</INSP_LEVEL_CODE><INSP_TIME>1015</INSP_TIME>
             <REPORT_STATE>LA</REPORT_STATE><REPORT_NUMBER1>{no}</REPORT_NUMBER1><COUNTY_NAME1></COUNTY_NAME1><LOCATION1></LOCATION1><HM>N</HM><TOTAL_VIOL>{violations}</TOTAL_VIOL><TOTAL_OOS>0</TOTAL_OOS>
             <DRIVER_FIRST_NAME1>PAT</DRIVER_FIRST_NAME1><DRIVER_MI1></DRIVER_MI1><DRIVER_LAST_NAME>DRIVER</DRIVER_LAST_NAME><DRIVER_LICENSE></DRIVER_LICENSE><DRIVER_LICENSE_STATE></DRIVER_LICENSE_STATE><DRIVER_DOB></DRIVER_DOB>
@@ -301,8 +306,6 @@ Partial Public Class ScreenTests
         IO.Directory.CreateDirectory(downloads)
         IO.File.WriteAllText(IO.Path.Combine(downloads, dot & "_profile.xml"), $"<RPT_REG_CARRIER_PROFILE_XML><G_RPT_REG_CP_INSP>{inspection(report & "A", 22)}</G_RPT_REG_CP_INSP></RPT_REG_CARRIER_PROFILE_XML>")
         IO.File.WriteAllText(IO.Path.Combine(downloads, dot & "7_profile.xml"), $"<RPT_REG_CARRIER_PROFILE_XML><G_RPT_REG_CP_INSP>{inspection(report & "B", 1)}</G_RPT_REG_CP_INSP></RPT_REG_CARRIER_PROFILE_XML>")
-        Dim path = Environment.GetEnvironmentVariable("PATH")
-        Environment.SetEnvironmentVariable("PATH", bin & ":" & path)
         GUI.My.MySettings.Default.DownloadsFolder = downloads
         Try
             Dim started = Date.Now
